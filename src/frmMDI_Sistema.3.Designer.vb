@@ -1,0 +1,54 @@
+Partial Friend Class frmMDI_Sistema
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnu_ArqImp As ToolStripMenuItem
+    Public WithEvents tra_arq6 As ToolStripSeparator
+    Public WithEvents mnu_ArqExp As ToolStripMenuItem
+    Public WithEvents tra_arq7 As ToolStripSeparator
+    Public WithEvents mnu_ArqSai As ToolStripMenuItem
+    Public WithEvents mnu_Arq As ToolStripMenuItem
+    Public WithEvents mnu_EdiRec As ToolStripMenuItem
+    Public WithEvents mnu_EdiCop As ToolStripMenuItem
+    Public WithEvents mnu_EdiCol As ToolStripMenuItem
+    Public WithEvents mnu_EdiLim As ToolStripMenuItem
+    Public WithEvents tra_edi1 As ToolStripSeparator
+    Public WithEvents mnu_EdiAnt As ToolStripMenuItem
+    Public WithEvents mnu_EdiPro As ToolStripMenuItem
+    Public WithEvents tra_edi2 As ToolStripSeparator
+    Public WithEvents mnu_EdiInc As ToolStripMenuItem
+    Public WithEvents mnu_EdiMod As ToolStripMenuItem
+    Public WithEvents mnu_EdiExc As ToolStripMenuItem
+    Public WithEvents mnu_EdiLoc As ToolStripMenuItem
+    Public WithEvents tra_edi3 As ToolStripSeparator
+    Public WithEvents mnu_EdiImp As ToolStripMenuItem
+    Public WithEvents tra_edi4 As ToolStripSeparator
+    Public WithEvents mnu_EdiSal As ToolStripMenuItem
+    Public WithEvents mnu_EdiCan As ToolStripMenuItem
+    Public WithEvents mnu_Edi As ToolStripMenuItem
+    Public WithEvents mnu_ImpAge As ToolStripMenuItem
+    Public WithEvents mnu_ImpPro As ToolStripMenuItem
+    Public WithEvents mnu_ImpExa As ToolStripMenuItem
+    Public WithEvents mnu_ImpRta As ToolStripMenuItem
+    Public WithEvents mnu_ImpDie As ToolStripMenuItem
+    Public WithEvents mnu_ImpOri As ToolStripMenuItem
+    Public WithEvents mnu_ImpLau As ToolStripMenuItem
+    Public WithEvents mnu_ImpAteCom As ToolStripMenuItem
+    Public WithEvents mnu_ImpAteDis As ToolStripMenuItem
+    Public WithEvents mnu_ImpAte As ToolStripMenuItem
+    Public WithEvents mnu_ImpRboImp As ToolStripMenuItem
+    Public WithEvents mnu_ImpRboLis As ToolStripMenuItem
+    Public WithEvents mnu_ImpRbo As ToolStripMenuItem
+    Public WithEvents mnu_ImpMov As ToolStripMenuItem
+    Public WithEvents mnu_ImpLis As ToolStripMenuItem
+    Public WithEvents mnu_ImpEti As ToolStripMenuItem
+    Public WithEvents mnu_Imp As ToolStripMenuItem
+    Public WithEvents mnu_ConBarFer As ToolStripMenuItem
+    Public WithEvents mnu_ConBarSta As ToolStripMenuItem
+    Public WithEvents tra_con1 As ToolStripSeparator
+    Public WithEvents mnu_ConImp As ToolStripMenuItem
+    Public WithEvents mnu_ConOpc As ToolStripMenuItem
+    Public WithEvents mnu_Con As ToolStripMenuItem
+    Public WithEvents mnu_UtiCopBD As ToolStripMenuItem
+    Public WithEvents mnu_UtiRecBD As ToolStripMenuItem
+    Public WithEvents mnu_UtiComBD As ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmMDI_Sistema
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnu_UtiTem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_UtiAtuBD As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_uti1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_UtiMen As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_UtiRec As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_UtiCal As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_uti2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_UtiTIS As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_uti3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_UtiLev As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_uti4 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_UtiInt As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_uti5 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_UtiSup As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_Uti As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_JanArrCas As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_JanArrHor As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_JanArrVer As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_JanArr As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_JanOrg As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_Jan As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_SocCon As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_SocLoc As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_soc1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_SocReg As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_soc2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_SocAtu As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_soc3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_SocErr As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_soc4 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_SocSup As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tra_soc5 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnu_SocInf As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnu_Soc As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Public WithEvents ToolbarPrincipal As System.Windows.Forms.ToolStrip
+    Public WithEvents _stb_Sistema_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel3 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel4 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel5 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel6 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel7 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel8 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents _stb_Sistema_Panel9 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents stb_Sistema As System.Windows.Forms.StatusStrip
+    Public WithEvents tim_TimerMensagem As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,339 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_ImpReceita
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents chk_endpac As System.Windows.Forms.CheckBox
+    Public WithEvents txt_TEXTOO As System.Windows.Forms.TextBox
+    Public WithEvents txt_NOMPAC As System.Windows.Forms.TextBox
+    Public WithEvents cmd_Paciente As System.Windows.Forms.Button
+    Public WithEvents cbo_MEDICO As System.Windows.Forms.ComboBox
+    Public WithEvents cmd_Remedios As System.Windows.Forms.Button
+    Public WithEvents lbl_QuantidadeVias As System.Windows.Forms.Label
+    Public WithEvents lbl_Texto As System.Windows.Forms.Label
+    Public WithEvents lbl_Paciente As System.Windows.Forms.Label
+    Public WithEvents lbl_Medico As System.Windows.Forms.Label
+    Public WithEvents lbl_Data As System.Windows.Forms.Label
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_ImpReceita))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.cbo_MEDICO = New System.Windows.Forms.ComboBox()
+        Me.chk_endpac = New System.Windows.Forms.CheckBox()
+        Me.txt_TEXTOO = New System.Windows.Forms.TextBox()
+        Me.txt_NOMPAC = New System.Windows.Forms.TextBox()
+        Me.cmd_Paciente = New System.Windows.Forms.Button()
+        Me.cmd_Remedios = New System.Windows.Forms.Button()
+        Me.lbl_QuantidadeVias = New System.Windows.Forms.Label()
+        Me.lbl_Texto = New System.Windows.Forms.Label()
+        Me.lbl_Paciente = New System.Windows.Forms.Label()
+        Me.lbl_Medico = New System.Windows.Forms.Label()
+        Me.lbl_Data = New System.Windows.Forms.Label()
+        Me.txt_DATCON = New System.Windows.Forms.DateTimePicker()
+        Me.Cbo_Vias = New System.Windows.Forms.ComboBox()
+        Me.cmd_VerificarOrtografia = New System.Windows.Forms.Button()
+        Me.cmd_EnvioWhatsAppSMS = New System.Windows.Forms.Button()
+        Me.cmd_EnvioEmail = New System.Windows.Forms.Button()
+        Me.cmd_Cancelar = New System.Windows.Forms.Button()
+        Me.cmd_Imprimir = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'cbo_MEDICO
+        '
+        Me.cbo_MEDICO.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_MEDICO.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cbo_MEDICO.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_MEDICO.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_MEDICO.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_MEDICO.Location = New System.Drawing.Point(528, 14)
+        Me.cbo_MEDICO.Name = "cbo_MEDICO"
+        Me.cbo_MEDICO.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_MEDICO.Size = New System.Drawing.Size(129, 23)
+        Me.cbo_MEDICO.TabIndex = 3
+        Me.ToolTip1.SetToolTip(Me.cbo_MEDICO, "Escolha o médico ")
+        '
+        'chk_endpac
+        '
+        Me.chk_endpac.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_endpac.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.chk_endpac.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.chk_endpac.Location = New System.Drawing.Point(69, 77)
+        Me.chk_endpac.Name = "chk_endpac"
+        Me.chk_endpac.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.chk_endpac.Size = New System.Drawing.Size(228, 20)
+        Me.chk_endpac.TabIndex = 8
+        Me.chk_endpac.Text = "Incluir na receita o endereço do paciente"
+        Me.chk_endpac.UseVisualStyleBackColor = False
+        '
+        'txt_TEXTOO
+        '
+        Me.txt_TEXTOO.AcceptsReturn = True
+        Me.txt_TEXTOO.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_TEXTOO.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_TEXTOO.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_TEXTOO.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_TEXTOO.Location = New System.Drawing.Point(8, 112)
+        Me.txt_TEXTOO.MaxLength = 0
+        Me.txt_TEXTOO.Multiline = True
+        Me.txt_TEXTOO.Name = "txt_TEXTOO"
+        Me.txt_TEXTOO.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_TEXTOO.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txt_TEXTOO.Size = New System.Drawing.Size(651, 229)
+        Me.txt_TEXTOO.TabIndex = 10
+        Me.txt_TEXTOO.Text = "TEX"
+        '
+        'txt_NOMPAC
+        '
+        Me.txt_NOMPAC.AcceptsReturn = True
+        Me.txt_NOMPAC.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_NOMPAC.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_NOMPAC.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_NOMPAC.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_NOMPAC.Location = New System.Drawing.Point(64, 48)
+        Me.txt_NOMPAC.MaxLength = 40
+        Me.txt_NOMPAC.Name = "txt_NOMPAC"
+        Me.txt_NOMPAC.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_NOMPAC.Size = New System.Drawing.Size(326, 21)
+        Me.txt_NOMPAC.TabIndex = 5
+        Me.txt_NOMPAC.Text = "NOMPAC"
+        '
+        'cmd_Paciente
+        '
+        Me.cmd_Paciente.BackColor = System.Drawing.SystemColors.Control
+        Me.cmd_Paciente.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmd_Paciente.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmd_Paciente.Image = CType(resources.GetObject("cmd_Paciente.Image"), System.Drawing.Image)
+        Me.cmd_Paciente.Location = New System.Drawing.Point(392, 47)
+        Me.cmd_Paciente.Name = "cmd_Paciente"
+        Me.cmd_Paciente.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmd_Paciente.Size = New System.Drawing.Size(25, 22)
+        Me.cmd_Paciente.TabIndex = 6
+        Me.cmd_Paciente.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.cmd_Paciente.UseVisualStyleBackColor = False
+        '
+        'cmd_Remedios
+        '
+        Me.cmd_Remedios.BackColor = System.Drawing.SystemColors.Control
+        Me.cmd_Remedios.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmd_Remedios.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd_Remedios.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmd_Remedios.Location = New System.Drawing.Point(528, 48)
+        Me.cmd_Remedios.Name = "cmd_Remedios"
+        Me.cmd_Remedios.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmd_Remedios.Size = New System.Drawing.Size(129, 22)
+        Me.cmd_Remedios.TabIndex = 7
+        Me.cmd_Remedios.Text = "&Remédios [F10]"
+        Me.cmd_Remedios.UseVisualStyleBackColor = False
+        '
+        'lbl_QuantidadeVias
+        '
+        Me.lbl_QuantidadeVias.AutoSize = True
+        Me.lbl_QuantidadeVias.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_QuantidadeVias.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_QuantidadeVias.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_QuantidadeVias.Location = New System.Drawing.Point(445, 358)
+        Me.lbl_QuantidadeVias.Name = "lbl_QuantidadeVias"
+        Me.lbl_QuantidadeVias.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_QuantidadeVias.Size = New System.Drawing.Size(103, 13)
+        Me.lbl_QuantidadeVias.TabIndex = 12
+        Me.lbl_QuantidadeVias.Text = "Quantidade de Vias:"
+        '
+        'lbl_Texto
+        '
+        Me.lbl_Texto.AutoSize = True
+        Me.lbl_Texto.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_Texto.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_Texto.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_Texto.Location = New System.Drawing.Point(8, 95)
+        Me.lbl_Texto.Name = "lbl_Texto"
+        Me.lbl_Texto.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_Texto.Size = New System.Drawing.Size(37, 13)
+        Me.lbl_Texto.TabIndex = 9
+        Me.lbl_Texto.Text = "Texto:"
+        '
+        'lbl_Paciente
+        '
+        Me.lbl_Paciente.AutoSize = True
+        Me.lbl_Paciente.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_Paciente.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_Paciente.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_Paciente.Location = New System.Drawing.Point(8, 51)
+        Me.lbl_Paciente.Name = "lbl_Paciente"
+        Me.lbl_Paciente.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_Paciente.Size = New System.Drawing.Size(52, 13)
+        Me.lbl_Paciente.TabIndex = 4
+        Me.lbl_Paciente.Text = "Paciente:"
+        '
+        'lbl_Medico
+        '
+        Me.lbl_Medico.AutoSize = True
+        Me.lbl_Medico.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_Medico.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_Medico.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_Medico.Location = New System.Drawing.Point(408, 19)
+        Me.lbl_Medico.Name = "lbl_Medico"
+        Me.lbl_Medico.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_Medico.Size = New System.Drawing.Size(116, 13)
+        Me.lbl_Medico.TabIndex = 2
+        Me.lbl_Medico.Text = "Médico ou Profissional:"
+        '
+        'lbl_Data
+        '
+        Me.lbl_Data.AutoSize = True
+        Me.lbl_Data.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_Data.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_Data.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_Data.Location = New System.Drawing.Point(8, 19)
+        Me.lbl_Data.Name = "lbl_Data"
+        Me.lbl_Data.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_Data.Size = New System.Drawing.Size(33, 13)
+        Me.lbl_Data.TabIndex = 0
+        Me.lbl_Data.Text = "Data:"
+        '
+        'txt_DATCON
+        '
+        Me.txt_DATCON.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.txt_DATCON.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DATCON.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.txt_DATCON.Location = New System.Drawing.Point(65, 16)
+        Me.txt_DATCON.Name = "txt_DATCON"
+        Me.txt_DATCON.Size = New System.Drawing.Size(91, 21)
+        Me.txt_DATCON.TabIndex = 1
+        '
+        'Cbo_Vias
+        '
+        Me.Cbo_Vias.FormattingEnabled = True
+        Me.Cbo_Vias.Location = New System.Drawing.Point(554, 355)
+        Me.Cbo_Vias.Name = "Cbo_Vias"
+        Me.Cbo_Vias.Size = New System.Drawing.Size(53, 21)
+        Me.Cbo_Vias.TabIndex = 13
+        '
+        'cmd_VerificarOrtografia
+        '
+        Me.cmd_VerificarOrtografia.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd_VerificarOrtografia.Location = New System.Drawing.Point(256, 355)
+        Me.cmd_VerificarOrtografia.Name = "cmd_VerificarOrtografia"
+        Me.cmd_VerificarOrtografia.Size = New System.Drawing.Size(157, 22)
+        Me.cmd_VerificarOrtografia.TabIndex = 11
+        Me.cmd_VerificarOrtografia.Text = "Verificar Ortografia"
+        Me.cmd_VerificarOrtografia.UseVisualStyleBackColor = True
+        '
+        'cmd_EnvioWhatsAppSMS
+        '
+        Me.cmd_EnvioWhatsAppSMS.BackColor = System.Drawing.SystemColors.Control
+        Me.cmd_EnvioWhatsAppSMS.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmd_EnvioWhatsAppSMS.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd_EnvioWhatsAppSMS.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmd_EnvioWhatsAppSMS.Location = New System.Drawing.Point(334, 388)
+        Me.cmd_EnvioWhatsAppSMS.Name = "cmd_EnvioWhatsAppSMS"
+        Me.cmd_EnvioWhatsAppSMS.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmd_EnvioWhatsAppSMS.Size = New System.Drawing.Size(72, 22)
+        Me.cmd_EnvioWhatsAppSMS.TabIndex = 16
+        Me.cmd_EnvioWhatsAppSMS.Text = "WhatsApp"
+        Me.cmd_EnvioWhatsAppSMS.UseVisualStyleBackColor = False
+        '
+        'cmd_EnvioEmail
+        '
+        Me.cmd_EnvioEmail.BackColor = System.Drawing.SystemColors.Control
+        Me.cmd_EnvioEmail.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmd_EnvioEmail.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd_EnvioEmail.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmd_EnvioEmail.Location = New System.Drawing.Point(259, 388)
+        Me.cmd_EnvioEmail.Name = "cmd_EnvioEmail"
+        Me.cmd_EnvioEmail.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmd_EnvioEmail.Size = New System.Drawing.Size(72, 22)
+        Me.cmd_EnvioEmail.TabIndex = 15
+        Me.cmd_EnvioEmail.Text = "e-mail"
+        Me.cmd_EnvioEmail.UseVisualStyleBackColor = False
+        '
+        'cmd_Cancelar
+        '
+        Me.cmd_Cancelar.BackColor = System.Drawing.SystemColors.Control
+        Me.cmd_Cancelar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmd_Cancelar.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmd_Cancelar.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd_Cancelar.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmd_Cancelar.Location = New System.Drawing.Point(410, 388)
+        Me.cmd_Cancelar.Name = "cmd_Cancelar"
+        Me.cmd_Cancelar.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmd_Cancelar.Size = New System.Drawing.Size(72, 22)
+        Me.cmd_Cancelar.TabIndex = 17
+        Me.cmd_Cancelar.Text = "&Cancelar"
+        Me.cmd_Cancelar.UseVisualStyleBackColor = False
+        '
+        'cmd_Imprimir
+        '
+        Me.cmd_Imprimir.BackColor = System.Drawing.SystemColors.Control
+        Me.cmd_Imprimir.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmd_Imprimir.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmd_Imprimir.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmd_Imprimir.Location = New System.Drawing.Point(183, 388)
+        Me.cmd_Imprimir.Name = "cmd_Imprimir"
+        Me.cmd_Imprimir.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmd_Imprimir.Size = New System.Drawing.Size(72, 22)
+        Me.cmd_Imprimir.TabIndex = 14
+        Me.cmd_Imprimir.Text = "&Imprimir"
+        Me.cmd_Imprimir.UseVisualStyleBackColor = False
+        '
+        'frm_ImpReceita
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(667, 423)
+        Me.Controls.Add(Me.cmd_EnvioWhatsAppSMS)
+        Me.Controls.Add(Me.cmd_EnvioEmail)
+        Me.Controls.Add(Me.cmd_Cancelar)
+        Me.Controls.Add(Me.cmd_Imprimir)
+        Me.Controls.Add(Me.cmd_VerificarOrtografia)
+        Me.Controls.Add(Me.Cbo_Vias)
+        Me.Controls.Add(Me.txt_DATCON)
+        Me.Controls.Add(Me.chk_endpac)
+        Me.Controls.Add(Me.txt_TEXTOO)
+        Me.Controls.Add(Me.txt_NOMPAC)
+        Me.Controls.Add(Me.cmd_Paciente)
+        Me.Controls.Add(Me.cbo_MEDICO)
+        Me.Controls.Add(Me.cmd_Remedios)
+        Me.Controls.Add(Me.lbl_QuantidadeVias)
+        Me.Controls.Add(Me.lbl_Texto)
+        Me.Controls.Add(Me.lbl_Paciente)
+        Me.Controls.Add(Me.lbl_Medico)
+        Me.Controls.Add(Me.lbl_Data)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(51, 113)
+        Me.MaximizeBox = False
+        Me.Name = "frm_ImpReceita"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Impressão de Receita"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+#End Region
+    Public WithEvents txt_DATCON As DateTimePicker
+    Friend WithEvents Cbo_Vias As ComboBox
+    Friend WithEvents cmd_VerificarOrtografia As Button
+    Public WithEvents cmd_EnvioWhatsAppSMS As Button
+    Public WithEvents cmd_EnvioEmail As Button
+    Public WithEvents cmd_Cancelar As Button
+    Public WithEvents cmd_Imprimir As Button
+End Class

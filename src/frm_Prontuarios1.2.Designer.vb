@@ -1,0 +1,64 @@
+Partial Class frm_Prontuarios1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txt_VALPRO1 As System.Windows.Forms.TextBox
+    Public WithEvents txt_VALPRO0 As System.Windows.Forms.TextBox
+    Public WithEvents cbo_TIPPRO2 As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_TIPPRO1 As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_TIPPRO0 As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_NUMPRO2 As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_NUMPRO1 As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_NUMPRO0 As System.Windows.Forms.ComboBox
+    Public WithEvents txt_DATHIS As System.Windows.Forms.DateTimePicker
+    Public WithEvents lbl_ValorTotal As System.Windows.Forms.Label
+    Public WithEvents lbl_Recibo As System.Windows.Forms.Label
+    Public WithEvents lbl_DataRetorno As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents _lbl_MedicoHistorico_0 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents lbl_Diagnosticos As System.Windows.Forms.Label
+    Public WithEvents lbl_Historico As System.Windows.Forms.Label
+    Public WithEvents lbl_Procedimentos As System.Windows.Forms.Label
+    Public WithEvents lbl_DataHistorico As System.Windows.Forms.Label
+    Public WithEvents lbl_TipoConsulta As System.Windows.Forms.Label
+    Public WithEvents lbl_Guias As System.Windows.Forms.Label
+    Public WithEvents txt_DATRET As System.Windows.Forms.MaskedTextBox
+    Public WithEvents txt_VALTOT As System.Windows.Forms.TextBox
+    Public WithEvents cmd_Anamneses As System.Windows.Forms.Button
+    Public WithEvents txt_MEDHIS As System.Windows.Forms.TextBox
+    Public WithEvents txt_NUMREC As System.Windows.Forms.TextBox
+    Public WithEvents cbo_CONHIS As System.Windows.Forms.ComboBox
+    Public WithEvents txt_TEXHIS As System.Windows.Forms.TextBox
+    Public WithEvents cbo_TIPCON As System.Windows.Forms.ComboBox
+    Public WithEvents cmd_TISS As System.Windows.Forms.Button
+    Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents txt_DATCON As System.Windows.Forms.DateTimePicker
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents lbl_TipoConduta As System.Windows.Forms.Label
+    Public WithEvents lbl_MedicoConduta As System.Windows.Forms.Label
+    Public WithEvents lbl_DataConduta As System.Windows.Forms.Label
+    Public WithEvents txt_TIPCON As System.Windows.Forms.TextBox
+    Public WithEvents txt_MEDCON As System.Windows.Forms.TextBox
+    Public WithEvents txt_TEXCON As System.Windows.Forms.TextBox
+    Public WithEvents cmd_Replica As System.Windows.Forms.Button
+    Public WithEvents _SSTab1_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents lbl_Imagem As System.Windows.Forms.Label
+    Public WithEvents lbl_Comentarios As System.Windows.Forms.Label
+    Public WithEvents img_IMAGEM As System.Windows.Forms.PictureBox
+    Public WithEvents lbl_Imagem1 As System.Windows.Forms.Label
+    Public WithEvents cmd_Imagem As System.Windows.Forms.Button
+    Public WithEvents txt_TEXIMG As System.Windows.Forms.TextBox
+    Public WithEvents _SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents txt_ListaHistoricos As System.Windows.Forms.TextBox
+    Public WithEvents _SSTab1_TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents txt_ListaCondutas As System.Windows.Forms.TextBox
+
+    Public WithEvents cmd_Prontuario As System.Windows.Forms.Button
+    Public WithEvents fra_Impressoes As System.Windows.Forms.GroupBox
+    Public WithEvents cmd_Receita As System.Windows.Forms.Button
+    Public WithEvents cmd_Laudo As System.Windows.Forms.Button
+    Public WithEvents cmd_Dieta As System.Windows.Forms.Button
+    Public WithEvents cmd_SolExames As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,820 @@
+Partial Class frm_TISS
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_TISS))
+        Me.Label6.Name = "Label6"
+        Me.Label6.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label6.Size = New System.Drawing.Size(102, 13)
+        Me.Label6.TabIndex = 110
+        Me.Label6.Text = "Quantidade de vias:"
+        Me.Label5.AutoSize = True
+        Me.Label5.BackColor = System.Drawing.SystemColors.Control
+        Me.Label5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label5.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label5.Location = New System.Drawing.Point(17, 293)
+        Me.Label5.Name = "Label5"
+        Me.Label5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label5.Size = New System.Drawing.Size(97, 13)
+        Me.Label5.TabIndex = 110
+        Me.Label5.Text = "Tipo Acomodacao:"
+        Me.lbl_obsHonorario.AutoSize = True
+        Me.lbl_obsHonorario.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_obsHonorario.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_obsHonorario.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_obsHonorario.Location = New System.Drawing.Point(169, 293)
+        Me.lbl_obsHonorario.Name = "lbl_obsHonorario"
+        Me.lbl_obsHonorario.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_obsHonorario.Size = New System.Drawing.Size(117, 13)
+        Me.lbl_obsHonorario.TabIndex = 110
+        Me.lbl_obsHonorario.Text = "Observação (opcional):"
+        Me.lbl_ContratadoHonorarios.AutoSize = True
+        Me.lbl_ContratadoHonorarios.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_ContratadoHonorarios.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_ContratadoHonorarios.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_ContratadoHonorarios.Location = New System.Drawing.Point(49, 7)
+        Me.lbl_ContratadoHonorarios.Name = "lbl_ContratadoHonorarios"
+        Me.lbl_ContratadoHonorarios.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_ContratadoHonorarios.Size = New System.Drawing.Size(62, 13)
+        Me.lbl_ContratadoHonorarios.TabIndex = 18
+        Me.lbl_ContratadoHonorarios.Text = "Contratado:"
+        Me.lbl_Senha.AutoSize = True
+        Me.lbl_Senha.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_Senha.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_Senha.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_Senha.Location = New System.Drawing.Point(286, 7)
+        Me.lbl_Senha.Name = "lbl_Senha"
+        Me.lbl_Senha.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_Senha.Size = New System.Drawing.Size(146, 13)
+        Me.lbl_Senha.TabIndex = 18
+        Me.lbl_Senha.Text = "No. Guia Solicitante / Senha:"
+        Me.lbl_SenhaData.AutoSize = True
+        Me.lbl_SenhaData.BackColor = System.Drawing.SystemColors.Control
+        Me.lbl_SenhaData.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lbl_SenhaData.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lbl_SenhaData.Location = New System.Drawing.Point(567, 7)
+        Me.lbl_SenhaData.Name = "lbl_SenhaData"
+        Me.lbl_SenhaData.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lbl_SenhaData.Size = New System.Drawing.Size(100, 13)
+        Me.lbl_SenhaData.TabIndex = 20
+        Me.lbl_SenhaData.Text = "Data (Guia/Senha):"
+        Me._tab_Guias_TabPage2.Controls.Add(cmd_LocalizaDespesas5)
+        Me._tab_Guias_TabPage2.Controls.Add(cmd_LocalizaDespesas4)
+        Me._tab_Guias_TabPage2.Controls.Add(cmd_LocalizaDespesas3)
+        Me._tab_Guias_TabPage2.Controls.Add(cmd_LocalizaDespesas2)
+        Me._tab_Guias_TabPage2.Controls.Add(cmd_LocalizaDespesas1)
+        Me._tab_Guias_TabPage2.Controls.Add(cmd_LocalizaDespesas0)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_DESDES5)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_DESDES4)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_DESDES3)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_DESDES2)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_DESDES1)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_DESDES0)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLTDES3)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLUDES3)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_PERDES3)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_QTDDES3)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NATDES3)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLTDES2)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLUDES2)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_PERDES2)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_QTDDES2)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NATDES2)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_ViasDespesas)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLTDES5)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLUDES5)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_PERDES5)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_QTDDES5)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NATDES5)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLTDES4)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLUDES4)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_PERDES4)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_QTDDES4)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NATDES4)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLTDES1)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLUDES1)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_PERDES1)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_QTDDES1)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NATDES1)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLTDES0)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NomeContratadoDespesas)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_VLUDES0)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_PERDES0)
+        Me._tab_Guias_TabPage2.Controls.Add(txt_QTDDES0)
+        Me._tab_Guias_TabPage2.Controls.Add(cbo_NATDES0)
+        Me._tab_Guias_TabPage2.Controls.Add(Label4)
+        Me._tab_Guias_TabPage2.Controls.Add(Label8)
+        Me._tab_Guias_TabPage2.Controls.Add(Label7)
+        Me._tab_Guias_TabPage2.Controls.Add(Label3)
+        Me._tab_Guias_TabPage2.Location = New System.Drawing.Point(4, 31)
+        Me._tab_Guias_TabPage2.Name = "_tab_Guias_TabPage2"
+        Me._tab_Guias_TabPage2.Size = New System.Drawing.Size(709, 356)
+        Me._tab_Guias_TabPage2.TabIndex = 2
+        Me._tab_Guias_TabPage2.Text = "Outras Despesas"
+        Me.cmd_LocalizaDespesas5.Image = My.Resources.Resources.FIND
+        Me.cmd_LocalizaDespesas5.Location = New System.Drawing.Point(461, 239)
+        Me.cmd_LocalizaDespesas5.Name = "cmd_LocalizaDespesas5"
+        Me.cmd_LocalizaDespesas5.Size = New System.Drawing.Size(25, 25)
+        Me.cmd_LocalizaDespesas5.TabIndex = 160
+        Me.cmd_LocalizaDespesas5.UseVisualStyleBackColor = True
+        Me.cmd_LocalizaDespesas4.Image = CType(resources.GetObject("cmd_LocalizaDespesas4.Image"), System.Drawing.Image)
+        Me.cmd_LocalizaDespesas4.Location = New System.Drawing.Point(461, 211)
+        Me.cmd_LocalizaDespesas4.Name = "cmd_LocalizaDespesas4"
+        Me.cmd_LocalizaDespesas4.Size = New System.Drawing.Size(25, 25)
+        Me.cmd_LocalizaDespesas4.TabIndex = 160
+        Me.cmd_LocalizaDespesas4.UseVisualStyleBackColor = True
+        Me.cmd_LocalizaDespesas3.Image = CType(resources.GetObject("cmd_LocalizaDespesas3.Image"), System.Drawing.Image)
+        Me.cmd_LocalizaDespesas3.Location = New System.Drawing.Point(461, 183)
+        Me.cmd_LocalizaDespesas3.Name = "cmd_LocalizaDespesas3"
+        Me.cmd_LocalizaDespesas3.Size = New System.Drawing.Size(25, 25)
+        Me.cmd_LocalizaDespesas3.TabIndex = 160
+        Me.cmd_LocalizaDespesas3.UseVisualStyleBackColor = True
+        Me.cmd_LocalizaDespesas2.Image = CType(resources.GetObject("cmd_LocalizaDespesas2.Image"), System.Drawing.Image)
+        Me.cmd_LocalizaDespesas2.Location = New System.Drawing.Point(461, 156)
+        Me.cmd_LocalizaDespesas2.Name = "cmd_LocalizaDespesas2"
+        Me.cmd_LocalizaDespesas2.Size = New System.Drawing.Size(25, 25)
+        Me.cmd_LocalizaDespesas2.TabIndex = 160
+        Me.cmd_LocalizaDespesas2.UseVisualStyleBackColor = True
+        Me.cmd_LocalizaDespesas1.Image = CType(resources.GetObject("cmd_LocalizaDespesas1.Image"), System.Drawing.Image)
+        Me.cmd_LocalizaDespesas1.Location = New System.Drawing.Point(461, 128)
+        Me.cmd_LocalizaDespesas1.Name = "cmd_LocalizaDespesas1"
+        Me.cmd_LocalizaDespesas1.Size = New System.Drawing.Size(25, 25)
+        Me.cmd_LocalizaDespesas1.TabIndex = 160
+        Me.cmd_LocalizaDespesas1.UseVisualStyleBackColor = True
+        Me.cmd_LocalizaDespesas0.Image = CType(resources.GetObject("cmd_LocalizaDespesas0.Image"), System.Drawing.Image)
+        Me.cmd_LocalizaDespesas0.Location = New System.Drawing.Point(461, 99)
+        Me.cmd_LocalizaDespesas0.Name = "cmd_LocalizaDespesas0"
+        Me.cmd_LocalizaDespesas0.Size = New System.Drawing.Size(25, 25)
+        Me.cmd_LocalizaDespesas0.TabIndex = 160
+        Me.cmd_LocalizaDespesas0.UseVisualStyleBackColor = True
+        Me.txt_DESDES5.AcceptsReturn = True
+        Me.txt_DESDES5.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_DESDES5.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_DESDES5.Enabled = False
+        Me.txt_DESDES5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DESDES5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_DESDES5.Location = New System.Drawing.Point(131, 241)
+        Me.txt_DESDES5.MaxLength = 40
+        Me.txt_DESDES5.Name = "txt_DESDES5"
+        Me.txt_DESDES5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_DESDES5.Size = New System.Drawing.Size(328, 21)
+        Me.txt_DESDES5.TabIndex = 152
+        Me.txt_DESDES4.AcceptsReturn = True
+        Me.txt_DESDES4.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_DESDES4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_DESDES4.Enabled = False
+        Me.txt_DESDES4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DESDES4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_DESDES4.Location = New System.Drawing.Point(131, 213)
+        Me.txt_DESDES4.MaxLength = 40
+        Me.txt_DESDES4.Name = "txt_DESDES4"
+        Me.txt_DESDES4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_DESDES4.Size = New System.Drawing.Size(328, 21)
+        Me.txt_DESDES4.TabIndex = 145
+        Me.txt_DESDES3.AcceptsReturn = True
+        Me.txt_DESDES3.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_DESDES3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_DESDES3.Enabled = False
+        Me.txt_DESDES3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DESDES3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_DESDES3.Location = New System.Drawing.Point(131, 185)
+        Me.txt_DESDES3.MaxLength = 40
+        Me.txt_DESDES3.Name = "txt_DESDES3"
+        Me.txt_DESDES3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_DESDES3.Size = New System.Drawing.Size(328, 21)
+        Me.txt_DESDES3.TabIndex = 138
+        Me.txt_DESDES2.AcceptsReturn = True
+        Me.txt_DESDES2.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_DESDES2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_DESDES2.Enabled = False
+        Me.txt_DESDES2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DESDES2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_DESDES2.Location = New System.Drawing.Point(131, 157)
+        Me.txt_DESDES2.MaxLength = 40
+        Me.txt_DESDES2.Name = "txt_DESDES2"
+        Me.txt_DESDES2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_DESDES2.Size = New System.Drawing.Size(328, 21)
+        Me.txt_DESDES2.TabIndex = 131
+        Me.txt_DESDES1.AcceptsReturn = True
+        Me.txt_DESDES1.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_DESDES1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_DESDES1.Enabled = False
+        Me.txt_DESDES1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DESDES1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_DESDES1.Location = New System.Drawing.Point(131, 130)
+        Me.txt_DESDES1.MaxLength = 40
+        Me.txt_DESDES1.Name = "txt_DESDES1"
+        Me.txt_DESDES1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_DESDES1.Size = New System.Drawing.Size(328, 21)
+        Me.txt_DESDES1.TabIndex = 124
+        Me.txt_DESDES0.AcceptsReturn = True
+        Me.txt_DESDES0.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_DESDES0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_DESDES0.Enabled = False
+        Me.txt_DESDES0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_DESDES0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_DESDES0.Location = New System.Drawing.Point(131, 101)
+        Me.txt_DESDES0.MaxLength = 40
+        Me.txt_DESDES0.Name = "txt_DESDES0"
+        Me.txt_DESDES0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_DESDES0.Size = New System.Drawing.Size(328, 21)
+        Me.txt_DESDES0.TabIndex = 117
+        Me.txt_VLTDES3.AcceptsReturn = True
+        Me.txt_VLTDES3.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLTDES3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLTDES3.Enabled = False
+        Me.txt_VLTDES3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLTDES3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLTDES3.Location = New System.Drawing.Point(619, 185)
+        Me.txt_VLTDES3.MaxLength = 10
+        Me.txt_VLTDES3.Name = "txt_VLTDES3"
+        Me.txt_VLTDES3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLTDES3.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLTDES3.TabIndex = 143
+        Me.txt_VLTDES3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_VLUDES3.AcceptsReturn = True
+        Me.txt_VLUDES3.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLUDES3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLUDES3.Enabled = False
+        Me.txt_VLUDES3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLUDES3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLUDES3.Location = New System.Drawing.Point(550, 185)
+        Me.txt_VLUDES3.MaxLength = 9
+        Me.txt_VLUDES3.Name = "txt_VLUDES3"
+        Me.txt_VLUDES3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLUDES3.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLUDES3.TabIndex = 142
+        Me.txt_VLUDES3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_PERDES3.AcceptsReturn = True
+        Me.txt_PERDES3.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_PERDES3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_PERDES3.Enabled = False
+        Me.txt_PERDES3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_PERDES3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_PERDES3.Location = New System.Drawing.Point(515, 185)
+        Me.txt_PERDES3.MaxLength = 3
+        Me.txt_PERDES3.Name = "txt_PERDES3"
+        Me.txt_PERDES3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_PERDES3.Size = New System.Drawing.Size(34, 21)
+        Me.txt_PERDES3.TabIndex = 141
+        Me.txt_PERDES3.Text = "% Part"
+        Me.txt_QTDDES3.AcceptsReturn = True
+        Me.txt_QTDDES3.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_QTDDES3.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_QTDDES3.Enabled = False
+        Me.txt_QTDDES3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_QTDDES3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_QTDDES3.Location = New System.Drawing.Point(490, 185)
+        Me.txt_QTDDES3.MaxLength = 2
+        Me.txt_QTDDES3.Name = "txt_QTDDES3"
+        Me.txt_QTDDES3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_QTDDES3.Size = New System.Drawing.Size(24, 21)
+        Me.txt_QTDDES3.TabIndex = 140
+        Me.txt_QTDDES3.Text = "QT"
+        Me.cbo_NATDES3.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NATDES3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NATDES3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NATDES3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NATDES3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NATDES3.Location = New System.Drawing.Point(24, 185)
+        Me.cbo_NATDES3.Name = "cbo_NATDES3"
+        Me.cbo_NATDES3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NATDES3.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_NATDES3.TabIndex = 137
+        Me.txt_VLTDES2.AcceptsReturn = True
+        Me.txt_VLTDES2.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLTDES2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLTDES2.Enabled = False
+        Me.txt_VLTDES2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLTDES2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLTDES2.Location = New System.Drawing.Point(619, 157)
+        Me.txt_VLTDES2.MaxLength = 10
+        Me.txt_VLTDES2.Name = "txt_VLTDES2"
+        Me.txt_VLTDES2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLTDES2.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLTDES2.TabIndex = 136
+        Me.txt_VLTDES2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_VLUDES2.AcceptsReturn = True
+        Me.txt_VLUDES2.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLUDES2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLUDES2.Enabled = False
+        Me.txt_VLUDES2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLUDES2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLUDES2.Location = New System.Drawing.Point(550, 157)
+        Me.txt_VLUDES2.MaxLength = 9
+        Me.txt_VLUDES2.Name = "txt_VLUDES2"
+        Me.txt_VLUDES2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLUDES2.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLUDES2.TabIndex = 135
+        Me.txt_VLUDES2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_PERDES2.AcceptsReturn = True
+        Me.txt_PERDES2.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_PERDES2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_PERDES2.Enabled = False
+        Me.txt_PERDES2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_PERDES2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_PERDES2.Location = New System.Drawing.Point(515, 157)
+        Me.txt_PERDES2.MaxLength = 3
+        Me.txt_PERDES2.Name = "txt_PERDES2"
+        Me.txt_PERDES2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_PERDES2.Size = New System.Drawing.Size(34, 21)
+        Me.txt_PERDES2.TabIndex = 134
+        Me.txt_PERDES2.Text = "% Part"
+        Me.txt_QTDDES2.AcceptsReturn = True
+        Me.txt_QTDDES2.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_QTDDES2.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_QTDDES2.Enabled = False
+        Me.txt_QTDDES2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_QTDDES2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_QTDDES2.Location = New System.Drawing.Point(490, 157)
+        Me.txt_QTDDES2.MaxLength = 2
+        Me.txt_QTDDES2.Name = "txt_QTDDES2"
+        Me.txt_QTDDES2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_QTDDES2.Size = New System.Drawing.Size(24, 21)
+        Me.txt_QTDDES2.TabIndex = 133
+        Me.txt_QTDDES2.Text = "QT"
+        Me.cbo_NATDES2.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NATDES2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NATDES2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NATDES2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NATDES2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NATDES2.Location = New System.Drawing.Point(24, 157)
+        Me.cbo_NATDES2.Name = "cbo_NATDES2"
+        Me.cbo_NATDES2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NATDES2.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_NATDES2.TabIndex = 130
+        Me.cbo_ViasDespesas.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_ViasDespesas.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_ViasDespesas.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_ViasDespesas.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_ViasDespesas.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_ViasDespesas.Location = New System.Drawing.Point(606, 288)
+        Me.cbo_ViasDespesas.Name = "cbo_ViasDespesas"
+        Me.cbo_ViasDespesas.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_ViasDespesas.Size = New System.Drawing.Size(45, 23)
+        Me.cbo_ViasDespesas.TabIndex = 159
+        Me.txt_VLTDES5.AcceptsReturn = True
+        Me.txt_VLTDES5.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLTDES5.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLTDES5.Enabled = False
+        Me.txt_VLTDES5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLTDES5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLTDES5.Location = New System.Drawing.Point(619, 241)
+        Me.txt_VLTDES5.MaxLength = 10
+        Me.txt_VLTDES5.Name = "txt_VLTDES5"
+        Me.txt_VLTDES5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLTDES5.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLTDES5.TabIndex = 157
+        Me.txt_VLTDES5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_VLUDES5.AcceptsReturn = True
+        Me.txt_VLUDES5.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLUDES5.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLUDES5.Enabled = False
+        Me.txt_VLUDES5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLUDES5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLUDES5.Location = New System.Drawing.Point(550, 241)
+        Me.txt_VLUDES5.MaxLength = 9
+        Me.txt_VLUDES5.Name = "txt_VLUDES5"
+        Me.txt_VLUDES5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLUDES5.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLUDES5.TabIndex = 156
+        Me.txt_VLUDES5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_PERDES5.AcceptsReturn = True
+        Me.txt_PERDES5.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_PERDES5.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_PERDES5.Enabled = False
+        Me.txt_PERDES5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_PERDES5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_PERDES5.Location = New System.Drawing.Point(515, 241)
+        Me.txt_PERDES5.MaxLength = 3
+        Me.txt_PERDES5.Name = "txt_PERDES5"
+        Me.txt_PERDES5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_PERDES5.Size = New System.Drawing.Size(34, 21)
+        Me.txt_PERDES5.TabIndex = 155
+        Me.txt_PERDES5.Text = "% Part"
+        Me.txt_QTDDES5.AcceptsReturn = True
+        Me.txt_QTDDES5.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_QTDDES5.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_QTDDES5.Enabled = False
+        Me.txt_QTDDES5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_QTDDES5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_QTDDES5.Location = New System.Drawing.Point(490, 241)
+        Me.txt_QTDDES5.MaxLength = 2
+        Me.txt_QTDDES5.Name = "txt_QTDDES5"
+        Me.txt_QTDDES5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_QTDDES5.Size = New System.Drawing.Size(24, 21)
+        Me.txt_QTDDES5.TabIndex = 154
+        Me.txt_QTDDES5.Text = "QT"
+        Me.cbo_NATDES5.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NATDES5.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NATDES5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NATDES5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NATDES5.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NATDES5.Location = New System.Drawing.Point(24, 241)
+        Me.cbo_NATDES5.Name = "cbo_NATDES5"
+        Me.cbo_NATDES5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NATDES5.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_NATDES5.TabIndex = 151
+        Me.txt_VLTDES4.AcceptsReturn = True
+        Me.txt_VLTDES4.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLTDES4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLTDES4.Enabled = False
+        Me.txt_VLTDES4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLTDES4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLTDES4.Location = New System.Drawing.Point(619, 213)
+        Me.txt_VLTDES4.MaxLength = 10
+        Me.txt_VLTDES4.Name = "txt_VLTDES4"
+        Me.txt_VLTDES4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLTDES4.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLTDES4.TabIndex = 150
+        Me.txt_VLTDES4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_VLUDES4.AcceptsReturn = True
+        Me.txt_VLUDES4.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLUDES4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLUDES4.Enabled = False
+        Me.txt_VLUDES4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLUDES4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLUDES4.Location = New System.Drawing.Point(550, 213)
+        Me.txt_VLUDES4.MaxLength = 9
+        Me.txt_VLUDES4.Name = "txt_VLUDES4"
+        Me.txt_VLUDES4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLUDES4.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLUDES4.TabIndex = 149
+        Me.txt_VLUDES4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_PERDES4.AcceptsReturn = True
+        Me.txt_PERDES4.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_PERDES4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_PERDES4.Enabled = False
+        Me.txt_PERDES4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_PERDES4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_PERDES4.Location = New System.Drawing.Point(515, 213)
+        Me.txt_PERDES4.MaxLength = 3
+        Me.txt_PERDES4.Name = "txt_PERDES4"
+        Me.txt_PERDES4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_PERDES4.Size = New System.Drawing.Size(34, 21)
+        Me.txt_PERDES4.TabIndex = 148
+        Me.txt_PERDES4.Text = "% Part"
+        Me.txt_QTDDES4.AcceptsReturn = True
+        Me.txt_QTDDES4.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_QTDDES4.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_QTDDES4.Enabled = False
+        Me.txt_QTDDES4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_QTDDES4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_QTDDES4.Location = New System.Drawing.Point(490, 213)
+        Me.txt_QTDDES4.MaxLength = 2
+        Me.txt_QTDDES4.Name = "txt_QTDDES4"
+        Me.txt_QTDDES4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_QTDDES4.Size = New System.Drawing.Size(24, 21)
+        Me.txt_QTDDES4.TabIndex = 147
+        Me.txt_QTDDES4.Text = "QT"
+        Me.cbo_NATDES4.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NATDES4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NATDES4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NATDES4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NATDES4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NATDES4.Location = New System.Drawing.Point(24, 213)
+        Me.cbo_NATDES4.Name = "cbo_NATDES4"
+        Me.cbo_NATDES4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NATDES4.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_NATDES4.TabIndex = 144
+        Me.txt_VLTDES1.AcceptsReturn = True
+        Me.txt_VLTDES1.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLTDES1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLTDES1.Enabled = False
+        Me.txt_VLTDES1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLTDES1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLTDES1.Location = New System.Drawing.Point(619, 129)
+        Me.txt_VLTDES1.MaxLength = 10
+        Me.txt_VLTDES1.Name = "txt_VLTDES1"
+        Me.txt_VLTDES1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLTDES1.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLTDES1.TabIndex = 129
+        Me.txt_VLTDES1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_VLUDES1.AcceptsReturn = True
+        Me.txt_VLUDES1.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLUDES1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLUDES1.Enabled = False
+        Me.txt_VLUDES1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLUDES1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLUDES1.Location = New System.Drawing.Point(550, 129)
+        Me.txt_VLUDES1.MaxLength = 9
+        Me.txt_VLUDES1.Name = "txt_VLUDES1"
+        Me.txt_VLUDES1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLUDES1.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLUDES1.TabIndex = 128
+        Me.txt_VLUDES1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_PERDES1.AcceptsReturn = True
+        Me.txt_PERDES1.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_PERDES1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_PERDES1.Enabled = False
+        Me.txt_PERDES1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_PERDES1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_PERDES1.Location = New System.Drawing.Point(515, 129)
+        Me.txt_PERDES1.MaxLength = 3
+        Me.txt_PERDES1.Name = "txt_PERDES1"
+        Me.txt_PERDES1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_PERDES1.Size = New System.Drawing.Size(34, 21)
+        Me.txt_PERDES1.TabIndex = 127
+        Me.txt_PERDES1.Text = "% Part"
+        Me.txt_QTDDES1.AcceptsReturn = True
+        Me.txt_QTDDES1.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_QTDDES1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_QTDDES1.Enabled = False
+        Me.txt_QTDDES1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_QTDDES1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_QTDDES1.Location = New System.Drawing.Point(490, 129)
+        Me.txt_QTDDES1.MaxLength = 2
+        Me.txt_QTDDES1.Name = "txt_QTDDES1"
+        Me.txt_QTDDES1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_QTDDES1.Size = New System.Drawing.Size(24, 21)
+        Me.txt_QTDDES1.TabIndex = 126
+        Me.txt_QTDDES1.Text = "QT"
+        Me.cbo_NATDES1.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NATDES1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NATDES1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NATDES1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NATDES1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NATDES1.Location = New System.Drawing.Point(24, 129)
+        Me.cbo_NATDES1.Name = "cbo_NATDES1"
+        Me.cbo_NATDES1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NATDES1.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_NATDES1.TabIndex = 123
+        Me.txt_VLTDES0.AcceptsReturn = True
+        Me.txt_VLTDES0.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLTDES0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLTDES0.Enabled = False
+        Me.txt_VLTDES0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLTDES0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLTDES0.Location = New System.Drawing.Point(619, 101)
+        Me.txt_VLTDES0.MaxLength = 10
+        Me.txt_VLTDES0.Name = "txt_VLTDES0"
+        Me.txt_VLTDES0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLTDES0.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLTDES0.TabIndex = 122
+        Me.txt_VLTDES0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.cbo_NomeContratadoDespesas.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NomeContratadoDespesas.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NomeContratadoDespesas.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NomeContratadoDespesas.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NomeContratadoDespesas.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NomeContratadoDespesas.Location = New System.Drawing.Point(323, 31)
+        Me.cbo_NomeContratadoDespesas.Name = "cbo_NomeContratadoDespesas"
+        Me.cbo_NomeContratadoDespesas.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NomeContratadoDespesas.Size = New System.Drawing.Size(132, 23)
+        Me.cbo_NomeContratadoDespesas.TabIndex = 115
+        Me.txt_VLUDES0.AcceptsReturn = True
+        Me.txt_VLUDES0.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_VLUDES0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_VLUDES0.Enabled = False
+        Me.txt_VLUDES0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_VLUDES0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_VLUDES0.Location = New System.Drawing.Point(550, 101)
+        Me.txt_VLUDES0.MaxLength = 9
+        Me.txt_VLUDES0.Name = "txt_VLUDES0"
+        Me.txt_VLUDES0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_VLUDES0.Size = New System.Drawing.Size(67, 21)
+        Me.txt_VLUDES0.TabIndex = 121
+        Me.txt_VLUDES0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt_PERDES0.AcceptsReturn = True
+        Me.txt_PERDES0.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_PERDES0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_PERDES0.Enabled = False
+        Me.txt_PERDES0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_PERDES0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_PERDES0.Location = New System.Drawing.Point(515, 101)
+        Me.txt_PERDES0.MaxLength = 3
+        Me.txt_PERDES0.Name = "txt_PERDES0"
+        Me.txt_PERDES0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_PERDES0.Size = New System.Drawing.Size(34, 21)
+        Me.txt_PERDES0.TabIndex = 120
+        Me.txt_PERDES0.Text = "% Part"
+        Me.txt_QTDDES0.AcceptsReturn = True
+        Me.txt_QTDDES0.BackColor = System.Drawing.SystemColors.Window
+        Me.txt_QTDDES0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txt_QTDDES0.Enabled = False
+        Me.txt_QTDDES0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_QTDDES0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txt_QTDDES0.Location = New System.Drawing.Point(490, 101)
+        Me.txt_QTDDES0.MaxLength = 2
+        Me.txt_QTDDES0.Name = "txt_QTDDES0"
+        Me.txt_QTDDES0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txt_QTDDES0.Size = New System.Drawing.Size(24, 21)
+        Me.txt_QTDDES0.TabIndex = 119
+        Me.txt_QTDDES0.Text = "QT"
+        Me.cbo_NATDES0.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NATDES0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NATDES0.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NATDES0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NATDES0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NATDES0.Location = New System.Drawing.Point(24, 101)
+        Me.cbo_NATDES0.Name = "cbo_NATDES0"
+        Me.cbo_NATDES0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NATDES0.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_NATDES0.TabIndex = 116
+        Me.Label4.BackColor = System.Drawing.SystemColors.Control
+        Me.Label4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label4.Location = New System.Drawing.Point(492, 85)
+        Me.Label4.Name = "Label4"
+        Me.Label4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label4.Size = New System.Drawing.Size(208, 11)
+        Me.Label4.TabIndex = 115
+        Me.Label4.Text = "Qtd     %       Valor Unitário   Valor Total"
+        Me.Label8.AutoSize = True
+        Me.Label8.BackColor = System.Drawing.SystemColors.Control
+        Me.Label8.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label8.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label8.Location = New System.Drawing.Point(582, 272)
+        Me.Label8.Name = "Label8"
+        Me.Label8.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label8.Size = New System.Drawing.Size(102, 13)
+        Me.Label8.TabIndex = 115
+        Me.Label8.Text = "Quantidade de vias:"
+        Me.Label7.AutoSize = True
+        Me.Label7.BackColor = System.Drawing.SystemColors.Control
+        Me.Label7.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label7.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label7.Location = New System.Drawing.Point(252, 35)
+        Me.Label7.Name = "Label7"
+        Me.Label7.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label7.Size = New System.Drawing.Size(62, 13)
+        Me.Label7.TabIndex = 115
+        Me.Label7.Text = "Contratado:"
+        Me.Label3.BackColor = System.Drawing.SystemColors.Control
+        Me.Label3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label3.Location = New System.Drawing.Point(27, 83)
+        Me.Label3.Name = "Label3"
+        Me.Label3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label3.Size = New System.Drawing.Size(196, 18)
+        Me.Label3.TabIndex = 115
+        Me.Label3.Text = "Natureza                       Descrição"
+        Me._tab_Guias_TabPage3.Controls.Add(txt_Data)
+        Me._tab_Guias_TabPage3.Controls.Add(frm_SE)
+        Me._tab_Guias_TabPage3.Controls.Add(txt_ObservacaoSE)
+        Me._tab_Guias_TabPage3.Controls.Add(cbo_CaraterSolicitacao)
+        Me._tab_Guias_TabPage3.Controls.Add(cbo_TipoAtendimento)
+        Me._tab_Guias_TabPage3.Controls.Add(txt_IndicacaoClinicaSE)
+        Me._tab_Guias_TabPage3.Controls.Add(lbl_obsSE)
+        Me._tab_Guias_TabPage3.Controls.Add(lbl_CaraterSolicitacao)
+        Me._tab_Guias_TabPage3.Controls.Add(lbl_TipoAtendimento)
+        Me._tab_Guias_TabPage3.Controls.Add(lbl_IndicacaoClinicaSE)
+        Me._tab_Guias_TabPage3.Controls.Add(lbl_Data)
+        Me._tab_Guias_TabPage3.Location = New System.Drawing.Point(4, 31)
+        Me._tab_Guias_TabPage3.Name = "_tab_Guias_TabPage3"
+        Me._tab_Guias_TabPage3.Size = New System.Drawing.Size(709, 356)
+        Me._tab_Guias_TabPage3.TabIndex = 3
+        Me._tab_Guias_TabPage3.Text = "Solicitação Exames e Procedimentos"
+        Me.txt_Data.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.txt_Data.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txt_Data.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.txt_Data.Location = New System.Drawing.Point(567, 33)
+        Me.txt_Data.Name = "txt_Data"
+        Me.txt_Data.Size = New System.Drawing.Size(91, 21)
+        Me.txt_Data.TabIndex = 161
+        Me.frm_SE.BackColor = System.Drawing.SystemColors.Control
+        Me.frm_SE.Controls.Add(Me.cbo_NUMPRO0)
+        Me.frm_SE.Controls.Add(Me.cbo_NUMPRO1)
+        Me.frm_SE.Controls.Add(Me.cbo_NUMPRO2)
+        Me.frm_SE.Controls.Add(Me.cbo_TIPPRO0)
+        Me.frm_SE.Controls.Add(Me.cbo_TIPPRO1)
+        Me.frm_SE.Controls.Add(Me.cbo_TIPPRO2)
+        Me.frm_SE.Controls.Add(Me.cbo_TIPPRO3)
+        Me.frm_SE.Controls.Add(Me.cbo_TIPPRO4)
+        Me.frm_SE.Controls.Add(Me.cbo_NUMPRO3)
+        Me.frm_SE.Controls.Add(Me.cbo_NUMPRO4)
+        Me.frm_SE.Controls.Add(Me.cbo_GuiaSEno0)
+        Me.frm_SE.Controls.Add(Me.cbo_GuiaSEno1)
+        Me.frm_SE.Controls.Add(Me.cbo_GuiaSEno2)
+        Me.frm_SE.Controls.Add(Me.cbo_GuiaSEno3)
+        Me.frm_SE.Controls.Add(Me.cbo_GuiaSEno4)
+        Me.frm_SE.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.frm_SE.Location = New System.Drawing.Point(30, 124)
+        Me.frm_SE.Name = "frm_SE"
+        Me.frm_SE.Padding = New System.Windows.Forms.Padding(0)
+        Me.frm_SE.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.frm_SE.Size = New System.Drawing.Size(657, 147)
+        Me.frm_SE.TabIndex = 168
+        Me.frm_SE.TabStop = False
+        Me.frm_SE.Text = "Procedimentos Solicitados (Tipo / Descrição / Guia): "
+        Me.cbo_NUMPRO0.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NUMPRO0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NUMPRO0.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NUMPRO0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NUMPRO0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NUMPRO0.Location = New System.Drawing.Point(133, 17)
+        Me.cbo_NUMPRO0.Name = "cbo_NUMPRO0"
+        Me.cbo_NUMPRO0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NUMPRO0.Size = New System.Drawing.Size(454, 23)
+        Me.cbo_NUMPRO0.TabIndex = 170
+        Me.cbo_NUMPRO1.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NUMPRO1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NUMPRO1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NUMPRO1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NUMPRO1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NUMPRO1.Location = New System.Drawing.Point(133, 41)
+        Me.cbo_NUMPRO1.Name = "cbo_NUMPRO1"
+        Me.cbo_NUMPRO1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NUMPRO1.Size = New System.Drawing.Size(454, 23)
+        Me.cbo_NUMPRO1.TabIndex = 173
+        Me.cbo_NUMPRO2.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NUMPRO2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NUMPRO2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NUMPRO2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NUMPRO2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NUMPRO2.Location = New System.Drawing.Point(133, 65)
+        Me.cbo_NUMPRO2.Name = "cbo_NUMPRO2"
+        Me.cbo_NUMPRO2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NUMPRO2.Size = New System.Drawing.Size(454, 23)
+        Me.cbo_NUMPRO2.TabIndex = 176
+        Me.cbo_TIPPRO0.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_TIPPRO0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_TIPPRO0.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_TIPPRO0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_TIPPRO0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_TIPPRO0.Location = New System.Drawing.Point(21, 17)
+        Me.cbo_TIPPRO0.Name = "cbo_TIPPRO0"
+        Me.cbo_TIPPRO0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_TIPPRO0.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_TIPPRO0.TabIndex = 169
+        Me.cbo_TIPPRO1.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_TIPPRO1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_TIPPRO1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_TIPPRO1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_TIPPRO1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_TIPPRO1.Location = New System.Drawing.Point(21, 41)
+        Me.cbo_TIPPRO1.Name = "cbo_TIPPRO1"
+        Me.cbo_TIPPRO1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_TIPPRO1.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_TIPPRO1.TabIndex = 172
+        Me.cbo_TIPPRO2.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_TIPPRO2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_TIPPRO2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_TIPPRO2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_TIPPRO2.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_TIPPRO2.Location = New System.Drawing.Point(21, 65)
+        Me.cbo_TIPPRO2.Name = "cbo_TIPPRO2"
+        Me.cbo_TIPPRO2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_TIPPRO2.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_TIPPRO2.TabIndex = 175
+        Me.cbo_TIPPRO3.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_TIPPRO3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_TIPPRO3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_TIPPRO3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_TIPPRO3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_TIPPRO3.Location = New System.Drawing.Point(21, 89)
+        Me.cbo_TIPPRO3.Name = "cbo_TIPPRO3"
+        Me.cbo_TIPPRO3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_TIPPRO3.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_TIPPRO3.TabIndex = 178
+        Me.cbo_TIPPRO4.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_TIPPRO4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_TIPPRO4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_TIPPRO4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_TIPPRO4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_TIPPRO4.Location = New System.Drawing.Point(21, 113)
+        Me.cbo_TIPPRO4.Name = "cbo_TIPPRO4"
+        Me.cbo_TIPPRO4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_TIPPRO4.Size = New System.Drawing.Size(105, 23)
+        Me.cbo_TIPPRO4.TabIndex = 181
+        Me.cbo_NUMPRO3.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NUMPRO3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NUMPRO3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NUMPRO3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NUMPRO3.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NUMPRO3.Location = New System.Drawing.Point(133, 89)
+        Me.cbo_NUMPRO3.Name = "cbo_NUMPRO3"
+        Me.cbo_NUMPRO3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NUMPRO3.Size = New System.Drawing.Size(454, 23)
+        Me.cbo_NUMPRO3.TabIndex = 179
+        Me.cbo_NUMPRO4.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_NUMPRO4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_NUMPRO4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_NUMPRO4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_NUMPRO4.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_NUMPRO4.Location = New System.Drawing.Point(133, 114)
+        Me.cbo_NUMPRO4.Name = "cbo_NUMPRO4"
+        Me.cbo_NUMPRO4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_NUMPRO4.Size = New System.Drawing.Size(454, 23)
+        Me.cbo_NUMPRO4.TabIndex = 182
+        Me.cbo_GuiaSEno0.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_GuiaSEno0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_GuiaSEno0.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_GuiaSEno0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_GuiaSEno0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_GuiaSEno0.Location = New System.Drawing.Point(592, 17)
+        Me.cbo_GuiaSEno0.Name = "cbo_GuiaSEno0"
+        Me.cbo_GuiaSEno0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cbo_GuiaSEno0.Size = New System.Drawing.Size(44, 23)
+        Me.cbo_GuiaSEno0.TabIndex = 171
+        Me.cbo_GuiaSEno1.BackColor = System.Drawing.SystemColors.Window
+        Me.cbo_GuiaSEno1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cbo_GuiaSEno1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_GuiaSEno1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbo_GuiaSEno1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cbo_GuiaSEno1.Location = New System.Drawing.Point(592, 41)
+        Me.cbo_GuiaSEno1.Name = "cbo_GuiaSEno1"
+        Me.cbo_GuiaSEno1.RightToLeft = System.Windows.Forms.RightToLeft.No
+    End Sub
+#End Region
+End Class

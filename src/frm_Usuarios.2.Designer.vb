@@ -1,0 +1,53 @@
+Partial Class frm_Usuarios
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents _lbl_Acesso_1 As System.Windows.Forms.Label
+    Public WithEvents cbo_ACEANA As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACELAU As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEORI As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEDIE As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEREM As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEEXA As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACECIR As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACECLI As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEESP As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEIND As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACECON As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEDIA As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_ACEANO As System.Windows.Forms.ComboBox
+    Public WithEvents cmd_Acesso_5 As System.Windows.Forms.Button
+    Public WithEvents cmd_Acesso_4 As System.Windows.Forms.Button
+    Public WithEvents cmd_Acesso_3 As System.Windows.Forms.Button
+    Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents _lbl_Acesso_2 As System.Windows.Forms.Label
+    Public WithEvents chk_ACIAGL As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIAGE As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIAGC As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIAGR As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIAGS As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIPRO As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIREL As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIATE As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIREC As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIMOV As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACILIS As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACILAU As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIRTA As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIEXA As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIORI As System.Windows.Forms.CheckBox
+    Public WithEvents chk_ACIDIE As System.Windows.Forms.CheckBox
+    Public WithEvents cmd_Acesso_6 As System.Windows.Forms.Button
+    Public WithEvents cmd_Acesso_7 As System.Windows.Forms.Button
+    Public WithEvents chk_ACIAGT As System.Windows.Forms.CheckBox
+    Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents cbo_MEDUSU As System.Windows.Forms.ComboBox
+    Public WithEvents txt_SENUSU As System.Windows.Forms.TextBox
+    Public WithEvents cbo_NOMMED As System.Windows.Forms.ComboBox
+    Public WithEvents txt_NOMUSU As System.Windows.Forms.TextBox
+    Public WithEvents lbl_Aviso As System.Windows.Forms.Label
+    Public WithEvents lbl_Grupo As System.Windows.Forms.Label
+    Public WithEvents lbl_Nome As System.Windows.Forms.Label
+    Public WithEvents lbl_Medico1 As System.Windows.Forms.Label
+    Public WithEvents lbl_Senha As System.Windows.Forms.Label
+End Class
