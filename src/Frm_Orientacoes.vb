@@ -637,6 +637,96 @@ TrataErro:
         End If
     End Sub
 
+    Public Function EditarSalvarCadastro() As Boolean
+        ' Salva a inclusão ou alteração do cadastro
+
+        On Error GoTo TrataErro
+
+        EditarSalvarCadastro = False
+
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the field or cancel.
+        If Not VerificaTitulo(txt_TITORI.Text) Then
+            txt_TITORI.Focus()
+            Exit Function
+        End If
+
+        If Not VerificaTexto(txt_TEXORI.Text) Then
+            txt_TEXORI.Focus()
+            Exit Function
+        End If
+
+        If VariaveisSalva() Then
+
+            tbm_Orientacoes.Update()
+
+            EditarSalvarCadastro = True
+
+            ' NUMORI is given by the table on Update. A new record is found by its title, which
+            ' VerificaTitulo keeps unique, on the read-only recordset.
+            If operacao = "inclusão" Then
+                tbc_Orientacoes.Index = "TITORI"
+                tbc_Orientacoes.Seek("=", txt_TITORI.Text)
+                If Not tbc_Orientacoes.NoMatch Then NUMORI = tbc_Orientacoes.Fields("NUMORI").Value
+            End If
+
+            operacao = ""
+
+            ' Shows the saved record, found again in the browse order.
+            LocalizaRegistro(NUMORI)
+
+            HabilitaObjetosdeDados(CStr(False))
+            HabilitaObjetosComandos()
+            FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEORI, operacao)
+
+        End If
+
+        Exit Function
+
+TrataErro:
+        ' Without a retry the function returns False and the record stays pending.
+        If FuncoesTratarError.mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+
+    End Function
+
+    Public Sub EditarCancelarCadastro()
+        ' Cancela a inclusão ou alteração do cadastro
+
+        On Error GoTo TrataErro
+
+        If operacao <> "" Then
+
+            ' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+            tbm_Orientacoes.CancelUpdate()
+
+            operacao = ""
+
+            If tbm_Orientacoes.RecordCount > 0 Then
+                tbm_Orientacoes.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                VariaveisRecupera()
+            Else
+                VariaveisLimpa()
+            End If
+
+            HabilitaObjetosdeDados(CStr(False))
+            HabilitaObjetosComandos()
+            FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEORI, operacao)
+
+        End If
+
+        Exit Sub
+
+TrataErro:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If FuncoesTratarError.mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+        Resume Next
+
+    End Sub
+
     Public Sub EditarLocalizarCadastro()
         '-------------------------------------------------------------------------------
         'LocalizarRegistro

@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 Imports System.Math
 Imports VB = Microsoft.VisualBasic
 
-Imports DAO = Microsoft.Office.Interop.Access.Dao
+Imports Microsoft.Office.Interop.Access.Dao
 Imports System.Drawing
 
 Imports System.Windows.Forms

@@ -5,7 +5,7 @@ Partial Module FuncoesBancoDeDados
     ''' IMAGENS subfolders of DirDestino. Returns True on success, or False after showing the error
     ''' to the user.
     ''' </summary>
-    Public Function mdg_CopiaFotosImagens(DirDestino As String, ByRef Fotos, ByRef Imagens) As Boolean
+    Public Function mdg_CopiaFotosImagens(DirDestino As String, ByRef Fotos As ListBox, ByRef Imagens As ListBox) As Boolean
 
         Dim vl_DirFotos As String, vl_DirImagens As String, vl_ContadorItens As Integer
         Dim vl_TotalItens As Integer
@@ -199,7 +199,7 @@ FalhouRename:
     ''' Copies the listed files back from the FOTOS and IMAGENS subfolders of DirOrigem into the
     ''' program's photo and image folders.
     ''' </summary>
-    Public Function mdg_RecuperaFotosImagens(DirOrigem As String, ByRef Fotos, ByRef Imagens) As Boolean
+    Public Function mdg_RecuperaFotosImagens(DirOrigem As String, ByRef Fotos As ListBox, ByRef Imagens As ListBox) As Boolean
 
         Dim vl_DirFotos As String, vl_DirImagens As String
         Dim vl_ContadorItens As Short

@@ -1,7 +1,7 @@
 Imports System.Management
 Imports Microsoft.Office.Interop
 
-Imports DAO = Microsoft.Office.Interop.Access.Dao
+Imports Microsoft.Office.Interop.Access.Dao
 Imports System.Math
 Imports System.Drawing.Printing
 Partial Module FuncoesImpressao

@@ -504,11 +504,11 @@ Module FuncoesInicializacao
         FileClose(NumArquivo)
 
         vag_SISSER = Mid(reg001, 2, Len(reg001) - 2)
-        vag_SISDRV = UCase(Mid(reg002, 2, Len(reg002) - 2))
-        vag_SISDIR = UCase(Mid(reg003, 2, Len(reg003) - 2))
-        vag_SISFOT = UCase(Mid(reg004, 2, Len(reg004) - 2))
-        vag_SISIMG = UCase(Mid(reg005, 2, Len(reg005) - 2))
-        vag_PATHFI = UCase(Mid(reg006, 2, Len(reg006) - 2))
+        vag_SISDRV = Mid(reg002, 2, Len(reg002) - 2)
+        vag_SISDIR = Mid(reg003, 2, Len(reg003) - 2)
+        vag_SISFOT = Mid(reg004, 2, Len(reg004) - 2)
+        vag_SISIMG = Mid(reg005, 2, Len(reg005) - 2)
+        vag_PATHFI = Mid(reg006, 2, Len(reg006) - 2)
 
         vag_MSGHAB = Mid(reg007, 2, Len(reg007) - 2)
         vag_MSGINT = Mid(reg008, 2, Len(reg008) - 2)
@@ -546,8 +546,8 @@ Module FuncoesInicializacao
         vag_IRODBE = Mid(reg030, 2, Len(reg030) - 2)
         vag_ILOGOT = Mid(reg031, 2, Len(reg031) - 2)
         vag_ILGPOS = Mid(reg032, 2, Len(reg032) - 2)
-        vag_ILGLOC = UCase(Mid(reg033, 2, Len(reg033) - 2))
-        vag_ILGNOM = UCase(Mid(reg034, 2, Len(reg034) - 2))
+        vag_ILGLOC = Mid(reg033, 2, Len(reg033) - 2)
+        vag_ILGNOM = Mid(reg034, 2, Len(reg034) - 2)
 
         vag_FNOMC1 = UCase(Mid(reg035, 2, Len(reg035) - 2))
         vag_FTAMC1 = Mid(reg036, 2, Len(reg036) - 2)

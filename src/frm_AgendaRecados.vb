@@ -115,15 +115,15 @@ Friend Class frm_AgendaRecados
     Private Sub grd_Recado_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles grd_Recado.KeyUp
         Select Case e.KeyValue
             ' Left and Right change the agenda day, not the grid column.
-            Case vbKeyLeft
+            Case System.Windows.Forms.Keys.Left
                 Call EditarAnteriorCadastro()
-            Case vbKeyRight
+            Case System.Windows.Forms.Keys.Right
                 Call EditarProximoCadastro()
             ' With a Boolean, And yields the key code when the button is enabled (True is -1) and
             ' 0 when it is not. So the key does nothing while the button is disabled.
-            Case vbKeyInsert And cmd_Incluir.Enabled
+            Case System.Windows.Forms.Keys.Insert And cmd_Incluir.Enabled
                 Call EditarIncluirCadastro()
-            Case vbKeyDelete And cmd_Excluir.Enabled
+            Case System.Windows.Forms.Keys.Delete And cmd_Excluir.Enabled
                 Call EditarExcluirCadastro()
             Case Else
                 Pos = grd_Recado.SelectedRows(0).Index

@@ -1037,6 +1037,76 @@ TrataErro:
 
     End Sub
 
+    Function EditarSalvarCadastro() As Boolean
+
+        On Error GoTo TrataErro
+        Dim NUMERO As Integer
+        EditarSalvarCadastro = False
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the field or cancel.
+        NUMERO = Val(txt_NUMAGT.Text)
+        If Not VerificaNumero(NUMERO) Then
+            txt_NUMAGT.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(txt_NOMAGT.Text) Then
+            txt_NOMAGT.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_AgTelefonica.Update()
+            EditarSalvarCadastro = True
+            operacao = ""
+            ' Browsing lists every doctor again, inclusion had left the cancelled ones out.
+            TabelaMedicos()
+            ' The one-row recordset is reopened on the saved contact, which also shows it.
+            LocalizaRegistro(NUMERO)
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEAGT, operacao)
+        End If
+
+        Exit Function
+TrataErro:
+        ' Without a retry the function returns False and the record stays pending.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+
+    End Function
+
+    Sub EditarCancelarCadastro()
+
+        On Error GoTo TrataErro
+        If operacao <> "" Then
+            ' Drops the pending AddNew or Edit and goes back to the contact shown before it
+            ' began.
+            tbm_AgTelefonica.CancelUpdate()
+            operacao = ""
+            TabelaMedicos()
+            If tbm_AgTelefonica.RecordCount > 0 Then
+                tbm_AgTelefonica.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                VariaveisRecupera()
+            Else
+                VariaveisLimpa()
+            End If
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEAGT, operacao)
+        End If
+
+        Exit Sub
+TrataErro:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+        Resume Next
+
+    End Sub
+
     Sub EditarLocalizarCadastro()
 
         ' The search form receives the doctor filter, so it offers only contacts this user can

@@ -625,6 +625,96 @@ TrataErro:
 
     End Sub
 
+    Public Function EditarSalvarCadastro() As Boolean
+        ' Salva a inclusão ou alteração do cadastro
+
+        On Error GoTo TrataErro
+
+        EditarSalvarCadastro = False
+
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the field or cancel.
+        If Not VerificaTitulo(txt_TITANA.Text) Then
+            txt_TITANA.Focus()
+            Exit Function
+        End If
+
+        If Not VerificaTexto(txt_TEXANA.Text) Then
+            txt_TEXANA.Focus()
+            Exit Function
+        End If
+
+        If VariaveisSalva() Then
+
+            tbm_Anamneses.Update()
+
+            EditarSalvarCadastro = True
+
+            ' NUMANA is given by the table on Update. A new record is found by its title, which
+            ' VerificaTitulo keeps unique, on the read-only recordset.
+            If operacao = "inclusão" Then
+                tbc_Anamneses.Index = "TITANA"
+                tbc_Anamneses.Seek("=", txt_TITANA.Text)
+                If Not tbc_Anamneses.NoMatch Then NUMANA = tbc_Anamneses.Fields("NUMANA").Value
+            End If
+
+            operacao = ""
+
+            ' Shows the saved record, found again in the browse order.
+            LocalizaRegistro(NUMANA)
+
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEANA, operacao)
+
+        End If
+
+        Exit Function
+
+TrataErro:
+        ' Without a retry the function returns False and the record stays pending.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+
+    End Function
+
+    Public Sub EditarCancelarCadastro()
+        ' Cancela a inclusão ou alteração do cadastro
+
+        On Error GoTo TrataErro
+
+        If operacao <> "" Then
+
+            ' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+            tbm_Anamneses.CancelUpdate()
+
+            operacao = ""
+
+            If tbm_Anamneses.RecordCount > 0 Then
+                tbm_Anamneses.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                VariaveisRecupera()
+            Else
+                VariaveisLimpa()
+            End If
+
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEANA, operacao)
+
+        End If
+
+        Exit Sub
+
+TrataErro:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+        Resume Next
+
+    End Sub
+
     Public Sub EditarLocalizarCadastro()
 
         Dim ENCLOC As Boolean

@@ -492,6 +492,100 @@ Erro001:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
     End Sub
     ''----------------------------------------------------------------------------
+    ''-----------------------Funcão salvar----------------------------------------
+    ''----------------------------------------------------------------------------
+    Public Function EditarSalvarCadastro() As Boolean
+        ' Salva a inclusão ou alteração do cadastro
+
+        On Error GoTo Erro001
+
+        EditarSalvarCadastro = False
+
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the field or cancel.
+        If Not VerificaTitulo(txt_TITANO.Text) Then
+            txt_TITANO.Focus()
+            Exit Function
+        End If
+
+        If Not VerificaTexto(txt_TEXANO.Text) Then
+            txt_TEXANO.Focus()
+            Exit Function
+        End If
+
+        If VariaveisSalva() Then
+
+            tbm_Anotacoes.Update()
+
+            EditarSalvarCadastro = True
+
+            ' NUMANO is given by the table on Update. A new record is found by its title, which
+            ' VerificaTitulo keeps unique, on the read-only recordset.
+            If operacao = "inclusão" Then
+                tbc_Anotacoes.Index = "TITANO"
+                tbc_Anotacoes.Seek("=", txt_TITANO.Text)
+                If Not tbc_Anotacoes.NoMatch Then NUMANO = tbc_Anotacoes.Fields("NUMANO").Value
+            End If
+
+            operacao = ""
+
+            ' Shows the saved record, found again in the browse order.
+            LocalizaRegistro(NUMANO)
+
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEANO, operacao)
+
+        End If
+
+        Exit Function
+
+Erro001:
+        ' Without a retry the function returns False and the record stays pending.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+
+    End Function
+    ''----------------------------------------------------------------------------
+    ''-----------------------Funcão cancelar--------------------------------------
+    ''----------------------------------------------------------------------------
+    Public Sub EditarCancelarCadastro()
+        ' Cancela a inclusão ou alteração do cadastro
+
+        On Error GoTo Erro001
+
+        If operacao <> "" Then
+
+            ' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+            tbm_Anotacoes.CancelUpdate()
+
+            operacao = ""
+
+            If tbm_Anotacoes.RecordCount > 0 Then
+                tbm_Anotacoes.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                VariaveisRecupera()
+            Else
+                VariaveisLimpa()
+            End If
+
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEANO, operacao)
+
+        End If
+
+        Exit Sub
+
+Erro001:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+        Resume Next
+
+    End Sub
+    ''----------------------------------------------------------------------------
     ''-----------------------Funcão localizar-------------------------------------
     ''----------------------------------------------------------------------------
     Public Sub EditarLocalizarCadastro()

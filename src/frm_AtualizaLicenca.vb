@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 Imports System.IO
-Imports DirListBox
+Imports RaltaZa.DirListBox
 Friend Class frm_AtualizaLicenca
     Inherits System.Windows.Forms.Form
 

@@ -185,7 +185,7 @@ ConfiguraImagens_Err:
         chk_FItaC1.CheckState = CInt(IIf(vag_FITAC1 = False, 0, 1))
         chk_FUndC1.CheckState = CInt(IIf(vag_FSUBC1 = False, 0, 1))
         chk_FStrC1.CheckState = CInt(IIf(vag_FRISC1 = False, 0, 1))
-        txt_FColC1.BackColor = vag_FCORC1
+        txt_FColC1.ForeColor = vag_FCORC1
         txt_ExemploC1.Font = CFonte(vag_FNOMC1, vag_FTAMC1, vag_FNEGC1, vag_FITAC1, vag_FSUBC1, vag_FRISC1)
         ' The preview text takes its color from the swatch's background, so the two always match.
         txt_ExemploC1.ForeColor = txt_FColC1.BackColor
@@ -195,7 +195,7 @@ ConfiguraImagens_Err:
         chk_FItaC2.CheckState = CInt(IIf(vag_FITAC2 = False, 0, 1))
         chk_FUndC2.CheckState = CInt(IIf(vag_FSUBC2 = False, 0, 1))
         chk_FStrC2.CheckState = CInt(IIf(vag_FRISC2 = False, 0, 1))
-        txt_FColC2.BackColor = vag_FCORC2
+        txt_FColC2.ForeColor = vag_FCORC2
         txt_ExemploC2.Font = CFonte(vag_FNOMC2, vag_FTAMC2, vag_FNEGC2, vag_FITAC2, vag_FSUBC2, vag_FRISC2)
         txt_ExemploC2.ForeColor = txt_FColC2.BackColor
     End Sub
@@ -207,7 +207,7 @@ ConfiguraImagens_Err:
         chk_FItaTi.CheckState = CInt(IIf(vag_FITATI = False, 0, 1))
         chk_FUndTi.CheckState = CInt(IIf(vag_FSUBTI = False, 0, 1))
         chk_FStrTi.CheckState = CInt(IIf(vag_FRISTI = False, 0, 1))
-        txt_FColTi.BackColor = vag_FCORTI
+        txt_FColTi.ForeColor = vag_FCORTI
         txt_ExemploTi.Font = CFonte(vag_FNOMTI, vag_FTAMTI, vag_FNEGTI, vag_FITATI, vag_FSUBTI, vag_FRISTI)
         txt_ExemploTi.ForeColor = txt_FColTi.BackColor
         'GERAL
@@ -217,7 +217,7 @@ ConfiguraImagens_Err:
         chk_FItaGe.CheckState = CInt(IIf(vag_FITAGE = False, 0, 1))
         chk_FUndGe.CheckState = CInt(IIf(vag_FSUBGE = False, 0, 1))
         chk_FStrGe.CheckState = CInt(IIf(vag_FRISGE = False, 0, 1))
-        txt_FColGe.BackColor = vag_FCORGE
+        txt_FColGe.ForeColor = vag_FCORGE
         txt_ExemploGe.Font = CFonte(vag_FNOMGE, vag_FTAMGE, vag_FNEGGE, vag_FITAGE, vag_FSUBGE, vag_FRISGE)
         txt_ExemploGe.ForeColor = txt_FColGe.BackColor
         'POSIÇÃO VERTICAL

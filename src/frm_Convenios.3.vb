@@ -411,4 +411,74 @@ TrataErro:
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
     End Sub
+    Function EditarSalvarCadastro() As Boolean
+        On Error GoTo TrataErro
+        Dim NUMERO As Integer
+        EditarSalvarCadastro = False
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the field or cancel. Acronym, name and plan are checked trimmed, as
+        ' VariaveisSalva stores them.
+        NUMERO = Val(txt_NUMCON.Text)
+        If Not VerificaNumero(NUMERO) Then
+            txt_NUMCON.Focus()
+            Exit Function
+        End If
+        If Not VerificaSigla(Trim(txt_SIGCON.Text), Trim(txt_PLACON.Text)) Then
+            txt_SIGCON.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMCON.Text), Trim(txt_PLACON.Text)) Then
+            txt_NOMCON.Focus()
+            Exit Function
+        End If
+        If Not VerificaValor(CDec(txt_VCOCON.Text)) Then
+            txt_VCOCON.Focus()
+            Exit Function
+        End If
+        If Not VerificaValor(CDec(txt_VCHCON.Text)) Then
+            txt_VCHCON.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_Convenios.Update()
+            EditarSalvarCadastro = True
+            operacao = ""
+            ' Browsing lists every doctor again, inclusion had left the cancelled ones out.
+            TabelaMedicos()
+            ' The one-row recordset is reopened on the saved plan, which also shows it.
+            LocalizaRegistro(NUMERO)
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACECON, operacao)
+        End If
+        Exit Function
+TrataErro:
+        ' Without a retry the function returns False and the record stays pending.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+    End Function
+    Sub EditarCancelarCadastro()
+        On Error GoTo TrataErro
+        If operacao <> "" Then
+            ' Drops the pending AddNew or Edit and goes back to the plan shown before it began.
+            tbm_Convenios.CancelUpdate()
+            operacao = ""
+            TabelaMedicos()
+            If tbm_Convenios.RecordCount > 0 Then
+                tbm_Convenios.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                VariaveisRecupera()
+            Else
+                VariaveisLimpa()
+            End If
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACECON, operacao)
+        End If
+        Exit Sub
+TrataErro:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+        Resume Next
+    End Sub
 End Class

@@ -7,10 +7,6 @@ Partial Friend Class frm_Convenios
 
     ' Variáveis Compartilhadas
 
-    Dim SelectMan As String
-    Dim OrderBy As String
-    Dim FiltroMed As String
-    Dim FiltroMan As String
 
 #Region "Windows Form Designer generated code "
     Public WithEvents txt_CGCCON As MaskedTextBox

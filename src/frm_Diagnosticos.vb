@@ -661,6 +661,80 @@ L_mdc_TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
         '
     End Sub
+    '------------------------------------------------------------------------------------------------------------
+    Public Function EditarSalvarCadastro() As Boolean
+        '
+        On Error GoTo L_mdc_TrataErro
+        '
+        EditarSalvarCadastro = False
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the field or cancel. CID and name are checked trimmed, as VariaveisSalva stores
+        ' them.
+        If Not VerificaCID(Trim(txt_CIDDIA.Text), txt_CODDIA.Text) Then
+            txt_CIDDIA.Focus()
+            Exit Function
+        End If
+        If Not VerificaCod(txt_CODDIA.Text) Then
+            txt_CODDIA.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMDIA.Text)) Then
+            txt_NOMDIA.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_Diagnosticos.Update()
+            EditarSalvarCadastro = True
+            ' NUMDIA is given by the table on Update. A new record is found by its name, which
+            ' VerificaNome keeps unique, on the read-only recordset.
+            If operacao = "inclusão" Then
+                tbc_Diagnosticos.Index = "NOMDIA"
+                tbc_Diagnosticos.Seek("=", Trim(txt_NOMDIA.Text))
+                If Not tbc_Diagnosticos.NoMatch Then NUMDIA = tbc_Diagnosticos.Fields("NUMDIA").Value
+            End If
+            operacao = ""
+            ' Shows the saved record, found again in the order the user chose.
+            LocalizaRegistro(NUMDIA)
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEDIA, operacao)
+        End If
+        Exit Function
+        '
+L_mdc_TrataErro:
+        ' Without a retry the function returns False and the record stays pending.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+        '
+    End Function
+    '------------------------------------------------------------------------------------------------------------
+    Public Sub EditarCancelarCadastro()
+        '
+        On Error GoTo L_mdc_TrataErro
+        '
+        If operacao <> "" Then
+            ' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+            tbm_Diagnosticos.CancelUpdate()
+            operacao = ""
+            If tbm_Diagnosticos.RecordCount > 0 Then
+                tbm_Diagnosticos.Bookmark = Encoding.Unicode.GetBytes(BOOKMA)
+                VariaveisRecupera()
+            Else
+                VariaveisLimpa()
+            End If
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEDIA, operacao)
+        End If
+        Exit Sub
+        '
+L_mdc_TrataErro:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+        Resume Next
+        '
+    End Sub
     '-----------------------------------------------------------------------------------------------------------------
     Public Sub EditarLocalizarCadastro()
         '

@@ -600,6 +600,96 @@ TrataErro:
 		End If
 	End Sub
 	
+	Public Function EditarSalvarCadastro() As Boolean
+		' Salva a inclusão ou alteração do cadastro
+
+		On Error GoTo TrataErro
+
+		EditarSalvarCadastro = False
+
+		' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+		' correct the field or cancel.
+		If Not VerificaTitulo(txt_TITDIE.Text) Then
+			txt_TITDIE.Focus()
+			Exit Function
+		End If
+
+		If Not VerificaTexto(txt_TEXDIE.Text) Then
+			txt_TEXDIE.Focus()
+			Exit Function
+		End If
+
+		If VariaveisSalva() Then
+
+			tbm_Dietas.Update()
+
+			EditarSalvarCadastro = True
+
+			' NUMDIE is given by the table on Update. A new record is found by its title, which
+			' VerificaTitulo keeps unique, on the read-only recordset.
+			If operacao = "inclusão" Then
+				tbc_Dietas.Index = "TITDIE"
+				tbc_Dietas.Seek("=", txt_TITDIE.Text)
+				If Not tbc_Dietas.NoMatch Then NUMDIE = tbc_Dietas.Fields("NUMDIE").Value
+			End If
+
+			operacao = ""
+
+			' Shows the saved record, found again in the browse order.
+			LocalizaRegistro(NUMDIE)
+
+			HabilitaObjetosdeDados(False)
+			HabilitaObjetosComandos()
+			mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEDIE, operacao)
+
+		End If
+
+		Exit Function
+
+TrataErro:
+		' Without a retry the function returns False and the record stays pending.
+		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+			Resume
+		End If
+
+	End Function
+
+	Public Sub EditarCancelarCadastro()
+		' Cancela a inclusão ou alteração do cadastro
+
+		On Error GoTo TrataErro
+
+		If operacao <> "" Then
+
+			' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+			tbm_Dietas.CancelUpdate()
+
+			operacao = ""
+
+			If tbm_Dietas.RecordCount > 0 Then
+				tbm_Dietas.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+				VariaveisRecupera()
+			Else
+				VariaveisLimpa()
+			End If
+
+			HabilitaObjetosdeDados(False)
+			HabilitaObjetosComandos()
+			mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEDIE, operacao)
+
+		End If
+
+		Exit Sub
+
+TrataErro:
+		' Without a retry the next statement runs, so the form still returns to browsing.
+		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+			Resume
+		End If
+		Resume Next
+
+	End Sub
+	
 	Public Sub EditarLocalizarCadastro()
 		'Chama janela de localização
 		

@@ -718,6 +718,97 @@ Erro_EditarModificarCadastro:
 	End Sub
 	
 	
+	Public Function EditarSalvarCadastro() As Boolean
+		
+		Dim NUMESP As Short
+		
+		On Error GoTo Erro_EditarSalvarCadastro
+		
+		EditarSalvarCadastro = False
+		
+		' Inclusion and alteration take the same checks. A failed check leaves the AddNew or
+		' Edit pending, so the user can correct the field or cancel.
+		NUMESP = Val(txt_NUMESP.Text)
+		If Not VerificaNumero(NUMESP) Then
+			' The number box is never enabled, so there is nothing to focus for it.
+			Exit Function
+		End If
+		
+		If Not VerificaNome(txt_NOMESP.Text) Then
+			txt_NOMESP.Focus()
+			Exit Function
+		End If
+		
+		If VariaveisSalva() Then
+			
+			tbm_Especialidades.Update()
+			
+			EditarSalvarCadastro = True
+			
+			operacao = ""
+			
+			' After Update DAO leaves a new record off the current position, so the saved record
+			' is sought by its number, keeping the order the user chose.
+			LocalizaRegistro(NUMESP)
+			
+			Call HabilitaObjetosdeDados(False)
+			Call HabilitaObjetosComandos()
+			Call HabilitaObjetosOrdem(True)
+			Call mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEESP, operacao)
+			
+		End If
+		
+		Exit Function
+		
+Erro_EditarSalvarCadastro: 
+		
+		' Without a retry the function returns False and the record stays pending.
+		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+			Resume 
+		End If
+		
+	End Function
+	
+	
+	Public Sub EditarCancelarCadastro()
+		
+		On Error GoTo Erro_EditarCancelarCadastro
+		
+		If operacao <> "" Then
+			
+			' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+			tbm_Especialidades.CancelUpdate()
+			
+			operacao = ""
+			
+			If tbm_Especialidades.RecordCount > 0 Then
+				tbm_Especialidades.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+				Call VariaveisRecupera()
+			Else
+				Call VariaveisLimpa()
+			End If
+			
+			Call HabilitaObjetosdeDados(False)
+			Call HabilitaObjetosComandos()
+			Call HabilitaObjetosOrdem(True)
+			Call mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEESP, operacao)
+			
+		End If
+		
+		Exit Sub
+		
+Erro_EditarCancelarCadastro: 
+		
+		' Without a retry the next statement runs, so the form still returns to browsing.
+		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+			Resume 
+		End If
+		Resume Next
+		
+	End Sub
+
+	
+	
 	Public Sub EditarLocalizarCadastro()
 		
 		'---| Localizar Registro nesta tabela |------

@@ -775,6 +775,81 @@ Trata_Erro:
 		End If
 	End Sub
 	
+	Public Function EditarSalvarCadastro() As Boolean
+		' ESTA ROTINA SALVA A INCLUSAO OU ALTERACAO DO EXAME
+		On Error GoTo Trata_Erro
+		EditarSalvarCadastro = False
+		' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+		' correct the field or cancel. The name is checked trimmed, as VariaveisSalva stores it.
+		If Not VerificaAMB(txt_AMBEXA.Text, txt_CODEXA.Text) Then
+			txt_AMBEXA.Focus()
+			Exit Function
+		End If
+		If Not VerificaCod(txt_CODEXA.Text) Then
+			txt_CODEXA.Focus()
+			Exit Function
+		End If
+		If Not VerificaNome(Trim(txt_NOMEXA.Text)) Then
+			txt_NOMEXA.Focus()
+			Exit Function
+		End If
+		If Not VerificaQuantidade(txt_QCHEXA.Text) Then
+			txt_QCHEXA.Focus()
+			Exit Function
+		End If
+		If VariaveisSalva() Then
+			tbm_Exames.Update()
+			EditarSalvarCadastro = True
+			' NUMEXA is given by the table on Update. A new record is found by its name, which
+			' VerificaNome keeps unique, on the read-only recordset.
+			If operacao = "inclusão" Then
+				tbc_Exames.Index = "NOMEXA"
+				tbc_Exames.Seek("=", Trim(txt_NOMEXA.Text))
+				If Not tbc_Exames.NoMatch Then NUMEXA = tbc_Exames.Fields("NUMEXA").Value
+			End If
+			operacao = ""
+			' Shows the saved record, found again in the order the user chose.
+			LocalizaRegistro(NUMEXA)
+			HabilitaObjetosdeDados(False)
+			HabilitaObjetosComandos()
+			HabilitaObjetosOrdem(True)
+			mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEEXA, operacao)
+		End If
+		Exit Function
+Trata_Erro: 
+		' Without a retry the function returns False and the record stays pending.
+		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+			Resume 
+		End If
+	End Function
+	
+	Public Sub EditarCancelarCadastro()
+		' ESTA ROTINA CANCELA A INCLUSAO OU ALTERACAO DO EXAME
+		On Error GoTo Trata_Erro
+		If operacao <> "" Then
+			' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+			tbm_Exames.CancelUpdate()
+			operacao = ""
+			If tbm_Exames.RecordCount > 0 Then
+				tbm_Exames.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+				VariaveisRecupera()
+			Else
+				VariaveisLimpa()
+			End If
+			HabilitaObjetosdeDados(False)
+			HabilitaObjetosComandos()
+			HabilitaObjetosOrdem(True)
+			mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEEXA, operacao)
+		End If
+		Exit Sub
+Trata_Erro: 
+		' Without a retry the next statement runs, so the form still returns to browsing.
+		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+			Resume 
+		End If
+		Resume Next
+	End Sub
+	
 	Public Sub EditarLocalizarCadastro()
 		' ESTA ROTINA PERMITE LOCALIZAR UM DETERMINADO EXAME
 		

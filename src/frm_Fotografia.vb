@@ -4,7 +4,7 @@ Option Explicit On
 Imports System.IO
 Imports AForge.Video
 Imports AForge.Video.DirectShow
-Imports DirListBox
+Imports RaltaZa.DirListBox
 
 ''' <summary>
 ''' Picks or captures an image for the screen named by vag_FORCOR and hands it back as a file. PAC,

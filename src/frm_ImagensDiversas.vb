@@ -419,6 +419,68 @@ ErroExcluirCadastro:
         Resume Next
     End Sub
 
+    Function EditarSalvarCadastro() As Boolean
+        On Error GoTo ErroSalvarCadastro
+        Const NOMARQ As String = "IMAGEM.DIV"
+        EditarSalvarCadastro = False
+        ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
+        ' correct the title, choose an image or cancel.
+        If Not VerificaTitulo(txt_TITIMG.Text) Then
+            Call txt_TITIMG.Focus()
+            Exit Function
+        End If
+        If Not VerificaImagem() Then
+            Call cmd_Imagem.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            Call tbm_ImagensDiversas.Update()
+            EditarSalvarCadastro = True
+            ' A record added to the dynaset goes to its end, while the cursor stays on the
+            ' record that was current before AddNew.
+            If operacao = "inclusão" Then Call tbm_ImagensDiversas.MoveLast()
+            ' The working copy IMAGEM.DIV becomes the stored file named from NUMIMG, e.g.
+            ' D000042.ima, and is deleted so it serves this save only.
+            NomImg = vag_PATHIM & "\D" & Format(tbm_ImagensDiversas.Fields("NUMIMG").Value, "000000") & ".ima"
+            If Dir(My.Application.Info.DirectoryPath & "\" & NOMARQ, vbNormal) <> "" Then
+                Call FileCopy(My.Application.Info.DirectoryPath & "\" & NOMARQ, NomImg)
+                Call Kill(My.Application.Info.DirectoryPath & "\" & NOMARQ)
+            End If
+            operacao = ""
+            Call VariaveisRecupera()
+            Call HabilitaObjetosdeDados(CStr(False))
+            Call HabilitaObjetosComandos()
+            Call mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEIMG, operacao)
+        End If
+        Exit Function
+ErroSalvarCadastro:
+        ' Without a retry the function returns False.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+    End Function
+
+    Sub EditarCancelarCadastro()
+        On Error GoTo ErroCancelarCadastro
+        If operacao <> "" Then
+            ' Drops the pending AddNew or Edit and goes back to the record shown before it began.
+            Call tbm_ImagensDiversas.CancelUpdate()
+            operacao = ""
+            If tbm_ImagensDiversas.RecordCount > 0 Then
+                tbm_ImagensDiversas.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                Call VariaveisRecupera()
+            Else
+                Call VariaveisLimpa()
+            End If
+            Call HabilitaObjetosdeDados(CStr(False))
+            Call HabilitaObjetosComandos()
+            Call mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEIMG, operacao)
+        End If
+        Exit Sub
+ErroCancelarCadastro:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+        Resume Next
+    End Sub
+
     Sub EditarLocalizarCadastro()
         If tbm_ImagensDiversas.RecordCount > 0 Then
             ' Each row of vag_ORDPES holds a caption, a field name and a type code for one search

@@ -191,7 +191,7 @@ Friend Class frm_ImpDieta
 
         ' Opened append-only. This screen only adds conduct rows through AddNew/Update and never
         ' reads existing ones.
-        tbm_Condutas = dbg_Sistema.OpenRecordset("Condutas", dbOpenDynaset, dbAppendOnly)
+        tbm_Condutas = dbg_Sistema.OpenRecordset("Condutas", DAO.RecordsetTypeEnum.dbOpenDynaset, DAO.RecordsetOptionEnum.dbAppendOnly)
 
         'Se conseguiu abrir todas, retorna true
         AbrirTabelas = True
@@ -481,7 +481,7 @@ TrataError:
         Cursor.Current = Cursors.Default
 
         'Chama rotina de envio ao final deve retornar se enviou ou não
-        If mdg_EnvioEmail("DIETA", strPacienteEmail, strPacienteNome, strMensagemTexto) Then
+        If mdg_EnvioEmail(strPacienteNome, strPacienteEmail, "DIETA", strMensagemTexto, "", False, True) Then
             'Deve perguntar se enviou corretamente
             If MsgBox("Salva dieta no cadastro de condutas do Paciente ?", vbYesNo + vbQuestion, "ATENÇÃO") = vbYes Then
                 Cursor.Current = Cursors.WaitCursor

@@ -1075,6 +1075,90 @@ EditarModificarCadastro_error:
         End If
     End Sub
 	
+    Function EditarSalvarCadastro() As Boolean
+        On Error GoTo EditarSalvarCadastro_error
+
+        Dim Num As Short
+        Dim Obj As String
+
+        EditarSalvarCadastro = False
+
+        ' Number, name and e-mail are checked first. A failure keeps the pending AddNew or Edit
+        ' open so the entry can be corrected.
+        Num = Val(txt_NUMIND.Text)
+        If Not VerificaNumero(Num) Then
+            txt_NUMIND.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMIND.Text)) Then
+            txt_NOMIND.Focus()
+            Exit Function
+        End If
+        If Trim(txt_EMAIND.Text) <> "" Then
+            If Not FuncoesControle.mdg_ValidEMail(Trim(txt_EMAIND.Text)) Then
+                txt_EMAIND.Focus()
+                Exit Function
+            End If
+        End If
+
+        If VariaveisSalva() Then
+            tbm_Indicacoes.Update()
+            operacao = ""
+            ' Back to browsing: the full practitioner list, then the saved entry read again by
+            ' its number.
+            Call TabelaMedicos()
+            Call LocalizaRegistro(Num)
+            Call HabilitaObjetosdeDados(False)
+            Call HabilitaObjetosComandos()
+            Call HabilitaObjetosOrdem(True)
+
+            Obj = Tabela
+            Call FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Obj, DeclaraVariaveisGlobais.vag_ACEIND, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+
+EditarSalvarCadastro_error:
+        If FuncoesTratarError.mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+    End Function
+
+    Sub EditarCancelarCadastro()
+        On Error GoTo EditarCancelarCadastro_error
+
+        Dim Obj As String
+
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro da Indicação ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+                tbm_Indicacoes.CancelUpdate()
+                operacao = ""
+                Call TabelaMedicos()
+                ' The row current when the edit began is found again by the bookmark kept then.
+                If tbm_Indicacoes.RecordCount > 0 Then
+                    tbm_Indicacoes.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                    Call VariaveisRecupera()
+                Else
+                    Call VariaveisLimpa()
+                End If
+                Call HabilitaObjetosdeDados(False)
+                Call HabilitaObjetosComandos()
+                Call HabilitaObjetosOrdem(True)
+
+                Obj = Tabela
+                Call FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Obj, DeclaraVariaveisGlobais.vag_ACEIND, operacao)
+            Else
+                txt_NOMIND.Focus()
+            End If
+        End If
+        Exit Sub
+
+EditarCancelarCadastro_error:
+        If FuncoesTratarError.mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+    End Sub
+
     Sub EditarLocalizarCadastro()
         ' The entry search offers three sort options over two returned fields.
         ReDim DeclaraVariaveisGlobais.vag_CAMPES(1)

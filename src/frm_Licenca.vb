@@ -573,6 +573,67 @@ Erro__Renamed:
     End Sub
 
 
+    Public Function EditarSalvarCadastro() As Boolean
+        On Error GoTo Erro__Renamed
+        EditarSalvarCadastro = False
+        ' The name is checked as VerificaNome does for an add or a changed name, and a typed e-mail
+        ' must be valid. A failure keeps the AddNew or Edit pending.
+        If Not VerificaNome(txt_USULIC.Text) Then
+            If txt_USULIC.Enabled Then txt_USULIC.Focus()
+            Exit Function
+        End If
+        If Trim(txt_EMALIC.Text) <> "" Then
+            If Not mdg_ValidEMail(Trim(txt_EMALIC.Text)) Then
+                txt_EMALIC.Focus()
+                Exit Function
+            End If
+        End If
+        ' VariaveisSalva writes the identity fields only for the administrator and recomputes
+        ' CR1LIC and CR2LIC over the stored values, as the start-up check expects.
+        If VariaveisSalva() Then
+            tbm_Licenca.Update()
+            ' A new record is sought in the USULIC index being browsed; an edited one stays current.
+            If operacao = "inclusão" Then tbm_Licenca.Seek("=", txt_USULIC.Text)
+            operacao = ""
+            If Not tbm_Licenca.NoMatch Then VariaveisRecupera()
+            ' The licensee data held for the whole program is read again.
+            mdg_LerTabelaLicenca()
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACELIC, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+Erro__Renamed:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+    End Function
+
+    Public Sub EditarCancelarCadastro()
+        On Error GoTo Erro__Renamed
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro da Licença ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + _
+                       MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+                tbm_Licenca.CancelUpdate()
+                operacao = ""
+                ' The record shown when the edit began is found again by the bookmark kept then.
+                If tbm_Licenca.RecordCount > 0 Then
+                    tbm_Licenca.Bookmark = Encoding.Unicode.GetBytes(BOOKMA)
+                    VariaveisRecupera()
+                Else
+                    VariaveisLimpa()
+                End If
+                HabilitaObjetosdeDados(False)
+                HabilitaObjetosComandos()
+                FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACELIC, operacao)
+            Else
+                txt_CNELIC.Focus()
+            End If
+        End If
+        Exit Sub
+Erro__Renamed:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+    End Sub
+
     Public Sub EditarFecharCadastro()
         Me.Close()
     End Sub

@@ -541,6 +541,151 @@ TrataErro:
 
     End Sub
 
+    Public Function EditarSalvarCadastro() As Boolean
+
+        Dim UT() As CheckBox = {chk_UTIMED_1, chk_UTIMED_2, chk_UTIMED_3, chk_UTIMED_4, chk_UTIMED_5, chk_UTIMED_6, chk_UTIMED_7}
+        Dim IC() As MaskedTextBox = {txt_ICOMED_1, txt_ICOMED_2, txt_ICOMED_3, txt_ICOMED_4, txt_ICOMED_5, txt_ICOMED_6, txt_ICOMED_7}
+        Dim TC() As MaskedTextBox = {txt_TCOMED_1, txt_TCOMED_2, txt_TCOMED_3, txt_TCOMED_4, txt_TCOMED_5, txt_TCOMED_6, txt_TCOMED_7}
+        Dim PA() As CheckBox = {chk_PAUMED_1, chk_PAUMED_2, chk_PAUMED_3, chk_PAUMED_4, chk_PAUMED_5, chk_PAUMED_6, chk_PAUMED_7}
+        Dim IP() As MaskedTextBox = {txt_IPAMED_1, txt_IPAMED_2, txt_IPAMED_3, txt_IPAMED_4, txt_IPAMED_5, txt_IPAMED_6, txt_IPAMED_7}
+        Dim TP() As MaskedTextBox = {txt_TPAMED_1, txt_TPAMED_2, txt_TPAMED_3, txt_TPAMED_4, txt_TPAMED_5, txt_TPAMED_6, txt_TPAMED_7}
+
+        On Error GoTo TrataErro
+
+        EditarSalvarCadastro = False
+
+        ' Number, acronym and name are checked for duplicates (unchanged values pass), then the
+        ' e-mail, the interval, each ticked day's hours and pause, and the two shares. A failure
+        ' keeps the AddNew or Edit pending so the entry can be corrected.
+        If Not VerificaNumero(Trim(txt_NUMMED.Text)) Then
+            If txt_NUMMED.Enabled Then txt_NUMMED.Focus()
+            Exit Function
+        End If
+        If Not VerificaSigla(Trim(txt_SIGMED.Text)) Then
+            If txt_SIGMED.Enabled Then txt_SIGMED.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMMED.Text)) Then
+            If txt_NOMMED.Enabled Then txt_NOMMED.Focus()
+            Exit Function
+        End If
+        If Trim(txt_EMAMED.Text) <> "" Then
+            If Not mdg_ValidEMail(Trim(txt_EMAMED.Text)) Then
+                txt_EMAMED.Focus()
+                Exit Function
+            End If
+        End If
+        If Not VerificaTempoConsulta(CStr(nud_INTMED.Value)) Then
+            nud_INTMED.Focus()
+            Exit Function
+        End If
+        For Idx As Int16 = 0 To 6
+            If UT(Idx).CheckState = CheckState.Checked Then
+                If Not VerificaHorario(IC(Idx).Text) Then
+                    IC(Idx).Focus()
+                    Exit Function
+                End If
+                If Not VerificaHorario(TC(Idx).Text) Then
+                    TC(Idx).Focus()
+                    Exit Function
+                End If
+                If Not VerificaIntervalo(IC(Idx).Text, TC(Idx).Text) Then
+                    TC(Idx).Focus()
+                    Exit Function
+                End If
+                If PA(Idx).CheckState = CheckState.Checked Then
+                    If Not VerificaHorario(IP(Idx).Text) Then
+                        IP(Idx).Focus()
+                        Exit Function
+                    End If
+                    If Not VerificaHorario(TP(Idx).Text) Then
+                        TP(Idx).Focus()
+                        Exit Function
+                    End If
+                    If Not VerificaIntervalo(IP(Idx).Text, TP(Idx).Text) Then
+                        TP(Idx).Focus()
+                        Exit Function
+                    End If
+                    If Not VerificaIntervaloPausa(IC(Idx).Text, TC(Idx).Text, IP(Idx).Text, TP(Idx).Text) Then
+                        IP(Idx).Focus()
+                        Exit Function
+                    End If
+                End If
+            End If
+        Next
+        If Not IsNumeric(txt_PPAMED.Text) Then
+            MsgBox("Participação inválida, digite somente números !", vbExclamation + vbOKOnly, "ATENÇÃO")
+            txt_PPAMED.Focus()
+            Exit Function
+        End If
+        If Not VerificaParticipacao(CSng(txt_PPAMED.Text)) Then
+            txt_PPAMED.Focus()
+            Exit Function
+        End If
+        If Not IsNumeric(txt_PCOMED.Text) Then
+            MsgBox("Participação inválida, digite somente números !", vbExclamation + vbOKOnly, "ATENÇÃO")
+            txt_PCOMED.Focus()
+            Exit Function
+        End If
+        If Not VerificaParticipacao(CSng(txt_PCOMED.Text)) Then
+            txt_PCOMED.Focus()
+            Exit Function
+        End If
+
+        If VariaveisSalva() Then
+            tbm_Medicos.Update()
+            operacao = ""
+            ' The saved record is found again by its number in the order being browsed, and the
+            ' practitioners held for the whole program are read again.
+            LocalizaRegistro(txt_NUMMED.Text)
+            mdg_LerTabelaMedicos()
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEMED, operacao)
+            EditarSalvarCadastro = True
+        End If
+
+        Exit Function
+
+TrataErro:
+
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+
+    End Function
+
+    Public Sub EditarCancelarCadastro()
+
+        On Error GoTo TrataErro
+
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro do Médico(a) ou Profissional ?", vbQuestion + vbYesNo + vbDefaultButton2, "ATENÇÃO") = vbYes Then
+                tbm_Medicos.CancelUpdate()
+                operacao = ""
+                ' The record shown when the edit began is found again by the bookmark kept then.
+                If tbm_Medicos.RecordCount > 0 Then
+                    tbm_Medicos.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                    VariaveisRecupera()
+                Else
+                    VariaveisLimpa()
+                End If
+                HabilitaObjetosdeDados(False)
+                HabilitaObjetosComandos()
+                HabilitaObjetosOrdem(True)
+                mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEMED, operacao)
+            Else
+                cbo_ESPECI.Focus()
+            End If
+        End If
+
+        Exit Sub
+
+TrataErro:
+
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+
+    End Sub
+
     Public Sub EditarLocalizarCadastro()
 
         ' ReDim discards any criteria left in the shared search arrays by another screen.

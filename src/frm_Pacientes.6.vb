@@ -416,4 +416,78 @@ L0:
             Resume
         End If
     End Sub
+    Public Function EditarSalvarCadastro() As Boolean
+        On Error GoTo L0
+        Dim NUMPAC As Integer
+        EditarSalvarCadastro = False
+        ' Each check shows its own message and the operation stays open, so the user can correct
+        ' the field or cancel. The name is checked trimmed, as VariaveisSalva stores it.
+        NUMPAC = Val(txt_NUMPAC.Text)
+        If Not VerificaNumero(NUMPAC) Then
+            txt_NUMPAC.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMPAC.Text)) Then
+            txt_NOMPAC.Focus()
+            Exit Function
+        End If
+        ' Browsing leaves tbm_Pacientes read-only, so an inclusion first gets the writable
+        ' dynaset that AbrirTabelas opens. VariaveisSalva does the AddNew or Edit itself.
+        If operacao = "inclusão" Then
+            If Not AbrirTabelas() Then Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_Pacientes.Update(UpdateTypeEnum.dbUpdateRegular, False)
+            EditarSalvarCadastro = True
+            operacao = ""
+            ' Browsing lists every doctor again, inclusion had left the cancelled ones out.
+            TabelaMedicos()
+            ' Reopens tbm_Pacientes on the saved patient, which also shows it.
+            LocalizaRegistro(NUMPAC)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEPAC, operacao)
+            HabilitaObjetosdeDados(CStr(False))
+            HabilitaObjetosImagens(CStr(False))
+            HabilitaObjetosProntuario(CStr(True))
+            HabilitaObjetosOrdem(CStr(True))
+            HabilitaObjetosComandos()
+            HabilitaExcluido()
+            HabilitaCanceladoObito()
+        End If
+        Exit Function
+L0:
+        ' Without a retry the function returns False and the operation stays open.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+    End Function
+    Public Sub EditarCancelarCadastro()
+        On Error GoTo L0
+        If operacao <> "" Then
+            operacao = ""
+            TabelaMedicos()
+            ' Only a failed save leaves an AddNew or Edit open, since VariaveisSalva starts it.
+            ' Reopening tbm_Pacientes on the patient shown before the operation drops it and
+            ' shows that patient again.
+            If tbm_Pacientes.RecordCount > 0 Then
+                LocalizaRegistro(NUMANT)
+            Else
+                VariaveisLimpa()
+            End If
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEPAC, operacao)
+            HabilitaObjetosdeDados(CStr(False))
+            HabilitaObjetosImagens(CStr(False))
+            HabilitaObjetosProntuario(CStr(True))
+            HabilitaObjetosOrdem(CStr(True))
+            HabilitaObjetosComandos()
+            HabilitaExcluido()
+            HabilitaCanceladoObito()
+        End If
+        Exit Sub
+L0:
+        ' Without a retry the next statement runs, so the form still returns to browsing.
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+        Resume Next
+    End Sub
 End Class

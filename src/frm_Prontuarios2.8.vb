@@ -335,6 +335,116 @@ ERRO1:
         End If
     End Sub
     ''' <summary>
+    ''' Saves the pending history (tab 1) or image (tab 3). VariaveisSalvaHistorico and
+    ''' VariaveisSalvaImagem start the AddNew or Edit that ophistoricos or opimagens names, and
+    ''' this routine stamps and updates it.
+    ''' </summary>
+    Public Function EditarSalvarCadastro() As Boolean
+
+        Dim Num As Integer
+        Dim NomArq As String
+
+        EditarSalvarCadastro = False
+
+        Select Case SSTab1.SelectedIndex
+            Case 1
+                On Error GoTo ERRO
+                If ophistoricos = "" Then Exit Function
+                If VariaveisSalvaHistorico() = False Then Exit Function
+                ' Creation and change stamps, as the conduct forms write them. DATCRI is what the
+                ' vag_BLOQUE lock reads.
+                If ophistoricos = "inclusão" Then
+                    tbm_Historicos.Fields("USUCRI").Value = vag_NOMUSU
+                    tbm_Historicos.Fields("DATCRI").Value = Now
+                    tbm_Historicos.Fields("TIPMOD").Value = 0
+                Else
+                    tbm_Historicos.Fields("USUMOD").Value = vag_NOMUSU
+                    tbm_Historicos.Fields("DATMOD").Value = Now
+                End If
+                tbm_Historicos.Update()
+                ' A new history is the patient's one with the highest number.
+                Num = NumHis
+                If ophistoricos = "inclusão" Then
+                    tbm_Historicos.Requery()
+                    tbm_Historicos.MoveFirst()
+                    Do While Not tbm_Historicos.EOF
+                        If tbm_Historicos.Fields("NUMHIS").Value > Num Then Num = tbm_Historicos.Fields("NUMHIS").Value
+                        tbm_Historicos.MoveNext()
+                    Loop
+                End If
+                operacao = ""
+                ophistoricos = ""
+                ' The patient's histories are read again (count, list) and the saved one shown.
+                LocalizaHistoricos(NumPac)
+                LocalizarHistorico(Num)
+                HabilitaObjetosdeDadosHistorico(False)
+                HabilitaObjetosComandos()
+                mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEPRH, operacao)
+                EditarSalvarCadastro = True
+
+            Case 3
+                On Error GoTo ERRO1
+                If opimagens = "" Then Exit Function
+                If VerificaImagem() = False Then
+                    cmd_Imagem.Focus()
+                    Exit Function
+                End If
+                If VariaveisSalvaImagem() = False Then Exit Function
+                If opimagens = "inclusão" Then
+                    tbm_Imagens.Fields("USUCRI").Value = vag_NOMUSU
+                    tbm_Imagens.Fields("DATCRI").Value = Now
+                    tbm_Imagens.Fields("TIPMOD").Value = 0
+                Else
+                    tbm_Imagens.Fields("USUMOD").Value = vag_NOMUSU
+                    tbm_Imagens.Fields("DATMOD").Value = Now
+                End If
+                tbm_Imagens.Update()
+                Num = NumImg
+                If opimagens = "inclusão" Then
+                    tbm_Imagens.Requery()
+                    tbm_Imagens.MoveFirst()
+                    Do While Not tbm_Imagens.EOF
+                        If tbm_Imagens.Fields("NUMIMG").Value > Num Then Num = tbm_Imagens.Fields("NUMIMG").Value
+                        tbm_Imagens.MoveNext()
+                    Loop
+                End If
+                ' The picture chosen through frm_Fotografia (IMAGEM.PR2) becomes the image's file,
+                ' named as VariaveisRecuperaImagem reads it.
+                If vag_SISNOR Then
+                    NomImg = vag_PATHIM & "\I" & Format(Num, "000000") & ".ima"
+                Else
+                    NomImg = My.Application.Info.DirectoryPath & "\TEMP\IMAGENS\I" & Format(Num, "000000") & ".ima"
+                End If
+                NomArq = My.Application.Info.DirectoryPath & "\IMAGEM.PR2"
+                If Dir(NomArq) <> "" Then
+                    FileCopy(NomArq, NomImg)
+                    Kill(NomArq)
+                End If
+                operacao = ""
+                opimagens = ""
+                LocalizarImagem(Num)
+                HabilitaObjetosdeDadosImagem(False)
+                HabilitaObjetosComandos()
+                mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEPRI, operacao)
+                EditarSalvarCadastro = True
+
+        End Select
+        Exit Function
+
+ERRO:
+        If mdg_TrataErro(Err.Number, Err.Description, "Históricos") Then
+            Resume
+        End If
+        Exit Function
+
+ERRO1:
+        If mdg_TrataErro(Err.Number, Err.Description, "Imagens") Then
+            Resume
+        End If
+        Exit Function
+
+    End Function
+    ''' <summary>
     ''' Deletes the current history, conduct or image. Past the vag_BLOQUE limit, deletion is
     ''' refused with no override. Within the limit, a confirmation is still always asked.
     ''' </summary>

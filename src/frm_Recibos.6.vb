@@ -81,6 +81,87 @@ L0:
 L0:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
     End Sub
+    Public Function EditarSalvarCadastro() As Boolean
+        On Error GoTo L0
+        Dim NUM As Integer
+        Dim MED As Short
+        Dim TipCab As Short
+        EditarSalvarCadastro = False
+        ' The number must be positive and not used by another receipt; the stored number is the
+        ' edit buffer's until VariaveisSalva runs.
+        NUM = Val(txt_NUMREC.Text)
+        If NUM <= 0 Then
+            MsgBox("Número inválido !", vbExclamation, "ATENÇÃO")
+            txt_NUMREC.Focus()
+            Exit Function
+        End If
+        If operacao = "inclusão" OrElse NUM <> tbm_Recibos.Fields("NUMREC").Value Then
+            tbc_Recibos.Index = "NUMREC"
+            tbc_Recibos.Seek("=", NUM)
+            If Not tbc_Recibos.NoMatch Then
+                MsgBox("Recibo já cadastrado com este número !", vbExclamation, "ATENÇÃO")
+                txt_NUMREC.Focus()
+                Exit Function
+            End If
+        End If
+        ' VerificaPaciente leaves tbc_Pacientes on the patient, which MontaTexto reads below. A
+        ' name typed without the lookup takes that patient's number.
+        If Not VerificaPaciente(txt_NOMPAC.Text) Then
+            txt_NOMPAC.Focus()
+            Exit Function
+        End If
+        If NumPac = 0 Then NumPac = tbc_Pacientes.Fields("NUMPAC").Value
+        If Not VerificaValor(CDec(txt_VALTOT.Text)) Then
+            cbo_TIPPRO0.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_Recibos.Update()
+            ' The receipt is printed in the chosen number of copies ("Nenhuma" prints none), in
+            ' the name of the professional (AUTREC 0) or of the office.
+            If QtdVia > 0 Then
+                MED = GetItemDataCbox(cbo_MEDPAC, cbo_MEDPAC.SelectedIndex)
+                TipCab = IIf(chk_AutRecMedico.Checked, 2, 1)
+                mdg_ImprimirRecibo("RECIBO", MontaTexto(), txt_DATREC.Value, MED, TipCab, QtdVia)
+            End If
+            operacao = ""
+            AtualizaMedicos()
+            ' The saved receipt is read again by its number.
+            LocalizaRecibo(CStr(NUM))
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACIREC, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+L0:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+    End Function
+    Public Sub EditarCancelarCadastro()
+        On Error GoTo L0
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro de Recibo ?", vbQuestion + vbYesNo + vbDefaultButton2, "ATENÇÃO") = vbYes Then
+                tbm_Recibos.CancelUpdate()
+                operacao = ""
+                TabelaMedicos()
+                ' The receipt shown when the edit began is found again by the bookmark kept then.
+                If tbm_Recibos.RecordCount > 0 Then
+                    tbm_Recibos.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                    VariaveisRecupera()
+                Else
+                    VariaveisLimpa()
+                End If
+                HabilitaObjetosdeDados(False)
+                HabilitaObjetosComandos()
+                mdg_ObjetosEdicaoHabilita(Tabela, vag_ACIREC, operacao)
+            Else
+                txt_NOMPAC.Focus()
+            End If
+        End If
+        Exit Sub
+L0:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+    End Sub
     Public Sub EditarExcluirCadastro()
         On Error GoTo L0
         If vag_ACIREC < 1 Then

@@ -850,6 +850,77 @@ L0:
             Resume
         End If
     End Sub
+    Public Function EditarSalvarCadastro() As Boolean
+        '=========================================================
+        '= TRATAMENTO DE ERROS DA ROTINA
+        '=========================================================
+        On Error GoTo L0
+
+        EditarSalvarCadastro = False
+
+        ' A name that fails its check keeps the AddNew or Edit pending, so it can be corrected.
+        If Not VerificaNomeComercial(Trim(txt_NOCREM.Text)) Then
+            txt_NOCREM.Focus()
+            Exit Function
+        End If
+        If Not VerificaNomeQuimico(Trim(txt_NOQREM.Text)) Then
+            txt_NOQREM.Focus()
+            Exit Function
+        End If
+
+        If VariaveisSalva() Then
+            tbm_Remedios.Update() ' GRAVA O CADASTRO
+            operacao = "" ' VOLTA AO MODO DE CONSULTA
+            ' The saved record is sought in the index being browsed, as LocalizaRegistro does.
+            If tbm_Remedios.Index = "NOQREM" Then
+                tbm_Remedios.Seek("=", Trim(txt_NOQREM.Text))
+            Else
+                tbm_Remedios.Seek("=", Trim(txt_NOCREM.Text))
+            End If
+            If Not tbm_Remedios.NoMatch Then Call VariaveisRecupera()
+            Call HabilitaObjetosdeDados(False) ' DESABILITA OBJETOS DO CADASTRO
+            Call HabilitaObjetosComandos() ' HABILITA COMANDOS DE CONSULTA
+            Call HabilitaObjetosOrdem(True) ' HABILITA COMANDOS DE ORDEM
+            Call FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEREM, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+L0:
+        If mdg_TrataErro(VB.Err.Number, VB.Err.Description, Tabela) Then
+            Resume
+        End If
+    End Function
+    Public Sub EditarCancelarCadastro()
+        '=========================================================
+        '= TRATAMENTO DE ERROS DA ROTINA
+        '=========================================================
+        On Error GoTo L0
+
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro do Remédio ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+                tbm_Remedios.CancelUpdate() ' DESCARTA A INCLUSÃO/ALTERAÇÃO
+                operacao = "" ' VOLTA AO MODO DE CONSULTA
+                ' The record shown when the edit began is found again by the bookmark kept then.
+                If tbm_Remedios.RecordCount > 0 Then
+                    tbm_Remedios.Bookmark = Encoding.Unicode.GetBytes(BOOKMA)
+                    Call VariaveisRecupera()
+                Else
+                    Call VariaveisLimpa()
+                End If
+                Call HabilitaObjetosdeDados(False) ' DESABILITA OBJETOS DO CADASTRO
+                Call HabilitaObjetosComandos() ' HABILITA COMANDOS DE CONSULTA
+                Call HabilitaObjetosOrdem(True) ' HABILITA COMANDOS DE ORDEM
+                Call FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEREM, operacao)
+            Else
+                txt_NOCREM.Focus()
+            End If
+        End If
+        Exit Sub
+L0:
+        If mdg_TrataErro(VB.Err.Number, VB.Err.Description, Tabela) Then
+            Resume
+        End If
+    End Sub
     Public Sub EditarLocalizarCadastro()
         '=========================================================
         '= DEFINIÇÕES DE DADOS DA ROTINA

@@ -93,6 +93,51 @@ Partial Friend Class frm_TISS
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
 
+    ''' <summary>
+    ''' Saves the guides once every enabled one passes VerificaGuias, then closes the form so that
+    ''' frm_Prontuarios1 shows the new guide numbers.
+    ''' </summary>
+    Private Sub cmd_Salvar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Salvar.Click
+        If VerificaGuias() = True Then
+            If SalvaGuias() = True Then Me.Close()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs the same checks and save as cmd_Salvar. No routine in these files draws the guide
+    ''' forms, so nothing is sent to the printer yet.
+    ''' </summary>
+    Private Sub cmd_Imprimir_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Imprimir.Click
+        If VerificaGuias() = True Then
+            If SalvaGuias() = True Then Me.Close()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the consultation, fee and expense guides of this history after the user confirms,
+    ''' and closes the form. Load enables the button only when one of them exists.
+    ''' </summary>
+    Private Sub cmd_Excluir_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Excluir.Click
+        On Error GoTo TrataErro
+
+        If MsgBox("Confirma exclusão da(s) guia(s) TISS deste histórico ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+            If tbm_GuiaConsulta.RecordCount > 0 Then tbm_GuiaConsulta.Delete()
+            If tbm_GuiaHonorarios.RecordCount > 0 Then tbm_GuiaHonorarios.Delete()
+            If tbm_GuiaDespesas.RecordCount > 0 Then tbm_GuiaDespesas.Delete()
+            Me.Close()
+        End If
+
+        Exit Sub
+TrataErro:
+        If mdg_TrataErro(Err.Number, Err.Description, "Guias TISS") = True Then
+            Resume
+        End If
+    End Sub
+
+    Private Sub cmd_Cancelar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Cancelar.Click
+        Me.Close()
+    End Sub
+
     Sub AbreTabelas()
         On Error GoTo TrataErro
 

@@ -46,6 +46,49 @@ Partial Friend Class frm_TISS
     End Sub
 
     ''' <summary>
+    ''' Procedure type of request rows 0 to 9 (0 to 4 on the exam request, 5 to 9 on the admission
+    ''' request). Type 1, 2 or 3 fills the row's list with the exams, clinical or surgical
+    ''' treatments of the doctor's specialty and the general ones, as frm_Prontuarios1 does. Type 0
+    ''' leaves only "<Nenhum>" and locks the list.
+    ''' </summary>
+    Private Sub cbo_TIPPRO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo_TIPPRO0.SelectedIndexChanged,
+        cbo_TIPPRO1.SelectedIndexChanged, cbo_TIPPRO2.SelectedIndexChanged, cbo_TIPPRO3.SelectedIndexChanged, cbo_TIPPRO4.SelectedIndexChanged,
+        cbo_TIPPRO5.SelectedIndexChanged, cbo_TIPPRO6.SelectedIndexChanged, cbo_TIPPRO7.SelectedIndexChanged, cbo_TIPPRO8.SelectedIndexChanged, cbo_TIPPRO9.SelectedIndexChanged
+        On Error GoTo Trata_Erro
+        Dim Tip() As System.Windows.Forms.ComboBox = {cbo_TIPPRO0, cbo_TIPPRO1, cbo_TIPPRO2, cbo_TIPPRO3, cbo_TIPPRO4, cbo_TIPPRO5, cbo_TIPPRO6, cbo_TIPPRO7, cbo_TIPPRO8, cbo_TIPPRO9}
+        Dim Num() As System.Windows.Forms.ComboBox = {cbo_NUMPRO0, cbo_NUMPRO1, cbo_NUMPRO2, cbo_NUMPRO3, cbo_NUMPRO4, cbo_NUMPRO5, cbo_NUMPRO6, cbo_NUMPRO7, cbo_NUMPRO8, cbo_NUMPRO9}
+        Dim I As Integer = Array.IndexOf(Tip, sender)
+        Dim Tabela As String = ""
+        Dim Sufixo As String = ""
+        Select Case Tip(I).SelectedIndex
+            Case 1 : Tabela = "Exames" : Sufixo = "EXA"
+            Case 2 : Tabela = "TratClinicos" : Sufixo = "CLI"
+            Case 3 : Tabela = "TratCirurgicos" : Sufixo = "CIR"
+        End Select
+
+        Num(I).Items.Clear()
+        ' Id 0 is the "no procedure" entry and stays first, as VariaveisPreenche built it.
+        Num(I).Items.Add(New MeuItemData(0, "<Nenhum>"))
+        If Tabela <> "" Then
+            ' Specialty 0 lists every row; any other lists its own rows and the general ones.
+            Dim Especi As Short = vag_ESPMED(tbc_Historicos.Fields("MEDICO").Value)
+            Dim qdf As DAO.QueryDef = dbg_Sistema.CreateQueryDef("", "select * from " & Tabela & " where " & IIf(Especi = 0, "ESPECI > -1", "(ESPECI = 0 or ESPECI = [pEsp])") & " order by NOM" & Sufixo)
+            If Especi <> 0 Then qdf.Parameters("pEsp").Value = Especi
+            Dim rst As DAO.Recordset = qdf.OpenRecordset(, DAO.RecordsetOptionEnum.dbReadOnly)
+            Do While Not rst.EOF
+                Num(I).Items.Add(New MeuItemData(rst.Fields("NUM" & Sufixo).Value, Trim(rst.Fields("NOM" & Sufixo).Value)))
+                rst.MoveNext()
+            Loop
+        End If
+        Num(I).SelectedIndex = 0
+        Num(I).Enabled = (Tabela <> "")
+        Exit Sub
+
+Trata_Erro:
+        If FuncoesTratarError.mdg_TrataErro(Err.Number, Err.Description, "Procedimentos") = True Then Resume
+    End Sub
+
+    ''' <summary>
     ''' Reads the current record of tbm_GuiaConsulta into the consultation tab. Returns False and
     ''' warns the user if any step fails.
     ''' </summary>

@@ -111,9 +111,12 @@ Partial Friend Class frm_TISS
     End Sub
 
     ''' <summary>
-    ''' Same key filter as txt_LocalCNES: a zero result cancels the key.
+    ''' Same key filter as txt_LocalCNES: a zero result cancels the key. The quantity and percentage
+    ''' of the six expense rows use it too, as both are stored as whole numbers.
     ''' </summary>
-    Private Sub txt_TempoDoenca_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_TempoDoenca.KeyPress
+    Private Sub txt_TempoDoenca_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_TempoDoenca.KeyPress,
+        txt_QTDDES0.KeyPress, txt_QTDDES1.KeyPress, txt_QTDDES2.KeyPress, txt_QTDDES3.KeyPress, txt_QTDDES4.KeyPress, txt_QTDDES5.KeyPress,
+        txt_PERDES0.KeyPress, txt_PERDES1.KeyPress, txt_PERDES2.KeyPress, txt_PERDES3.KeyPress, txt_PERDES4.KeyPress, txt_PERDES5.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         KeyAscii = mdg_NumeroInteiro(KeyAscii)
         eventArgs.KeyChar = Chr(KeyAscii)

@@ -535,9 +535,10 @@ Partial Friend Class frm_TISS
     End Sub
 
     ''' <summary>
-    ''' Same keystroke filter as txt_CUFPAR0_KeyPress. Slots 1 to 5 repeat it.
+    ''' Same keystroke filter as txt_CUFPAR0_KeyPress. Slots 1 to 5 repeat it. It also serves the
+    ''' unit values of the six expense rows, which are money like the fee.
     ''' </summary>
-    Private Sub txt_VALPAR0_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_VALPAR0.KeyPress
+    Private Sub txt_VALPAR0_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_VALPAR0.KeyPress, txt_VLUDES0.KeyPress, txt_VLUDES1.KeyPress, txt_VLUDES2.KeyPress, txt_VLUDES3.KeyPress, txt_VLUDES4.KeyPress, txt_VLUDES5.KeyPress
         Dim iKeyAscii As Short
         iKeyAscii = Asc(e.KeyChar)
         iKeyAscii = mdg_NumeroPositivo(iKeyAscii)
@@ -737,6 +738,116 @@ Partial Friend Class frm_TISS
             txt_VLUDES2.Enabled = True
             txt_QTDDES2.Text = IIf(Trim(txt_QTDDES2.Text) = "", "1", txt_QTDDES2.Text)
             txt_PERDES2.Text = IIf(Trim(txt_PERDES2.Text) = "", "100", txt_PERDES2.Text)
+        End If
+    End Sub
+
+    Private Sub cbo_NATDES3_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbo_NATDES3.SelectedIndexChanged
+        If cbo_NATDES3.SelectedIndex = 0 Then
+            txt_DESDES3.Enabled = False
+            cmd_LocalizaDespesas3.Enabled = False
+            txt_QTDDES3.Enabled = False
+            txt_PERDES3.Enabled = False
+            txt_VLUDES3.Enabled = False
+            txt_DESDES3.Text = ""
+            txt_QTDDES3.Text = ""
+            txt_PERDES3.Text = ""
+            txt_VLUDES3.Text = ""
+            txt_VLTDES3.Text = ""
+        Else
+            txt_DESDES3.Enabled = True
+            cmd_LocalizaDespesas3.Enabled = True
+            txt_QTDDES3.Enabled = True
+            txt_PERDES3.Enabled = True
+            txt_VLUDES3.Enabled = True
+            txt_QTDDES3.Text = IIf(Trim(txt_QTDDES3.Text) = "", "1", txt_QTDDES3.Text)
+            txt_PERDES3.Text = IIf(Trim(txt_PERDES3.Text) = "", "100", txt_PERDES3.Text)
+        End If
+    End Sub
+
+    Private Sub cbo_NATDES4_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbo_NATDES4.SelectedIndexChanged
+        If cbo_NATDES4.SelectedIndex = 0 Then
+            txt_DESDES4.Enabled = False
+            cmd_LocalizaDespesas4.Enabled = False
+            txt_QTDDES4.Enabled = False
+            txt_PERDES4.Enabled = False
+            txt_VLUDES4.Enabled = False
+            txt_DESDES4.Text = ""
+            txt_QTDDES4.Text = ""
+            txt_PERDES4.Text = ""
+            txt_VLUDES4.Text = ""
+            txt_VLTDES4.Text = ""
+        Else
+            txt_DESDES4.Enabled = True
+            cmd_LocalizaDespesas4.Enabled = True
+            txt_QTDDES4.Enabled = True
+            txt_PERDES4.Enabled = True
+            txt_VLUDES4.Enabled = True
+            txt_QTDDES4.Text = IIf(Trim(txt_QTDDES4.Text) = "", "1", txt_QTDDES4.Text)
+            txt_PERDES4.Text = IIf(Trim(txt_PERDES4.Text) = "", "100", txt_PERDES4.Text)
+        End If
+    End Sub
+
+    Private Sub cbo_NATDES5_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbo_NATDES5.SelectedIndexChanged
+        If cbo_NATDES5.SelectedIndex = 0 Then
+            txt_DESDES5.Enabled = False
+            cmd_LocalizaDespesas5.Enabled = False
+            txt_QTDDES5.Enabled = False
+            txt_PERDES5.Enabled = False
+            txt_VLUDES5.Enabled = False
+            txt_DESDES5.Text = ""
+            txt_QTDDES5.Text = ""
+            txt_PERDES5.Text = ""
+            txt_VLUDES5.Text = ""
+            txt_VLTDES5.Text = ""
+        Else
+            txt_DESDES5.Enabled = True
+            cmd_LocalizaDespesas5.Enabled = True
+            txt_QTDDES5.Enabled = True
+            txt_PERDES5.Enabled = True
+            txt_VLUDES5.Enabled = True
+            txt_QTDDES5.Text = IIf(Trim(txt_QTDDES5.Text) = "", "1", txt_QTDDES5.Text)
+            txt_PERDES5.Text = IIf(Trim(txt_PERDES5.Text) = "", "100", txt_PERDES5.Text)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Any change to the quantity, percentage or unit value of an expense row recomputes that
+    ''' row's total. Each row passes its own four fields, 0 to 5.
+    ''' </summary>
+    Private Sub txt_QTDDES0_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_QTDDES0.TextChanged, txt_PERDES0.TextChanged, txt_VLUDES0.TextChanged
+        TotalDespesa(txt_QTDDES0, txt_PERDES0, txt_VLUDES0, txt_VLTDES0)
+    End Sub
+
+    Private Sub txt_QTDDES1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_QTDDES1.TextChanged, txt_PERDES1.TextChanged, txt_VLUDES1.TextChanged
+        TotalDespesa(txt_QTDDES1, txt_PERDES1, txt_VLUDES1, txt_VLTDES1)
+    End Sub
+
+    Private Sub txt_QTDDES2_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_QTDDES2.TextChanged, txt_PERDES2.TextChanged, txt_VLUDES2.TextChanged
+        TotalDespesa(txt_QTDDES2, txt_PERDES2, txt_VLUDES2, txt_VLTDES2)
+    End Sub
+
+    Private Sub txt_QTDDES3_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_QTDDES3.TextChanged, txt_PERDES3.TextChanged, txt_VLUDES3.TextChanged
+        TotalDespesa(txt_QTDDES3, txt_PERDES3, txt_VLUDES3, txt_VLTDES3)
+    End Sub
+
+    Private Sub txt_QTDDES4_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_QTDDES4.TextChanged, txt_PERDES4.TextChanged, txt_VLUDES4.TextChanged
+        TotalDespesa(txt_QTDDES4, txt_PERDES4, txt_VLUDES4, txt_VLTDES4)
+    End Sub
+
+    Private Sub txt_QTDDES5_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_QTDDES5.TextChanged, txt_PERDES5.TextChanged, txt_VLUDES5.TextChanged
+        TotalDespesa(txt_QTDDES5, txt_PERDES5, txt_VLUDES5, txt_VLTDES5)
+    End Sub
+
+    ''' <summary>
+    ''' The row total is quantity times unit value times the percentage, divided by 100. For example,
+    ''' 2 at 15,00 and 100% gives 30,00, shown with the current culture's separators like the
+    ''' participant fees. Until all three read as numbers the total stays empty.
+    ''' </summary>
+    Private Sub TotalDespesa(ByVal Qtd As TextBox, ByVal Per As TextBox, ByVal Vlu As TextBox, ByVal Vlt As TextBox)
+        If IsNumeric(Qtd.Text) And IsNumeric(Per.Text) And IsNumeric(Vlu.Text) Then
+            Vlt.Text = Format(Qtd.Text * Vlu.Text * Per.Text / 100, "#,###,##0.00")
+        Else
+            Vlt.Text = ""
         End If
     End Sub
 

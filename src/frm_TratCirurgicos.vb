@@ -648,6 +648,84 @@ TrataErro:
             Resume
         End If
     End Sub
+    Function EditarSalvarCadastro() As Boolean
+        On Error GoTo TrataErro
+        EditarSalvarCadastro = False
+        ' Code, complement, name and quantities are checked first. A failure keeps the AddNew or
+        ' Edit pending, so the entry can be corrected.
+        If Not VerificaAMB(txt_AMBCIR.Text, txt_CODCIR.Text) Then
+            txt_AMBCIR.Focus()
+            Exit Function
+        End If
+        If Not VerificaCod(txt_CODCIR.Text) Then
+            txt_CODCIR.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMCIR.Text)) Then
+            txt_NOMCIR.Focus()
+            Exit Function
+        End If
+        If Not VerificaQuantidade(txt_QCHCIR.Text) Then
+            txt_QCHCIR.Focus()
+            Exit Function
+        End If
+        If Not VerificaQuantidade(txt_AUXCIR.Text) Then
+            txt_AUXCIR.Focus()
+            Exit Function
+        End If
+        If Not VerificaQuantidade(txt_PORCIR.Text) Then
+            txt_PORCIR.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_TratCirurgicos.Update()
+            operacao = ""
+            ' The saved record is sought in the index being browsed, as LocalizaRegistro does.
+            If tbm_TratCirurgicos.Index = "NOMCIR" Then
+                tbm_TratCirurgicos.Seek("=", Trim(txt_NOMCIR.Text))
+            Else
+                tbm_TratCirurgicos.Seek("=", txt_AMBCIR.Text & IIf(Trim(txt_CODCIR.Text) <> "", txt_CODCIR.Text, "*"))
+            End If
+            If Not tbm_TratCirurgicos.NoMatch Then VariaveisRecupera()
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACECIR, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+TrataErro:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+    End Function
+    Sub EditarCancelarCadastro()
+        On Error GoTo TrataErro
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro do Tratamento Cirúrgico ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+                tbm_TratCirurgicos.CancelUpdate()
+                operacao = ""
+                ' The record shown when the edit began is found again by the bookmark kept then.
+                If tbm_TratCirurgicos.RecordCount > 0 Then
+                    tbm_TratCirurgicos.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                    VariaveisRecupera()
+                Else
+                    VariaveisLimpa()
+                End If
+                HabilitaObjetosdeDados(False)
+                HabilitaObjetosComandos()
+                HabilitaObjetosOrdem(True)
+                FuncoesInicializacao.mdg_ObjetosEdicaoHabilita(Tabela, vag_ACECIR, operacao)
+            Else
+                txt_AMBCIR.Focus()
+            End If
+        End If
+        Exit Sub
+TrataErro:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
+            Resume
+        End If
+    End Sub
     Sub EditarLocalizarCadastro()
         ReDim vag_CAMPES(2)
         ' Each row holds a caption, a field name and a type code for the search form. Row 0 lists

@@ -654,6 +654,87 @@ TrataErro:
         End If
     End Sub
 
+    Public Function EditarSalvarCadastro() As Boolean
+        On Error GoTo TrataErro
+        EditarSalvarCadastro = False
+        ' Code, complement, name and quantities are checked first. A failure keeps the AddNew or
+        ' Edit pending, so the entry can be corrected.
+        If Not VerificaAMB(txt_AMBCLI.Text, txt_CODCLI.Text) Then
+            txt_AMBCLI.Focus()
+            Exit Function
+        End If
+        If Not VerificaCod(txt_CODCLI.Text) Then
+            txt_CODCLI.Focus()
+            Exit Function
+        End If
+        If Not VerificaNome(Trim(txt_NOMCLI.Text)) Then
+            txt_NOMCLI.Focus()
+            Exit Function
+        End If
+        If Not VerificaQuantidade(txt_QCHCLI.Text) Then
+            txt_QCHCLI.Focus()
+            Exit Function
+        End If
+        If Not VerificaQuantidade(txt_AUXCLI.Text) Then
+            txt_AUXCLI.Focus()
+            Exit Function
+        End If
+        If Not VerificaQuantidade(txt_PORCLI.Text) Then
+            txt_PORCLI.Focus()
+            Exit Function
+        End If
+        If VariaveisSalva() Then
+            tbm_TratClinicos.Update()
+            operacao = ""
+            ' The saved record is sought in the index being browsed, as LocalizaRegistro does.
+            If tbm_TratClinicos.Index = "NOMCLI" Then
+                tbm_TratClinicos.Seek("=", Trim(txt_NOMCLI.Text))
+            Else
+                tbm_TratClinicos.Seek("=", txt_AMBCLI.Text & IIf(Trim(txt_CODCLI.Text) <> "", txt_CODCLI.Text, "*"))
+            End If
+            If Not tbm_TratClinicos.NoMatch Then VariaveisRecupera()
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            HabilitaObjetosOrdem(True)
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACECLI, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+TrataErro:
+        Dim Resposta As Short = mdg_TrataErro(Err.Number, Err.Description, Tabela)
+        If Resposta Then
+            Resume
+        End If
+    End Function
+    Public Sub EditarCancelarCadastro()
+        On Error GoTo TrataErro
+        If operacao <> "" Then
+            If MsgBox("Abandona " & operacao & " do cadastro do Tratamento Clínico ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+                tbm_TratClinicos.CancelUpdate()
+                operacao = ""
+                ' The record shown when the edit began is found again by the bookmark kept then.
+                If tbm_TratClinicos.RecordCount > 0 Then
+                    tbm_TratClinicos.Bookmark = System.Text.Encoding.Unicode.GetBytes(BOOKMA)
+                    VariaveisRecupera()
+                Else
+                    VariaveisLimpa()
+                End If
+                HabilitaObjetosdeDados(False)
+                HabilitaObjetosComandos()
+                HabilitaObjetosOrdem(True)
+                mdg_ObjetosEdicaoHabilita(Tabela, vag_ACECLI, operacao)
+            Else
+                txt_AMBCLI.Focus()
+            End If
+        End If
+        Exit Sub
+TrataErro:
+        Dim Resposta As Short = mdg_TrataErro(Err.Number, Err.Description, Tabela)
+        If Resposta Then
+            Resume
+        End If
+    End Sub
+
     Public Sub EditarLocalizarCadastro()
         Dim Retorno As Boolean
         ReDim vag_CAMPES(2)         'Alocar espaço das chaves da tabela, sendo alocado um espaço a mais que o número de chaves

@@ -297,6 +297,67 @@ L0:
 
     End Sub
 
+    Public Function EditarSalvarCadastro() As Boolean
+
+        On Error GoTo L0
+
+        Dim NOM As String
+
+        EditarSalvarCadastro = False
+
+        ' With the group at index 1 the user's name is the practitioner chosen in cbo_NOMMED, as
+        ' in EditarModificarCadastro. It is copied to the name box, which VariaveisSalva writes.
+        If cbo_GRPUSU.SelectedIndex = 1 Then
+            NOM = Trim(GetItemStringCbox(cbo_NOMMED, cbo_NOMMED.SelectedIndex))
+        Else
+            NOM = txt_NOMUSU.Text
+        End If
+        ' A failed check keeps the AddNew or Edit pending so the entry can be corrected.
+        If Not VerificaNome(NOM) Then
+            If cbo_GRPUSU.SelectedIndex = 1 Then
+                If cbo_NOMMED.Enabled Then cbo_NOMMED.Focus()
+            Else
+                If txt_NOMUSU.Enabled Then txt_NOMUSU.Focus()
+            End If
+            Exit Function
+        End If
+        If Not VerificaSenha(txt_SENUSU.Text) Then
+            txt_SENUSU.Focus()
+            Exit Function
+        End If
+        If cbo_GRPUSU.SelectedIndex = 1 Then txt_NOMUSU.Text = NOM
+
+        If VariaveisSalva() Then
+            tbm_usuarios.Update()
+            ' CR1USU and CR2USU are computed as frm_AlteraSenha does: mdg_UsuarioSomaCampo reads
+            ' tbg_Usuarios, so it is first placed on the saved user.
+            PosicionaRegistroPrincipal()
+            tbm_usuarios.Index = "NOMUSU"
+            tbm_usuarios.Seek("=", txt_NOMUSU.Text)
+            If Not tbm_usuarios.NoMatch Then
+                tbm_usuarios.Edit()
+                tbm_usuarios.Fields("CR1USU").Value = mdg_Cripitografia1(mdg_UsuarioSomaCampo())
+                tbm_usuarios.Fields("CR2USU").Value = mdg_Cripitografia2(mdg_UsuarioSomaCampo())
+                tbm_usuarios.Update()
+            End If
+            ' tbg_Usuarios goes back to the logged user, whose record frm_AlteraSenha expects
+            ' there.
+            tbg_Usuarios.Seek("=", vag_NOMUSU)
+            operacao = ""
+            TabelaMedicos()
+            If Not tbm_usuarios.NoMatch Then VariaveisRecupera()
+            HabilitaObjetosdeDados(False)
+            HabilitaObjetosComandos()
+            mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEUSU, operacao)
+            EditarSalvarCadastro = True
+        End If
+        Exit Function
+
+L0:
+        If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
+
+    End Function
+
     Public Sub EditarCancelarCadastro()
 
         If operacao <> "" Then

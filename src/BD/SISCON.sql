@@ -1,0 +1,617 @@
+-- SISCON.MDB: system database (dbg_Sistema), opened by mdg_AbrirBDSistema.
+-- SQLite file read through the DAO stand-in. Declared types follow the Jet types the code reads:
+-- INTEGER = Jet Long, SMALLINT = Jet Integer, TEXT(n) = Jet Text, LONGTEXT = Jet Memo,
+-- BOOLEAN stored 1/0, DATETIME stored as text 'yyyy-MM-dd HH:mm:ss', SINGLE/DOUBLE/CURRENCY numbers.
+-- INTEGER PRIMARY KEY AUTOINCREMENT marks the Jet autonumbers (rows the program adds without a number).
+-- Index names are <Table>__<name the code sets in .Index>; HOR* columns hold minutes after midnight.
+
+-- Users and their access rights (FuncoesUsuarios, frm_Usuarios, frm_AlteraSenha).
+CREATE TABLE Usuarios (
+    NUMUSU INTEGER PRIMARY KEY AUTOINCREMENT,
+    NOMUSU TEXT(12),
+    SENUSU TEXT(12),
+    DTSSEN DATETIME,
+    GRPUSU SMALLINT DEFAULT 0,
+    MEDUSU SMALLINT DEFAULT 0,
+    LOGUSU BOOLEAN NOT NULL DEFAULT 0,
+    TEMUSU SMALLINT DEFAULT 0,
+    RECAVI BOOLEAN NOT NULL DEFAULT 0,
+    TCTD BOOLEAN NOT NULL DEFAULT 0,
+    ACEPAC SMALLINT DEFAULT 0, ACEPRH SMALLINT DEFAULT 0, ACEPRC SMALLINT DEFAULT 0,
+    ACEPRI SMALLINT DEFAULT 0, ACEAGE SMALLINT DEFAULT 0, ACEAGC SMALLINT DEFAULT 0,
+    ACEAGR SMALLINT DEFAULT 0, ACEAGL SMALLINT DEFAULT 0, ACEAGS SMALLINT DEFAULT 0,
+    ACEAGT SMALLINT DEFAULT 0, ACECON SMALLINT DEFAULT 0, ACEIND SMALLINT DEFAULT 0,
+    ACEESP SMALLINT DEFAULT 0, ACEDIA SMALLINT DEFAULT 0, ACECLI SMALLINT DEFAULT 0,
+    ACECIR SMALLINT DEFAULT 0, ACEEXA SMALLINT DEFAULT 0, ACEREM SMALLINT DEFAULT 0,
+    ACEDIE SMALLINT DEFAULT 0, ACEORI SMALLINT DEFAULT 0, ACELAU SMALLINT DEFAULT 0,
+    ACEANA SMALLINT DEFAULT 0, ACEANO SMALLINT DEFAULT 0, ACEIMG SMALLINT DEFAULT 0,
+    ACELIC SMALLINT DEFAULT 0, ACEMED SMALLINT DEFAULT 0, ACEUSU SMALLINT DEFAULT 0,
+    ACECOP INTEGER DEFAULT 0, ACEREC INTEGER DEFAULT 0,
+    ACIPRO SMALLINT DEFAULT 0, ACIAGE SMALLINT DEFAULT 0, ACIAGC SMALLINT DEFAULT 0,
+    ACIAGR SMALLINT DEFAULT 0, ACIAGL SMALLINT DEFAULT 0, ACIAGS SMALLINT DEFAULT 0,
+    ACIAGT SMALLINT DEFAULT 0, ACIEXA SMALLINT DEFAULT 0, ACIRTA SMALLINT DEFAULT 0,
+    ACIDIE SMALLINT DEFAULT 0, ACIORI SMALLINT DEFAULT 0, ACILAU SMALLINT DEFAULT 0,
+    ACIREL SMALLINT DEFAULT 0, ACIATE SMALLINT DEFAULT 0, ACIREC SMALLINT DEFAULT 0,
+    ACIMOV SMALLINT DEFAULT 0, ACILIS SMALLINT DEFAULT 0,
+    CR1USU INTEGER,
+    CR2USU INTEGER
+);
+CREATE UNIQUE INDEX Usuarios__NUMUSU ON Usuarios (NUMUSU);
+CREATE INDEX Usuarios__NOMUSU ON Usuarios (NOMUSU);
+
+-- Patients. NUMPAC is numbered by the program (ProximoNumero).
+CREATE TABLE Pacientes (
+    NUMPAC INTEGER,
+    DTCPAC DATETIME,
+    MEDICO SMALLINT DEFAULT 0,
+    NOMPAC TEXT(40),
+    ECIPAC SMALLINT DEFAULT 0,
+    SEXPAC SMALLINT DEFAULT 0,
+    CORPAC SMALLINT DEFAULT 0,
+    DTNPAC DATETIME,
+    PROPAC TEXT(20),
+    CPFPAC TEXT(14),
+    RGGPAC TEXT(14),
+    CNSPAC TEXT(15),
+    PAIPAC TEXT(30),
+    NACPAC TEXT(20),
+    ENDPAC TEXT(40),
+    BAIPAC TEXT(20),
+    CIDPAC TEXT(20),
+    ESTPAC TEXT(2),
+    CEPPAC TEXT(9),
+    TE1PAC TEXT(20),
+    TE2PAC TEXT(20),
+    FAXPAC TEXT(14),
+    EMAPAC TEXT(40),
+    NUMIND INTEGER,
+    NUMCON INTEGER DEFAULT 0,
+    RGCPAC TEXT(25),
+    DVCPAC DATETIME,
+    OBSPAC TEXT(80),
+    DUCPAC DATETIME,
+    TUCPAC SMALLINT DEFAULT 0,
+    MUCPAC SMALLINT DEFAULT 0,
+    DTRPAC DATETIME,
+    OBTPAC BOOLEAN NOT NULL DEFAULT 0,
+    CANPAC BOOLEAN NOT NULL DEFAULT 0,
+    TCTD BOOLEAN NOT NULL DEFAULT 0,
+    CRIPTO INTEGER DEFAULT 0,
+    USUCRI TEXT(14),
+    DATCRI DATETIME,
+    TIPMOD INTEGER DEFAULT 0,
+    USUMOD TEXT(14),
+    DATMOD DATETIME
+);
+CREATE UNIQUE INDEX Pacientes__NUMPAC ON Pacientes (NUMPAC);
+CREATE INDEX Pacientes__NOMPAC ON Pacientes (NOMPAC);
+
+-- Medical record: visits (histories), conducts (prescriptions and printouts) and images.
+CREATE TABLE Historicos (
+    NUMHIS INTEGER PRIMARY KEY AUTOINCREMENT,
+    NUMPAC INTEGER,
+    DATHIS DATETIME,
+    TIPCON SMALLINT DEFAULT 0,
+    MODCON INTEGER DEFAULT 0,
+    MEDICO SMALLINT DEFAULT 0,
+    NUMCON INTEGER DEFAULT 0,
+    TI1PRO SMALLINT DEFAULT 0, NU1PRO INTEGER DEFAULT 0, VL1PRO SINGLE DEFAULT 0,
+    TI2PRO SMALLINT DEFAULT 0, NU2PRO INTEGER DEFAULT 0, VL2PRO SINGLE DEFAULT 0,
+    TI3PRO SMALLINT DEFAULT 0, NU3PRO INTEGER DEFAULT 0, VL3PRO SINGLE DEFAULT 0,
+    TXTHIS LONGTEXT,
+    NU1DIA INTEGER,
+    NU2DIA INTEGER,
+    NU3DIA INTEGER,
+    NU4DIA INTEGER,
+    DATRET DATETIME,
+    NUMREC INTEGER DEFAULT 0,
+    CRIPTO INTEGER DEFAULT 0,
+    USUCRI TEXT(14),
+    DATCRI DATETIME,
+    TIPMOD INTEGER DEFAULT 0,
+    USUMOD TEXT(14),
+    DATMOD DATETIME
+);
+
+CREATE TABLE Condutas (
+    NUMCON INTEGER PRIMARY KEY AUTOINCREMENT,
+    NUMPAC INTEGER,
+    DATCON DATETIME,
+    MEDICO SMALLINT DEFAULT 0,
+    TIPCON TEXT(20),
+    TEXCON LONGTEXT,
+    CRIPTO INTEGER DEFAULT 0,
+    USUCRI TEXT(14),
+    DATCRI DATETIME,
+    TIPMOD INTEGER DEFAULT 0,
+    USUMOD TEXT(14),
+    DATMOD DATETIME
+);
+
+CREATE TABLE Imagens (
+    NUMIMG INTEGER PRIMARY KEY AUTOINCREMENT,
+    NUMPAC INTEGER,
+    TEXIMG LONGTEXT,
+    USUCRI TEXT(14),
+    DATCRI DATETIME,
+    TIPMOD INTEGER DEFAULT 0,
+    USUMOD TEXT(14),
+    DATMOD DATETIME
+);
+
+CREATE TABLE ImagensDiversas (
+    NUMIMG INTEGER PRIMARY KEY AUTOINCREMENT,
+    TITIMG TEXT(40),
+    COMIMG LONGTEXT
+);
+
+-- Agendas.
+CREATE TABLE AgendaConsultas (
+    NUMAGE INTEGER PRIMARY KEY AUTOINCREMENT,
+    MEDICO SMALLINT DEFAULT 0,
+    DATCON DATETIME,
+    HORCON SMALLINT DEFAULT 0,
+    TIPCON SMALLINT DEFAULT 0,
+    MODCON INTEGER DEFAULT 0,
+    NUMPAC INTEGER DEFAULT 0,
+    NOMPAC TEXT(40),
+    TELPAC TEXT(20),
+    CONNUM INTEGER DEFAULT 0,
+    EMAPAC TEXT(40),
+    OBSCON TEXT(50),
+    STATUS SMALLINT DEFAULT 0,
+    HPSAGC DATETIME,
+    HOKAGC DATETIME
+);
+CREATE UNIQUE INDEX AgendaConsultas__NUMAGE ON AgendaConsultas (NUMAGE);
+
+CREATE TABLE AgendaCompromissos (
+    NUMAGE INTEGER PRIMARY KEY AUTOINCREMENT,
+    MEDICO SMALLINT DEFAULT 0,
+    DATCOM DATETIME,
+    HORCOM SMALLINT DEFAULT 0,
+    TIPCOM SMALLINT DEFAULT 0,
+    NUMPAC INTEGER DEFAULT 0,
+    DETCOM LONGTEXT,
+    STATUS SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX AgendaCompromissos__NUMAGE ON AgendaCompromissos (NUMAGE);
+
+CREATE TABLE AgendaRecados (
+    NUMAGE INTEGER PRIMARY KEY AUTOINCREMENT,
+    MEDICO SMALLINT DEFAULT 0,
+    DATORI DATETIME,
+    DATREC DATETIME,
+    HORREC SMALLINT DEFAULT 0,
+    DEEREC TEXT(20),
+    TXTREC TEXT(180),
+    STATUS SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX AgendaRecados__NUMAGE ON AgendaRecados (NUMAGE);
+
+CREATE TABLE AgendaSecretaria (
+    NUMAGE INTEGER PRIMARY KEY AUTOINCREMENT,
+    DATAGE DATETIME,
+    DATORI DATETIME,
+    HORAGE SMALLINT DEFAULT 0,
+    DEEAGE TEXT(20),
+    PARAGE TEXT(20),
+    TXTAGE TEXT(100),
+    STATUS SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX AgendaSecretaria__NUMAGE ON AgendaSecretaria (NUMAGE);
+
+CREATE TABLE AgendaEspera (
+    NUMESP INTEGER PRIMARY KEY AUTOINCREMENT,
+    MEDICO SMALLINT DEFAULT 0,
+    DATESP DATETIME,
+    TIPCON SMALLINT DEFAULT 0,
+    NUMPAC INTEGER DEFAULT 0,
+    NOMPAC TEXT(40),
+    TELPAC TEXT(20),
+    CONNUM INTEGER DEFAULT 0,
+    OBSESP TEXT(30)
+);
+CREATE UNIQUE INDEX AgendaEspera__NUMESP ON AgendaEspera (NUMESP);
+
+-- Phone book. NUMAGT is numbered by the program.
+CREATE TABLE AgendaTelefonica (
+    NUMAGT INTEGER,
+    MEDICO SMALLINT DEFAULT 0,
+    NOMAGT TEXT(40),
+    CATAGT TEXT(20),
+    CONAGT TEXT(30),
+    ENDAGT TEXT(40),
+    BAIAGT TEXT(20),
+    CIDAGT TEXT(20),
+    ESTAGT TEXT(2),
+    CEPAGT TEXT(9),
+    TE1AGT TEXT(20),
+    TE2AGT TEXT(20),
+    FAXAGT TEXT(14),
+    EMAAGT TEXT(40),
+    HPGAGT TEXT(40),
+    OBSAGT TEXT(80)
+);
+CREATE UNIQUE INDEX AgendaTelefonica__NUMAGT ON AgendaTelefonica (NUMAGT);
+CREATE INDEX AgendaTelefonica__NOMAGT ON AgendaTelefonica (NOMAGT);
+
+-- Health plans. NUMCON is numbered by the program; 0 (private) and 1 (non-paying) are fixed.
+CREATE TABLE Convenios (
+    NUMCON INTEGER,
+    MEDICO SMALLINT DEFAULT 0,
+    SIGCON TEXT(20),
+    PLACON TEXT(16),
+    NOMCON TEXT(40),
+    ANSCON TEXT(6),
+    CPOCON TEXT(20),
+    ENDCON TEXT(40),
+    BAICON TEXT(20),
+    CIDCON TEXT(20),
+    ESTCON TEXT(2),
+    CEPCON TEXT(9),
+    IESCON TEXT(20),
+    CGCCON TEXT(18),
+    CONCON TEXT(30),
+    TE1CON TEXT(20),
+    TE2CON TEXT(20),
+    FAXCON TEXT(14),
+    EMACON TEXT(40),
+    HPGCON TEXT(40),
+    RETCON INTEGER DEFAULT 0,
+    VCOCON SINGLE DEFAULT 0,
+    VCHCON SINGLE DEFAULT 0,
+    TABCON INTEGER DEFAULT 0,
+    STATUS BOOLEAN NOT NULL DEFAULT 0
+);
+CREATE UNIQUE INDEX Convenios__NUMCON ON Convenios (NUMCON);
+CREATE INDEX Convenios__SIGCON ON Convenios (SIGCON);
+CREATE INDEX Convenios__NOMCON ON Convenios (NOMCON);
+
+-- Referrals. NUMIND is numbered by the program.
+CREATE TABLE Indicacoes (
+    NUMIND INTEGER,
+    DTCIND DATETIME,
+    NOMIND TEXT(40),
+    DTNIND DATETIME,
+    MEDICO SMALLINT DEFAULT 0,
+    ESPIND TEXT(20),
+    ENDIND TEXT(40),
+    BAIIND TEXT(20),
+    CIDIND TEXT(20),
+    ESTIND TEXT(2),
+    CEPIND TEXT(9),
+    TE1IND TEXT(20),
+    TE2IND TEXT(20),
+    FAXIND TEXT(14),
+    EMAIND TEXT(40)
+);
+CREATE UNIQUE INDEX Indicacoes__NUMIND ON Indicacoes (NUMIND);
+CREATE INDEX Indicacoes__NOMIND ON Indicacoes (NOMIND);
+
+-- Specialties. NUMESP is numbered by the program; 0 is the general one (ESPECI = 0: all).
+CREATE TABLE Especialidades (
+    NUMESP SMALLINT,
+    NOMESP TEXT(40),
+    CBOESP TEXT(5)
+);
+CREATE UNIQUE INDEX Especialidades__NUMESP ON Especialidades (NUMESP);
+CREATE INDEX Especialidades__NOMESP ON Especialidades (NOMESP);
+
+-- Clinical tables. Codes (CIDDIA, AMB*) end in their check digit or "*".
+CREATE TABLE Diagnosticos (
+    NUMDIA INTEGER PRIMARY KEY AUTOINCREMENT,
+    CIDDIA TEXT(8),
+    NOMDIA TEXT(60),
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Diagnosticos__NUMDIA ON Diagnosticos (NUMDIA);
+CREATE INDEX Diagnosticos__CIDDIA ON Diagnosticos (CIDDIA);
+CREATE INDEX Diagnosticos__NOMDIA ON Diagnosticos (NOMDIA);
+
+CREATE TABLE TratClinicos (
+    NUMCLI INTEGER PRIMARY KEY AUTOINCREMENT,
+    AMBCLI TEXT(13),
+    NOMCLI TEXT(60),
+    QCHCLI DOUBLE DEFAULT 0,
+    PORCLI SMALLINT DEFAULT 0,
+    AUXCLI SMALLINT DEFAULT 0,
+    TABCLI INTEGER DEFAULT 0,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX TratClinicos__NUMCLI ON TratClinicos (NUMCLI);
+CREATE INDEX TratClinicos__AMBCLI ON TratClinicos (AMBCLI);
+CREATE INDEX TratClinicos__NOMCLI ON TratClinicos (NOMCLI);
+
+CREATE TABLE TratCirurgicos (
+    NUMCIR INTEGER PRIMARY KEY AUTOINCREMENT,
+    AMBCIR TEXT(13),
+    NOMCIR TEXT(60),
+    QCHCIR DOUBLE DEFAULT 0,
+    PORCIR SMALLINT DEFAULT 0,
+    AUXCIR SMALLINT DEFAULT 0,
+    TABCIR INTEGER DEFAULT 0,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX TratCirurgicos__NUMCIR ON TratCirurgicos (NUMCIR);
+CREATE INDEX TratCirurgicos__AMBCIR ON TratCirurgicos (AMBCIR);
+CREATE INDEX TratCirurgicos__NOMCIR ON TratCirurgicos (NOMCIR);
+
+CREATE TABLE Exames (
+    NUMEXA INTEGER PRIMARY KEY AUTOINCREMENT,
+    AMBEXA TEXT(13),
+    NOMEXA TEXT(60),
+    QCHEXA DOUBLE DEFAULT 0,
+    TABEXA INTEGER DEFAULT 0,
+    ORIEXA LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Exames__NUMEXA ON Exames (NUMEXA);
+CREATE INDEX Exames__AMBEXA ON Exames (AMBEXA);
+CREATE INDEX Exames__NOMEXA ON Exames (NOMEXA);
+
+-- NOCREM: commercial name, NOQREM: chemical name.
+CREATE TABLE Remedios (
+    NUMREM INTEGER PRIMARY KEY AUTOINCREMENT,
+    NOCREM TEXT(20),
+    NOQREM TEXT(60),
+    APRREM TEXT(30),
+    USOREM TEXT(20),
+    POSREM TEXT(120),
+    FORREM LONGTEXT,
+    ORIREM LONGTEXT,
+    INDREM LONGTEXT,
+    OBSREM TEXT(120),
+    CINREM LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Remedios__NUMREM ON Remedios (NUMREM);
+CREATE INDEX Remedios__NOCREM ON Remedios (NOCREM);
+CREATE INDEX Remedios__NOQREM ON Remedios (NOQREM);
+
+-- Text models: diets, orientations, reports (laudos), anamneses and notes.
+CREATE TABLE Dietas (
+    NUMDIE INTEGER PRIMARY KEY AUTOINCREMENT,
+    TITDIE TEXT(60),
+    TEXDIE LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Dietas__NUMDIE ON Dietas (NUMDIE);
+CREATE INDEX Dietas__TITDIE ON Dietas (TITDIE);
+
+CREATE TABLE Orientacoes (
+    NUMORI INTEGER PRIMARY KEY AUTOINCREMENT,
+    TITORI TEXT(60),
+    TEXORI LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Orientacoes__NUMORI ON Orientacoes (NUMORI);
+CREATE INDEX Orientacoes__TITORI ON Orientacoes (TITORI);
+
+-- frm_Laudos is not in the code yet; its indexes follow the sibling forms (NUMxxx, TITxxx).
+CREATE TABLE Laudos (
+    NUMLAU INTEGER PRIMARY KEY AUTOINCREMENT,
+    TITLAU TEXT(60),
+    CABLAU TEXT(60),
+    TEXLAU LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Laudos__NUMLAU ON Laudos (NUMLAU);
+CREATE INDEX Laudos__TITLAU ON Laudos (TITLAU);
+
+CREATE TABLE Anamneses (
+    NUMANA INTEGER PRIMARY KEY AUTOINCREMENT,
+    TITANA TEXT(60),
+    TEXANA LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Anamneses__NUMANA ON Anamneses (NUMANA);
+CREATE INDEX Anamneses__TITANA ON Anamneses (TITANA);
+
+CREATE TABLE Anotacoes (
+    NUMANO INTEGER PRIMARY KEY AUTOINCREMENT,
+    TITANO TEXT(60),
+    TEXANO LONGTEXT,
+    ESPECI SMALLINT DEFAULT 0
+);
+CREATE UNIQUE INDEX Anotacoes__NUMANO ON Anotacoes (NUMANO);
+CREATE INDEX Anotacoes__TITANO ON Anotacoes (TITANO);
+
+-- Receipts. NUMREC is numbered by the program.
+CREATE TABLE Recibos (
+    NUMREC INTEGER,
+    DATREC DATETIME,
+    MEDICO SMALLINT DEFAULT 0,
+    NUMPAC INTEGER DEFAULT 0,
+    NUMCON INTEGER DEFAULT 0,
+    TERCEI INTEGER DEFAULT 0,
+    NOMTER TEXT(60),
+    CPFTER TEXT(14),
+    TI1PRO SMALLINT DEFAULT 0, NU1PRO INTEGER DEFAULT 0, VL1PRO SINGLE DEFAULT 0,
+    TI2PRO SMALLINT DEFAULT 0, NU2PRO INTEGER DEFAULT 0, VL2PRO SINGLE DEFAULT 0,
+    TI3PRO SMALLINT DEFAULT 0, NU3PRO INTEGER DEFAULT 0, VL3PRO SINGLE DEFAULT 0,
+    NU1DIA INTEGER,
+    NU2DIA INTEGER,
+    NU3DIA INTEGER,
+    NU4DIA INTEGER,
+    AUTREC SMALLINT DEFAULT 0,
+    SIMREC BOOLEAN NOT NULL DEFAULT 0,
+    ANULAD BOOLEAN NOT NULL DEFAULT 0
+);
+CREATE UNIQUE INDEX Recibos__NUMREC ON Recibos (NUMREC);
+
+-- Messages between users (timer in frmMDI_Sistema, frm_Mensagem).
+CREATE TABLE Mensagens (
+    DATMSG DATETIME,
+    HORMSG DATETIME,
+    REMMSG TEXT(20),
+    DESMSG TEXT(20),
+    TXTMSG LONGTEXT
+);
+
+-- TISS guides and batches, with the columns and types of the program's own conversion DDL
+-- (mdg_AlteraBD21/23); its index names are prefixed with the table.
+CREATE TABLE GuiaConsultaTISS (
+    NumeroHistorico INTEGER,
+    NumeroGuia INTEGER,
+    Data DATETIME,
+    ANS TEXT(6),
+    Plano TEXT(16),
+    NumeroCarteira TEXT(20),
+    Validade DATETIME,
+    Paciente INTEGER,
+    Contratado INTEGER,
+    Medico INTEGER,
+    TipoDoenca TEXT(1),
+    TempoDoenca INTEGER,
+    EscalaTempo TEXT(1),
+    IndicacaoAcidente INTEGER,
+    CID1 INTEGER,
+    CID2 INTEGER,
+    CID3 INTEGER,
+    CID4 INTEGER,
+    CodigoTabela INTEGER,
+    CodigoProcedimento TEXT(14),
+    TipoSaida INTEGER,
+    Observacao TEXT(120),
+    NumeroLote INTEGER,
+    Convenio INTEGER,
+    DataAtendimento DATETIME,
+    TipoConsulta INTEGER,
+    Valor INTEGER,
+    Revisado BOOLEAN NOT NULL DEFAULT 0
+);
+CREATE INDEX GuiaConsultaTISS__NumeroHistorico ON GuiaConsultaTISS (NumeroHistorico);
+CREATE INDEX GuiaConsultaTISS__NumeroGuia ON GuiaConsultaTISS (NumeroGuia);
+
+CREATE TABLE GuiaHonorariosTISS (
+    NumeroHistorico INTEGER,
+    NumeroGuia INTEGER,
+    Data DATETIME,
+    ANS TEXT(6),
+    Senha TEXT(20),
+    Plano TEXT(16),
+    NumeroCarteira TEXT(20),
+    Validade DATETIME,
+    Paciente INTEGER,
+    ContratanteLocalCNPJ TEXT(14),
+    ContratanteLocalNome TEXT(50),
+    ContratanteLocalCNES TEXT(7),
+    Contratado INTEGER,
+    Medico INTEGER,
+    CodigoTabela1 INTEGER, CodigoProcedimento1 INTEGER, ViaAcesso1 TEXT(1), TecnicaUtilizada1 TEXT(1),
+    Quantidade1 INTEGER, ValorProcedimento1 CURRENCY,
+    CodigoTabela2 INTEGER, CodigoProcedimento2 INTEGER, ViaAcesso2 TEXT(1), TecnicaUtilizada2 TEXT(1),
+    Quantidade2 INTEGER, ValorProcedimento2 CURRENCY,
+    CodigoTabela3 INTEGER, CodigoProcedimento3 INTEGER, ViaAcesso3 TEXT(1), TecnicaUtilizada3 TEXT(1),
+    Quantidade3 INTEGER, ValorProcedimento3 CURRENCY,
+    TipoParticipacao1 INTEGER, NomeParticipacao1 TEXT(40), PercentualParticipacao1 SINGLE,
+    TipoParticipacao2 INTEGER, NomeParticipacao2 TEXT(40), PercentualParticipacao2 SINGLE,
+    TipoParticipacao3 INTEGER, NomeParticipacao3 TEXT(40), PercentualParticipacao3 SINGLE,
+    TipoParticipacao4 INTEGER, NomeParticipacao4 TEXT(40), PercentualParticipacao4 SINGLE,
+    TipoParticipacao5 INTEGER, NomeParticipacao5 TEXT(40), PercentualParticipacao5 SINGLE,
+    TipoParticipacao6 INTEGER, NomeParticipacao6 TEXT(40), PercentualParticipacao6 SINGLE,
+    Observacao TEXT(120),
+    NumeroLote INTEGER,
+    Convenio INTEGER,
+    SenhaData DATETIME,
+    DataAtendimento DATETIME,
+    Revisado BOOLEAN NOT NULL DEFAULT 0,
+    TipoAcomodacao INTEGER,
+    TipoProcedimento1 INTEGER,
+    TipoProcedimento2 INTEGER,
+    TipoProcedimento3 INTEGER,
+    Participacao1 BOOLEAN NOT NULL DEFAULT 1,
+    Participacao2 BOOLEAN NOT NULL DEFAULT 1,
+    Participacao3 BOOLEAN NOT NULL DEFAULT 1,
+    ConselhoRegional1 INTEGER, ConselhoRegionalUF1 TEXT(2), ConselhoRegionalNumero1 TEXT(14),
+    ConselhoRegional2 INTEGER, ConselhoRegionalUF2 TEXT(2), ConselhoRegionalNumero2 TEXT(14),
+    ConselhoRegional3 INTEGER, ConselhoRegionalUF3 TEXT(2), ConselhoRegionalNumero3 TEXT(14),
+    ConselhoRegional4 INTEGER, ConselhoRegionalUF4 TEXT(2), ConselhoRegionalNumero4 TEXT(14),
+    ConselhoRegional5 INTEGER, ConselhoRegionalUF5 TEXT(2), ConselhoRegionalNumero5 TEXT(14),
+    ConselhoRegional6 INTEGER, ConselhoRegionalUF6 TEXT(2), ConselhoRegionalNumero6 TEXT(14)
+);
+CREATE INDEX GuiaHonorariosTISS__NumeroHistorico ON GuiaHonorariosTISS (NumeroHistorico);
+CREATE INDEX GuiaHonorariosTISS__NumeroGuia ON GuiaHonorariosTISS (NumeroGuia);
+CREATE INDEX GuiaHonorariosTISS__ContratanteLocalNome ON GuiaHonorariosTISS (ContratanteLocalNome);
+CREATE INDEX GuiaHonorariosTISS__NomeParticipacao1 ON GuiaHonorariosTISS (NomeParticipacao1);
+CREATE INDEX GuiaHonorariosTISS__NomeParticipacao2 ON GuiaHonorariosTISS (NomeParticipacao2);
+CREATE INDEX GuiaHonorariosTISS__NomeParticipacao3 ON GuiaHonorariosTISS (NomeParticipacao3);
+CREATE INDEX GuiaHonorariosTISS__NomeParticipacao4 ON GuiaHonorariosTISS (NomeParticipacao4);
+CREATE INDEX GuiaHonorariosTISS__NomeParticipacao5 ON GuiaHonorariosTISS (NomeParticipacao5);
+CREATE INDEX GuiaHonorariosTISS__NomeParticipacao6 ON GuiaHonorariosTISS (NomeParticipacao6);
+
+CREATE TABLE GuiaDespesasTISS (
+    NumeroHistorico INTEGER,
+    NumeroGuia INTEGER,
+    NumeroLote INTEGER,
+    DataAtendimento DATETIME,
+    NumeroGuiaPrincipal INTEGER,
+    ANS TEXT(6),
+    Convenio INTEGER,
+    Plano TEXT(16),
+    Paciente INTEGER,
+    Contratado INTEGER,
+    Medico INTEGER,
+    TipoDespesa1 INTEGER, CodigoTabela1 INTEGER, CodigoDespesa1 INTEGER, DescricaoDespesa1 TEXT(40),
+    Quantidade1 INTEGER, Percentual1 INTEGER, Valor1 CURRENCY,
+    TipoDespesa2 INTEGER, CodigoTabela2 INTEGER, CodigoDespesa2 INTEGER, DescricaoDespesa2 TEXT(40),
+    Quantidade2 INTEGER, Percentual2 INTEGER, Valor2 CURRENCY,
+    TipoDespesa3 INTEGER, CodigoTabela3 INTEGER, CodigoDespesa3 INTEGER, DescricaoDespesa3 TEXT(40),
+    Quantidade3 INTEGER, Percentual3 INTEGER, Valor3 CURRENCY,
+    TipoDespesa4 INTEGER, CodigoTabela4 INTEGER, CodigoDespesa4 INTEGER, DescricaoDespesa4 TEXT(40),
+    Quantidade4 INTEGER, Percentual4 INTEGER, Valor4 CURRENCY,
+    TipoDespesa5 INTEGER, CodigoTabela5 INTEGER, CodigoDespesa5 INTEGER, DescricaoDespesa5 TEXT(40),
+    Quantidade5 INTEGER, Percentual5 INTEGER, Valor5 CURRENCY,
+    TipoDespesa6 INTEGER, CodigoTabela6 INTEGER, CodigoDespesa6 INTEGER, DescricaoDespesa6 TEXT(40),
+    Quantidade6 INTEGER, Percentual6 INTEGER, Valor6 CURRENCY
+);
+CREATE INDEX GuiaDespesasTISS__NumeroHistorico ON GuiaDespesasTISS (NumeroHistorico);
+CREATE INDEX GuiaDespesasTISS__NumeroGuia ON GuiaDespesasTISS (NumeroGuia);
+
+CREATE TABLE GuiaLotes (
+    NumeroLote INTEGER,
+    Data DATETIME,
+    PeriodoInicio DATETIME,
+    PeriodoFim DATETIME,
+    Convenio INTEGER,
+    Contratado INTEGER,
+    TipoGuia INTEGER,
+    QtdGuias INTEGER,
+    ValorTotal INTEGER,
+    Revisado BOOLEAN NOT NULL DEFAULT 0,
+    Reprocessado BOOLEAN NOT NULL DEFAULT 0
+);
+CREATE UNIQUE INDEX GuiaLotes__NumeroLote ON GuiaLotes (NumeroLote);
+
+-- Fresh install rows.
+-- SUPERVISOR: the administrator user the program knows by name (frm_Usuarios, mdg_AlteraBD40),
+-- administrator group (3) with the rights frm_Usuarios gives SUPERVISOR, and an empty password
+-- to be changed at first use. CR1USU/CR2USU are the program's own row checksums
+-- (mdg_Cripitografia1/2 of mdg_UsuarioSomaCampo) of these values, as frm_Usuarios would save them.
+INSERT INTO Usuarios (NOMUSU, SENUSU, DTSSEN, GRPUSU, MEDUSU, LOGUSU, TEMUSU, RECAVI, TCTD,
+    ACEPAC, ACEPRH, ACEPRC, ACEPRI, ACEAGE, ACEAGC, ACEAGR, ACEAGL, ACEAGS, ACEAGT,
+    ACECON, ACEIND, ACEESP, ACEDIA, ACECLI, ACECIR, ACEEXA, ACEREM, ACEDIE, ACEORI,
+    ACELAU, ACEANA, ACEANO, ACEIMG, ACELIC, ACEMED, ACEUSU, ACECOP, ACEREC,
+    ACIPRO, ACIAGE, ACIAGC, ACIAGR, ACIAGL, ACIAGS, ACIAGT, ACIEXA, ACIRTA, ACIDIE,
+    ACIORI, ACILAU, ACIREL, ACIATE, ACIREC, ACIMOV, ACILIS, CR1USU, CR2USU)
+VALUES ('SUPERVISOR', '', NULL, 3, 0, 0, 0, 0, 1,
+    2, 2, 2, 2, 2, 2, 2, 2, 2, 2,
+    2, 2, 2, 2, 2, 2, 2, 2, 2, 2,
+    2, 2, 2, 2, 2, 2, 2, 1, 1,
+    1, 1, 1, 1, 1, 1, 1, 1, 1, 1,
+    1, 1, 1, 1, 1, 1, 1, 85358, 88498);
+
+-- Specialty 0: the general one every table row with ESPECI = 0 belongs to.
+INSERT INTO Especialidades (NUMESP, NOMESP, CBOESP) VALUES (0, 'GERAL', '');
+
+-- Plans 0 and 1, which the program treats as private and non-paying and never lets be removed.
+INSERT INTO Convenios (NUMCON, MEDICO, SIGCON, PLACON, NOMCON, ANSCON, CPOCON, ENDCON, BAICON, CIDCON,
+    ESTCON, CEPCON, IESCON, CGCCON, CONCON, TE1CON, TE2CON, FAXCON, EMACON, HPGCON,
+    RETCON, VCOCON, VCHCON, TABCON, STATUS)
+VALUES (0, 0, 'PARTICULAR', '', 'PARTICULAR', '', '', '', '', '',
+    '', '', '', '', '', '', '', '', '', '',
+    0, 0, 0, 0, 1),
+    (1, 0, 'NÃO PAGANTE', '', 'NÃO PAGANTE', '', '', '', '', '',
+    '', '', '', '', '', '', '', '', '', '',
+    0, 0, 0, 0, 1);
