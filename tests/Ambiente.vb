@@ -45,4 +45,57 @@ Module Ambiente
         Assert.True(mdg_AbrirBDSistema())
     End Sub
 
+    ''' <summary>User and password the timer types into the login (frm_Acesso) when it shows.</summary>
+    Public Usuario As String = "SUPERVISOR", Senha As String = ""
+
+    ''' <summary>
+    ''' Starts the program as a user does: the main window's Load runs mdg_Iniciar, the login is
+    ''' answered with Usuario/Senha and the message boxes with Botoes (then their first button).
+    ''' </summary>
+    Public Sub AbrirPrograma(ParamArray Botoes As String())
+        Preparar()
+        Responder(Botoes)
+        Forms.frmMDI_Sistema.Show()
+        System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ''' <summary>The texts of the message boxes the program showed since the last Responder.</summary>
+    Public Mensagens As New List(Of String)
+    Private Respostas As New Queue(Of String)
+    Private WithEvents Relogio As Timer
+
+    ''' <summary>
+    ''' Answers the next message boxes the program shows, in order, by the caption of the button
+    ''' to click ("OK", "Yes", "No"...); each box's text goes to Mensagens. A box with no answer
+    ''' left gets its first button, so a test never hangs on one.
+    ''' </summary>
+    Public Sub Responder(ParamArray Botoes As String())
+        Mensagens.Clear()
+        Respostas = New Queue(Of String)(Botoes)
+        If Relogio Is Nothing Then Relogio = New Timer With {.Interval = 50}
+        Relogio.Start()
+    End Sub
+
+    Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
+        If Forms.frm_Acesso.Visible AndAlso Forms.frm_Acesso.txt_NOMUSU.Text = "" Then
+            Forms.frm_Acesso.txt_NOMUSU.Text = Usuario
+            Forms.frm_Acesso.txt_SENUSU.Text = Senha
+            Forms.frm_Acesso.cmd_Entrar.PerformClick()
+        End If
+        For Each Janela As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
+            If Janela.GetType().Name <> "MessageBoxForm" OrElse Not Janela.Visible Then Continue For
+            ' Mono's message box draws its text, kept in the field msgbox_text.
+            Dim Texto = Janela.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Mensagens.Add(Janela.Text & ": " & If(Texto IsNot Nothing, Texto.GetValue(Janela), ""))
+            Dim Botao As String = If(Respostas.Count > 0, Respostas.Dequeue(), Nothing)
+            Dim Botoes = Todos(Janela).OfType(Of Button)()
+            Dim Alvo = If(Botoes.FirstOrDefault(Function(B) B.Text.Replace("&", "") = Botao), Botoes.First())
+            Alvo.PerformClick()
+        Next
+    End Sub
+
+    Private Function Todos(Pai As Control) As IEnumerable(Of Control)
+        Return Pai.Controls.Cast(Of Control)().SelectMany(Function(C) {C}.Concat(Todos(C)))
+    End Function
+
 End Module

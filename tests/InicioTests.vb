@@ -15,4 +15,14 @@ Public Class InicioTests
         Assert.Equal(mdg_Cripitografia1(mdg_UsuarioSomaCampo()), tbg_Usuarios.Fields("CR1USU").Value)
     End Sub
 
+    <Fact>
+    Public Sub Inicio_LoginAbreAJanelaPrincipalComOsMenusDoUsuario()
+        AbrirPrograma()
+        Assert.True(vag_USULOG)
+        Assert.Equal("SUPERVISOR", vag_NOMUSU)
+        Assert.True(vag_SISDEM)
+        Assert.True(Forms.frmMDI_Sistema.Visible)
+        Assert.Contains(Mensagens, Function(M) M.Contains("LGPD"))
+    End Sub
+
 End Class
