@@ -246,8 +246,9 @@ Friend Class frm_Fotografia
             Pasta = Dir & File
         End If
 
-        ' A Bitmap built from a path keeps that file open while the image is alive.
-        img_Foto.Image = New Bitmap(Pasta)
+        ' A Bitmap built from a path keeps that file open while the image is alive. GDI+ takes
+        ' the path as it is, so "\" becomes the system's separator.
+        img_Foto.Image = New Bitmap(Pasta.Replace("\", Path.DirectorySeparatorChar))
 
         If Not IsNothing(img_Foto.Image.Height) Then
             lbl_Obs.Visible = False
@@ -295,7 +296,7 @@ Erro_Foto_SelectedIndexChanged:
         ' Saves the preview, which the click that selected the item already loaded. Image.Save
         ' with no format uses the image's own format, or PNG for in-memory images such as camera
         ' frames.
-        img_Foto.Image.Save(My.Application.Info.DirectoryPath & "\IMAGEM." & DeclaraVariaveisGlobais.vag_FORCOR)
+        img_Foto.Image.Save(Path.Combine(My.Application.Info.DirectoryPath, "IMAGEM." & DeclaraVariaveisGlobais.vag_FORCOR))
 
         Select Case DeclaraVariaveisGlobais.vag_FORCOR
 
@@ -481,7 +482,7 @@ Erro_Fotografar:
 
         Dim Arquivo_VIS As String
 
-        img_Foto.Image.Save(My.Application.Info.DirectoryPath & "\IMAGEM.VIS")
+        img_Foto.Image.Save(Path.Combine(My.Application.Info.DirectoryPath, "IMAGEM.VIS"))
         Arquivo_VIS = My.Application.Info.DirectoryPath & "\IMAGEM.VIS"
 
         If Dir(Arquivo_VIS, FileAttribute.Normal) <> "" Then
@@ -497,7 +498,7 @@ Erro_Fotografar:
 
         On Error GoTo Erro_Seleciona
 
-        img_Foto.Image.Save(My.Application.Info.DirectoryPath & "\IMAGEM." & DeclaraVariaveisGlobais.vag_FORCOR)
+        img_Foto.Image.Save(Path.Combine(My.Application.Info.DirectoryPath, "IMAGEM." & DeclaraVariaveisGlobais.vag_FORCOR))
 
         Select Case DeclaraVariaveisGlobais.vag_FORCOR
 

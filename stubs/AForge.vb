@@ -1,7 +1,9 @@
 ' Stand-in for the AForge.NET video libraries (AForge.Video, AForge.Video.DirectShow). A camera
 ' is a device that is not here: the video input category lists one test device, and its
-' VideoCaptureDevice raises NewFrame on a background thread about ten times a second while
-' running, each frame a generated 320 x 240 bitmap (a gradient with the frame number and time).
+' VideoCaptureDevice raises NewFrame about ten times a second while running, each frame a
+' generated 320 x 240 bitmap (a gradient with the frame number and time). A background thread
+' keeps the pace; the frames are made and raised on the thread that started the device, because
+' Mono's Windows Forms and font drawing are not safe across threads.
 Imports System.Threading
 
 Namespace AForge.Video
@@ -75,6 +77,8 @@ Namespace AForge.Video.DirectShow
         Private vMoniker As String
         Private vLinha As Thread
         Private vParar As ManualResetEvent
+        Private vContexto As SynchronizationContext
+        Private vQuadro As Integer
 
         Public Event NewFrame As AForge.Video.NewFrameEventHandler
 
@@ -91,6 +95,7 @@ Namespace AForge.Video.DirectShow
         Public Sub Start()
             If IsRunning Then Return
             If vMoniker <> FilterInfoCollection.MonikerTeste Then Throw New ArgumentException("Dispositivo de vídeo inexistente: " & vMoniker)
+            vContexto = If(SynchronizationContext.Current, New SynchronizationContext())
             vParar = New ManualResetEvent(False)
             vLinha = New Thread(AddressOf Captura)
             vLinha.IsBackground = True
@@ -104,25 +109,27 @@ Namespace AForge.Video.DirectShow
         End Sub
 
         Private Sub Captura()
-            Dim vQuadro As Integer = 0
             Dim vParar As ManualResetEvent = Me.vParar
-            Using vFonte As New Font("Arial", 14, FontStyle.Bold)
-                Do
-                    vQuadro += 1
-                    Dim vImagem As New Bitmap(320, 240)
-                    Using g As Graphics = Graphics.FromImage(vImagem)
-                        Using vFundo As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 320, 240), Color.FromArgb(40, 80, 160), Color.FromArgb(200, 230, 255), CSng(vQuadro * 6 Mod 360))
-                            g.FillRectangle(vFundo, 0, 0, 320, 240)
-                        End Using
-                        g.DrawString("Câmera de teste", vFonte, Brushes.White, 10, 10)
-                        g.DrawString("Quadro " & vQuadro & "  " & DateTime.Now.ToString("HH:mm:ss"), vFonte, Brushes.White, 10, 200)
-                    End Using
-                    ' As with AForge, the frame is released once the handlers return, so they keep
-                    ' clones.
-                    RaiseEvent NewFrame(Me, New AForge.Video.NewFrameEventArgs(vImagem))
-                    vImagem.Dispose()
-                Loop Until vParar.WaitOne(100)
+            Do
+                vContexto.Post(AddressOf Quadro, vParar)
+            Loop Until vParar.WaitOne(100)
+        End Sub
+
+        Private Sub Quadro(ByVal vEstado As Object)
+            ' A frame posted before Stop is dropped.
+            If DirectCast(vEstado, ManualResetEvent).WaitOne(0) Then Return
+            vQuadro += 1
+            Dim vImagem As New Bitmap(320, 240)
+            Using g As Graphics = Graphics.FromImage(vImagem), vFonte As New Font("Arial", 14, FontStyle.Bold)
+                Using vFundo As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 320, 240), Color.FromArgb(40, 80, 160), Color.FromArgb(200, 230, 255), CSng(vQuadro * 6 Mod 360))
+                    g.FillRectangle(vFundo, 0, 0, 320, 240)
+                End Using
+                g.DrawString("Câmera de teste", vFonte, Brushes.White, 10, 10)
+                g.DrawString("Quadro " & vQuadro & "  " & DateTime.Now.ToString("HH:mm:ss"), vFonte, Brushes.White, 10, 200)
             End Using
+            ' As with AForge, the frame is released once the handlers return, so they keep clones.
+            RaiseEvent NewFrame(Me, New AForge.Video.NewFrameEventArgs(vImagem))
+            vImagem.Dispose()
         End Sub
 
     End Class

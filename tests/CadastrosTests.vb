@@ -1,0 +1,318 @@
+Imports System.Drawing
+
+''' <summary>Arquivos: patients, images, the tables, import and export, through their forms.</summary>
+<Collection("Programa")>
+Public Class CadastrosTests
+
+    Private Shared ReadOnly Property Barra As frmMDI_Sistema
+        Get
+            Return Forms.frmMDI_Sistema
+        End Get
+    End Property
+
+    ''' <summary>Closes the program's databases and main window, without Application.Exit, and starts
+    ''' it again through its main window, on the files as they are (Limpo: fresh files).</summary>
+    Private Shared Sub Reiniciar(Optional Limpo As Boolean = False)
+        If Forms.frmMDI_Sistema.Visible Then mdg_FecharBD() : Forms.frmMDI_Sistema = Nothing : Forms.frm_Acesso = Nothing
+        If Limpo Then AbrirPrograma() : Return
+        Responder()
+        Forms.frmMDI_Sistema.Show()
+        System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Clicar(Botao As Object)
+        Botao.PerformClick()
+        System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks Comando and, when the modal window named Janela shows, does Acao on it.</summary>
+    Private Shared Sub Dialogo(Janela As String, Acao As Action(Of Object), Comando As Object)
+        Vigia = New Timer With {.Interval = 50}
+        AddHandler Vigia.Tick, Sub()
+                                   Dim J = System.Windows.Forms.Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(X) X.Name = Janela AndAlso X.Visible)
+                                   If J Is Nothing Then Return
+                                   Vigia.Stop()
+                                   Acao(J)
+                               End Sub
+        Vigia.Start()
+        Clicar(Comando)
+        Vigia.Stop()
+    End Sub
+    Private Shared Vigia As Timer
+
+    ''' <summary>Lets the program's events run until Condicao holds (at most two seconds).</summary>
+    Private Shared Sub Esperar(Condicao As Func(Of Boolean))
+        Dim Fim = Date.Now.AddSeconds(2)
+        Do Until Condicao() OrElse Date.Now > Fim
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>Picks, in frm_Localizar, the first listed record whose line holds Texto.</summary>
+    Private Shared Sub Localizar(Texto As String, Comando As Object)
+        Dialogo("frm_Localizar",
+                Sub(L)
+                    For I As Integer = 0 To L.lst_Procura.Items.Count - 1
+                        If L.lst_Procura.Items(I).ToString().Contains(Texto) Then L.lst_Procura.SelectedIndex = I : Exit For
+                    Next
+                    L.cmd_Exibir.PerformClick()
+                End Sub, Comando)
+    End Sub
+
+    ''' <summary>The rows of a query, each as its fields joined by "|", read through a new connection
+    ''' to the file, as a restarted program reads them.</summary>
+    Private Shared Function Linhas(Sql As String, Optional Banco As String = "siscon.mdb") As List(Of String)
+        Dim Db = New DAO.DBEngine().OpenDatabase(Path.Combine(Pasta, Banco))
+        Dim Rs = Db.OpenRecordset(Sql)
+        Dim Lista As New List(Of String)
+        Do Until Rs.EOF
+            Lista.Add(String.Join("|", Enumerable.Range(0, Rs.Fields.Count).Select(Function(I) CStr(Rs.Fields(I).Value))))
+            Rs.MoveNext()
+        Loop
+        Db.Close()
+        Return Lista
+    End Function
+
+    ''' <summary>First, last, previous and next through the form's own buttons and through the
+    ''' toolbar: Campo shows Primeiro, Penultimo or Ultimo of the form's order.</summary>
+    Private Shared Sub Navegar(F As Object, Campo As Control, Primeiro As String, Penultimo As String, Ultimo As String)
+        Clicar(F.cmd_Primeiro) : Assert.Equal(Primeiro, Campo.Text.Trim())
+        Clicar(Barra.ToolStripButtonUltimo) : Assert.Equal(Ultimo, Campo.Text.Trim())
+        Clicar(Barra.ToolStripButtonAnterior) : Assert.Equal(Penultimo, Campo.Text.Trim())
+        Clicar(F.cmd_Proximo) : Assert.Equal(Ultimo, Campo.Text.Trim())
+        Clicar(Barra.ToolStripButtonPrimeiro) : Assert.Equal(Primeiro, Campo.Text.Trim())
+        Clicar(F.cmd_Ultimo) : Assert.Equal(Ultimo, Campo.Text.Trim())
+        Clicar(F.cmd_Anterior) : Assert.Equal(Penultimo, Campo.Text.Trim())
+        Clicar(Barra.ToolStripButtonProximo) : Assert.Equal(Ultimo, Campo.Text.Trim())
+    End Sub
+
+    ''' <summary>
+    ''' A maintenance form through its buttons, the toolbar and the Editar menu: record 1 included,
+    ''' record 2 included, record 1 typed again and refused with the form's message Repetido (the
+    ''' inclusion stays pending until Cancelar, which shows record 2 again), navigation (Primeiro: a
+    ''' record the table had), record 1 found and changed by Mudar, record 2 found and deleted, and
+    ''' the program started again on record 1 (Reaberto: the record it opens on). Confirmations are answered Yes. Returns the form.
+    ''' </summary>
+    Private Shared Function Manter(Menu As String, Nome As String, Campo As String, Preencher As Action(Of Object, Integer),
+                                   Mudar As Action(Of Object), Repetido As String, Optional Primeiro As String = Nothing,
+                                   Optional Reaberto As String = Nothing) As Object
+        Clicar(CallByName(Barra, Menu, CallType.Get))
+        Dim F As Object = CallByName(Forms, Nome, CallType.Get)
+        Dim C As Control = F.Controls.Find(Campo, True)(0)
+        Clicar(F.cmd_Incluir) : Preencher(F, 1) : Clicar(F.cmd_Salvar)
+        Dim A As String = C.Text
+        Clicar(Barra.ToolStripButtonNovo) : Preencher(F, 2) : Clicar(Barra.ToolStripButtonSalva)
+        Dim B As String = C.Text
+        Assert.NotEqual(A, B)
+        Responder()
+        Clicar(F.cmd_Incluir) : Preencher(F, 1) : Clicar(F.cmd_Salvar)
+        Assert.Contains("ATENÇÃO: " & Repetido, Mensagens)
+        Assert.Equal("inclusão", F.operacao)
+        Clicar(Barra.ToolStripButtonCancela)
+        Assert.Equal("", F.operacao)
+        Assert.Equal(B, C.Text)
+        Navegar(F, C, If(Primeiro, A), A, B)
+        Localizar(A, Barra.ToolStripButtonLocaliza)
+        Assert.Equal(A, C.Text)
+        Clicar(F.cmd_Modificar) : Mudar(F) : Clicar(Barra.mnu_EdiSal)
+        Assert.Equal("", F.operacao)
+        Localizar(B, F.cmd_Localizar)
+        Assert.Equal(B, C.Text)
+        Clicar(F.cmd_Excluir)
+        Reiniciar()
+        Clicar(CallByName(Barra, Menu, CallType.Get))
+        F = CallByName(Forms, Nome, CallType.Get)
+        Assert.Equal(If(Reaberto, A), F.Controls.Find(Campo, True)(0).Text)
+        Return F
+    End Function
+
+    ''' <summary>The model texts (title, specialty, text), through Manter.</summary>
+    <Theory>
+    <InlineData("mnu_ArqTabDie", "frm_Dietas", "Dietas", "DIE", "Dieta (No: 1) já cadastrada com este nome !")>
+    <InlineData("mnu_ArqTabOri", "frm_Orientacoes", "Orientacoes", "ORI", "Orientação (No: 1) já cadastrada com este nome !")>
+    <InlineData("mnu_ArqTabLau", "frm_Laudos", "Laudos", "LAU", "Laudo (No: 1) já cadastrado com este título !")>
+    <InlineData("mnu_ArqTabAna", "frm_Anamneses", "Anamneses", "ANA", "Anamnese (No: 1) já cadastrada com este nome !")>
+    <InlineData("mnu_ArqTabAno", "frm_Anotacoes", "Anotacoes", "ANO", "Anotação (No: 1) já cadastrada com este nome !")>
+    Public Sub Modelos_Mantem(Menu As String, Nome As String, Tabela As String, S As String, Repetido As String)
+        Reiniciar(True)
+        Manter(Menu, Nome, "txt_TIT" & S,
+               Sub(F, N)
+                   F.Controls.Find("txt_TIT" & S, True)(0).Text = {"", "ALFA", "BETA"}(N)
+                   F.Controls.Find("txt_TEX" & S, True)(0).Text = "Texto do modelo."
+               End Sub,
+               Sub(F) F.Controls.Find("txt_TEX" & S, True)(0).Text = "Texto modificado.", Repetido).Close()
+        Assert.Equal({"1|ALFA|Texto modificado."}, Linhas("select NUM" & S & ", TIT" & S & ", TEX" & S & " from " & Tabela))
+    End Sub
+
+    <Fact>
+    Public Sub Especialidades_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabEsp", "frm_Especialidades", "txt_NOMESP",
+               Sub(F, N)
+                       F.txt_NOMESP.Text = {"", "CARDIOLOGIA", "PEDIATRIA"}(N)
+                       F.txt_CBOESP.Text = "22511" & N
+               End Sub,
+               Sub(F) F.txt_CBOESP.Text = "225120", "Especialidade (No. 1) já cadastrada com este nome !", "GERAL").Close()
+        Assert.Equal({"0|GERAL|", "1|CARDIOLOGIA|225120"}, Linhas("select NUMESP, NOMESP, CBOESP from Especialidades"))
+    End Sub
+
+    <Fact>
+    Public Sub Diagnosticos_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabDia", "frm_Diagnosticos", "txt_NOMDIA",
+               Sub(F, N)
+                       F.txt_CIDDIA.Text = {"", "J00", "J02"}(N)
+                       F.txt_NOMDIA.Text = {"", "NASOFARINGITE", "FARINGITE"}(N)
+               End Sub,
+               Sub(F) F.txt_CODDIA.Text = "A", "Diagnóstico (NASOFARINGITE) já cadastrada com este CID !").Close()
+        Assert.Equal({"J00A|NASOFARINGITE|0"}, Linhas("select CIDDIA, NOMDIA, ESPECI from Diagnosticos"))
+    End Sub
+
+    <Fact>
+    Public Sub TratClinicos_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabCli", "frm_TratClinicos", "txt_NOMCLI",
+               Sub(F, N)
+                       F.txt_AMBCLI.Text = {"", "10101012", "10101020"}(N)
+                       F.txt_NOMCLI.Text = {"", "CONSULTA", "VISITA"}(N)
+                       F.txt_QCHCLI.Text = "100"
+                       F.txt_AUXCLI.Text = "0"
+                       F.txt_PORCLI.Text = "0"
+               End Sub,
+               Sub(F) F.txt_QCHCLI.Text = "120", "Tratamento Clínico (CONSULTA) já cadastrada com este código !").Close()
+        Assert.Equal({"10101012*|CONSULTA|120"}, Linhas("select AMBCLI, NOMCLI, QCHCLI from TratClinicos"))
+    End Sub
+
+    <Fact>
+    Public Sub TratCirurgicos_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabCir", "frm_TratCirurgicos", "txt_NOMCIR",
+               Sub(F, N)
+                       F.txt_AMBCIR.Text = {"", "30101010", "30101020"}(N)
+                       F.txt_NOMCIR.Text = {"", "SUTURA", "BIOPSIA"}(N)
+                       F.txt_QCHCIR.Text = "200"
+                       F.txt_AUXCIR.Text = "1"
+                       F.txt_PORCIR.Text = "2"
+               End Sub,
+               Sub(F) F.txt_QCHCIR.Text = "250", "Tratamento Cirúrgico (SUTURA) já cadastrada com este código !").Close()
+        Assert.Equal({"30101010*|SUTURA|250"}, Linhas("select AMBCIR, NOMCIR, QCHCIR from TratCirurgicos"))
+    End Sub
+
+    <Fact>
+    Public Sub Exames_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabExa", "frm_Exames", "txt_NOMEXA",
+               Sub(F, N)
+                       F.txt_AMBEXA.Text = {"", "40301010", "40301020"}(N)
+                       F.txt_NOMEXA.Text = {"", "HEMOGRAMA", "GLICEMIA"}(N)
+                       F.txt_QCHEXA.Text = "30"
+               End Sub,
+               Sub(F) F.txt_ORIEXA.Text = "Jejum de 8 horas.", "Exame (HEMOGRAMA) já cadastrada com este código !").Close()
+        Assert.Equal({"40301010*|HEMOGRAMA|Jejum de 8 horas."}, Linhas("select AMBEXA, NOMEXA, ORIEXA from Exames"))
+    End Sub
+
+    <Fact>
+    Public Sub Remedios_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabRem", "frm_Remedios", "txt_NOCREM",
+               Sub(F, N)
+                       F.txt_NOCREM.Text = {"", "NOVALGINA", "TYLENOL"}(N)
+                       F.txt_NOQREM.Text = {"", "DIPIRONA", "PARACETAMOL"}(N)
+                       F.txt_APRREM.Text = "500 MG"
+               End Sub,
+               Sub(F) F.txt_POSREM.Text = "1 COMPRIMIDO DE 6/6 HORAS", "Remédio (No. 1) já cadastrado com este nome !").Close()
+        Assert.Equal({"NOVALGINA|DIPIRONA|1 COMPRIMIDO DE 6/6 HORAS"}, Linhas("select NOCREM, NOQREM, POSREM from Remedios"))
+    End Sub
+
+    <Fact>
+    Public Sub Convenios_Mantem()
+        Reiniciar(True)
+        Manter("mnu_ArqTabCon", "frm_Convenios", "txt_SIGCON",
+               Sub(F, N)
+                   F.txt_SIGCON.Text = {"", "UNIMED", "AMIL"}(N)
+                   F.txt_NOMCON.Text = {"", "UNIMED PAULISTA", "AMIL SAUDE"}(N)
+                   F.txt_PLACON.Text = "OURO"
+               End Sub,
+               Sub(F) F.txt_VCOCON.Text = "80", "Convênio (No. 2 / Med. 0) já cadastrado com esta sigla e plano !", "PARTICULAR").Close()
+        Assert.Equal({"0|PARTICULAR|0", "1|NÃO PAGANTE|0", "2|UNIMED|80"}, Linhas("select NUMCON, SIGCON, VCOCON from Convenios"))
+    End Sub
+
+    ''' <summary>The .eml files the Outlook stand-in writes from here on, in a folder of this test run.</summary>
+    Private Shared Function Correio() As String
+        Dim Pasta As String = Path.Combine(Path.GetTempPath(), "raltaza-mail-" & Process.GetCurrentProcess().Id)
+        If Directory.Exists(Pasta) Then Directory.Delete(Pasta, True)
+        Environment.SetEnvironmentVariable("RALTAZA_CORREIO", Pasta)
+        Return Pasta
+    End Function
+
+    <Fact>
+    Public Sub Indicacoes_MantemEEnviaEmail()
+        Reiniciar(True)
+        Dim I = Manter("mnu_ArqTabInd", "frm_Indicacoes", "txt_NOMIND",
+               Sub(F, N)
+                   F.txt_NOMIND.Text = {"", "DR JOSE", "DRA ANA"}(N)
+                   F.txt_EMAIND.Text = "jose@example.com"
+               End Sub,
+               Sub(F) F.txt_ESPIND.Text = "CARDIOLOGIA", "Indicação (No. 1 / Med. 0) já cadastrada com este nome !")
+        Dim Pasta = Correio()
+        Responder("OK")
+        Clicar(I.cmd_Email)
+        I.Close()
+        Assert.Equal({"1|DR JOSE|CARDIOLOGIA|jose@example.com"}, Linhas("select NUMIND, NOMIND, ESPIND, EMAIND from Indicacoes"))
+        Dim Eml = File.ReadAllText(Directory.GetFiles(Pasta, "*.eml").Single())
+        Assert.Contains("To: jose@example.com", Eml)
+        Assert.Contains("Prezado(a) DR JOSE,", System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(Eml.Split({vbCrLf & vbCrLf}, StringSplitOptions.None)(2).Split("-"c)(0))))
+    End Sub
+
+    <Fact>
+    Public Sub Pacientes_MantemComFotoEEmail()
+        Reiniciar(True)
+        dbg_Sistema.Execute("insert into Indicacoes (NUMIND, MEDICO, NOMIND) values (1, 0, 'DR JOSE')")
+        Dim P = Manter("mnu_ArqPac", "frm_Pacientes", "txt_NOMPAC",
+               Sub(F, N)
+                   F.txt_NOMPAC.Text = {"", "MARIA DA SILVA", "JOAO SOUZA"}(N)
+                   F.cbo_MEDPAC.SelectedIndex = 1
+                   F.cbo_NUMCON.SelectedIndex = Enumerable.Range(0, F.cbo_NUMCON.Items.Count).First(Function(I) F.cbo_NUMCON.Items(I).ToString() = "PARTICULAR")
+                   F.cbo_NUMIND.SelectedIndex = 1
+                   F.txt_CEPPAC.Text = "01310100"
+                   Clicar(F.cmd_CEP)
+                   F.txt_EMAPAC.Text = "maria@example.com"
+               End Sub,
+               Sub(F) F.txt_TE1PAC.Text = "1155550101", "Paciente 1 (Médico: MEDICO) já cadastrado com este nome !", Reaberto:="JOAO SOUZA")
+        Assert.Equal({"1|MARIA DA SILVA|1|0|1|Avenida Paulista|01310-100|1155550101|0", "2|JOAO SOUZA|1|0|1|Avenida Paulista|01310-100||2"},
+                     Linhas("select NUMPAC, NOMPAC, MEDICO, NUMCON, NUMIND, ENDPAC, CEPPAC, TE1PAC, TIPMOD from Pacientes"))
+        ' The photo from the camera stand-in, then from a file in the folder frm_Fotografia opens.
+        Dim Foto As String = (vag_PATHFO & "/F000001.fot").Replace("\", "/")
+        Clicar(P.cmd_Primeiro)
+        Clicar(P.cmd_Modificar)
+        Dialogo("frm_Fotografia",
+                Sub(J As frm_Fotografia)
+                    Esperar(Function() J.PictureBox.Image IsNot Nothing)
+                    J.cmd_Fotografar.PerformClick()
+                    J.cmd_Seleciona.PerformClick()
+                End Sub, P.cmd_ImgFotografia)
+        Clicar(P.cmd_Salvar)
+        Assert.Equal(New Size(320, 240), Image.FromFile(Foto).Size)
+        Esperar(Function() P.img_FOTPAC.Image.Width = 320)
+        File.WriteAllText("/tmp/h-pac/diag.txt", P.img_FOTPAC.ImageLocation & "|" & P.img_FOTPAC.Image.Size.ToString())
+        Assert.Equal(New Size(320, 240), P.img_FOTPAC.Image.Size)
+        Dim Arquivo As New Bitmap(64, 48)
+        Arquivo.Save(Path.Combine(If(Directory.Exists(vag_PATHFI), vag_PATHFI, vag_PATHDB), "retrato.jpg"), Imaging.ImageFormat.Jpeg)
+        Clicar(P.cmd_Modificar)
+        Dialogo("frm_Fotografia",
+                Sub(J As frm_Fotografia)
+                    J.FileList.SelectedItem = "retrato.jpg"
+                    J.cmd_Seleciona.PerformClick()
+                End Sub, P.cmd_ImgFotografia)
+        Clicar(P.cmd_Salvar)
+        Assert.Equal(New Size(64, 48), Image.FromFile(Foto).Size)
+        ' The patient's e-mail.
+        Dim Pasta = Correio()
+        Responder("OK")
+        Clicar(P.cmd_Email)
+        Assert.Contains("To: maria@example.com", File.ReadAllText(Directory.GetFiles(Pasta, "*.eml").Single()))
+        P.Close()
+    End Sub
+
+End Class
