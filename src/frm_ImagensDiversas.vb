@@ -424,7 +424,9 @@ ErroExcluirCadastro:
         Const NOMARQ As String = "IMAGEM.DIV"
         EditarSalvarCadastro = False
         ' Each check shows its own message. The AddNew or Edit stays pending, so the user can
-        ' correct the title, choose an image or cancel.
+        ' correct the title, choose an image or cancel. A dynaset does not see rows added
+        ' through another recordset until Requery, so the title lookup is read again first.
+        Call tbc_ImagensDiversas.Requery()
         If Not VerificaTitulo(txt_TITIMG.Text) Then
             Call txt_TITIMG.Focus()
             Exit Function

@@ -19,7 +19,9 @@ Friend Class frm_VisualizaImagens
         'Modo de Apresentação
         img_ImagemTMP.SizeMode = PictureBoxSizeMode.AutoSize
         'Imagem
-        img_ImagemTMP.ImageLocation = vag_IMAGEM
+        ' Load reads the file through GDI+, which takes the name as it is, so "\" becomes the
+        ' system's separator.
+        img_ImagemTMP.ImageLocation = vag_IMAGEM.Replace("\", IO.Path.DirectorySeparatorChar)
         img_ImagemTMP.Load()
         '*** CALCULO DA REDUÇÃO NECESSÁRIA PARA CENTRALIZAR A IMAGEM
         'Página é dividida em duas (Menu e Rodapé) que ocupam 20% do formulário
@@ -142,7 +144,7 @@ Erro:
 		img_Imagem.Width = mdg_TwipsToPixels(mdg_PixelsToTwips(img_ImagemTMP.Width) * PerRed)
 		img_Imagem.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
 		
-		img_Imagem.ImageLocation = vag_IMAGEM
+		img_Imagem.ImageLocation = vag_IMAGEM.Replace("\", IO.Path.DirectorySeparatorChar)
 		img_Imagem.Load()
 		
 		Altura = mdg_PixelsToTwips(img_Imagem.Height) + (20 * 19) + (13 * 20)

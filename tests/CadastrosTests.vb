@@ -20,8 +20,13 @@ Public Class CadastrosTests
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
+    ''' <summary>A click on a button, menu item or (as a user's click does) a picture box.</summary>
     Private Shared Sub Clicar(Botao As Object)
-        Botao.PerformClick()
+        If TypeOf Botao Is PictureBox Then
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Botao, {EventArgs.Empty})
+        Else
+            Botao.PerformClick()
+        End If
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
@@ -263,6 +268,7 @@ Public Class CadastrosTests
         Dim Eml = File.ReadAllText(Directory.GetFiles(Pasta, "*.eml").Single())
         Assert.Contains("To: jose@example.com", Eml)
         Assert.Contains("Prezado(a) DR JOSE,", System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(Eml.Split({vbCrLf & vbCrLf}, StringSplitOptions.None)(2).Split("-"c)(0))))
+        Directory.Delete(Pasta, True)
     End Sub
 
     <Fact>
@@ -282,37 +288,80 @@ Public Class CadastrosTests
                Sub(F) F.txt_TE1PAC.Text = "1155550101", "Paciente 1 (Médico: MEDICO) já cadastrado com este nome !", Reaberto:="JOAO SOUZA")
         Assert.Equal({"1|MARIA DA SILVA|1|0|1|Avenida Paulista|01310-100|1155550101|0", "2|JOAO SOUZA|1|0|1|Avenida Paulista|01310-100||2"},
                      Linhas("select NUMPAC, NOMPAC, MEDICO, NUMCON, NUMIND, ENDPAC, CEPPAC, TE1PAC, TIPMOD from Pacientes"))
-        ' The photo from the camera stand-in, then from a file in the folder frm_Fotografia opens.
+        ' The photo from the camera stand-in, then from a file; each shown again from its file
+        ' after moving to the other patient and back.
         Dim Foto As String = (vag_PATHFO & "/F000001.fot").Replace("\", "/")
+        Retrato("retrato.jpg", 64, 48)
         Clicar(P.cmd_Primeiro)
-        Clicar(P.cmd_Modificar)
-        Dialogo("frm_Fotografia",
-                Sub(J As frm_Fotografia)
-                    Esperar(Function() J.PictureBox.Image IsNot Nothing)
-                    J.cmd_Fotografar.PerformClick()
-                    J.cmd_Seleciona.PerformClick()
-                End Sub, P.cmd_ImgFotografia)
-        Clicar(P.cmd_Salvar)
-        Assert.Equal(New Size(320, 240), Image.FromFile(Foto).Size)
-        Esperar(Function() P.img_FOTPAC.Image.Width = 320)
-        File.WriteAllText("/tmp/h-pac/diag.txt", P.img_FOTPAC.ImageLocation & "|" & P.img_FOTPAC.Image.Size.ToString())
-        Assert.Equal(New Size(320, 240), P.img_FOTPAC.Image.Size)
-        Dim Arquivo As New Bitmap(64, 48)
-        Arquivo.Save(Path.Combine(If(Directory.Exists(vag_PATHFI), vag_PATHFI, vag_PATHDB), "retrato.jpg"), Imaging.ImageFormat.Jpeg)
-        Clicar(P.cmd_Modificar)
-        Dialogo("frm_Fotografia",
-                Sub(J As frm_Fotografia)
-                    J.FileList.SelectedItem = "retrato.jpg"
-                    J.cmd_Seleciona.PerformClick()
-                End Sub, P.cmd_ImgFotografia)
-        Clicar(P.cmd_Salvar)
+        For Each Escolha In {Sub(J) Fotografar(J), Sub(J) Escolher(J, "retrato.jpg")}
+            Clicar(P.cmd_Modificar)
+            Dialogo("frm_Fotografia", Escolha, P.cmd_ImgFotografia)
+            Clicar(P.cmd_Salvar)
+            Clicar(P.cmd_Proximo)
+            Assert.Null(P.img_FOTPAC.Image)
+            Clicar(P.cmd_Anterior)
+            Esperar(Function() P.img_FOTPAC.Image IsNot Nothing AndAlso P.img_FOTPAC.Image.Size = Image.FromFile(Foto).Size)
+            Assert.Equal(Image.FromFile(Foto).Size, P.img_FOTPAC.Image.Size)
+        Next
         Assert.Equal(New Size(64, 48), Image.FromFile(Foto).Size)
         ' The patient's e-mail.
         Dim Pasta = Correio()
         Responder("OK")
         Clicar(P.cmd_Email)
         Assert.Contains("To: maria@example.com", File.ReadAllText(Directory.GetFiles(Pasta, "*.eml").Single()))
+        Directory.Delete(Pasta, True)
         P.Close()
+    End Sub
+
+    ''' <summary>Chooses, in frm_Fotografia, the picture from the test camera.</summary>
+    Private Shared Sub Fotografar(J As frm_Fotografia)
+        Esperar(Function() J.PictureBox.Image IsNot Nothing)
+        J.cmd_Fotografar.PerformClick()
+        J.cmd_Seleciona.PerformClick()
+    End Sub
+
+    ''' <summary>Chooses, in frm_Fotografia, a file of the folder it lists.</summary>
+    Private Shared Sub Escolher(J As frm_Fotografia, Arquivo As String)
+        J.FileList.SelectedItem = Arquivo
+        J.cmd_Seleciona.PerformClick()
+    End Sub
+
+    ''' <summary>A JPEG of the given size in the folder frm_Fotografia opens on.</summary>
+    Private Shared Sub Retrato(Nome As String, Largura As Integer, Altura As Integer)
+        Using Arquivo As New Bitmap(Largura, Altura)
+            Arquivo.Save(Path.Combine(If(Directory.Exists(vag_PATHFI), vag_PATHFI, vag_PATHDB), Nome), Imaging.ImageFormat.Jpeg)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImagensDiversas_IncluiVeImprimeERemove()
+        Reiniciar(True)
+        Array.ForEach(Directory.GetFiles(vag_PATHIM.Replace("\", "/")), AddressOf File.Delete)
+        Retrato("exame.jpg", 200, 100)
+        Dim I = Manter("mnu_ArqImg", "frm_ImagensDiversas", "txt_TITIMG",
+               Sub(F, N)
+                   F.txt_TITIMG.Text = {"", "RAIO X", "TOMOGRAFIA"}(N)
+                   If N = 1 Then Dialogo("frm_Fotografia", Sub(J) Escolher(J, "exame.jpg"), F.cmd_Imagem)
+                   If N = 2 Then Dialogo("frm_Fotografia", Sub(J) Fotografar(J), F.cmd_Imagem)
+               End Sub,
+               Sub(F) F.txt_COMIMG.Text = "Torax PA", "Imagem (No. 1) já cadastrada com este título !")
+        Dim Imagens As String = vag_PATHIM.Replace("\", "/")
+        Assert.Equal({"1|RAIO X|Torax PA"}, Linhas("select NUMIMG, TITIMG, COMIMG from ImagensDiversas"))
+        Assert.True(File.Exists(Imagens & "/D000001.ima"))
+        Assert.False(File.Exists(Imagens & "/D000002.ima"))
+        ' Viewed at its size and printed from the viewer.
+        Dim Impressora = Path.Combine(Path.GetTempPath(), "raltaza-prn-" & Process.GetCurrentProcess().Id)
+        If Directory.Exists(Impressora) Then Directory.Delete(Impressora, True)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        Dialogo("frm_VisualizaImagens",
+                Sub(V As frm_VisualizaImagens)
+                    Assert.Equal(New Size(200, 100), V.img_Imagem.Image.Size)
+                    V.mnu_imprimir.PerformClick()
+                    V.mnu_fechar.PerformClick()
+                End Sub, I.img_IMAGEM)
+        Assert.Single(Directory.GetFiles(Impressora, "*.png"))
+        Directory.Delete(Impressora, True)
+        I.Close()
     End Sub
 
 End Class
