@@ -364,4 +364,74 @@ Public Class CadastrosTests
         I.Close()
     End Sub
 
+    ''' <summary>Arquivos/Importar: Menu's window, the source line holding Texto moved over and imported.</summary>
+    Private Shared Sub Importar(Menu As String, Texto As String)
+        Dialogo("frm_ImportaTabelas",
+                Sub(J As frm_ImportaTabelas)
+                    J.lbo_Origem.SelectedIndex = Enumerable.Range(0, J.lbo_Origem.Items.Count).First(Function(I) J.lbo_Origem.Items(I).ToString().Contains(Texto))
+                    J.cmd_ColaSelecao.PerformClick()
+                    J.cmd_Importar.PerformClick()
+                End Sub, CallByName(Barra, Menu, CallType.Get))
+    End Sub
+
+    <Fact>
+    Public Sub Importar_DasTabelasParaOSistema()
+        Reiniciar(True)
+        Importar("mnu_ArqImpCID", "[J00]")
+        Importar("mnu_ArqImpCli", "Consulta em consultório")
+        Importar("mnu_ArqImpCir", "Herniorrafia")
+        Importar("mnu_ArqImpExa", "Hemograma")
+        Importar("mnu_ArqImpRem", "Amoxicilina")
+        Responder()
+        Importar("mnu_ArqImpCID", "[J00]")
+        Assert.Equal({"ATENÇÃO: Diagnóstico (Nasofaringite aguda [resfriado comum]) já cadastrada com este CID (J00*) !"}, Mensagens)
+        Assert.Equal({"J00*|Nasofaringite aguda [resfriado comum]|0"}, Linhas("select CIDDIA, NOMDIA, ESPECI from Diagnosticos"))
+        Assert.Equal({"00010014*|Consulta em consultório|100|3"}, Linhas("select AMBCLI, NOMCLI, QCHCLI, TABCLI from TratClinicos"))
+        Assert.Equal({"45060017*|Herniorrafia inguinal unilateral|500|3|1"}, Linhas("select AMBCIR, NOMCIR, QCHCIR, PORCIR, AUXCIR from TratCirurgicos"))
+        Assert.Equal({"28010140*|Hemograma completo|30"}, Linhas("select AMBEXA, NOMEXA, QCHEXA from Exames"))
+        Assert.Equal({"Amoxicilina|Cápsula 500 mg|Tomar até o fim do tratamento"}, Linhas("select NOCREM, APRREM, ORIREM from Remedios"))
+        ' The imported diagnosis in its table's form.
+        Clicar(Barra.mnu_ArqTabDia)
+        Assert.Equal("J00", Forms.frm_Diagnosticos.txt_CIDDIA.Text)
+        Forms.frm_Diagnosticos.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Exportar_EscreveOsArquivosDosCadastrosEscolhidos()
+        Reiniciar(True)
+        Clicar(Barra.mnu_ArqPac)
+        Clicar(Forms.frm_Pacientes.cmd_Incluir)
+        Forms.frm_Pacientes.txt_NOMPAC.Text = "MARIA DA SILVA"
+        Clicar(Forms.frm_Pacientes.cmd_Salvar)
+        Forms.frm_Pacientes.Close()
+        ' A consultation in the period and one after it.
+        For Each Dia In {Today, Today.AddDays(30)}
+            dbg_Sistema.Execute("insert into AgendaConsultas (MEDICO, DATCON, HORCON, TIPCON, NUMPAC, NOMPAC, TELPAC, CONNUM, STATUS) values (1, #" &
+                                Format(Dia, "MM/dd/yyyy") & "#, 600, 1, 1, 'MARIA DA SILVA', '1155550101', 0, 0)")
+        Next
+        Dim Exporta As String = Path.Combine(Pasta, "EXPORTA")
+        Array.ForEach(Directory.GetFiles(Exporta), AddressOf File.Delete)
+        Clicar(Barra.mnu_ArqExp)
+        With Forms.frm_Exporta
+            Responder()
+            Clicar(.cmd_Exportar)
+            Assert.Equal({"ATENÇÃO: Não há nenhum cadastro selecionado para exportação !"}, Mensagens)
+            .chk_ListagensPaciente0.Checked = True
+            .chk_ListagensConsulta2.Checked = True
+            .chk_ListagensRecados3.Checked = True
+            Responder()
+            Clicar(.cmd_Exportar)
+            Assert.False(.Visible)
+        End With
+        Assert.Equal({"ATENÇÃO: Não há nenhum recado agendado para o período selecionado !"}, Mensagens)
+        Assert.Equal({"AgendaConsultas.txt", "Pacientes.txt"}, Directory.GetFiles(Exporta).Select(Function(A) Path.GetFileName(A)).OrderBy(Function(A) A))
+        Dim Paciente = File.ReadAllLines(Path.Combine(Exporta, "Pacientes.txt"))
+        Assert.Equal({"", """MARIA DA SILVA (1)"""}, Paciente.Take(2))
+        Assert.Contains("""PARTICULAR""", Paciente)
+        Dim Consultas = File.ReadAllLines(Path.Combine(Exporta, "AgendaConsultas.txt"))
+        Assert.Equal(3, Consultas.Length)
+        Assert.StartsWith("""10:00 ", Consultas(2))
+        Assert.Contains("MARIA DA SILVA (1) 1155550101 PARTICULAR", Consultas(2))
+    End Sub
+
 End Class
