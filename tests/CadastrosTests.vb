@@ -434,4 +434,100 @@ Public Class CadastrosTests
         Assert.Contains("MARIA DA SILVA (1) 1155550101 PARTICULAR", Consultas(2))
     End Sub
 
+    <Fact>
+    Public Sub Editar_RecortaCopiaColaELimpaOCampoAtivo()
+        Reiniciar(True)
+        Clicar(Barra.mnu_ArqTabDie)
+        With Forms.frm_Dietas
+            Clicar(.cmd_Incluir)
+            .ActiveControl = .txt_TITDIE
+            .txt_TITDIE.Text = "DIETA LEVE"
+            .txt_TITDIE.Select(6, 4)
+            Clicar(Barra.mnu_EdiRec)
+            Assert.Equal("DIETA ", .txt_TITDIE.Text)
+            .txt_TITDIE.Select(0, 0)
+            Clicar(Barra.mnu_EdiCol)
+            Assert.Equal("LEVEDIETA ", .txt_TITDIE.Text)
+            .txt_TITDIE.Select(4, 5)
+            Clicar(Barra.mnu_EdiCop)
+            .txt_TITDIE.Select(10, 0)
+            Clicar(Barra.ToolStripButtonCola)
+            Assert.Equal("LEVEDIETA DIETA", .txt_TITDIE.Text)
+            Clicar(Barra.mnu_EdiLim)
+            Assert.Equal("", .txt_TITDIE.Text)
+            Clicar(.cmd_Cancelar)
+            .Close()
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The doctor filters: a patient's plans and referrals are those of the practice (MEDICO 0) and
+    ''' of the patient's doctor (FiltroMedTab), and a user tied to a doctor browses only the
+    ''' practice's plans and that doctor's (FiltroMed).
+    ''' </summary>
+    <Fact>
+    Public Sub FiltrosDoMedico_ConveniosEIndicacoes()
+        Reiniciar(True)
+        dbg_Sistema.Execute("insert into Convenios (NUMCON, MEDICO, SIGCON, PLACON, NOMCON, STATUS) values (2, 1, 'UNIMED', '', 'UNIMED', 1)")
+        dbg_Sistema.Execute("insert into Convenios (NUMCON, MEDICO, SIGCON, PLACON, NOMCON, STATUS) values (3, 2, 'AMIL', '', 'AMIL', 1)")
+        dbg_Sistema.Execute("insert into Indicacoes (NUMIND, MEDICO, NOMIND) values (1, 1, 'DR JOSE')")
+        Clicar(Barra.mnu_ArqPac)
+        Dim Itens = Function(C As ComboBox) String.Join("|", C.Items.Cast(Of Object))
+        With Forms.frm_Pacientes
+            Clicar(.cmd_Incluir)
+            Assert.Equal("NÃO PAGANTE|PARTICULAR", Itens(.cbo_NUMCON))
+            Assert.Equal("<Nenhuma>", Itens(.cbo_NUMIND))
+            .cbo_MEDPAC.SelectedIndex = 1
+            Assert.Equal("NÃO PAGANTE|PARTICULAR|UNIMED", Itens(.cbo_NUMCON))
+            Assert.Equal("<Nenhuma>|DR JOSE", Itens(.cbo_NUMIND))
+            Clicar(.cmd_Cancelar)
+            .Close()
+        End With
+        vag_MEDUSU = 1
+        Clicar(Barra.mnu_ArqTabCon)
+        With Forms.frm_Convenios
+            Dim Vistos As New List(Of String)
+            Clicar(.cmd_Primeiro)
+            For I As Integer = 1 To 4
+                Vistos.Add(.txt_SIGCON.Text)
+                Clicar(.cmd_Proximo)
+            Next
+            Assert.Equal({"PARTICULAR", "NÃO PAGANTE", "UNIMED", "UNIMED"}, Vistos)
+            .Close()
+        End With
+        vag_MEDUSU = 0
+    End Sub
+
+    ''' <summary>
+    ''' Unregistered (demo) licence: up to 25 patients a new one may be included, past that the
+    ''' code's own message refuses it. A number already used is refused with its message.
+    ''' </summary>
+    <Fact>
+    Public Sub Pacientes_LimiteDemoENumeroRepetido()
+        Reiniciar(True)
+        For N As Integer = 1 To 25
+            dbg_Sistema.Execute("insert into Pacientes (NUMPAC, MEDICO, NOMPAC, NUMCON) values (" & N & ", 0, 'PACIENTE " & N & "', 0)")
+        Next
+        Clicar(Barra.mnu_ArqPac)
+        With Forms.frm_Pacientes
+            Clicar(.cmd_Incluir)
+            Assert.Equal("inclusão", .operacao)
+            Assert.Equal("26", .txt_NUMPAC.Text)
+            .txt_NUMPAC.Text = "7"
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            Responder()
+            Clicar(.cmd_Salvar)
+            Assert.Equal({"ATENÇÃO: Paciente PACIENTE 7 (Médico: Consultório) já cadastrado com este número !"}, Mensagens)
+            .txt_NUMPAC.Text = "26"
+            Clicar(.cmd_Salvar)
+            Assert.Equal("", .operacao)
+            Responder()
+            Clicar(.cmd_Incluir)
+            Assert.Equal("", .operacao)
+            Assert.StartsWith("ATENÇÃO: Limite de cadastro esgotado para versão de Demonstração.", Mensagens.Single())
+            .Close()
+        End With
+        Assert.Equal(26, Linhas("select NUMPAC from Pacientes").Count)
+    End Sub
+
 End Class
