@@ -3,6 +3,7 @@ Imports System.Drawing
 ''' <summary>Arquivos: patients, images, the tables, import and export, through their forms.</summary>
 <Collection("Programa")>
 Public Class CadastrosTests
+    Implements IDisposable
 
     Private Shared ReadOnly Property Barra As frmMDI_Sistema
         Get
@@ -13,11 +14,20 @@ Public Class CadastrosTests
     ''' <summary>Closes the program's databases and main window, without Application.Exit, and starts
     ''' it again through its main window, on the files as they are (Limpo: fresh files).</summary>
     Private Shared Sub Reiniciar(Optional Limpo As Boolean = False)
-        If Forms.frmMDI_Sistema.Visible Then mdg_FecharBD() : Forms.frmMDI_Sistema = Nothing : Forms.frm_Acesso = Nothing
+        Fechar()
         If Limpo Then AbrirPrograma() : Return
         Responder()
         Forms.frmMDI_Sistema.Show()
         System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Fechar()
+        If Forms.frmMDI_Sistema.Visible Then mdg_FecharBD() : Forms.frmMDI_Sistema = Nothing : Forms.frm_Acesso = Nothing
+    End Sub
+
+    ''' <summary>Each test leaves the program closed for the next one, here or in another class.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fechar()
     End Sub
 
     ''' <summary>A click on a button, menu item or (as a user's click does) a picture box.</summary>
