@@ -23,6 +23,9 @@ Friend Class frm_VisualizaImagens
         ' system's separator.
         img_ImagemTMP.ImageLocation = vag_IMAGEM.Replace("\", IO.Path.DirectorySeparatorChar)
         img_ImagemTMP.Load()
+        ' Mono sizes an AutoSize picture box through its parent's layout, which skips this hidden
+        ' box, so it is given the image's size here as AutoSize does on Windows.
+        img_ImagemTMP.Size = img_ImagemTMP.Image.Size
         '*** CALCULO DA REDUÇÃO NECESSÁRIA PARA CENTRALIZAR A IMAGEM
         'Página é dividida em duas (Menu e Rodapé) que ocupam 20% do formulário
         'Cálculo iniciado da parte da cima com as medidas em Twips

@@ -363,9 +363,11 @@ Public Class CadastrosTests
         Dim Impressora = Path.Combine(Path.GetTempPath(), "raltaza-prn-" & Process.GetCurrentProcess().Id)
         If Directory.Exists(Impressora) Then Directory.Delete(Impressora, True)
         Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        Barra.Size = New Size(1280, 1000)   ' the main window maximized, as it starts on a desktop
         Dialogo("frm_VisualizaImagens",
                 Sub(V As frm_VisualizaImagens)
                     Assert.Equal(New Size(200, 100), V.img_Imagem.Image.Size)
+                    Assert.Equal(New Size(200, 100), V.img_Imagem.Size)
                     V.mnu_imprimir.PerformClick()
                     V.mnu_fechar.PerformClick()
                 End Sub, I.img_IMAGEM)
