@@ -32,7 +32,6 @@ Namespace DAO
         Private _Fields As Fields
         Private NextSeq As Integer
         Private Pos As Integer
-        Private Visited As Integer
         Private CurrentDeleted As Boolean
         Private Mode As Integer                   ' 0 none, 1 Edit, 2 AddNew
         Private Pending As Object()
@@ -130,7 +129,6 @@ Namespace DAO
             Pos = 0
             CurrentDeleted = False
             Mode = 0
-            Visited = Math.Min(1, Rows.Count)
         End Sub
 
         Private Shared Function ReadRaw(R As SqliteDataReader, I As Integer) As Object
@@ -230,12 +228,12 @@ Namespace DAO
             End Get
         End Property
 
-        ''' <summary>Table-type: the number of rows. Otherwise, as in Jet, the number of rows
-        ''' reached so far (all of them after MoveLast).</summary>
+        ''' <summary>The number of rows, for every type: the program reads it right after opening
+        ''' (to size lists, count records) where Jet would count only the rows reached.</summary>
         Public ReadOnly Property RecordCount As Integer
             Get
                 Refresh()
-                Return If(IsTable, Rows.Count, Math.Min(Visited, Rows.Count))
+                Return Rows.Count
             End Get
         End Property
 
@@ -264,7 +262,6 @@ Namespace DAO
             Pos = Math.Max(-1, Math.Min(NewPos, Rows.Count))
             CurrentDeleted = False
             Mode = 0
-            If Pos >= 0 AndAlso Pos < Rows.Count Then Visited = Math.Max(Visited, Pos + 1)
         End Sub
 
         Public Sub MoveFirst()
@@ -277,7 +274,6 @@ Namespace DAO
             Refresh()
             If Rows.Count = 0 Then Err.Raise(3021, "DAO", "No current record.")
             GoTo_(Rows.Count - 1)
-            Visited = Rows.Count
         End Sub
 
         Public Sub MoveNext()
@@ -470,7 +466,6 @@ Namespace DAO
                 Dim At As Integer = If(IsTable AndAlso IndexCols IsNot Nothing, InsertPlace(Written), Rows.Count)
                 Rows.Insert(At, Written)
                 If At <= Pos Then Pos += 1
-                Visited += 1
             Else
                 Written.Seq = Rows(Pos).Seq
                 Rows.RemoveAt(Pos)
@@ -520,7 +515,6 @@ Namespace DAO
             Rows.RemoveAt(Pos)
             CurrentDeleted = True
             Mode = 0
-            Visited = Math.Max(0, Visited - 1)
         End Sub
 
         Public Sub Close()
