@@ -45,18 +45,32 @@ Module Ambiente
         Assert.True(mdg_AbrirBDSistema())
     End Sub
 
-    ''' <summary>User and password the timer types into the login (frm_Acesso) when it shows.</summary>
-    Public Usuario As String = "SUPERVISOR", Senha As String = ""
+    ''' <summary>
+    ''' User and password the timer types once into the login (frm_Acesso) when it shows, while
+    ''' Logar is set (AbrirPrograma sets it).
+    ''' </summary>
+    Public Usuario As String = "SUPERVISOR", Senha As String = "", Logar As Boolean
 
     ''' <summary>
     ''' Starts the program as a user does: the main window's Load runs mdg_Iniciar, the login is
     ''' answered with Usuario/Senha and the message boxes with Botoes (then their first button).
     ''' </summary>
     Public Sub AbrirPrograma(ParamArray Botoes As String())
+        Fechar()
         Preparar()
         Responder(Botoes)
+        Logar = True
         Forms.frmMDI_Sistema.Show()
         System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ''' <summary>Closes the main window (and with it the program's forms), as Sair does.</summary>
+    Public Sub Fechar()
+        If Forms.frmMDI_Sistema.Visible Then
+            Responder()
+            Forms.frmMDI_Sistema.Close()
+            Forms.frmMDI_Sistema.Dispose()
+        End If
     End Sub
 
     ''' <summary>The texts of the message boxes the program showed since the last Responder.</summary>
@@ -77,7 +91,8 @@ Module Ambiente
     End Sub
 
     Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
-        If Forms.frm_Acesso.Visible AndAlso Forms.frm_Acesso.txt_NOMUSU.Text = "" Then
+        If Logar AndAlso Forms.frm_Acesso.Visible Then
+            Logar = False
             Forms.frm_Acesso.txt_NOMUSU.Text = Usuario
             Forms.frm_Acesso.txt_SENUSU.Text = Senha
             Forms.frm_Acesso.cmd_Entrar.PerformClick()
