@@ -384,6 +384,7 @@ TrataErro:
 
         Dim qtdcon As Short
 
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         qtdcon = tbc_Convenios.RecordCount
 
         cbo_Convenios.Items.Clear()

@@ -86,11 +86,9 @@ Partial Public Class frm_Prontuarios1
     Public opimagens As String
     Private Tabela As String
     ''' <summary>
-    ''' Declared without bounds, so this array is Nothing until a ReDim sizes it. Reading an element
-    ''' before then throws a NullReferenceException. After ReDim CodTabela(4) it holds five
-    ''' elements, indices 0 to 4.
+    ''' Five elements, indices 0 to 4.
     ''' </summary>
-    Private CodTabela() As Short
+    Private CodTabela(4) As Short
     Private QtdHis As Integer
     Private QtdCon As Integer
     Private QtdImg As Integer

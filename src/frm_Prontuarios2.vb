@@ -90,10 +90,9 @@ Partial Public Class frm_Prontuarios2
     Public opimagens As String
     Dim Tabela As String
     ''' <summary>
-    ''' Declared without bounds, this array stays Nothing until a ReDim sizes it; indexing it before
-    ''' then throws.
+    ''' Five elements, indices 0 to 4.
     ''' </summary>
-    Dim CodTabela() As Short
+    Dim CodTabela(4) As Short
     ''' <summary>
     ''' Integer counters start at 0 until assigned.
     ''' </summary>

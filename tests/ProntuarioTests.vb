@@ -1,0 +1,68 @@
+''' <summary>Prontuário (histories, conducts, images), receipts and the financial listings.</summary>
+<Collection("Programa")>
+Public Class ProntuarioTests
+
+    ''' <summary>The model and price tables a record uses, as the table forms would leave them.</summary>
+    Private Sub Tabelas()
+        dbg_Sistema.Execute("insert into Convenios (NUMCON, SIGCON, NOMCON, VCOCON, TABCON, STATUS) values (2, 'UNIMED', 'UNIMED', 80, 0, 1)")
+        dbg_Sistema.Execute("insert into TratClinicos (AMBCLI, NOMCLI, QCHCLI) values ('10101012', 'CONSULTA EM CONSULTORIO', 100)")
+        dbg_Sistema.Execute("insert into Diagnosticos (CIDDIA, NOMDIA) values ('J00', 'NASOFARINGITE AGUDA')")
+        dbg_Sistema.Execute("insert into Remedios (NOCREM, NOQREM, APRREM, USOREM, POSREM) values ('DIPIRONA', 'DIPIRONA SODICA', '500MG', 'ORAL', '1 COMP 6/6H')")
+        dbg_Sistema.Execute("insert into Anamneses (TITANA, TEXANA) values ('GERAL', 'Queixa principal: ')")
+    End Sub
+
+    ''' <summary>Adds a patient through Arquivos/Pacientes and leaves that form on it.</summary>
+    Private Sub NovoPaciente(Nome As String)
+        Forms.frmMDI_Sistema.mnu_ArqPac.PerformClick()
+        With Forms.frm_Pacientes
+            .cmd_Incluir.PerformClick()
+            .txt_NOMPAC.Text = Nome
+            .cmd_Salvar.PerformClick()
+        End With
+    End Sub
+
+    Private Function Linhas(Sql As String) As List(Of String)
+        Dim R = dbg_Sistema.OpenRecordset(Sql, DAO.RecordsetTypeEnum.dbOpenSnapshot)
+        Dim L As New List(Of String)
+        Do Until R.EOF
+            L.Add(String.Join("|", Enumerable.Range(0, R.Fields.Count).Select(Function(I) CStr(If(IsDBNull(R.Fields(I).Value), "", R.Fields(I).Value)))))
+            R.MoveNext()
+        Loop
+        Return L
+    End Function
+
+    Private Sub Historico(P As frm_Prontuarios1, Data As Date, Texto As String)
+        P.cmd_Incluir.PerformClick()
+        P.txt_DATHIS.Value = Data
+        P.cbo_CONHIS.SelectedIndex = Enumerable.Range(0, P.cbo_CONHIS.Items.Count).First(Function(I) P.cbo_CONHIS.Items(I).ToString() = "UNIMED")
+        P.cbo_TIPPRO0.SelectedIndex = 3     ' Trat.Clínico
+        P.cbo_NUMPRO0.SelectedIndex = 1
+        P.txt_VALPRO0.Text = "150"
+        P.cbo_NUMDIA0.SelectedIndex = 1
+        P.txt_TEXHIS.Text = Texto
+        P.cmd_Salvar.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Prontuario_HistoricosEmDuasDatasComConvenioEProcedimentos()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        System.Windows.Forms.Application.DoEvents()
+        Dim P = Forms.frm_Prontuarios1
+        Assert.Equal(1, P.SSTab1.SelectedIndex)
+        Historico(P, #12/10/2026#, "Dor de garganta")
+        Historico(P, #12/01/2026#, "Febre")
+        Assert.Equal({"2026-12-01 00:00:00|2|3|1|150|Febre|1", "2026-12-10 00:00:00|2|3|1|150|Dor de garganta|1"},
+                     Linhas("select strftime('%Y-%m-%d %H:%M:%S', DATHIS), NUMCON, TI1PRO, NU1PRO, VL1PRO, TXTHIS, NU1DIA from Historicos order by DATHIS"))
+        Assert.Equal("Históricos (2)", P.SSTab1.TabPages(1).Text)
+        ' Moving through the histories follows their dates.
+        P.cmd_Primeiro.PerformClick()
+        Assert.Equal("Febre", P.txt_TEXHIS.Text)
+        P.cmd_Proximo.PerformClick()
+        Assert.Equal("Dor de garganta", P.txt_TEXHIS.Text)
+        P.Close()
+    End Sub
+
+End Class
