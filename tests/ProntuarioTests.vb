@@ -65,4 +65,51 @@ Public Class ProntuarioTests
         P.Close()
     End Sub
 
+    Private Function Recibo(Valor As String) As String()
+        Dim R = Forms.frm_Recibos
+        Dim Antes = Directory.GetFiles(Impressora)
+        R.cmd_Incluir.PerformClick()
+        R.txt_DATREC.Value = #12/05/2026#
+        R.txt_NOMPAC.Text = "MARIA DA SILVA"
+        R.cbo_TIPPRO0.SelectedIndex = 1     ' Consulta
+        R.txt_VALPRO0.Text = Valor
+        R.Cbo_Vias.SelectedIndex = 1        ' 1 via
+        R.cmd_Salvar.PerformClick()
+        Return Directory.GetFiles(Impressora).Except(Antes).ToArray()
+    End Function
+
+    Private ReadOnly Impressora As String = Path.Combine(Path.GetTempPath(), "raltaza-prn-" & Process.GetCurrentProcess().Id)
+
+    <Fact>
+    Public Sub Recibos_EmiteModificaAnulaEImprime()
+        Directory.CreateDirectory(Impressora)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        AbrirPrograma()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frmMDI_Sistema.mnu_ImpRboImp.PerformClick()
+        Dim R = Forms.frm_Recibos
+        ' Saved with no procedure: the form's own check answers.
+        R.cmd_Incluir.PerformClick()
+        Responder("OK")
+        R.cmd_Salvar.PerformClick()
+        Assert.Contains("ATENÇÃO: Valor inválido, selecione algum procedimento !", Mensagens)
+        R.cmd_Cancelar.PerformClick()
+        Responder("Yes")
+        Assert.Single(Recibo("150"))
+        Assert.Single(Recibo("80"))
+        ' The first receipt gets a second procedure.
+        R.cmd_Primeiro.PerformClick()
+        R.cmd_Modificar.PerformClick()
+        R.cbo_TIPPRO1.SelectedIndex = 1
+        R.txt_VALPRO1.Text = "50"
+        R.Cbo_Vias.SelectedIndex = 0        ' Nenhuma: saved, not printed
+        R.cmd_Salvar.PerformClick()
+        Responder("Yes")
+        R.cmd_Ultimo.PerformClick()
+        R.cmd_Excluir.PerformClick()
+        Assert.Equal({"1|2026-12-05|1|150|50|False", "2|2026-12-05|1|80|0|True"},
+                     Linhas("select NUMREC, date(DATREC), NUMPAC, VL1PRO, VL2PRO, ANULAD from Recibos order by NUMREC"))
+        R.Close()
+    End Sub
+
 End Class
