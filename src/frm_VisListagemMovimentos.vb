@@ -95,7 +95,7 @@ Partial Friend Class frm_VisListagemMovimentos
                         If tbc_PROCED.RecordCount Then PrePro = tbc_PROCED.Fields("AMBEXA").Value
                     Case 3
                         tbc_PROCED = mdg_LocalizaBDNumero("TratClinicos", NumPro)
-                        If tbc_PROCED.RecordCount Then PrePro = tbc_PROCED.Fields("AMBLI").Value
+                        If tbc_PROCED.RecordCount Then PrePro = tbc_PROCED.Fields("AMBCLI").Value
                     Case 4
                         tbc_PROCED = mdg_LocalizaBDNumero("TratCirurgicos", NumPro)
                         If tbc_PROCED.RecordCount Then PrePro = tbc_PROCED.Fields("AMBCIR").Value

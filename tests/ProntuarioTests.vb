@@ -112,4 +112,44 @@ Public Class ProntuarioTests
         R.Close()
     End Sub
 
+    <Fact>
+    Public Sub Listagens_RecibosEMovimentoDoPeriodoComTotais()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        For Each V In {"1, '2026-12-02', 100, 0, 0", "2, '2026-12-03', 40, 20, 0", "3, '2026-12-04', 500, 0, 1", "4, '2026-11-30', 70, 0, 0"}
+            dbg_Sistema.Execute("insert into Recibos (NUMREC, DATREC, VL1PRO, VL2PRO, ANULAD, MEDICO, NUMPAC, AUTREC) values (" & V & ", 1, 1, 0)")
+        Next
+        For Each V In {"'2026-12-02', 0, 1, 100, 0, 0", "'2026-12-03', 2, 3, 150, 1, 50", "'2026-11-30', 2, 1, 70, 0, 0"}
+            dbg_Sistema.Execute("insert into Historicos (DATHIS, NUMCON, TI1PRO, VL1PRO, TI2PRO, VL2PRO, MEDICO, NUMPAC, NUMREC) values (" & V & ", 1, 1, 0)")
+        Next
+        Forms.frmMDI_Sistema.mnu_ImpRboLis.PerformClick()
+        With Forms.frm_ImpListagemRecibos
+            .txt_DataInicio.Value = #12/01/2026#
+            .txt_DataFim.Value = #12/31/2026#
+            .cmd_Visualizar.PerformClick()
+        End With
+        ' The cancelled receipt is listed but left out of the total.
+        With Forms.frm_VisListagemRecibos
+            Assert.Equal(3, .grd_Mostra.RowCount)
+            Assert.Equal("Anulado", .grd_Mostra.Item(6, 2).Value)
+            Assert.Equal("160.00", .lbl_TotRec.Text)
+            .Close()
+        End With
+        Forms.frm_ImpListagemRecibos.Close()
+        Forms.frmMDI_Sistema.mnu_ImpMov.PerformClick()
+        With Forms.frm_ImpListagemMovimento
+            .txt_DataInicio.Value = #12/01/2026#
+            .txt_DataFim.Value = #12/31/2026#
+            .cmd_Visualizar.PerformClick()
+        End With
+        ' Particular (plans 0 and 1), convênio and the period's total, with the doctor's share.
+        With Forms.frm_VisListagemMovimentos
+            Assert.Equal({"100.00 ", "200.00 ", "300.00 "}, {0, 1, 2}.Select(Function(L) CStr(.grd_Valores.Item(1, L).Value)))
+            Assert.Equal(3, .grd_Mostra.RowCount)
+            .Close()
+        End With
+        Forms.frm_ImpListagemMovimento.Close()
+    End Sub
+
 End Class
