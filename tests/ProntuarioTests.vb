@@ -7,7 +7,7 @@ Public Class ProntuarioTests
         dbg_Sistema.Execute("insert into Convenios (NUMCON, SIGCON, NOMCON, VCOCON, TABCON, STATUS) values (2, 'UNIMED', 'UNIMED', 80, 0, 1)")
         dbg_Sistema.Execute("insert into TratClinicos (AMBCLI, NOMCLI, QCHCLI) values ('10101012', 'CONSULTA EM CONSULTORIO', 100)")
         dbg_Sistema.Execute("insert into Diagnosticos (CIDDIA, NOMDIA) values ('J00', 'NASOFARINGITE AGUDA')")
-        dbg_Sistema.Execute("insert into Remedios (NOCREM, NOQREM, APRREM, USOREM, POSREM) values ('DIPIRONA', 'DIPIRONA SODICA', '500MG', 'ORAL', '1 COMP 6/6H')")
+        dbg_Sistema.Execute("insert into Remedios (NOCREM, NOQREM, APRREM, USOREM, POSREM, FORREM, ORIREM) values ('DIPIRONA', 'DIPIRONA SODICA', '500MG', 'ORAL', '1 COMP 6/6H', '', '')")
         dbg_Sistema.Execute("insert into Anamneses (TITANA, TEXANA) values ('GERAL', 'Queixa principal: ')")
     End Sub
 
@@ -150,6 +150,52 @@ Public Class ProntuarioTests
             .Close()
         End With
         Forms.frm_ImpListagemMovimento.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Prontuario_CondutaDaReceitaAnamneseAlteracaoExclusaoEAcessos()
+        Directory.CreateDirectory(Impressora)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Dim P = Forms.frm_Prontuarios1
+        Historico(P, #12/01/2026#, "Febre")
+        ' Modified with the anamnesis model's text, then deleted.
+        P.cmd_Modificar.PerformClick()
+        P.txt_TEXHIS.Text = ""
+        P.LocalizaAnamnese(1)
+        P.cmd_Salvar.PerformClick()
+        Assert.Equal({"Queixa principal: " & vbCrLf}, Linhas("select TXTHIS from Historicos"))
+        Responder("Yes")
+        P.cmd_Excluir.PerformClick()
+        Assert.Empty(Linhas("select * from Historicos"))
+        Assert.Equal("Históricos (0)", P.SSTab1.TabPages(1).Text)
+        ' A prescription from the remedies table, printed and kept as a conduct.
+        P.cmd_Receita.PerformClick()
+        Forms.frm_ImpReceita.LocalizaRemedio(1)
+        Responder("Yes")
+        Forms.frm_ImpReceita.cmd_Imprimir.PerformClick()
+        Assert.Contains(Mensagens, Function(M) M.Contains("Salva receita no cadastro de condutas"))
+        Assert.StartsWith("Receita|Uso: ORAL" & vbCrLf & "DIPIRONA - DIPIRONA SODICA" & vbCrLf & "Apresentação: 500MG" & vbCrLf & "1 COMP 6/6H",
+                          Linhas("select TIPCON, TEXCON from Condutas").Single())
+        ' Conducts are only listed here: no inclusion nor change on their tab (mdg_HabilitaObjetosProntuario).
+        P.Activate()
+        P.SSTab1.SelectedIndex = 2
+        Assert.Equal("Condutas (1)", P.SSTab1.TabPages(2).Text)
+        Assert.False(P.cmd_Incluir.Enabled)
+        Assert.False(Forms.frmMDI_Sistema.mnu_EdiMod.Enabled)
+        Assert.True(P.cmd_Excluir.Enabled)
+        P.SSTab1.SelectedIndex = 1
+        Assert.True(P.cmd_Incluir.Enabled)
+        ' Without the right to add histories, the record says so.
+        vag_ACEPRH = 1
+        Responder()
+        P.cmd_Incluir.PerformClick()
+        Assert.Equal({"ATENÇÃO: Operação não autorizada !"}, Mensagens)
+        P.Close()
+        Directory.Delete(Impressora, True)
     End Sub
 
 End Class
