@@ -368,7 +368,7 @@ PROC_ERR:
                     Dim arrNumbersTens As String() = New String() {"Vinte", "Trinta", "Quarenta", "Cinquenta", _
                         "Sessenta", "Setenta", "Oitenta", "Noventa"}
                     If number Mod 10 = 0 Then Return arrNumbersTens(number \ 10 - 2) & " "
-                    Return arrNumbersTens(number \ 10 - 2) & " e " & getDecimal(number Mod 10) & " "
+                    Return arrNumbersTens(number \ 10 - 2) & " e " & getDecimal(number Mod 10)
                 Case Else : Return ""
             End Select
         Catch ex As Exception : Return "" : End Try

@@ -198,4 +198,17 @@ Public Class ProntuarioTests
         Directory.Delete(Impressora, True)
     End Sub
 
+    ''' <summary>The value in words a receipt prints (mdg_ValorExtenso).</summary>
+    <Fact>
+    Public Sub Recibos_ValorPorExtenso()
+        Assert.Equal("Cento e Cinquenta Reais", mdg_ValorExtenso(150D))
+        Assert.Equal("Um Real", mdg_ValorExtenso(1D))
+        Assert.Equal("Cem Reais", mdg_ValorExtenso(100D))
+        Assert.Equal("Mil e Cinquenta Reais", mdg_ValorExtenso(1050D))
+        Assert.Equal("Dois Mil, Trezentos e Quarenta e Cinco Reais e Vinte e Cinco centavos", mdg_ValorExtenso(2345.25D))
+        Assert.Equal("Um Real e Dez centavos", mdg_ValorExtenso(1.1D))
+        Assert.Equal("Cinquenta centavos", mdg_ValorExtenso(0.5D))
+        Assert.Equal("Zero Reais", mdg_ValorExtenso(0D))
+    End Sub
+
 End Class
