@@ -110,6 +110,7 @@ Public Class ProntuarioTests
         Assert.Equal({"1|2026-12-05|1|150|50|False", "2|2026-12-05|1|80|0|True"},
                      Linhas("select NUMREC, date(DATREC), NUMPAC, VL1PRO, VL2PRO, ANULAD from Recibos order by NUMREC"))
         R.Close()
+        Directory.Delete(Impressora, True)
     End Sub
 
     <Fact>
