@@ -384,7 +384,6 @@ TrataErro:
 
         Dim qtdcon As Short
 
-        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         qtdcon = tbc_Convenios.RecordCount
 
         cbo_Convenios.Items.Clear()

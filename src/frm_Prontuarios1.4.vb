@@ -234,7 +234,6 @@ Partial Public Class frm_Prontuarios1
 
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, Type:=RecordsetTypeEnum.dbOpenSnapshot, LockEdit:=RecordsetOptionEnum.dbReadOnly)
 
-        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         TotReg = tbc_Convenios.RecordCount
 
         cbo_CONHIS.Items.Clear()

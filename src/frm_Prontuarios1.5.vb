@@ -121,7 +121,6 @@ Partial Public Class frm_Prontuarios1
         FiltroTab = "(TABEXA = 0 or TABEXA = " & TABCON & ")"
         SelectExa = "select * from Exames where " & FiltroEsp & " order by NOMEXA"
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, RecordsetTypeEnum.dbOpenSnapshot)
-        If Not tbc_Exames.EOF Then tbc_Exames.MoveLast()
         Dim REC = tbc_Exames.RecordCount
         Select Case IND
             Case 0
@@ -177,7 +176,6 @@ Erro:
         FiltroTab = "(TABCLI = 0 or TABCLI = " & TABCON & ")"
         SelectCli = "select * from TratClinicos where " & FiltroEsp & " order by NOMCLI"
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, RecordsetTypeEnum.dbOpenSnapshot)
-        If Not tbc_TratClinicos.EOF Then tbc_TratClinicos.MoveLast()
         Dim REC = tbc_TratClinicos.RecordCount
         Select Case IND
             Case 0
@@ -231,7 +229,6 @@ Erro:
         FiltroTab = "(TABCIR = 0 or TABCIR = " & TABCON & ")"
         SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " order by NOMCIR"
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, RecordsetTypeEnum.dbOpenSnapshot)
-        If Not tbc_TratCirurgicos.EOF Then tbc_TratCirurgicos.MoveLast()
         Dim REC = tbc_TratCirurgicos.RecordCount
         Select Case IND
             Case 0
@@ -301,7 +298,6 @@ Erro:
         On Error GoTo Erro
         SelectDia = "select * from Diagnosticos where " & FiltroEsp & " order by NOMDIA"
         tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, RecordsetTypeEnum.dbOpenSnapshot)
-        If Not tbc_Diagnosticos.EOF Then tbc_Diagnosticos.MoveLast()
         Dim REC As Short = tbc_Diagnosticos.RecordCount
         cbo_NUMDIA0.Items.Clear()
         cbo_NUMDIA1.Items.Clear()

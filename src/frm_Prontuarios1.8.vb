@@ -45,7 +45,6 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero do Historico Localizado
 
         tbm_Historicos.Requery()
-        If Not tbm_Historicos.EOF Then tbm_Historicos.MoveLast()
 
         ' A negative Num means no particular history was asked for, so the form moves to the last
         ' record instead of searching.
@@ -133,7 +132,6 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero da Conduta Localizada
 
         tbm_Condutas.Requery()
-        If Not tbm_Condutas.EOF Then tbm_Condutas.MoveLast()
 
         If Num >= 0 Then
 
@@ -211,7 +209,6 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero da Imagem Localizada
 
         tbm_Imagens.Requery()
-        If Not tbm_Imagens.EOF Then tbm_Imagens.MoveLast()
 
         If Num >= 0 Then
             If tbm_Imagens.RecordCount <> 0 Then

@@ -183,7 +183,6 @@ Partial Public Class frm_Prontuarios2
         ' is built.
         SelectCon = "select all * from Convenios where " & FiltroMed & " order by SIGCON, PLACON"
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
-        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         qtd = tbc_Convenios.RecordCount
         Call cbo_CONHIS.Items.Clear()
         If qtd > 0 Then

@@ -145,7 +145,6 @@ Partial Public Class frm_Prontuarios2
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbAppendOnly)
         ' QtdReg is a Short, so a RecordCount above 32767 raises an overflow, and control passes
         ' to TrataErro.
-        If Not tbc_Exames.EOF Then tbc_Exames.MoveLast()
         Dim QtdReg As Short = tbc_Exames.RecordCount
         Select Case IND
             Case 0
@@ -205,7 +204,6 @@ TrataErro:
         FiltroTab = "(TABCLI = 0 or TABCLI = " & TABCON & ")"
         SelectCli = "select * from TratClinicos where " & FiltroEsp & " order by NOMCLI"
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbAppendOnly)
-        If Not tbc_TratClinicos.EOF Then tbc_TratClinicos.MoveLast()
         Dim QtdReg As Short = tbc_TratClinicos.RecordCount
         Select Case IND
             Case 0
@@ -260,7 +258,6 @@ TrataErro:
         FiltroTab = "(TABCIR = 0 or TABCIR = " & TABCON & ")"
         SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " order by NOMCIR"
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbAppendOnly)
-        If Not tbc_TratCirurgicos.EOF Then tbc_TratCirurgicos.MoveLast()
         Dim QtdReg As Short = tbc_TratCirurgicos.RecordCount
         Select Case IND
             Case 0
@@ -342,7 +339,6 @@ TrataErro:
         On Error GoTo TrataErro
         SelectDia = "select * from Diagnosticos where " & FiltroEsp & " order by NOMDIA"
         tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, , DAO.RecordsetOptionEnum.dbReadOnly)
-        If Not tbc_Diagnosticos.EOF Then tbc_Diagnosticos.MoveLast()
         Dim QtdReg As Short = tbc_Diagnosticos.RecordCount
         cbo_NUMDIA0.Items.Clear()
         cbo_NUMDIA1.Items.Clear()

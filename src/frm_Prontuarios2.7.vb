@@ -75,7 +75,6 @@ Partial Public Class frm_Prontuarios2
         ' Requery comes first so the search sees rows other users have added or deleted since the
         ' recordset was opened.
         tbm_Historicos.Requery()
-        If Not tbm_Historicos.EOF Then tbm_Historicos.MoveLast()
         ' A negative Num asks for no particular record and falls back to EditarUltimoCadastro when
         ' any rows exist.
         If Num >= 0 Then
@@ -141,7 +140,6 @@ Partial Public Class frm_Prontuarios2
     Public Function LocalizarConduta(ByRef Num As Integer) As Boolean
         Dim Param As String
         tbm_Condutas.Requery()
-        If Not tbm_Condutas.EOF Then tbm_Condutas.MoveLast()
         If Num >= 0 Then
             If tbm_Condutas.RecordCount <> 0 Then
                 Param = "NUMCON = " & Num
@@ -199,7 +197,6 @@ Partial Public Class frm_Prontuarios2
     Public Function LocalizarImagem(ByVal Num As Integer) As Boolean
         Dim Param As String
         tbm_Imagens.Requery()
-        If Not tbm_Imagens.EOF Then tbm_Imagens.MoveLast()
         If Num >= 0 Then
             If tbm_Imagens.RecordCount <> 0 Then
                 ' Str gives positive numbers a leading space, for example Str(5) is " 5". The

@@ -164,7 +164,6 @@ TrataErro:
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
 
         ' CONTAGEM DE CONVÊNIOS COM FILTRO ATIVO
-        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         totreg = tbc_Convenios.RecordCount
 
         ' LIMPAR COMBO DE SELEÇÃO DE CONVÊNIO
@@ -519,7 +518,6 @@ TrataErro:
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa)
 
         ' CONTAGEM DE EXAMES COM FILTRO ATIVO
-        If Not tbc_Exames.EOF Then tbc_Exames.MoveLast()
         totreg = tbc_Exames.RecordCount
 
         Select Case IND
@@ -602,7 +600,6 @@ TrataErro:
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli)
 
         ' CONTAGEM DE TRATAMENTOS CLÍNICOS COM FILTRO ATIVO
-        If Not tbc_TratClinicos.EOF Then tbc_TratClinicos.MoveLast()
         totreg = tbc_TratClinicos.RecordCount
 
         Select Case IND

@@ -81,7 +81,8 @@ Module Ambiente
     ''' <summary>
     ''' Answers the next message boxes the program shows, in order, by the caption of the button
     ''' to click ("OK", "Yes", "No"...); each box's text goes to Mensagens. A box with no answer
-    ''' left gets its first button, so a test never hangs on one.
+    ''' left gets Cancel where it has one (the error box's Retry would repeat), else its first button,
+    ''' so a test never hangs on one.
     ''' </summary>
     Public Sub Responder(ParamArray Botoes As String())
         Mensagens.Clear()
@@ -104,7 +105,7 @@ Module Ambiente
             Mensagens.Add(Janela.Text & ": " & If(Texto IsNot Nothing, Texto.GetValue(Janela), ""))
             Dim Botao As String = If(Respostas.Count > 0, Respostas.Dequeue(), Nothing)
             Dim Botoes = Todos(Janela).OfType(Of Button)()
-            Dim Alvo = If(Botoes.FirstOrDefault(Function(B) B.Text.Replace("&", "") = Botao), Botoes.First())
+            Dim Alvo = If(Botoes.FirstOrDefault(Function(B) B.Text.Replace("&", "") = If(Botao, "Cancel")), Botoes.First())
             Alvo.PerformClick()
         Next
     End Sub
