@@ -46,7 +46,7 @@ Partial Module FuncoesImpressao
             printer.ScaleMode = 1
             printer.CurrentY = 0
 
-            Dim RelatLogo As System.Drawing.Image = System.Drawing.Image.FromFile(vag_ILGLOC & "\" & vag_ILGNOM)
+            Dim RelatLogo As System.Drawing.Image = System.Drawing.Image.FromFile(vag_ILGLOC & IO.Path.DirectorySeparatorChar & vag_ILGNOM)
             Dim PosX As Integer
             Select Case vag_ILGPOS
                 Case 0 'Posição na Esquerda

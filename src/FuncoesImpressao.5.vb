@@ -288,7 +288,7 @@ Partial Module FuncoesImpressao
                         PatHis = vag_PATHIM & "\" & "I" & Format(TabImg.Fields("NUMIMG").Value, "000000") & ".ima"
                         If Dir(PatHis) <> "" Then
                             Dim objImage As Image
-                            objImage = Bitmap.FromFile(PatHis)
+                            objImage = Bitmap.FromFile(Replace(PatHis, "\", IO.Path.DirectorySeparatorChar))
 
                             Dim LinAux As Integer
                             Dim ColAux As Integer

@@ -28,6 +28,15 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
         Private vUnidade As Single = 1
         Private vPage As Short = 1
         Private Shared vFormato As StringFormat
+        ' The text written on the page in progress, and on the pages of the document in progress.
+        Private vTextoPagina As String = ""
+        Private vTextos As New List(Of String)
+
+        ''' <summary>
+        ''' The text of each page of the last document ended, one string a page, each Print ending
+        ''' a line with vbLf: what the PNG pages show, to be read back.
+        ''' </summary>
+        Public Property Textos As String() = {}
 
         Public Property CurrentX As Single
         Public Property CurrentY As Single
@@ -220,11 +229,13 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
         Public Sub Write(ByVal ParamArray args() As Object)
             Dim vTexto As String = ""
             For Each vArg As Object In args
-                vTexto &= Convert.ToString(vArg)
+                ' A date prints as VB's CStr gives it: without the time at midnight.
+                vTexto &= If(TypeOf vArg Is Date, CStr(vArg), Convert.ToString(vArg))
             Next
             Using vPincel As New SolidBrush(Cor(ForeColor))
                 Grafico().DrawString(vTexto, vFonte, vPincel, PX(CurrentX), PY(CurrentY), vFormato)
             End Using
+            vTextoPagina &= vTexto
             CurrentX += TextWidth(vTexto)
         End Sub
 
@@ -234,6 +245,7 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
         ''' </summary>
         Public Sub Print(ByVal ParamArray args() As Object)
             Write(args)
+            vTextoPagina &= vbLf
             CurrentX = 0
             CurrentY += TextHeight("X")
         End Sub
@@ -272,6 +284,8 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
         Public Sub NewPage()
             Grafico()
             vPaginas.Add(vPagina)
+            vTextos.Add(vTextoPagina)
+            vTextoPagina = ""
             vGrafico.Dispose()
             vPagina = Nothing
             vPage += 1
@@ -286,6 +300,7 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
         Public Sub EndDoc()
             If vPagina IsNot Nothing Then
                 vPaginas.Add(vPagina)
+                vTextos.Add(vTextoPagina)
                 vGrafico.Dispose()
                 vPagina = Nothing
             End If
@@ -298,6 +313,9 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
                 vPaginas(i).Dispose()
             Next
             vPaginas.Clear()
+            Textos = vTextos.ToArray()
+            vTextos.Clear()
+            vTextoPagina = ""
             vPage = 1
             CurrentX = 0
             CurrentY = 0
