@@ -68,8 +68,12 @@ Module Ambiente
     Public Sub Fechar()
         If Forms.frmMDI_Sistema.Visible Then
             Responder()
-            Forms.frmMDI_Sistema.Close()
-            Forms.frmMDI_Sistema.Dispose()
+            ' What closing the main window does, but its Application.Exit, which would end the
+            ' message loops of the rest of the run.
+            mdg_FecharBD()
+            For Each Janela As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
+                Janela.Dispose()
+            Next
         End If
     End Sub
 

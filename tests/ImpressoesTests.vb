@@ -41,14 +41,7 @@ Public Class ImpressoesTests
         Directory.CreateDirectory(Impressora)
         Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
         Environment.SetEnvironmentVariable("RALTAZA_CORREIO", Correio)
-        If Forms.frmMDI_Sistema.Visible Then
-            ' The main window stays open between tests: its databases are opened afresh.
-            dbg_Sistema.Close()
-            dbg_Registro.Close()
-            Iniciar()
-        Else
-            AbrirPrograma()
-        End If
+        AbrirPrograma()
         Incluir("Pacientes", "NUMPAC", 1, "NOMPAC", "MARIA DA SILVA", "SEXPAC", 2, "DTCPAC", Today, "ENDPAC", "RUA DAS FLORES 10",
                 "BAIPAC", "CENTRO", "CIDPAC", "FORTALEZA", "ESTPAC", "CE", "CEPPAC", "60000-000", "TE1PAC", "(85) 98888-7777",
                 "TE2PAC", "", "FAXPAC", "", "EMAPAC", "maria@exemplo.com.br", "PROPAC", "", "PAIPAC", "", "CPFPAC", "",

@@ -134,7 +134,7 @@ Public Class ProntuarioTests
         With Forms.frm_VisListagemRecibos
             Assert.Equal(3, .grd_Mostra.RowCount)
             Assert.Equal("Anulado", .grd_Mostra.Item(6, 2).Value)
-            Assert.Equal("160.00", .lbl_TotRec.Text)
+            Assert.Equal("160,00", .lbl_TotRec.Text)
             .Close()
         End With
         Forms.frm_ImpListagemRecibos.Close()
@@ -146,7 +146,7 @@ Public Class ProntuarioTests
         End With
         ' Particular (plans 0 and 1), convênio and the period's total, with the doctor's share.
         With Forms.frm_VisListagemMovimentos
-            Assert.Equal({"100.00 ", "200.00 ", "300.00 "}, {0, 1, 2}.Select(Function(L) CStr(.grd_Valores.Item(1, L).Value)))
+            Assert.Equal({"100,00 ", "200,00 ", "300,00 "}, {0, 1, 2}.Select(Function(L) CStr(.grd_Valores.Item(1, L).Value)))
             Assert.Equal(3, .grd_Mostra.RowCount)
             .Close()
         End With
