@@ -98,7 +98,7 @@ Partial Friend Class frm_TISS
                         End If
                     End If
                 Else
-                    tbm_GuiaHonorarios.AddNew()
+                    tbm_GuiaHonorarios.Edit()
                     If SalvaGuiaHonorarios() = True Then
                         tbm_GuiaHonorarios.Update(1)
                     End If

@@ -58,6 +58,7 @@ Partial Friend Class frm_TISS_XML
             tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SQL_Guias, , DAO.RecordsetOptionEnum.dbAppendOnly)
 
         End If
+        If Not tbm_GuiaConsulta.EOF Then tbm_GuiaConsulta.MoveLast()
         Tot_Registros = tbm_GuiaConsulta.RecordCount
         ' A file holds at most 100 guides, and this count sizes the first dimension of XML_Guia.
         Tot_Registros = IIf(Tot_Registros > 100, 100, Tot_Registros)
@@ -184,7 +185,7 @@ Partial Friend Class frm_TISS_XML
                     XML_Guia(XML_LinhaIni, 20) = "             <ans:nomeContratado>" & Trim(vag_NOMMED(FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex))) & "</ans:nomeContratado>"
                 End If
                 XML_Guia(XML_LinhaIni, 21) = "             <ans:enderecoContratado>"
-                XML_Guia(XML_LinhaIni, 22) = "               <ans:tipoLogradouro>" & Format(Trim(vag_ENDTIP), "000") & "</ans:tipoLogradouro>"
+                XML_Guia(XML_LinhaIni, 22) = "               <ans:tipoLogradouro>" & Format(Val(vag_ENDTIP), "000") & "</ans:tipoLogradouro>"
                 XML_Guia(XML_LinhaIni, 23) = "               <ans:logradouro>" & Trim(vag_ENDLIC) & "</ans:logradouro>"
                 XML_Guia(XML_LinhaIni, 24) = "               <ans:numero>" & Trim(vag_ENDNUM) & "</ans:numero>"
                 If Trim(vag_ENDCOM) <> "" Then
@@ -192,7 +193,7 @@ Partial Friend Class frm_TISS_XML
                 Else
                     XML_Guia(XML_LinhaIni, 25) = ""
                 End If
-                XML_Guia(XML_LinhaIni, 26) = "               <ans:codigoIBGEMunicipio>" & Format(Trim(vag_ENDIBG), "0000000") & "</ans:codigoIBGEMunicipio>"
+                XML_Guia(XML_LinhaIni, 26) = "               <ans:codigoIBGEMunicipio>" & Format(Val(vag_ENDIBG), "0000000") & "</ans:codigoIBGEMunicipio>"
                 XML_Guia(XML_LinhaIni, 27) = "               <ans:municipio>" & Trim(vag_CIDLIC) & "</ans:municipio>"
                 XML_Guia(XML_LinhaIni, 28) = "               <ans:codigoUF>" & Trim(vag_ESTLIC) & "</ans:codigoUF>"
                 XML_Guia(XML_LinhaIni, 29) = "               <ans:cep>" & FuncoesControle.mdg_SoNumero(vag_CEPLIC) & "</ans:cep>"
@@ -216,7 +217,7 @@ Partial Friend Class frm_TISS_XML
                 ' is read right after its own lookup.
                 Req = FuncoesBancoDeDados.mdg_LocalizaBDNumero("Especialidades", vag_ESPMED(tbm_GuiaConsulta.Fields("Medico").Value))
                 ' A numeric CBOESP is padded to five digits, so 2251 becomes 02251.
-                XML_Guia(XML_LinhaIni, 40) = "             <ans:cbos>" & Format(Req.Fields("CBOESP").Value, "00000") & "</ans:cbos>"
+                XML_Guia(XML_LinhaIni, 40) = "             <ans:cbos>" & Format(Val(Req.Fields("CBOESP").Value), "00000") & "</ans:cbos>"
                 XML_Guia(XML_LinhaIni, 41) = "           </ans:profissionalExecutante>"
                 XML_Guia(XML_LinhaIni, 42) = "           <ans:hipoteseDiagnostica>"
                 ' A CID value of 0 means no diagnosis, and its five columns are left empty.
@@ -332,10 +333,10 @@ Partial Friend Class frm_TISS_XML
                 ' after the loop.
                 If XML_LinhaIni = 100 And tbm_GuiaConsulta.EOF = False Then
 
-                    If Not SalvaLote(Lote, Today, txt_DataInicio, txt_DataFim, tbc_Convenios.Fields("NUMCON"), FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 1, XML_LinhaIni, c_TotValor, Ind_Reprocessar) Then
+                    If Not SalvaLote(Lote, Today, txt_DataInicio.Value, txt_DataFim.Value, tbc_Convenios.Fields("NUMCON").Value, FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 1, XML_LinhaIni, c_TotValor, Ind_Reprocessar) Then
                         GoTo CriaXML_Erro
                     End If
-                    z_Arquivo = XML_Nome(Lote, Today, tbc_Convenios.Fields("SIGCON"), 1, XML_LinhaIni, txt_DataInicio, txt_DataFim)
+                    z_Arquivo = XML_Nome(Lote, Today, tbc_Convenios.Fields("SIGCON").Value, 1, XML_LinhaIni, txt_DataInicio, txt_DataFim)
                     Arquivos_XML(Tot_Arquivos) = z_Arquivo
                     If Not Salva_XML(z_Arquivo) Then
                         GoTo CriaXML_Erro
@@ -367,7 +368,7 @@ Partial Friend Class frm_TISS_XML
         ' partial file or a full one.
         If XML_LinhaIni > 0 Then
 
-            If Not SalvaLote(Lote, Today, txt_DataInicio, txt_DataFim, tbc_Convenios.Fields("NUMCON").Value, FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 1, XML_LinhaIni, c_TotValor, Ind_Reprocessar) Then
+            If Not SalvaLote(Lote, Today, txt_DataInicio.Value, txt_DataFim.Value, tbc_Convenios.Fields("NUMCON").Value, FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 1, XML_LinhaIni, c_TotValor, Ind_Reprocessar) Then
                 GoTo CriaXML_Erro
             End If
             z_Arquivo = XML_Nome(Lote, Today, tbc_Convenios.Fields("SIGCON").Value, 1, XML_LinhaIni, txt_DataInicio, txt_DataFim)

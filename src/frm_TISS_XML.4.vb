@@ -275,7 +275,7 @@ Partial Friend Class frm_TISS_XML
                 End If
 
                 XML_Guia(ContaRegistro, 39) = "             <ans:enderecoContratado>"
-                XML_Guia(ContaRegistro, 40) = "               <ans:tipoLogradouro>" & Format(Trim(vag_ENDTIP), "000") & "</ans:tipoLogradouro>"
+                XML_Guia(ContaRegistro, 40) = "               <ans:tipoLogradouro>" & Format(Val(vag_ENDTIP), "000") & "</ans:tipoLogradouro>"
                 XML_Guia(ContaRegistro, 41) = "               <ans:logradouro>" & Trim(vag_ENDLIC) & "</ans:logradouro>"
                 XML_Guia(ContaRegistro, 42) = "               <ans:numero>" & Trim(vag_ENDNUM) & "</ans:numero>"
 
@@ -285,7 +285,7 @@ Partial Friend Class frm_TISS_XML
                     XML_Guia(ContaRegistro, 43) = ""
                 End If
 
-                XML_Guia(ContaRegistro, 44) = "               <ans:codigoIBGEMunicipio>" & Format(Trim(vag_ENDIBG), "0000000") & "</ans:codigoIBGEMunicipio>"
+                XML_Guia(ContaRegistro, 44) = "               <ans:codigoIBGEMunicipio>" & Format(Val(vag_ENDIBG), "0000000") & "</ans:codigoIBGEMunicipio>"
                 XML_Guia(ContaRegistro, 45) = "               <ans:municipio>" & Trim(vag_CIDLIC) & "</ans:municipio>"
                 XML_Guia(ContaRegistro, 46) = "               <ans:codigoUF>" & Trim(vag_ESTLIC) & "</ans:codigoUF>"
                 XML_Guia(ContaRegistro, 47) = "               <ans:cep>" & mdg_SoNumero(vag_CEPLIC) & "</ans:cep>"
@@ -308,7 +308,7 @@ Partial Friend Class frm_TISS_XML
                 ' Tabela_Procedimento is borrowed here for the specialty record to read its CBO
                 ' code. It is replaced again in the procedure loop.
                 Tabela_Procedimento = mdg_LocalizaBDNumero("Especialidades", vag_ESPMED(tbm_GuiaHonorarios.Fields("Medico").Value))
-                XML_Guia(ContaRegistro, 57) = "               <ans:codigoCBOS>" & Format(Tabela_Procedimento.Fields("CBOESP").Value, "00000") & "</ans:codigoCBOS>"
+                XML_Guia(ContaRegistro, 57) = "               <ans:codigoCBOS>" & Format(Val(Tabela_Procedimento.Fields("CBOESP").Value), "00000") & "</ans:codigoCBOS>"
                 XML_Guia(ContaRegistro, 58) = "             </ans:identificacaoProfissional>"
                 XML_Guia(ContaRegistro, 59) = "             <ans:posicaoProfissional>00</ans:posicaoProfissional>"
 
@@ -358,8 +358,8 @@ Partial Friend Class frm_TISS_XML
                         ' overwritten when a lookup returns a row, so they carry over between
                         ' procedures and guides.
                         If Tabela_Procedimento.RecordCount > 0 Then
-                            XML_Guia(ContaRegistro, 68 + (16 * (I - 1))) = "                 <ans:codigo>" & Format(mdg_SoNumero(mdg_CorrigeCodigoCIDAMB(CodigoAMB)), "##00000000") & "</ans:codigo>"
-                            XML_Guia(ContaRegistro, 69 + (16 * (I - 1))) = "                 <ans:tipoTabela>" & Format(CodigoTabela, "00") & "</ans:tipoTabela>"
+                            XML_Guia(ContaRegistro, 68 + (16 * (I - 1))) = "                 <ans:codigo>" & Format(Val(mdg_SoNumero(mdg_CorrigeCodigoCIDAMB(CodigoAMB))), "##00000000") & "</ans:codigo>"
+                            XML_Guia(ContaRegistro, 69 + (16 * (I - 1))) = "                 <ans:tipoTabela>" & Format(Val(CodigoTabela), "00") & "</ans:tipoTabela>"
                             XML_Guia(ContaRegistro, 70 + (16 * (I - 1))) = "                 <ans:descricao>" & Trim(Nome_Tabela) & "</ans:descricao>"
 
                         End If
@@ -542,7 +542,7 @@ Partial Friend Class frm_TISS_XML
                 ' 100. The split never runs after the last record, so the final file is always
                 ' written below.
                 If ContaRegistro >= (100 - N) And tbm_GuiaHonorarios.EOF = False Then
-                    If SalvaLote(Lote, Today, txt_DataInicio, txt_DataFim, tbc_Convenios.Fields("NUMCON"), GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 2, ContaRegistro, ContaQuantosDetalhes, reprocessar) = False Then
+                    If SalvaLote(Lote, Today, txt_DataInicio.Value, txt_DataFim.Value, tbc_Convenios.Fields("NUMCON").Value, GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 2, ContaRegistro, ContaQuantosDetalhes, reprocessar) = False Then
                         CriaXML_Honorarios = False
                         GoTo Sai_Erro
                     End If
@@ -584,7 +584,7 @@ Partial Friend Class frm_TISS_XML
 
         ' This is always true here, because the last guide leaves at least one row in the file.
         If ContaRegistro > 0 Then ' Salvar Lote
-            If SalvaLote(Lote, Today, txt_DataInicio, txt_DataFim, tbc_Convenios.Fields("NUMCON").Value, GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 2, ContaRegistro, ContaQuantosDetalhes, reprocessar) = False Then
+            If SalvaLote(Lote, Today, txt_DataInicio.Value, txt_DataFim.Value, tbc_Convenios.Fields("NUMCON").Value, GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex), 2, ContaRegistro, ContaQuantosDetalhes, reprocessar) = False Then
                 CriaXML_Honorarios = False
                 GoTo Sai_Erro
             End If

@@ -154,7 +154,7 @@ ErrorHandler:
         path = vag_PATHDB + barra + "XML\"
         ' The batch number is padded to 12 digits before the wildcard, e.g. "57" becomes
         ' "000000000057*.xml".
-        ArqXML = path + Format(txt_Lote.Text, "000000000000") + "*.xml"
+        ArqXML = path + Format(Val(txt_Lote.Text), "000000000000") + "*.xml"
         If Dir(ArqXML) <> "" Then
             ' Dir returns the first matching file, so only that one is opened when several files
             ' share the prefix.
