@@ -209,7 +209,7 @@ Partial Friend Class frm_TISS_XML
                 ' contractor combo, so it can differ from the contractor.
                 XML_Guia(XML_LinhaIni, 34) = "             <ans:nomeProfissional>" & Trim(vag_NOMMED(tbm_GuiaConsulta.Fields("Medico").Value)) & "</ans:nomeProfissional>"
                 XML_Guia(XML_LinhaIni, 35) = "             <ans:conselhoProfissional>"
-                XML_Guia(XML_LinhaIni, 36) = "               <ans:siglaConselho>" & Trim(vag_CONREG(tbm_GuiaConsulta.Fields("Medico").Value)) & "</ans:siglaConselho>"
+                XML_Guia(XML_LinhaIni, 36) = "               <ans:siglaConselho>" & Trim(vag_CONREG(vag_CRGMED(tbm_GuiaConsulta.Fields("Medico").Value))) & "</ans:siglaConselho>"
                 XML_Guia(XML_LinhaIni, 37) = "               <ans:numeroConselho>" & FuncoesControle.mdg_SoNumero(vag_CRMMED(tbm_GuiaConsulta.Fields("Medico").Value)) & "</ans:numeroConselho>"
                 XML_Guia(XML_LinhaIni, 38) = "               <ans:ufConselho>" & vag_CUFMED(tbm_GuiaConsulta.Fields("Medico").Value) & "</ans:ufConselho>"
                 XML_Guia(XML_LinhaIni, 39) = "             </ans:conselhoProfissional>"

@@ -300,7 +300,7 @@ Partial Friend Class frm_TISS_XML
                 XML_Guia(ContaRegistro, 50) = "             <ans:identificacaoProfissional>"
                 XML_Guia(ContaRegistro, 51) = "               <ans:nomeExecutante>" & Trim(vag_NOMMED(tbm_GuiaHonorarios.Fields("Medico").Value)) & "</ans:nomeExecutante>"
                 XML_Guia(ContaRegistro, 52) = "               <ans:conselhoProfissional>"
-                XML_Guia(ContaRegistro, 53) = "                 <ans:siglaConselho>" & Trim(vag_CONREG(tbm_GuiaHonorarios.Fields("Medico").Value)) & "</ans:siglaConselho>"
+                XML_Guia(ContaRegistro, 53) = "                 <ans:siglaConselho>" & Trim(vag_CONREG(vag_CRGMED(tbm_GuiaHonorarios.Fields("Medico").Value))) & "</ans:siglaConselho>"
                 XML_Guia(ContaRegistro, 54) = "                 <ans:numeroConselho>" & mdg_SoNumero(vag_CRMMED(tbm_GuiaHonorarios.Fields("Medico").Value)) & "</ans:numeroConselho>"
                 XML_Guia(ContaRegistro, 55) = "                 <ans:ufConselho>" & vag_CUFMED(tbm_GuiaHonorarios.Fields("Medico").Value) & "</ans:ufConselho>"
                 XML_Guia(ContaRegistro, 56) = "               </ans:conselhoProfissional>"

@@ -172,6 +172,9 @@ Public Class TissTests
         For Each Velho In Directory.GetFiles(Pasta)
             File.Delete(Velho)
         Next
+        ' The doctor's council, as the Médicos form leaves it.
+        dbg_Registro.Execute("update Medicos set CRGMED = 5, CUFMED = '33', CRMMED = '52-1234' where NUMMED = 1")
+        Assert.True(mdg_LerTabelaMedicos())
         ' Two histories, each with its guides and a participant in the fees.
         Dim P As frm_Prontuarios1 = Nothing
         For Each Dia In {#12/10/2026#, #12/11/2026#}
@@ -181,7 +184,8 @@ Public Class TissTests
                         T.cbo_EscalaTempo.SelectedIndex = 2     ' Dias
                         T.cbo_TIPPAR0.SelectedIndex = 1          ' 1º Auxiliar, 30%
                         T.txt_NOMPAR0.Text = "JOSE AUXILIAR"
-                        T.txt_CUFPAR0.Text = "RJ"
+                        T.cbo_CRGPAR0.SelectedIndex = 1          ' CRM
+                        T.txt_CUFPAR0.Text = "33"
                         T.txt_CRMPAR0.Text = "52123"
                         T.cmd_Salvar.PerformClick()
                     End Sub)
@@ -210,7 +214,10 @@ Public Class TissTests
         Assert.Equal("10/12/2026|11/12/2026", Valores(Consultas, "dataAtendimento"))
         Assert.Equal("MARIA DA SILVA|MARIA DA SILVA", Valores(Consultas, "nomeBeneficiario"))
         Assert.Equal("3|D|101010012", Valores(Consultas, "valor").Split("|"c)(0) & "|" & Valores(Consultas, "unidadeTempo").Split("|"c)(0) & "|" & Valores(Consultas, "codigoProcedimento").Split("|"c)(0))
+        Assert.Equal("CRO|521234|33", Valores(Consultas, "siglaConselho").Split("|"c)(0) & "|" & Valores(Consultas, "numeroConselho").Split("|"c)(0) & "|" & Valores(Consultas, "ufConselho").Split("|"c)(0))
         Assert.Equal("110|111|210|211", Valores(Honorarios, "numeroGuiaPrestador"))
+        Assert.Equal("CRO|CRM|CRO|CRM", Valores(Honorarios, "siglaConselho"))
+        Assert.Equal("33|33|33|33", Valores(Honorarios, "ufConselho"))
         Assert.Equal("A1B2C3|MEDICO RESPONSAVEL|JOSE AUXILIAR", Valores(Honorarios, "numeroGuiaPrincipal").Split("|"c)(0) & "|" & Valores(Honorarios, "nomeExecutante").Split("|"c)(0) & "|" & Valores(Honorarios, "nomeExecutante").Split("|"c)(1))
         Assert.Equal("40304361|20101015", Valores(Honorarios, "codigo").Substring(0, 17))
         ' The executant's procedures at full value, the participant's at his 30%.
