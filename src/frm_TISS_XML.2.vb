@@ -80,7 +80,6 @@ Partial Friend Class frm_TISS_XML
 
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelConvenios)
 
-        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         Dim vls_QtdConv As Short = tbc_Convenios.RecordCount
 
         Dim II As Short

@@ -20,14 +20,7 @@ Public Class TissTests
     ''' databases are then made and opened afresh.
     ''' </summary>
     Private Sub Abrir()
-        If Forms.frmMDI_Sistema.Visible Then
-            dbg_Sistema.Close()
-            dbg_Registro.Close()
-            Iniciar()
-            Responder()
-        Else
-            AbrirPrograma()
-        End If
+        AbrirPrograma()
         Tabelas()
     End Sub
 
@@ -115,7 +108,7 @@ Public Class TissTests
                     T.cbo_NATDES0.SelectedIndex = 3          ' Material
                     T.txt_DESDES0.Text = "GAZE"
                     T.txt_QTDDES0.Text = "2"
-                    T.txt_VLUDES0.Text = "15.5"
+                    T.txt_VLUDES0.Text = "15,5"
                     T.cbo_NATDES1.SelectedIndex = 2          ' Medicamento
                     T.txt_DESDES1.Text = "DIPIRONA"
                     T.txt_QTDDES1.Text = "3"
@@ -124,13 +117,13 @@ Public Class TissTests
                     Totais = T.txt_VLTDES0.Text & "|" & T.txt_VLTDES1.Text & "|" & T.txt_ValTotal.Text & "|" & T.txt_ValParticipantes.Text & "|" & T.txt_VALPAR0.Text
                     T.cmd_Salvar.PerformClick()
                 End Sub)
-        Assert.Equal("31.00|15.00|140.00|140.00|42.00", Totais)
+        Assert.Equal("31,00|15,00|140,00|140,00|42,00", Totais)
         Dim NumHis = CInt(Linhas("select NUMHIS from Historicos")(0))
         Assert.Equal({NumHis * 100 & "|1|2|A|3|D|150"},
                      Linhas("select NumeroGuia, Paciente, Convenio, TipoDoenca, TempoDoenca, EscalaTempo, Valor from GuiaConsultaTISS"))
         Assert.Equal({NumHis * 100 + 10 & "|A1B2C3|HOSPITAL CENTRAL|0|0|2|1|80|3|1|60|1|JOSE AUXILIAR|30"},
                      Linhas("select NumeroGuia, Senha, ContratanteLocalNome, TipoProcedimento1, ValorProcedimento1, TipoProcedimento2, CodigoProcedimento2, ValorProcedimento2, TipoProcedimento3, CodigoProcedimento3, ValorProcedimento3, TipoParticipacao1, NomeParticipacao1, PercentualParticipacao1 from GuiaHonorariosTISS"))
-        Assert.Equal({NumHis * 100 + 20 & "|3|GAZE|2|100|15.5|2|DIPIRONA|3|50|10|0"},
+        Assert.Equal({NumHis * 100 + 20 & "|3|GAZE|2|100|15,5|2|DIPIRONA|3|50|10|0"},
                      Linhas("select NumeroGuia, TipoDespesa1, DescricaoDespesa1, Quantidade1, Percentual1, Valor1, TipoDespesa2, DescricaoDespesa2, Quantidade2, Percentual2, Valor2, TipoDespesa3 from GuiaDespesasTISS"))
         ' Modified: the saved guides come back; the first line takes 4 units, the second is dropped.
         Dim Lidos As String = ""
@@ -141,9 +134,9 @@ Public Class TissTests
                     Totais = T.txt_VLTDES0.Text & "|" & T.txt_VLTDES1.Text
                     T.cmd_Salvar.PerformClick()
                 End Sub)
-        Assert.Equal("3|A1B2C3|JOSE AUXILIAR|GAZE|DIPIRONA|15.00|True", Lidos)
-        Assert.Equal("62.00|", Totais)
-        Assert.Equal({"GAZE|4|15.5|0|"}, Linhas("select DescricaoDespesa1, Quantidade1, Valor1, TipoDespesa2, DescricaoDespesa2 from GuiaDespesasTISS"))
+        Assert.Equal("3|A1B2C3|JOSE AUXILIAR|GAZE|DIPIRONA|15,00|True", Lidos)
+        Assert.Equal("62,00|", Totais)
+        Assert.Equal({"GAZE|4|15,5|0|"}, Linhas("select DescricaoDespesa1, Quantidade1, Valor1, TipoDespesa2, DescricaoDespesa2 from GuiaDespesasTISS"))
         ' Each guide is edited in place, none added again.
         Assert.Equal({NumHis * 100 & "|" & NumHis * 100 + 10}, Linhas("select c.NumeroGuia, h.NumeroGuia from GuiaConsultaTISS c, GuiaHonorariosTISS h"))
         ' Deleted: the three guides of the history go.
@@ -231,7 +224,7 @@ Public Class TissTests
         X.SSTab.SelectedIndex = 1
         X.txt_Lote.Text = "2"
         X.cmd_LocalizaLote.PerformClick()
-        Assert.Equal("Honorários Individuais|Consultório|4|364.00", X.txt_Tipo.Text & "|" & X.txt_Contratado.Text & "|" & X.txt_qtdGuias.Text & "|" & X.txt_Valor.Text)
+        Assert.Equal("Honorários Individuais|Consultório|4|364,00", X.txt_Tipo.Text & "|" & X.txt_Contratado.Text & "|" & X.txt_qtdGuias.Text & "|" & X.txt_Valor.Text)
         X.cmd_VerXML.PerformClick()
         Assert.True(Forms.frm_XML_Visualiza.Visible)
         Assert.EndsWith(Arquivos(1), vag_ArquivoLoteCompleto)
