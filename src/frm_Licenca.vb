@@ -576,9 +576,10 @@ Erro__Renamed:
     Public Function EditarSalvarCadastro() As Boolean
         On Error GoTo Erro__Renamed
         EditarSalvarCadastro = False
-        ' The name is checked as VerificaNome does for an add or a changed name, and a typed e-mail
-        ' must be valid. A failure keeps the AddNew or Edit pending.
-        If Not VerificaNome(txt_USULIC.Text) Then
+        ' The name is checked as VerificaNome does for an add or a changed name, when the user may
+        ' write it (as in VariaveisSalva), and a typed e-mail must be valid. A failure keeps the
+        ' AddNew or Edit pending.
+        If vag_ACELIC > 8 And vag_USUADM = True AndAlso Not VerificaNome(txt_USULIC.Text) Then
             If txt_USULIC.Enabled Then txt_USULIC.Focus()
             Exit Function
         End If

@@ -438,8 +438,8 @@ TrataErro:
                 SIGANT = txt_SIGMED.Text
                 NOMANT = txt_NOMMED.Text
                 ' The bookmark is taken before AddNew, while the cursor is still on an existing
-                ' record, and is kept as a string.
-                BOOKMA = System.Text.Encoding.Unicode.GetString(tbm_Medicos.Bookmark)
+                ' record (there is none once the last one is deleted), and is kept as a string.
+                If tbm_Medicos.RecordCount <> 0 Then BOOKMA = System.Text.Encoding.Unicode.GetString(tbm_Medicos.Bookmark)
                 tbm_Medicos.AddNew()
                 operacao = "inclusão"
                 VariaveisLimpa()

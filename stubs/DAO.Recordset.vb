@@ -187,6 +187,7 @@ Namespace DAO
 
         Friend Function GetValue(I As Integer) As Object
             If Mode <> 0 Then Return Pending(I)
+            Refresh()      ' as in Jet, the current record shows what another recordset wrote
             Return CurrentRow().Values(I)
         End Function
 
