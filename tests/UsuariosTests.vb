@@ -23,7 +23,7 @@ Public Class UsuariosTests
     ''' its databases are closed before Preparar deletes their files (SQLite mixes up a new file
     ''' with a deleted one still open). The login shows empty again.
     ''' </summary>
-    Private Sub Fechar()
+    Friend Shared Sub Fechar()
         For Each Bd In {dbg_Registro, dbg_Sistema, dbg_Tabelas}
             If Bd IsNot Nothing Then Bd.Close()
         Next
