@@ -221,15 +221,41 @@ Public Class UsuariosTests
     End Sub
 
     <Fact>
-    Public Sub AlterarSenha_AvisoAos160DiasETrocaObrigatoriaAos180()
+    Public Sub AlterarSenha_VencidaLevaATrocaNaEntradaSeguinte()
+        AbrirPrograma()
+        Forms.frmMDI_Sistema.mnu_ArqUsuMan.PerformClick()
+        IncluirUsuario("MARIA", 2, "senha1")
+        LerUsuario("MARIA").Edit()
+        tbg_Usuarios.Fields("DTSSEN").Value = Today.AddDays(-200)
+        tbg_Usuarios.Update()
+        Fechar()
+
+        ' The next start, on the same databases, as MARIA.
+        Usuario = "MARIA" : Senha = "senha1"
+        Quando(Forms.frm_AlteraSenha, Sub()
+                                          With Forms.frm_AlteraSenha
+                                              .txt_SenhaAtual.Text = "senha1"
+                                              .txt_NovaSenha1.Text = "nova12"
+                                              .txt_NovaSenha2.Text = "nova12"
+                                              .cmd_Alterar.PerformClick()
+                                          End With
+                                      End Sub)
+        Responder()
+        Forms.frmMDI_Sistema.Show()
+        Assert.Contains("ATENÇÃO: Seu prazo para trocar sua senha expirou, troque sua senha !", Mensagens)
+        Assert.False(vag_SENTRO)
+        Assert.Equal("nova12", LerUsuario("MARIA").Fields("SENUSU").Value)
+        Assert.Equal(Today, tbg_Usuarios.Fields("DTSSEN").Value)
+    End Sub
+
+    <Fact>
+    Public Sub AlterarSenha_SoAvisoDos160Aos179Dias()
         Iniciar()
         Responder()
         Assert.True(mdg_VerificaTrocaSenha(Today.AddDays(-159)))
         Assert.Empty(Mensagens)
-        Assert.True(mdg_VerificaTrocaSenha(Today.AddDays(-170)))
-        Assert.Contains("ATENÇÃO: Favor trocar sua senha, seu prazo vencerá em 10 dias !", Mensagens)
-        Assert.False(mdg_VerificaTrocaSenha(Today.AddDays(-180)))
-        Assert.Contains("ATENÇÃO: Seu prazo para trocar sua senha expirou, troque sua senha !", Mensagens)
+        Assert.True(mdg_VerificaTrocaSenha(Today.AddDays(-179)))
+        Assert.Contains("ATENÇÃO: Favor trocar sua senha, seu prazo vencerá em 1 dias !", Mensagens)
     End Sub
 
     ''' <summary>Include and delete are the administrator's (who has no login): the test takes
