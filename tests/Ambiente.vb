@@ -12,6 +12,13 @@ Module Ambiente
 
     Public Sub Preparar()
         FileClose()
+        ' SQLite would mix up a new file with a deleted one still open.
+        For Each Aberto In {dbg_Registro, dbg_Sistema, dbg_Tabelas}
+            Try
+                Aberto?.Close()
+            Catch
+            End Try
+        Next
         For Each Nome In {"conreg.mdb", "siscon.mdb", "tabelas.mdb", "Siscon.ini"}
             File.Delete(Path.Combine(Pasta, Nome))
         Next

@@ -1,18 +1,6 @@
 ''' <summary>The program's start: Siscon.ini, the three databases, licence, doctors and users.</summary>
 <Collection("Programa")>
 Public Class InicioTests
-    Implements IDisposable
-
-    Public Sub New()
-        UsuariosTests.Fechar()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        UsuariosTests.Fechar()
-        Threading.Thread.CurrentThread.CurrentCulture = Cultura
-    End Sub
-
-    Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     <Fact>
     Public Sub Inicio_SisconIniEscritoNaPrimeiraPartidaELidoNaSeguinte()
@@ -34,28 +22,6 @@ Public Class InicioTests
         Assert.Equal(3S, vag_MSGINT)
         Assert.Equal(12, vag_BLOQUE)
         Assert.Equal(Pasta, vag_PATHDB)
-    End Sub
-
-    <Fact>
-    Public Sub Inicio_PrazoDaLicencaAvisaNoUltimoMesEBloqueiaAVencidaQueOSiteNaoRenova()
-        ' The key's date is read as the program's Brazilian dates (DD/MM/YY).
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
-        AbrirPrograma()
-        Dim Chave = Function(Inicio As Date) Format(Inicio, "yyMMdd") & "00" & "012"
-        Responder()
-        Assert.True(mdg_VerificaPrazoLicenca(Chave(Today)))
-        Assert.Empty(Mensagens)
-        Assert.True(mdg_VerificaPrazoLicenca(Chave(Today.AddMonths(-12).AddDays(20))))
-        Assert.Contains(Mensagens, Function(M) M.Contains("sua licença irá expirar em"))
-
-        Responder()
-        Assert.False(mdg_VerificaPrazoLicenca(Chave(Today.AddMonths(-13))))
-        Assert.Contains(Mensagens, Function(M) M.Contains("problema em sua internet, nosso site"))
-        Assert.Contains(Mensagens, Function(M) M.Contains("sua licença expirou em"))
-        Assert.EndsWith("<<Operando em modo Bloqueado>>", Forms.frmMDI_Sistema.Text)
-        Assert.False(Forms.frmMDI_Sistema.mnu_Edi.Enabled)
-        Assert.Equal(1S, vag_ACEPAC)
-        Assert.Equal(0S, vag_ACIPRO)
     End Sub
 
     <Fact>

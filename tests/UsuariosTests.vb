@@ -6,29 +6,8 @@
 Public Class UsuariosTests
     Implements IDisposable
 
-    Public Sub New()
-        Fechar()
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar()
         Usuario = "SUPERVISOR" : Senha = "" : vag_USUADM = False
-        Threading.Thread.CurrentThread.CurrentCulture = Cultura
-    End Sub
-
-    Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-
-    ''' <summary>
-    ''' Leaves no program running, so that AbrirPrograma starts it anew: the main window goes, and
-    ''' its databases are closed before Preparar deletes their files (SQLite mixes up a new file
-    ''' with a deleted one still open). The login shows empty again.
-    ''' </summary>
-    Friend Shared Sub Fechar()
-        For Each Bd In {dbg_Registro, dbg_Sistema, dbg_Tabelas}
-            If Bd IsNot Nothing Then Bd.Close()
-        Next
-        Forms.frmMDI_Sistema.Dispose()
-        Forms.frm_Acesso.txt_NOMUSU.Text = ""
     End Sub
 
     ' Runs Acao once the modal dialog Janela shows.
@@ -58,7 +37,7 @@ Public Class UsuariosTests
     ''' <summary>Arquivos/Usuários/Trocar Usuário, answered with Nome and SenhaUsuario.</summary>
     Private Sub TrocarUsuario(Nome As String, SenhaUsuario As String)
         Usuario = Nome : Senha = SenhaUsuario
-        Forms.frm_Acesso.txt_NOMUSU.Text = ""
+        Logar = True
         Responder()
         Forms.frmMDI_Sistema.mnu_ArqUsuUsu.PerformClick()
     End Sub
@@ -241,6 +220,7 @@ Public Class UsuariosTests
                                           End With
                                       End Sub)
         Responder()
+        Logar = True
         Forms.frmMDI_Sistema.Show()
         Assert.Contains("ATENÇÃO: Seu prazo para trocar sua senha expirou, troque sua senha !", Mensagens)
         Assert.False(vag_SENTRO)
@@ -262,8 +242,6 @@ Public Class UsuariosTests
     ''' the program's own administrator rights.</summary>
     <Fact>
     Public Sub Medicos_IncluiModificaLocalizaEExcluiDentroDoLimiteDaLicenca()
-        ' The form's defaults ("100,00") are Brazilian numbers.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
         AbrirPrograma()
         mdg_LerUsuarioAdm()
         vag_USUADM = True
