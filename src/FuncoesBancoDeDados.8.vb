@@ -255,8 +255,8 @@ L0:
         ' exist.
         vlePath = IIf(Right(My.Application.Info.DirectoryPath, 1) = "\", "", "\")
 
-        vleDirDestinoLicenca = My.Application.Info.DirectoryPath & vlePath & "temp\conreg0.mdb"
-        vleDirDestinoSistema = My.Application.Info.DirectoryPath & vlePath & "temp\siscon0.mdb"
+        vleDirDestinoLicenca = My.Application.Info.DirectoryPath & vlePath & "TEMP\conreg0.mdb"
+        vleDirDestinoSistema = My.Application.Info.DirectoryPath & vlePath & "TEMP\siscon0.mdb"
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 

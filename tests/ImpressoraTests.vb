@@ -1,0 +1,42 @@
+''' <summary>The printout's measured layout: lines that fit the page width, pages that fit its height.</summary>
+<Collection("Programa")>
+Public Class ImpressoraTests
+    Implements IDisposable
+
+    Private ReadOnly Impressora As String = Path.Combine(Path.GetTempPath(), "raltaza-impressora-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        FormulariosTests.Recomecar()
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Nothing)
+        If Directory.Exists(Impressora) Then Directory.Delete(Impressora, True)
+    End Sub
+
+    ''' <summary>A report (Laudo) whose text doesn't fit on a page goes on to a new page; EndDoc writes
+    ''' each page as a PNG file. A long paragraph is broken into lines no wider than the page.</summary>
+    <Fact>
+    Public Sub Relatorio_TextoQueNaoCabeContinuaEmNovaPagina()
+        Iniciar()
+        Dim Dia As Date = Today
+        Assert.True(mdg_ImprimirRelatorio("LAUDO MÉDICO", "Paciente em bom estado geral.", Dia, 1, 1))
+        Assert.Single(Directory.GetFiles(Impressora, "*.png"))
+        Dim Paragrafos = String.Join(vbCrLf, Enumerable.Range(1, 60).Select(Function(I) "Parágrafo " & I & " do laudo."))
+        Assert.True(mdg_ImprimirRelatorio("LAUDO MÉDICO", Paragrafos, Dia, 1, 1))
+        Dim Paginas = Directory.GetFiles(Impressora, "*.png").Length - 1
+        Assert.InRange(Paginas, 2, 3)
+        Using Pagina = System.Drawing.Image.FromFile(Directory.GetFiles(Impressora, "*.png").Max())
+            Assert.True(Pagina.Height > Pagina.Width)
+        End Using
+        mdg_ConfiguraFonteGeral()
+        Dim Longo As String = String.Concat(Enumerable.Repeat("O paciente refere dor lombar há três semanas. ", 12))
+        Dim Linhas = mdg_JustificaTextoLinha(Longo, vag_LARPAG)
+        Assert.InRange(UBound(Linhas), 4, 12)
+        For I = 1 To UBound(Linhas)
+            Assert.InRange(printer.TextWidth(Linhas(I)), 0, vag_LARPAG)
+        Next
+    End Sub
+
+End Class
