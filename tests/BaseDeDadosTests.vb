@@ -29,7 +29,7 @@ Public Class BaseDeDadosTests
 
     ''' <summary>A message sent is a new row in the file, which its reader's OK deletes.</summary>
     <Fact>
-    Public Sub Mensagens_EnviadasChegamAoArquivoEALidaEApagada()
+    Public Sub Mensagens_EnviadaChegaAoArquivoELidaEApagada()
         AbrirPrograma()
         dbg_Sistema.Execute("insert into Usuarios (NOMUSU, LOGUSU) values ('ANA', 0)")
         mdg_LerFormulario(Forms.frm_Mensagem, 0, 9)
