@@ -12,6 +12,13 @@ Module Ambiente
 
     Public Sub Preparar()
         FileClose()
+        ' SQLite would mix up a new file with a deleted one still open.
+        For Each Aberto In {dbg_Registro, dbg_Sistema, dbg_Tabelas}
+            Try
+                Aberto?.Close()
+            Catch
+            End Try
+        Next
         For Each Nome In {"conreg.mdb", "siscon.mdb", "tabelas.mdb", "Siscon.ini"}
             File.Delete(Path.Combine(Pasta, Nome))
         Next
@@ -45,18 +52,36 @@ Module Ambiente
         Assert.True(mdg_AbrirBDSistema())
     End Sub
 
-    ''' <summary>User and password the timer types into the login (frm_Acesso) when it shows.</summary>
-    Public Usuario As String = "SUPERVISOR", Senha As String = ""
+    ''' <summary>
+    ''' User and password the timer types once into the login (frm_Acesso) when it shows, while
+    ''' Logar is set (AbrirPrograma sets it).
+    ''' </summary>
+    Public Usuario As String = "SUPERVISOR", Senha As String = "", Logar As Boolean
 
     ''' <summary>
     ''' Starts the program as a user does: the main window's Load runs mdg_Iniciar, the login is
     ''' answered with Usuario/Senha and the message boxes with Botoes (then their first button).
     ''' </summary>
     Public Sub AbrirPrograma(ParamArray Botoes As String())
+        Fechar()
         Preparar()
         Responder(Botoes)
+        Logar = True
         Forms.frmMDI_Sistema.Show()
         System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ''' <summary>Closes the main window (and with it the program's forms), as Sair does.</summary>
+    Public Sub Fechar()
+        If Forms.frmMDI_Sistema.Visible Then
+            Responder()
+            ' What closing the main window does, but its Application.Exit, which would end the
+            ' message loops of the rest of the run.
+            mdg_FecharBD()
+            For Each Janela As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
+                Janela.Dispose()
+            Next
+        End If
     End Sub
 
     ''' <summary>The texts of the message boxes the program showed since the last Responder.</summary>
@@ -67,7 +92,8 @@ Module Ambiente
     ''' <summary>
     ''' Answers the next message boxes the program shows, in order, by the caption of the button
     ''' to click ("OK", "Yes", "No"...); each box's text goes to Mensagens. A box with no answer
-    ''' left gets its first button, so a test never hangs on one.
+    ''' left gets Cancel where it has one (the error box's Retry would repeat), else its first button,
+    ''' so a test never hangs on one.
     ''' </summary>
     Public Sub Responder(ParamArray Botoes As String())
         Mensagens.Clear()
@@ -77,7 +103,8 @@ Module Ambiente
     End Sub
 
     Private Sub Relogio_Tick(sender As Object, e As EventArgs) Handles Relogio.Tick
-        If Forms.frm_Acesso.Visible AndAlso Forms.frm_Acesso.txt_NOMUSU.Text = "" Then
+        If Logar AndAlso Forms.frm_Acesso.Visible Then
+            Logar = False
             Forms.frm_Acesso.txt_NOMUSU.Text = Usuario
             Forms.frm_Acesso.txt_SENUSU.Text = Senha
             Forms.frm_Acesso.cmd_Entrar.PerformClick()
@@ -89,7 +116,7 @@ Module Ambiente
             Mensagens.Add(Janela.Text & ": " & If(Texto IsNot Nothing, Texto.GetValue(Janela), ""))
             Dim Botao As String = If(Respostas.Count > 0, Respostas.Dequeue(), Nothing)
             Dim Botoes = Todos(Janela).OfType(Of Button)()
-            Dim Alvo = If(Botoes.FirstOrDefault(Function(B) B.Text.Replace("&", "") = Botao), Botoes.First())
+            Dim Alvo = If(Botoes.FirstOrDefault(Function(B) B.Text.Replace("&", "") = If(Botao, "Cancel")), Botoes.First())
             Alvo.PerformClick()
         Next
     End Sub

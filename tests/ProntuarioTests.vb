@@ -1,0 +1,215 @@
+''' <summary>Prontuário (histories, conducts, images), receipts and the financial listings.</summary>
+<Collection("Programa")>
+Public Class ProntuarioTests
+
+    ''' <summary>The model and price tables a record uses, as the table forms would leave them.</summary>
+    Private Sub Tabelas()
+        dbg_Sistema.Execute("insert into Convenios (NUMCON, SIGCON, NOMCON, VCOCON, TABCON, STATUS) values (2, 'UNIMED', 'UNIMED', 80, 0, 1)")
+        dbg_Sistema.Execute("insert into TratClinicos (AMBCLI, NOMCLI, QCHCLI) values ('10101012', 'CONSULTA EM CONSULTORIO', 100)")
+        dbg_Sistema.Execute("insert into Diagnosticos (CIDDIA, NOMDIA) values ('J00', 'NASOFARINGITE AGUDA')")
+        dbg_Sistema.Execute("insert into Remedios (NOCREM, NOQREM, APRREM, USOREM, POSREM, FORREM, ORIREM) values ('DIPIRONA', 'DIPIRONA SODICA', '500MG', 'ORAL', '1 COMP 6/6H', '', '')")
+        dbg_Sistema.Execute("insert into Anamneses (TITANA, TEXANA) values ('GERAL', 'Queixa principal: ')")
+    End Sub
+
+    ''' <summary>Adds a patient through Arquivos/Pacientes and leaves that form on it.</summary>
+    Private Sub NovoPaciente(Nome As String)
+        Forms.frmMDI_Sistema.mnu_ArqPac.PerformClick()
+        With Forms.frm_Pacientes
+            .cmd_Incluir.PerformClick()
+            .txt_NOMPAC.Text = Nome
+            .cmd_Salvar.PerformClick()
+        End With
+    End Sub
+
+    Private Function Linhas(Sql As String) As List(Of String)
+        Dim R = dbg_Sistema.OpenRecordset(Sql, DAO.RecordsetTypeEnum.dbOpenSnapshot)
+        Dim L As New List(Of String)
+        Do Until R.EOF
+            L.Add(String.Join("|", Enumerable.Range(0, R.Fields.Count).Select(Function(I) CStr(If(IsDBNull(R.Fields(I).Value), "", R.Fields(I).Value)))))
+            R.MoveNext()
+        Loop
+        Return L
+    End Function
+
+    Private Sub Historico(P As frm_Prontuarios1, Data As Date, Texto As String)
+        P.cmd_Incluir.PerformClick()
+        P.txt_DATHIS.Value = Data
+        P.cbo_CONHIS.SelectedIndex = Enumerable.Range(0, P.cbo_CONHIS.Items.Count).First(Function(I) P.cbo_CONHIS.Items(I).ToString() = "UNIMED")
+        P.cbo_TIPPRO0.SelectedIndex = 3     ' Trat.Clínico
+        P.cbo_NUMPRO0.SelectedIndex = 1
+        P.txt_VALPRO0.Text = "150"
+        P.cbo_NUMDIA0.SelectedIndex = 1
+        P.txt_TEXHIS.Text = Texto
+        P.cmd_Salvar.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Prontuario_HistoricosEmDuasDatasComConvenioEProcedimentos()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        System.Windows.Forms.Application.DoEvents()
+        Dim P = Forms.frm_Prontuarios1
+        Assert.Equal(1, P.SSTab1.SelectedIndex)
+        Historico(P, #12/10/2026#, "Dor de garganta")
+        Historico(P, #12/01/2026#, "Febre")
+        Assert.Equal({"2026-12-01 00:00:00|2|3|1|150|Febre|1", "2026-12-10 00:00:00|2|3|1|150|Dor de garganta|1"},
+                     Linhas("select strftime('%Y-%m-%d %H:%M:%S', DATHIS), NUMCON, TI1PRO, NU1PRO, VL1PRO, TXTHIS, NU1DIA from Historicos order by DATHIS"))
+        Assert.Equal("Históricos (2)", P.SSTab1.TabPages(1).Text)
+        ' Moving through the histories follows their dates.
+        P.cmd_Primeiro.PerformClick()
+        Assert.Equal("Febre", P.txt_TEXHIS.Text)
+        P.cmd_Proximo.PerformClick()
+        Assert.Equal("Dor de garganta", P.txt_TEXHIS.Text)
+        P.Close()
+    End Sub
+
+    Private Function Recibo(Valor As String) As String()
+        Dim R = Forms.frm_Recibos
+        Dim Antes = Directory.GetFiles(Impressora)
+        R.cmd_Incluir.PerformClick()
+        R.txt_DATREC.Value = #12/05/2026#
+        R.txt_NOMPAC.Text = "MARIA DA SILVA"
+        R.cbo_TIPPRO0.SelectedIndex = 1     ' Consulta
+        R.txt_VALPRO0.Text = Valor
+        R.Cbo_Vias.SelectedIndex = 1        ' 1 via
+        R.cmd_Salvar.PerformClick()
+        Return Directory.GetFiles(Impressora).Except(Antes).ToArray()
+    End Function
+
+    Private ReadOnly Impressora As String = Path.Combine(Path.GetTempPath(), "raltaza-prn-" & Process.GetCurrentProcess().Id)
+
+    <Fact>
+    Public Sub Recibos_EmiteModificaAnulaEImprime()
+        Directory.CreateDirectory(Impressora)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        AbrirPrograma()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frmMDI_Sistema.mnu_ImpRboImp.PerformClick()
+        Dim R = Forms.frm_Recibos
+        ' Saved with no procedure: the form's own check answers.
+        R.cmd_Incluir.PerformClick()
+        Responder("OK")
+        R.cmd_Salvar.PerformClick()
+        Assert.Contains("ATENÇÃO: Valor inválido, selecione algum procedimento !", Mensagens)
+        R.cmd_Cancelar.PerformClick()
+        Responder("Yes")
+        Assert.Single(Recibo("150"))
+        Assert.Single(Recibo("80"))
+        ' The first receipt gets a second procedure.
+        R.cmd_Primeiro.PerformClick()
+        R.cmd_Modificar.PerformClick()
+        R.cbo_TIPPRO1.SelectedIndex = 1
+        R.txt_VALPRO1.Text = "50"
+        R.Cbo_Vias.SelectedIndex = 0        ' Nenhuma: saved, not printed
+        R.cmd_Salvar.PerformClick()
+        Responder("Yes")
+        R.cmd_Ultimo.PerformClick()
+        R.cmd_Excluir.PerformClick()
+        Assert.Equal({"1|2026-12-05|1|150|50|False", "2|2026-12-05|1|80|0|True"},
+                     Linhas("select NUMREC, date(DATREC), NUMPAC, VL1PRO, VL2PRO, ANULAD from Recibos order by NUMREC"))
+        R.Close()
+        Directory.Delete(Impressora, True)
+    End Sub
+
+    <Fact>
+    Public Sub Listagens_RecibosEMovimentoDoPeriodoComTotais()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        For Each V In {"1, '2026-12-02', 100, 0, 0", "2, '2026-12-03', 40, 20, 0", "3, '2026-12-04', 500, 0, 1", "4, '2026-11-30', 70, 0, 0"}
+            dbg_Sistema.Execute("insert into Recibos (NUMREC, DATREC, VL1PRO, VL2PRO, ANULAD, MEDICO, NUMPAC, AUTREC) values (" & V & ", 1, 1, 0)")
+        Next
+        For Each V In {"'2026-12-02', 0, 1, 100, 0, 0", "'2026-12-03', 2, 3, 150, 1, 50", "'2026-11-30', 2, 1, 70, 0, 0"}
+            dbg_Sistema.Execute("insert into Historicos (DATHIS, NUMCON, TI1PRO, VL1PRO, TI2PRO, VL2PRO, MEDICO, NUMPAC, NUMREC) values (" & V & ", 1, 1, 0)")
+        Next
+        Forms.frmMDI_Sistema.mnu_ImpRboLis.PerformClick()
+        With Forms.frm_ImpListagemRecibos
+            .txt_DataInicio.Value = #12/01/2026#
+            .txt_DataFim.Value = #12/31/2026#
+            .cmd_Visualizar.PerformClick()
+        End With
+        ' The cancelled receipt is listed but left out of the total.
+        With Forms.frm_VisListagemRecibos
+            Assert.Equal(3, .grd_Mostra.RowCount)
+            Assert.Equal("Anulado", .grd_Mostra.Item(6, 2).Value)
+            Assert.Equal("160,00", .lbl_TotRec.Text)
+            .Close()
+        End With
+        Forms.frm_ImpListagemRecibos.Close()
+        Forms.frmMDI_Sistema.mnu_ImpMov.PerformClick()
+        With Forms.frm_ImpListagemMovimento
+            .txt_DataInicio.Value = #12/01/2026#
+            .txt_DataFim.Value = #12/31/2026#
+            .cmd_Visualizar.PerformClick()
+        End With
+        ' Particular (plans 0 and 1), convênio and the period's total, with the doctor's share.
+        With Forms.frm_VisListagemMovimentos
+            Assert.Equal({"100,00 ", "200,00 ", "300,00 "}, {0, 1, 2}.Select(Function(L) CStr(.grd_Valores.Item(1, L).Value)))
+            Assert.Equal(3, .grd_Mostra.RowCount)
+            .Close()
+        End With
+        Forms.frm_ImpListagemMovimento.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Prontuario_CondutaDaReceitaAnamneseAlteracaoExclusaoEAcessos()
+        Directory.CreateDirectory(Impressora)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Dim P = Forms.frm_Prontuarios1
+        Historico(P, #12/01/2026#, "Febre")
+        ' Modified with the anamnesis model's text, then deleted.
+        P.cmd_Modificar.PerformClick()
+        P.txt_TEXHIS.Text = ""
+        P.LocalizaAnamnese(1)
+        P.cmd_Salvar.PerformClick()
+        Assert.Equal({"Queixa principal: " & vbCrLf}, Linhas("select TXTHIS from Historicos"))
+        Responder("Yes")
+        P.cmd_Excluir.PerformClick()
+        Assert.Empty(Linhas("select * from Historicos"))
+        Assert.Equal("Históricos (0)", P.SSTab1.TabPages(1).Text)
+        ' A prescription from the remedies table, printed and kept as a conduct.
+        P.cmd_Receita.PerformClick()
+        Forms.frm_ImpReceita.LocalizaRemedio(1)
+        Responder("Yes")
+        Forms.frm_ImpReceita.cmd_Imprimir.PerformClick()
+        Assert.Contains(Mensagens, Function(M) M.Contains("Salva receita no cadastro de condutas"))
+        Assert.StartsWith("Receita|Uso: ORAL" & vbCrLf & "DIPIRONA - DIPIRONA SODICA" & vbCrLf & "Apresentação: 500MG" & vbCrLf & "1 COMP 6/6H",
+                          Linhas("select TIPCON, TEXCON from Condutas").Single())
+        ' Conducts are only listed here: no inclusion nor change on their tab (mdg_HabilitaObjetosProntuario).
+        P.Activate()
+        P.SSTab1.SelectedIndex = 2
+        Assert.Equal("Condutas (1)", P.SSTab1.TabPages(2).Text)
+        Assert.False(P.cmd_Incluir.Enabled)
+        Assert.False(Forms.frmMDI_Sistema.mnu_EdiMod.Enabled)
+        Assert.True(P.cmd_Excluir.Enabled)
+        P.SSTab1.SelectedIndex = 1
+        Assert.True(P.cmd_Incluir.Enabled)
+        ' Without the right to add histories, the record says so.
+        vag_ACEPRH = 1
+        Responder()
+        P.cmd_Incluir.PerformClick()
+        Assert.Equal({"ATENÇÃO: Operação não autorizada !"}, Mensagens)
+        P.Close()
+        Directory.Delete(Impressora, True)
+    End Sub
+
+    ''' <summary>The value in words a receipt prints (mdg_ValorExtenso).</summary>
+    <Fact>
+    Public Sub Recibos_ValorPorExtenso()
+        Assert.Equal("Cento e Cinquenta Reais", mdg_ValorExtenso(150D))
+        Assert.Equal("Um Real", mdg_ValorExtenso(1D))
+        Assert.Equal("Cem Reais", mdg_ValorExtenso(100D))
+        Assert.Equal("Mil e Cinquenta Reais", mdg_ValorExtenso(1050D))
+        Assert.Equal("Dois Mil, Trezentos e Quarenta e Cinco Reais e Vinte e Cinco centavos", mdg_ValorExtenso(2345.25D))
+        Assert.Equal("Um Real e Dez centavos", mdg_ValorExtenso(1.1D))
+        Assert.Equal("Cinquenta centavos", mdg_ValorExtenso(0.5D))
+        Assert.Equal("Zero Reais", mdg_ValorExtenso(0D))
+    End Sub
+
+End Class
