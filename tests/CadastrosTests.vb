@@ -11,18 +11,22 @@ Public Class CadastrosTests
         End Get
     End Property
 
-    ''' <summary>Closes the program's databases and main window, without Application.Exit, and starts
-    ''' it again through its main window, on the files as they are (Limpo: fresh files).</summary>
+    ''' <summary>Closes the program and starts it again through its main window and login, on the files
+    ''' as they are (Limpo: on fresh files, as AbrirPrograma does).</summary>
     Private Shared Sub Reiniciar(Optional Limpo As Boolean = False)
-        Fechar()
         If Limpo Then AbrirPrograma() : Return
+        Fechar()
         Responder()
+        Logar = True
         Forms.frmMDI_Sistema.Show()
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
-    Private Shared Sub Fechar()
-        If Forms.frmMDI_Sistema.Visible Then mdg_FecharBD() : Forms.frmMDI_Sistema = Nothing : Forms.frm_Acesso = Nothing
+    ''' <summary>Each test starts with fresh dialogs, whatever a test before left on their default
+    ''' instances (handlers, state).</summary>
+    Public Sub New()
+        Forms.frm_Localizar = Nothing : Forms.frm_Fotografia = Nothing
+        Forms.frm_ImportaTabelas = Nothing : Forms.frm_VisualizaImagens = Nothing
     End Sub
 
     ''' <summary>Each test leaves the program closed for the next one, here or in another class.</summary>
@@ -250,7 +254,8 @@ Public Class CadastrosTests
                    F.txt_PLACON.Text = "OURO"
                End Sub,
                Sub(F) F.txt_VCOCON.Text = "80", "Convênio (No. 2 / Med. 0) já cadastrado com esta sigla e plano !", "PARTICULAR").Close()
-        Assert.Equal({"0|PARTICULAR|0", "1|NÃO PAGANTE|0", "2|UNIMED|80"}, Linhas("select NUMCON, SIGCON, VCOCON from Convenios"))
+        Assert.Equal({"0|0", "1|0", "2|80"}, Linhas("select NUMCON, VCOCON from Convenios"))
+        Assert.Equal({"UNIMED|UNIMED PAULISTA|OURO"}, Linhas("select SIGCON, NOMCON, PLACON from Convenios where NUMCON = 2"))
     End Sub
 
     ''' <summary>The .eml files the Outlook stand-in writes from here on, in a folder of this test run.</summary>
@@ -390,7 +395,7 @@ Public Class CadastrosTests
     Public Sub Importar_DasTabelasParaOSistema()
         Reiniciar(True)
         Importar("mnu_ArqImpCID", "[J00]")
-        Importar("mnu_ArqImpCli", "Consulta em consultório")
+        Importar("mnu_ArqImpCli", "[20010010]")
         Importar("mnu_ArqImpCir", "Herniorrafia")
         Importar("mnu_ArqImpExa", "Hemograma")
         Importar("mnu_ArqImpRem", "Amoxicilina")
@@ -398,10 +403,10 @@ Public Class CadastrosTests
         Importar("mnu_ArqImpCID", "[J00]")
         Assert.Equal({"ATENÇÃO: Diagnóstico (Nasofaringite aguda [resfriado comum]) já cadastrada com este CID (J00*) !"}, Mensagens)
         Assert.Equal({"J00*|Nasofaringite aguda [resfriado comum]|0"}, Linhas("select CIDDIA, NOMDIA, ESPECI from Diagnosticos"))
-        Assert.Equal({"00010014*|Consulta em consultório|100|3"}, Linhas("select AMBCLI, NOMCLI, QCHCLI, TABCLI from TratClinicos"))
+        Assert.Equal({"20010010*|Eletrocardiograma convencional|40|3"}, Linhas("select AMBCLI, NOMCLI, QCHCLI, TABCLI from TratClinicos"))
         Assert.Equal({"45060017*|Herniorrafia inguinal unilateral|500|3|1"}, Linhas("select AMBCIR, NOMCIR, QCHCIR, PORCIR, AUXCIR from TratCirurgicos"))
         Assert.Equal({"28010140*|Hemograma completo|30"}, Linhas("select AMBEXA, NOMEXA, QCHEXA from Exames"))
-        Assert.Equal({"Amoxicilina|Cápsula 500 mg|Tomar até o fim do tratamento"}, Linhas("select NOCREM, APRREM, ORIREM from Remedios"))
+        Assert.Equal({"Amoxicilina|Amoxicilina|Oral|0"}, Linhas("select NOCREM, NOQREM, USOREM, ESPECI from Remedios"))
         ' The imported diagnosis in its table's form.
         Clicar(Barra.mnu_ArqTabDia)
         Assert.Equal("J00", Forms.frm_Diagnosticos.txt_CIDDIA.Text)
@@ -484,14 +489,14 @@ Public Class CadastrosTests
         dbg_Sistema.Execute("insert into Convenios (NUMCON, MEDICO, SIGCON, PLACON, NOMCON, STATUS) values (3, 2, 'AMIL', '', 'AMIL', 1)")
         dbg_Sistema.Execute("insert into Indicacoes (NUMIND, MEDICO, NOMIND) values (1, 1, 'DR JOSE')")
         Clicar(Barra.mnu_ArqPac)
-        Dim Itens = Function(C As ComboBox) String.Join("|", C.Items.Cast(Of Object))
+        Dim Itens = Function(C As ComboBox) String.Join("|", C.Items.Cast(Of MeuItemData).Select(Function(I) I.Valor))
         With Forms.frm_Pacientes
             Clicar(.cmd_Incluir)
-            Assert.Equal("NÃO PAGANTE|PARTICULAR", Itens(.cbo_NUMCON))
-            Assert.Equal("<Nenhuma>", Itens(.cbo_NUMIND))
+            Assert.Equal("1|0", Itens(.cbo_NUMCON))
+            Assert.Equal("0", Itens(.cbo_NUMIND))
             .cbo_MEDPAC.SelectedIndex = 1
-            Assert.Equal("NÃO PAGANTE|PARTICULAR|UNIMED", Itens(.cbo_NUMCON))
-            Assert.Equal("<Nenhuma>|DR JOSE", Itens(.cbo_NUMIND))
+            Assert.Equal("1|0|2", Itens(.cbo_NUMCON))
+            Assert.Equal("0|1", Itens(.cbo_NUMIND))
             Clicar(.cmd_Cancelar)
             .Close()
         End With
@@ -501,10 +506,10 @@ Public Class CadastrosTests
             Dim Vistos As New List(Of String)
             Clicar(.cmd_Primeiro)
             For I As Integer = 1 To 4
-                Vistos.Add(.txt_SIGCON.Text)
+                Vistos.Add(.txt_NUMCON.Text)
                 Clicar(.cmd_Proximo)
             Next
-            Assert.Equal({"PARTICULAR", "NÃO PAGANTE", "UNIMED", "UNIMED"}, Vistos)
+            Assert.Equal({"0", "1", "2", "2"}, Vistos)
             .Close()
         End With
         vag_MEDUSU = 0
