@@ -335,8 +335,6 @@ Erro_Abertura_Tabela:
             'Tabela principal --------------------------------------------------
             SelectCon = "select all NUMCON, SIGCON, PLACON, STATUS from Convenios where " & FiltroMedTab & " order by SIGCON, PLACON"
             tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, , DAO.RecordsetOptionEnum.dbReadOnly)
-            ' DAO counts only the rows reached so far, so MoveLast makes RecordCount the full count.
-            If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
             Dim tabelaCnt As Short = tbc_Convenios.RecordCount
 
             .cbo_NUMCON.Items.Clear()
@@ -450,7 +448,6 @@ Erro_Preencher_Tabela:
             'Tabela principal --------------------------------------------------
             SelectInd = "select all NUMIND, NOMIND from Indicacoes where " & FiltroMedTab & " order by NOMIND"
             tbc_Indicacoes = dbg_Sistema.OpenRecordset(SelectInd, , DAO.RecordsetOptionEnum.dbReadOnly)
-            If Not tbc_Indicacoes.EOF Then tbc_Indicacoes.MoveLast()
             Dim tabelaCnt As Short
             tabelaCnt = tbc_Indicacoes.RecordCount
 

@@ -249,15 +249,20 @@ Namespace DAO
         ''' Encoding.Unicode.</summary>
         Public Property Bookmark As Byte()
             Get
-                Return System.Text.Encoding.Unicode.GetBytes(CurrentRow().Seq.ToString())
+                Return System.Text.Encoding.Unicode.GetBytes(Marca(CurrentRow()).ToString())
             End Get
             Set(Value As Byte())
-                Dim Seq As Integer = CInt(Val(System.Text.Encoding.Unicode.GetString(Value)))
-                Dim Found As Integer = Rows.FindIndex(Function(R) R.Seq = Seq)
+                Dim Procurada As Long = CLng(Val(System.Text.Encoding.Unicode.GetString(Value)))
+                Dim Found As Integer = Rows.FindIndex(Function(R) Marca(R) = Procurada)
                 If Found < 0 Then Err.Raise(3159, "DAO", "Not a valid bookmark.")
                 GoTo_(Found)
             End Set
         End Property
+
+        ''' <summary>A row's bookmark: its rowid where it has one, so it outlasts a reload.</summary>
+        Private Function Marca(R As Row) As Long
+            Return If(Table IsNot Nothing, R.RowId, R.Seq)
+        End Function
 
         Private Sub GoTo_(NewPos As Integer)
             Pos = Math.Max(-1, Math.Min(NewPos, Rows.Count))

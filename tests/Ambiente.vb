@@ -27,11 +27,8 @@ Module Ambiente
             BD = Path.GetDirectoryName(BD)
         Loop
         For Each Nome In {"CONREG", "SISCON", "TABELAS"}
-            Dim Sqlite As Process = Process.Start(New ProcessStartInfo("sqlite3", "-bail """ & Path.Combine(Pasta, Nome.ToLower & ".mdb") & """") With {
-                .RedirectStandardInput = True, .UseShellExecute = False})
-            Sqlite.StandardInput.Write(File.ReadAllText(Path.Combine(BD, "src", "BD", Nome & ".sql")))
-            Sqlite.StandardInput.Close()
-            Sqlite.WaitForExit()
+            Process.Start(New ProcessStartInfo("sqlite3", "-bail """ & Path.Combine(Pasta, Nome.ToLower & ".mdb") & """ "".read '" &
+                                               Path.Combine(BD, "src", "BD", Nome & ".sql") & "'""") With {.UseShellExecute = False}).WaitForExit()
         Next
         mdg_CriarSubDiretorioTemporario()
         mdg_CriarSubDiretorioExporta()

@@ -3,7 +3,7 @@
 Public Class BaseDeDadosTests
 
     Public Sub New()
-        FormulariosTests.Recomecar()
+        Fechar()
     End Sub
 
     ''' <summary>The rows of a table in the database file itself, read through a connection of its own.</summary>

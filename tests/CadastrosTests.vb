@@ -3,7 +3,6 @@ Imports System.Drawing
 ''' <summary>Arquivos: patients, images, the tables, import and export, through their forms.</summary>
 <Collection("Programa")>
 Public Class CadastrosTests
-    Implements IDisposable
 
     Private Shared ReadOnly Property Barra As frmMDI_Sistema
         Get
@@ -17,17 +16,9 @@ Public Class CadastrosTests
         Fechar()
         If Limpo Then AbrirPrograma() : Return
         Responder()
+        Logar = True
         Forms.frmMDI_Sistema.Show()
         System.Windows.Forms.Application.DoEvents()
-    End Sub
-
-    Private Shared Sub Fechar()
-        If Forms.frmMDI_Sistema.Visible Then mdg_FecharBD() : Forms.frmMDI_Sistema = Nothing : Forms.frm_Acesso = Nothing
-    End Sub
-
-    ''' <summary>Each test leaves the program closed for the next one, here or in another class.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar()
     End Sub
 
     ''' <summary>A click on a button, menu item or (as a user's click does) a picture box.</summary>

@@ -2,26 +2,6 @@
 <Collection("Programa")>
 Public Class FormulariosTests
 
-    Public Sub New()
-        Recomecar()
-    End Sub
-
-    ''' <summary>
-    ''' Lets a test start its own program: the forms a former test left open are disposed (no
-    ''' closing events), so AbrirPrograma runs the main window's Load and the login again, and the
-    ''' databases are closed before Preparar replaces their files.
-    ''' </summary>
-    Friend Shared Sub Recomecar()
-        For Each Restante As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
-            Restante.Dispose()
-        Next
-        ' The login, shown modally, stays hidden with the name typed in it.
-        Forms.frm_Acesso.Dispose()
-        For Each Bd In {dbg_Registro, dbg_Sistema, dbg_Tabelas}
-            If Bd IsNot Nothing Then Bd.Close()
-        Next
-    End Sub
-
     ''' <summary>
     ''' Opens the default instance of every form of the program after the start, with the databases
     ''' a fresh install has, and closes it. A form that throws (its resources, controls or Load) or

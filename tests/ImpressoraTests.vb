@@ -6,7 +6,7 @@ Public Class ImpressoraTests
     Private ReadOnly Impressora As String = Path.Combine(Path.GetTempPath(), "raltaza-impressora-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        FormulariosTests.Recomecar()
+        Fechar()
         Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
     End Sub
 
