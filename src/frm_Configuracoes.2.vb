@@ -15,12 +15,13 @@ Partial Friend Class frm_Configuracoes
       End If
       '
       vBanco_NovoLocal = False
-      If vag_SISDRV <> UCase(Mid(ComboDriveBD.Items(ComboDriveBD.SelectedIndex), 1, 2)) & "\" Then vBanco_NovoLocal = True
       ' Mid from position 4 drops the "X:\" prefix, so the folder is stored without its drive. For
-      ' example, "C:\Clinica\Dados" becomes "CLINICA\DADOS".
-      If vag_SISDIR <> UCase(Mid(DirListBoxBD.GetAbsoluteDirectory, 4)) Then vBanco_NovoLocal = True
-      vag_SISDRV = UCase(Mid(ComboDriveBD.Items(ComboDriveBD.SelectedIndex), 1, 2)) & "\"
-      vag_SISDIR = UCase(Mid(DirListBoxBD.GetAbsoluteDirectory, 4))
+      ' example, "C:\Clinica\Dados" becomes "CLINICA\DADOS". Where paths have no drive letter ("/"
+      ' separator) the folder is kept as it is and split as mdg_LerConfiguracaoInicialDefault does.
+      Dim vNovoLocal As String = If(IO.Path.DirectorySeparatorChar = "\", UCase(Mid(ComboDriveBD.Items(ComboDriveBD.SelectedIndex), 1, 2)) & "\" & UCase(Mid(DirListBoxBD.GetAbsoluteDirectory, 4)), DirListBoxBD.GetAbsoluteDirectory)
+      If vag_SISDRV & vag_SISDIR <> vNovoLocal Then vBanco_NovoLocal = True
+      vag_SISDRV = Mid(vNovoLocal, 1, 3)
+      vag_SISDIR = Mid(vNovoLocal, 4)
       ' The photo and image folders always follow the database folder and carry no drive. For
       ' example, "CLINICA\DADOS" gives "CLINICA\DADOS\FOTOS".
       vag_SISFOT = vag_SISDIR & "\" & "FOTOS"
@@ -40,7 +41,7 @@ Partial Friend Class frm_Configuracoes
     End If
     '
     'Variáveis Globais de Configuração de Fotos e Imagens
-    vag_PATHFI = UCase(DirListBoxFI.GetAbsoluteDirectory)
+    vag_PATHFI = IIf(IO.Path.DirectorySeparatorChar = "\", UCase(DirListBoxFI.GetAbsoluteDirectory), DirListBoxFI.GetAbsoluteDirectory)
     '
     'Variáveis Globais de Configuração de Impresão
     vag_IORETR = opt_Retrato.Checked

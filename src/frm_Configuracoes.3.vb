@@ -138,7 +138,7 @@ Erro_Configura:
             ' before scaling.
             img_Logoti.SizeMode = PictureBoxSizeMode.AutoSize
             img_Logoti.Visible = False
-            img_Logoti.Image = System.Drawing.Image.FromFile(vag_ILGLOC & "\" & vag_ILGNOM)
+            img_Logoti.Image = System.Drawing.Image.FromFile(vag_ILGLOC & IO.Path.DirectorySeparatorChar & vag_ILGNOM)
             nAlto = mdg_PixelsToTwips(img_Logoti.Height)
             nLarg = mdg_PixelsToTwips(img_Logoti.Width)
             'Calcula a escala da Imagem
@@ -161,7 +161,7 @@ Erro_Configura:
             ' Visibility follows the enable option, so a loaded logo stays hidden while the logo
             ' is disabled.
             img_Logoti.Visible = opt_LogHabilitaSim.Checked
-            img_Logoti.Image = System.Drawing.Image.FromFile(vag_ILGLOC & "\" & vag_ILGNOM)
+            img_Logoti.Image = System.Drawing.Image.FromFile(vag_ILGLOC & IO.Path.DirectorySeparatorChar & vag_ILGNOM)
         Else
             img_Logoti.Image = Nothing
             img_Logoti.Visible = False

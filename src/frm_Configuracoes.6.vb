@@ -49,7 +49,7 @@ Partial Friend Class frm_Configuracoes
         ' The loop runs Len - 2 times at most, so the first two characters (the drive, such as
         ' "C:") are always kept. A path of two characters or fewer runs no iterations.
         For Cont = 0 To Len(sgDirectoryPath) - 3
-            If Mid(sgDirectoryPath, Len(sgDirectoryPath), 1) <> "\" Then
+            If Mid(sgDirectoryPath, Len(sgDirectoryPath), 1) <> IO.Path.DirectorySeparatorChar Then
                 sgDirectoryPath = Mid(sgDirectoryPath, 1, Len(sgDirectoryPath) - 1)
             Else
                 Exit For
@@ -73,7 +73,7 @@ Partial Friend Class frm_Configuracoes
         Dim Cont As Integer
         Dim sgDirectoryPath As String = DirListBoxFI.GetAbsoluteDirectory
         For Cont = 0 To Len(sgDirectoryPath) - 3
-            If Mid(sgDirectoryPath, Len(sgDirectoryPath), 1) <> "\" Then
+            If Mid(sgDirectoryPath, Len(sgDirectoryPath), 1) <> IO.Path.DirectorySeparatorChar Then
                 sgDirectoryPath = Mid(sgDirectoryPath, 1, Len(sgDirectoryPath) - 1)
             Else
                 Exit For

@@ -117,8 +117,9 @@ Friend Class frm_Logotipo
         End If
         vag_ILGLOC = DIR
         ' The name is stored in upper case because LocalizarLogo compares vag_ILGNOM, as it is,
-        ' against upper-cased list items.
-        vag_ILGNOM = UCase(FileList.Items(FileList.SelectedIndex))
+        ' against upper-cased list items; where file names are case-sensitive ("/" separator) it
+        ' is kept as listed.
+        vag_ILGNOM = IIf(IO.Path.DirectorySeparatorChar = "\", UCase(FileList.Items(FileList.SelectedIndex)), FileList.Items(FileList.SelectedIndex))
         Me.Close()
     End Sub
 
@@ -132,8 +133,8 @@ Friend Class frm_Logotipo
         myfile = (Trim$(FileList.Items(FileList.SelectedIndex)))
         dir = Me.DirListBox.GetAbsoluteDirectory
 
-        If Mid(dir, Len(dir), 1) <> "\" Then
-            dir = dir & "\" & myfile
+        If Mid(dir, Len(dir), 1) <> IO.Path.DirectorySeparatorChar Then
+            dir = dir & IO.Path.DirectorySeparatorChar & myfile
         Else
             dir = dir & myfile
         End If
@@ -200,7 +201,7 @@ TrataErro:
         'coloca a lista no posição invalida
         FileList.SelectedItem = False
         For I = 0 To FileList.Items.Count - 1
-            If vag_ILGNOM = UCase(FileList.Items(I)) Then
+            If vag_ILGNOM = IIf(IO.Path.DirectorySeparatorChar = "\", UCase(FileList.Items(I)), FileList.Items(I)) Then
                 retorno = True
                 cmd_Limpa.Enabled = True
                 FileList.SelectedIndex = I
@@ -304,7 +305,7 @@ TrataErro:
 
         ' A drive root such as "C:\" already ends in a backslash. Any other folder gets one
         ' appended.
-        If Mid(direct, Len(direct) - 1, 2) = ":\" Then
+        If Microsoft.VisualBasic.Right(direct, 2) = ":\" Then
             direct = direct
         Else
             direct = direct & "\"
@@ -323,7 +324,7 @@ TrataErro:
         ' Drops characters from the end until the path ends in a backslash, removing at most Len
         ' minus 2. For example, "C:\Logos" becomes "C:\".
         For CONTA = 0 To Len(direct) - 3
-            If Mid(direct, Len(direct), 1) <> "\" Then
+            If Mid(direct, Len(direct), 1) <> IO.Path.DirectorySeparatorChar Then
                 direct = Mid(direct, 1, Len(direct) - 1)
             Else
                 Exit For
