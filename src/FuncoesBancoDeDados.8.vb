@@ -255,8 +255,8 @@ L0:
         ' exist.
         vlePath = IIf(Right(My.Application.Info.DirectoryPath, 1) = "\", "", "\")
 
-        vleDirDestinoLicenca = My.Application.Info.DirectoryPath & vlePath & "temp\conreg0.mdb"
-        vleDirDestinoSistema = My.Application.Info.DirectoryPath & vlePath & "temp\siscon0.mdb"
+        vleDirDestinoLicenca = My.Application.Info.DirectoryPath & vlePath & "TEMP\conreg0.mdb"
+        vleDirDestinoSistema = My.Application.Info.DirectoryPath & vlePath & "TEMP\siscon0.mdb"
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
@@ -421,20 +421,20 @@ L0:
 
         vlePath = IIf(Right(vag_PATHDB, 1) = "\", "", "\")
 
-        FileCopy(vag_PATHDB & vlePath & "CONREG.MDB", vlePathTemp & "\CONREG.MDB")
+        FileCopy(vag_PATHDB & vlePath & "conreg.mdb", vlePathTemp & "\conreg.mdb")
         ' The progress bar moves after each of the four copies. The licence copies cover 10% and
         ' the system copies cover the remaining 90%.
         frm_CriaBDTemporario.pba__BarraProgressoBD.Value = 5
 
         ' The .BCK copies use the same names that mdg_RecuperarBD looks for, so this folder holds
         ' a complete restore set.
-        FileCopy(vag_PATHDB & vlePath & "CONREG.MDB", vlePathTemp & "\CONREG.BCK")
+        FileCopy(vag_PATHDB & vlePath & "conreg.mdb", vlePathTemp & "\conreg.bck")
         frm_CriaBDTemporario.pba__BarraProgressoBD.Value = 10
 
-        FileCopy(vag_PATHDB & vlePath & "SISCON.MDB", vlePathTemp & "\SISCON.MDB")
+        FileCopy(vag_PATHDB & vlePath & "siscon.mdb", vlePathTemp & "\siscon.mdb")
         frm_CriaBDTemporario.pba__BarraProgressoBD.Value = 55
 
-        FileCopy(vag_PATHDB & vlePath & "SISCON.MDB", vlePathTemp & "\SISCON.BCK")
+        FileCopy(vag_PATHDB & vlePath & "siscon.mdb", vlePathTemp & "\siscon.bck")
         frm_CriaBDTemporario.pba__BarraProgressoBD.Value = 100
 
         mdg_CriarBDTemporario = True

@@ -118,7 +118,7 @@ ErrorHandler:
 	Private Sub DirListBox_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DirListBox.AfterSelect
 		Dim Sd As String
 		Sd = DirListBox.GetAbsoluteDirectory()
-		If Mid(Sd, VB.Len(Sd) - 1, 2) = ":\" Then
+		If VB.Right(Sd, 2) = ":\" Then
 			'SENÃO ELE COLOCA MAIS UMA '\'
 			Sd = Sd
 		Else
@@ -135,7 +135,7 @@ ErrorHandler:
         ' Strips characters from the end back to the previous backslash, e.g. "C:\Dados\Backup"
         ' becomes "C:\Dados\"; the bound leaves at least the three-character root.
         For Cont = 0 To Len(Drive) - 3
-            If Mid(Drive, Len(Drive), 1) <> "\" Then
+            If Mid(Drive, Len(Drive), 1) <> IO.Path.DirectorySeparatorChar Then
                 Drive = Mid(Drive, 1, Len(Drive) - 1)
             Else
                 Exit For

@@ -64,8 +64,8 @@ Friend Class frm_CopiaBD
         pba__BarraProgressoImagens.Value = 0
         ' The check boxes start unchecked, so checking them raises CheckStateChanged, which fills
         ' the file lists and shows the space message. TamBDS must already be set by then.
-        chk_Fotos.Checked = True
-        chk_Imagens.Checked = True
+        chk_Fotos.CheckState = CheckState.Checked
+        chk_Imagens.CheckState = CheckState.Checked
         Call ConfiguraToolTipText()
     End Sub
 
@@ -214,7 +214,7 @@ Trata_Erro:
     Private Sub DirListBox_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DirListBox.AfterSelect
         Dim pva_Path As String
         pva_Path = DirListBox.GetAbsoluteDirectory
-        If Mid(pva_Path, Len(pva_Path) - 1, 2) = ":\" Then
+        If Microsoft.VisualBasic.Right(pva_Path, 2) = ":\" Then
             pva_Path = pva_Path
         Else
             pva_Path &= "\"
@@ -230,7 +230,7 @@ Trata_Erro:
         ' Characters are stripped back to the last backslash. For example, "C:\Dados\Backup"
         ' becomes "C:\Dados\". A path already ending in a backslash is left unchanged.
         For i = 0 To Len(pva_Path) - 3
-            If Mid(pva_Path, Len(pva_Path), 1) <> "\" Then
+            If Mid(pva_Path, Len(pva_Path), 1) <> IO.Path.DirectorySeparatorChar Then
                 pva_Path = Mid(pva_Path, 1, Len(pva_Path) - 1)
             Else
                 Exit For

@@ -173,13 +173,13 @@ L1:
 
         ' ExistBMP comes from CONREG.BCK, which the messages below treat as the licence file;
         ' ExistFot comes from SISCON.BCK, the data file.
-        FilesFot = dir.GetFiles("CONREG.BCK")
+        FilesFot = dir.GetFiles("conreg.bck")
         ExistBMP = IIf(FilesFot.Length > 0, True, False)
         For CountFiles = 0 To FilesFot.Length - 1
             FileListFotos.Items.Add(FilesFot(CountFiles).Name)
         Next
 
-        FilesFot = dir.GetFiles("SISCON.BCK")
+        FilesFot = dir.GetFiles("siscon.bck")
         ExistFot = IIf(FilesFot.Length > 0, True, False)
         For CountFiles = 0 To FilesFot.Length - 1
             FileListFotos.Items.Add(FilesFot(CountFiles).Name)
@@ -293,7 +293,7 @@ L0:
     Private Sub DirListBox_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DirListBox.AfterSelect
         Dim directorio As String = DirListBox.GetAbsoluteDirectory
 
-        If Mid(directorio, Len(directorio) - 1, 2) = ":\" Then
+        If Microsoft.VisualBasic.Right(directorio, 2) = ":\" Then
             directorio = directorio
         Else
             directorio = directorio & "\"
@@ -313,7 +313,7 @@ L0:
         ' trailing backslash, e.g. "D:\COPIA\BK" becomes "D:\COPIA\". At most Len - 2 characters
         ' are removed, so the drive letter and colon always stay.
         For counter = 0 To Len(directorio) - 3
-            If Mid(directorio, Len(directorio), 1) = "\" Then
+            If Mid(directorio, Len(directorio), 1) = IO.Path.DirectorySeparatorChar Then
                 Exit For
             Else
                 directorio = Mid(directorio, 1, Len(directorio) - 1)

@@ -18,6 +18,11 @@ Public Class UtilitariosTests
         Relogio.Start()
     End Sub
 
+    ''' <summary>Answers the login shown again by a restart (mdg_Iniciar), where the last user is filled in.</summary>
+    Private Sub Relogar()
+        Quando(Function() Forms.frm_Acesso.Visible, Sub() Forms.frm_Acesso.cmd_Entrar.PerformClick())
+    End Sub
+
     ''' <summary>The folder tree a form adds to itself in its Load.</summary>
     Private Function Arvore(Janela As Form) As DirListBox.clsDirListBox
         Return Janela.Controls.OfType(Of DirListBox.clsDirListBox)().First()
@@ -108,6 +113,140 @@ Public Class UtilitariosTests
         Assert.True(File.Exists(Path.Combine(vag_ILGLOC, vag_ILGNOM)))
         Assert.Equal(Pasta, vag_PATHDB)
         Assert.True(mdg_AbrirBDRegistro())
+    End Sub
+
+    Private Function Convenios() As Integer
+        Return dbg_Sistema.OpenRecordset("SELECT * FROM Convenios WHERE SIGCON = 'UNIMED'").RecordCount
+    End Function
+
+    <Fact>
+    Public Sub CopiaERecuperaBD_RegistroApagadoDepoisDaCopiaVolta()
+        AbrirPrograma()
+        Dim Copia As String = Path.Combine(Pasta, "COPIA")
+        For Each Arquivo In Directory.GetFiles(Copia, "*", SearchOption.AllDirectories)
+            File.Delete(Arquivo)
+        Next
+        File.WriteAllText(vag_PATHFO & "\1.fot", "foto")
+        File.WriteAllText(vag_PATHIM & "\1.ima", "imagem")
+        dbg_Sistema.Execute("INSERT INTO Convenios (NUMCON, SIGCON) VALUES (7, 'UNIMED')")
+
+        Quando(Function() Forms.frm_CopiaBD.Visible, Sub() Forms.frm_CopiaBD.cmd_Copiar.PerformClick())
+        Responder()
+        Relogar()
+        Forms.frmMDI_Sistema.mnu_UtiCopBD.PerformClick()
+        Assert.Contains("ATENÇÃO: Esta operação fechará todas as janelas", Mensagens(0))
+        Assert.Contains("RaltaZa: Cópia do BD, Fotos e Imagens realizada com sucesso.", Mensagens)
+        For Each Arquivo In {"conreg.bck", "siscon.bck", "FOTOS/1.fot", "IMAGENS/1.ima"}
+            Assert.True(File.Exists(Path.Combine(Copia, Arquivo)), Arquivo)
+        Next
+        Assert.True(vag_USULOG)
+        Assert.Equal(Today, vag_COPDAT)
+
+        dbg_Sistema.Execute("DELETE FROM Convenios WHERE NUMCON = 7")
+        File.Delete(vag_PATHFO & "\1.fot")
+        Assert.Equal(0, Convenios())
+        Dim Avisos As New List(Of String)
+        Quando(Function() Forms.frm_RecuperaBD.Visible,
+               Sub()
+                   ' A folder with no copy in it: the code's own message, and Recuperar is locked.
+                   Escolher(Forms.frm_RecuperaBD, Path.Combine(Copia, "FOTOS"))
+                   Avisos.AddRange(Mensagens)
+                   Assert.False(Forms.frm_RecuperaBD.cmd_Recuperar.Enabled)
+                   Escolher(Forms.frm_RecuperaBD, Copia)
+                   Forms.frm_RecuperaBD.cmd_Recuperar.PerformClick()
+               End Sub)
+        Responder()
+        Relogar()
+        Forms.frmMDI_Sistema.mnu_UtiRecBD.PerformClick()
+        Assert.Contains(Avisos, Function(M) M.Contains("não tem arquivo de dados para recuperar"))
+        Assert.Contains("RaltaZa: Recuperação BD realizada com sucesso.", Mensagens)
+        Assert.True(vag_USULOG)
+        Assert.Equal(1, Convenios())
+        Assert.True(File.Exists(vag_PATHFO & "\1.fot"))
+    End Sub
+
+    <Fact>
+    Public Sub CompactaBD_MantemAsLinhas()
+        AbrirPrograma()
+        dbg_Sistema.Execute("INSERT INTO Convenios (NUMCON, SIGCON) VALUES (7, 'UNIMED')")
+        dbg_Sistema.Execute("INSERT INTO Convenios (NUMCON, SIGCON) VALUES (8, 'UNIMED')")
+        dbg_Sistema.Execute("DELETE FROM Convenios WHERE NUMCON = 8")
+        Responder()
+        Relogar()
+        Forms.frmMDI_Sistema.mnu_UtiComBD.PerformClick()
+        Assert.Contains("RaltaZa: Compactação / Reparação realizada com sucesso.", Mensagens)
+        Assert.False(File.Exists(Path.Combine(Pasta, "TEMP", "siscon0.mdb")))
+        Assert.True(vag_USULOG)
+        Assert.Equal(1, Convenios())
+        Assert.True(mdg_LerTabelaLicenca())
+    End Sub
+
+    <Fact>
+    Public Sub TemporarioBD_ComAPastaConfiguradaAusenteOClienteAbreEmModoTemporario()
+        AbrirPrograma()
+        dbg_Sistema.Execute("INSERT INTO Convenios (NUMCON, SIGCON) VALUES (7, 'UNIMED')")
+        Quando(Function() Forms.frm_CriaBDTemporario.Visible, Sub() Forms.frm_CriaBDTemporario.cmd_Criar.PerformClick())
+        Responder()
+        Relogar()
+        Forms.frmMDI_Sistema.mnu_UtiTem.PerformClick()
+        Assert.Contains(Mensagens, Function(M) M.StartsWith("RaltaZa: Banco de Dados temporário") And M.Contains("com sucesso."))
+        ' A client whose configured folder is gone: the start offers the temporary database.
+        Dim Ini As String() = File.ReadAllLines(Path.Combine(Pasta, "Siscon.ini"))
+        Ini(0) = """False""" : Ini(2) = """/pasta-ausente"""
+        File.WriteAllLines(Path.Combine(Pasta, "Siscon.ini"), Ini)
+        mdg_FecharBD()
+        Responder("Yes")
+        Relogar()
+        mdg_Iniciar()
+        Assert.Contains(Mensagens, Function(M) M.Contains("Deseja operar em modo temporário ?"))
+        Assert.False(vag_SISNOR)
+        Assert.Equal(Path.Combine(Pasta, "TEMP"), vag_PATHDB.Replace("\", "/"))
+        Assert.True(vag_USULOG)
+        Assert.Contains("Operando em modo Temporário", Forms.frmMDI_Sistema.Text)
+        Assert.Equal(1, Convenios())
+    End Sub
+
+    <Fact>
+    Public Sub AtualizaBDLicenca_TrocaOConregPeloDaPastaEscolhida()
+        AbrirPrograma()
+        Dim Origem As String = Path.Combine(Pasta, "TEMP", "LICENCA")
+        Directory.CreateDirectory(Origem)
+        File.Delete(Path.Combine(Origem, "conreg.mdb"))
+        Dim Avisos As New List(Of String)
+        Quando(Function() Forms.frm_AtualizaLicenca.Visible,
+               Sub()
+                   ' The folder has no licence database yet: the code's own message.
+                   Escolher(Forms.frm_AtualizaLicenca, Origem)
+                   Forms.frm_AtualizaLicenca.cmd_Recuperar.PerformClick()
+                   Avisos.AddRange(Mensagens)
+                   File.Copy(Path.Combine(Pasta, "conreg.mdb"), Path.Combine(Origem, "conreg.mdb"))
+                   Forms.frm_AtualizaLicenca.cmd_Recuperar.PerformClick()
+               End Sub)
+        Responder()
+        Relogar()
+        Forms.frmMDI_Sistema.mnu_UtiAtuBD.PerformClick()
+        Assert.Contains(Avisos, Function(M) M.Contains("Arquivo de Licença não encontrado neste local!"))
+        Assert.Contains(Mensagens, Function(M) M.Contains("Arquivo de Licença já Existe."))
+        Assert.Contains("RaltaZa: Atualização/Recuperação da Licença realizada com sucesso.", Mensagens)
+        Assert.True(vag_USULOG)
+        Assert.Equal("000000", vag_REGLIC)
+    End Sub
+
+    <Fact>
+    Public Sub IntervaloDeCopia_LembraQuandoAtingido()
+        Iniciar()
+        vag_COPINT = 7
+        vag_COPDAT = Today.AddDays(-6)
+        Responder()
+        mdg_VerificaIntervaloCopia()
+        Assert.Empty(Mensagens)
+        vag_COPDAT = Today.AddDays(-7)
+        mdg_VerificaIntervaloCopia()
+        Assert.Contains(Mensagens, Function(M) M.Contains("O intervalo configurado para se efetuar a Cópia do BD foi atingido"))
+        vag_COPINT = 0
+        Mensagens.Clear()
+        mdg_VerificaIntervaloCopia()
+        Assert.Empty(Mensagens)
     End Sub
 
 End Class
