@@ -233,6 +233,214 @@ Public Class UtilitariosTests
     End Sub
 
     <Fact>
+    Public Sub Calculadora_QuatroOperacoesEDivisaoPorZero()
+        AbrirPrograma()
+        Forms.frmMDI_Sistema.mnu_UtiCal.PerformClick()
+        With Forms.frm_Calculadora
+            For Each Botao In {.cmd_1, .cmd_2, .cmd_Soma, .cmd_3, .cmd_Multiplica, .cmd_2, .cmd_Virgula, .cmd_5, .cmd_Subtrai, .cmd_5, .cmd_Divide, .cmd_4, .cmd_Igual}
+                Botao.PerformClick()
+            Next
+            Assert.Equal(CStr((((12 + 3) * 2.5) - 5) / 4), .txt_Visor.Text)
+            Responder()
+            For Each Botao In {.cmd_Divide, .cmd_0, .cmd_Igual}
+                Botao.PerformClick()
+            Next
+            Assert.Equal({"ATENÇÃO: Divisão por zero !"}, Mensagens)
+            Assert.Equal("0", .txt_Visor.Text)
+            .Close()
+        End With
+    End Sub
+
+    ''' <summary>The result's pie chart (reached late-bound: its type lives in the stand-ins).</summary>
+    Private Function Grafico(Resultado As Form) As Object
+        Return Resultado.Controls.Find("MSChart1", True)(0)
+    End Function
+
+    <Fact>
+    Public Sub Levantamentos_ContaHistoricosEPacientesDoFiltro()
+        AbrirPrograma()
+        Dim Pacientes = dbg_Sistema.OpenRecordset("Pacientes", DAO.RecordsetTypeEnum.dbOpenDynaset)
+        For Each P In {New With {.Num = 1, .Nome = "ANA", .Sexo = 2, .Nasc = CObj(#5/10/1980#)},
+                       New With {.Num = 2, .Nome = "BRUNO", .Sexo = 1, .Nasc = CObj(#1/1/1990#)},
+                       New With {.Num = 3, .Nome = "CARLA", .Sexo = 2, .Nasc = CObj(DBNull.Value)}}
+            Pacientes.AddNew()
+            Pacientes.Fields("NUMPAC").Value = P.Num
+            Pacientes.Fields("NOMPAC").Value = P.Nome
+            Pacientes.Fields("SEXPAC").Value = P.Sexo
+            Pacientes.Fields("DTNPAC").Value = P.Nasc
+            Pacientes.Update()
+        Next
+        Dim Historicos = dbg_Sistema.OpenRecordset("Historicos", DAO.RecordsetTypeEnum.dbOpenDynaset)
+        For Each H In {New With {.Pac = 1, .Data = #3/10/2024#, .Texto = "dor de cabeça"},
+                       New With {.Pac = 1, .Data = #4/2/2024#, .Texto = "febre"},
+                       New With {.Pac = 2, .Data = #5/5/2024#, .Texto = "dor"},
+                       New With {.Pac = 3, .Data = #6/6/2024#, .Texto = "dor"},
+                       New With {.Pac = 2, .Data = #1/1/1975#, .Texto = "antes do período"}}
+            Historicos.AddNew()
+            Historicos.Fields("NUMPAC").Value = H.Pac
+            Historicos.Fields("DATHIS").Value = H.Data
+            Historicos.Fields("TXTHIS").Value = H.Texto
+            Historicos.Update()
+        Next
+        Forms.frmMDI_Sistema.mnu_UtiLev.PerformClick()
+        With Forms.frm_LevEstatisticos
+            ' A month out of range: the code's own message, and nothing is processed.
+            .txt_Mes.Text = "13"
+            Responder()
+            .cmd_Processar.PerformClick()
+            Assert.Equal({"ATENÇÃO: Mês inválido, digite valor de 1 à 12 !"}, Mensagens)
+            Assert.False(Forms.frm_ResultadoLevantamento.Visible)
+            .txt_Mes.Text = ""
+            ' Women of any age (a patient with no birth date is left out, as the form says).
+            .cbo_SEXPAC.SelectedIndex = 2
+            .cmd_Processar.PerformClick()
+        End With
+        With Forms.frm_ResultadoLevantamento
+            Assert.True(.Visible)
+            Assert.Equal({"ANA [1]"}, .lst_Procura.Items.Cast(Of Object).Select(Function(I) I.ToString()))
+            Assert.Equal({"Históricos no Período (4)", "Históricos que atenderam (2)", "Pacientes que atenderam (1)"},
+                         CType(Grafico(Forms.frm_ResultadoLevantamento).Series("Valores").Points, IEnumerable).Cast(Of Object).Select(Function(P) CStr(P.LegendText)))
+            .Close()
+        End With
+        ' Text in the history, ";" between expressions: each must be found.
+        Forms.frm_LevEstatisticos.cbo_SEXPAC.SelectedIndex = 0
+        Forms.frm_LevEstatisticos.txt_Historico.Text = "dor;cabeça"
+        Forms.frm_LevEstatisticos.cmd_Processar.PerformClick()
+        Assert.Equal({"ANA [1]"}, Forms.frm_ResultadoLevantamento.lst_Procura.Items.Cast(Of Object).Select(Function(I) I.ToString()))
+        Forms.frm_ResultadoLevantamento.Close()
+        Forms.frm_LevEstatisticos.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Internet_AbreNoEnderecoInicialENavegaAoDigitado()
+        ' Mono's WebBrowser has no engine here (no Gecko), so no page is drawn: the form and its
+        ' navigation path run, and a page served on 127.0.0.1 is never asked for.
+        AbrirPrograma()
+        Forms.frmMDI_Sistema.mnu_UtiInt.PerformClick()
+        With Forms.frm_Browser
+            Assert.True(.Visible)
+            Assert.Equal("www.consultorio.example/inicio.htm", .cboAddress.Text)
+            Responder()
+            .cboAddress.Text = "http://127.0.0.1:8080/inicio.htm"
+            .cboAddress.Focus()
+            SendKeys.SendWait("{ENTER}")
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Empty(Mensagens)
+            .Close()
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub SuporteRemoto_ProgramaAusenteDizOndeObte_lo()
+        AbrirPrograma()
+        Responder()
+        Forms.frmMDI_Sistema.mnu_UtiSup.PerformClick()
+        Forms.frmMDI_Sistema.mnu_SocSup.PerformClick()
+        Assert.Equal(2, Mensagens.Count)
+        Assert.All(Mensagens, Sub(M) Assert.Contains("Programa  de  acesso remoto (TeamViewerQS.exe) inexistente", M))
+    End Sub
+
+    <Fact>
+    Public Sub Janelas_CascataHorizontalVerticalEOrganizar()
+        AbrirPrograma()
+        Forms.frmMDI_Sistema.mnu_UtiCal.PerformClick()
+        Forms.frmMDI_Sistema.mnu_UtiLev.PerformClick()
+        Dim Filhas As Form() = Forms.frmMDI_Sistema.MdiChildren
+        Dim Area As Drawing.Size = Filhas(0).Parent.ClientSize
+        Forms.frmMDI_Sistema.mnu_JanArrCas.PerformClick()
+        Assert.NotEqual(Filhas(0).Location, Filhas(1).Location)
+        Assert.Equal(Filhas(0).Left - Filhas(1).Left, Filhas(0).Top - Filhas(1).Top)
+        Forms.frmMDI_Sistema.mnu_JanArrHor.PerformClick()
+        Assert.All(Filhas, Sub(F) Assert.Equal(Area.Width, F.Width))
+        Assert.NotEqual(Filhas(0).Top, Filhas(1).Top)
+        For Each Item In {Forms.frmMDI_Sistema.mnu_JanArrVer, Forms.frmMDI_Sistema.mnu_JanOrg}
+            Filhas(0).SetBounds(0, 0, 100, 100)
+            Item.PerformClick()
+            Assert.All(Filhas, Sub(F) Assert.Equal(Area.Height, F.Height))
+            Assert.NotEqual(Filhas(0).Left, Filhas(1).Left)
+        Next
+        Forms.frm_Calculadora.Close()
+        Forms.frm_LevEstatisticos.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Ajuda_ConteudoContextoERegistroPedemOTopicoAoF1()
+        AbrirPrograma()
+        Responder()
+        With Forms.frmMDI_Sistema
+            .mnu_SocCon.PerformClick()
+            Assert.Equal("Apresentação", .HelpProvider1.GetHelpKeyword(Forms.frmMDI_Sistema))
+            .mnu_SocLoc.PerformClick()
+            .mnu_SocReg.PerformClick()
+            Assert.Equal("Registrando o RALTAZA", .HelpProvider1.GetHelpKeyword(Forms.frmMDI_Sistema))
+            System.Windows.Forms.Application.DoEvents()
+            ' The help file is not here: F1 finds nothing to show, and nothing fails.
+            Assert.False(File.Exists(.HelpProvider1.HelpNamespace.Replace("\", "/")))
+            Assert.Empty(Mensagens)
+        End With
+    End Sub
+
+    ''' <summary>The e-mails the Outlook stand-in wrote to Pasta, each with its base64 parts decoded after it.</summary>
+    Private Function Emails(Pasta As String) As String()
+        Return Directory.GetFiles(Pasta, "*.eml").OrderBy(Function(A) A).Select(
+            Function(A)
+                Dim Texto As String = File.ReadAllText(A)
+                Return Texto & String.Concat(Text.RegularExpressions.Regex.Matches(Texto, "base64\r\n\r\n([^-]*)").Cast(Of Text.RegularExpressions.Match)().
+                    Select(Function(M) Text.Encoding.UTF8.GetString(Convert.FromBase64String(M.Groups(1).Value))))
+            End Function).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Ajuda_PedidoDeRenovacaoERelatorioDeErrosPorEmail()
+        Dim Correio As String = Path.Combine(Pasta, "TEMP", "CORREIO")
+        If Directory.Exists(Correio) Then Directory.Delete(Correio, True)
+        Environment.SetEnvironmentVariable("RALTAZA_CORREIO", Correio)
+        AbrirPrograma()
+        File.Delete(Path.Combine(Pasta, "erro.txt"))
+        Responder()
+        Forms.frmMDI_Sistema.mnu_SolPac.PerformClick()
+        Assert.Contains("ATENÇÃO: Solicitação enviado com sucesso !", Mensagens)
+        ' No error logged yet: the code's own message, and no e-mail.
+        Responder()
+        Forms.frmMDI_Sistema.mnu_SocErr.PerformClick()
+        Assert.Equal({"ATENÇÃO: Relatório de erros inexistente !"}, Mensagens)
+        ' An error met by the program's handler is logged; the user declines the e-mail then.
+        Responder("Cancel", "No", "No")
+        Assert.False(mdg_TrataErro(3022, "Registro duplicado no índice", "Paciente"))
+        Forms.frmMDI_Sistema.mnu_SocErr.PerformClick()
+        Assert.Contains("ATENÇÃO: Relatório de erros enviado com sucesso !", Mensagens)
+        Dim Enviados As String() = Emails(Correio)
+        Assert.Equal(2, Enviados.Length)
+        Assert.Contains("To: vendas@sistema-clinico.example", Enviados(0))
+        Assert.Contains("Solicito informações para renovação do meu RaltaZa.", Enviados(0))
+        Assert.Contains("Licença no.: 000000", Enviados(0))
+        Assert.Contains("To: suporte@empresa-suporte.example", Enviados(1))
+        Assert.Contains("filename=""erro.txt""", Enviados(1))
+        Assert.Contains("""SUPERVISOR"",""3022"",""Registro duplicado no índice""", Enviados(1))
+    End Sub
+
+    <Fact>
+    Public Sub Ajuda_AvisosSemInternetEInformacoes()
+        AbrirPrograma()
+        Assert.True(vag_ERRNET)
+        Dim Atualizacao As String = "", Licenca As String = ""
+        Quando(Function() Forms.frm_Avisos.Visible,
+               Sub()
+                   Atualizacao = Forms.frm_Avisos.lbl_atualizacao.Text
+                   Forms.frm_Avisos.cmd_Fechar.PerformClick()
+               End Sub)
+        Forms.frmMDI_Sistema.mnu_SocAtu.PerformClick()
+        Assert.StartsWith("Por motivo de falha na internet", Atualizacao)
+        Quando(Function() Forms.frm_Informacoes.Visible,
+               Sub()
+                   Licenca = Forms.frm_Informacoes.lbl_RegistroLicenca.Text
+                   Forms.frm_Informacoes.Close()
+               End Sub)
+        Forms.frmMDI_Sistema.mnu_SocInf.PerformClick()
+        Assert.Equal("No.: 000000/00", Licenca)
+    End Sub
+
+    <Fact>
     Public Sub IntervaloDeCopia_LembraQuandoAtingido()
         Iniciar()
         vag_COPINT = 7
