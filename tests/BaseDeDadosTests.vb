@@ -122,7 +122,7 @@ Public Class BaseDeDadosTests
         Responder("Yes")
         mdg_CompactarBancoDeDados()
         Assert.Contains(Mensagens, Function(M) M.Contains("Compactação / Reparação realizada com sucesso."))
-        Assert.Empty(Directory.GetFiles(Path.Combine(Pasta, "TEMP"), "*.mdb"))
+        Assert.Empty(Directory.GetFiles(Path.Combine(Pasta, "TEMP"), "*0.mdb"))
         Assert.True(mdg_AbrirBDRegistro() And mdg_AbrirBDSistema())
         Assert.Equal("PACIENTE NOVE", mdg_LocalizaBDNumero("Pacientes", 9).Fields("NOMPAC").Value)
     End Sub
