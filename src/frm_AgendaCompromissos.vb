@@ -26,8 +26,8 @@ Friend Class frm_AgendaCompromissos
         If AbrirTabelas() Then
             ConfiguraToolTipText()
 
-            cal_DataAgenda.SetDate(Today)
             Dta = Today
+            cal_DataAgenda.SetDate(Today)
             operacao = ""
             ' vag_SITFRM records whether the tables opened; it is False when AbrirTabelas fails.
             vag_SITFRM = True

@@ -33,8 +33,8 @@ Friend Class frm_AgendaRecados
         TabelaMedicos()
         If AbrirTabelas() Then
             ConfiguraToolTipText()
-            cal_DataAgenda.SetDate(Today)
             Dta = Today
+            cal_DataAgenda.SetDate(Today)
             operacao = ""
             vag_SITFRM = True
         Else

@@ -22,8 +22,8 @@ Friend Class frm_AgendaSecretaria
         Pos = 0
         If AbrirTabelas() Then
             Call ConfiguraToolTipText()
-            cal_DataAgenda.SetDate(Today)
             Dta = Today
+            cal_DataAgenda.SetDate(Today)
             operacao = ""
             vag_SITFRM = True
         Else

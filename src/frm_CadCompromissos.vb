@@ -263,7 +263,7 @@ Erro_Abrir:
 		cbo_Tipo.SelectedIndex = tbm_AgendaCompromissos.Fields("TIPCOM").Value - 1
 		
 		NumPac = tbm_AgendaCompromissos.Fields("NUMPAC").Value
-		Call LocalizaPaciente(tbm_AgendaCompromissos.Fields("NUMPAC").Value)
+		Call LocalizaPaciente(NumPac)
 		
 		txt_Detalhes.Text = tbm_AgendaCompromissos.Fields("DETCOM").Value
 		
