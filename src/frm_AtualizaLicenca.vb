@@ -18,9 +18,9 @@ Friend Class frm_AtualizaLicenca
         Call FuncoesDiversas.mdg_CentralizaFormulario(Me, 1)
 
         ' Takes the first three characters of the application folder as its drive root, e.g.
-        ' "C:\Clinica\Bin" gives "C:\".
+        ' "C:\Clinica\Bin" gives "C:\"; where paths have no drive letter the root is "/".
         Caminho = Mid(My.Application.Info.DirectoryPath, 1, 3)
-        WorkPath = Mid(My.Application.Info.DirectoryPath, 1, 3)
+        WorkPath = IIf(IO.Path.DirectorySeparatorChar = "\", Mid(My.Application.Info.DirectoryPath, 1, 3), "/")
         DriveI = New DriveInfo(Caminho)
 
         WorkDrive = DriveInfo.GetDrives
