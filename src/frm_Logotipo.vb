@@ -305,7 +305,7 @@ TrataErro:
 
         ' A drive root such as "C:\" already ends in a backslash. Any other folder gets one
         ' appended.
-        If Microsoft.VisualBasic.Right(direct, 2) = ":\" Then
+        If Microsoft.VisualBasic.Right(direct, 1) = IO.Path.DirectorySeparatorChar Then
             direct = direct
         Else
             direct = direct & "\"

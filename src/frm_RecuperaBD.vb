@@ -159,7 +159,7 @@ L1:
     End Sub
 
     Sub VerificaArquivos()
-        Dim dir As New System.IO.DirectoryInfo(DirListBox.GetAbsoluteDirectory() & "\")
+        Dim dir As New System.IO.DirectoryInfo(DirListBox.GetAbsoluteDirectory())
         Dim FilesFot() As System.IO.FileInfo
         Dim ExistFot As Boolean = False
         Dim ExistBMP As Boolean = False

@@ -3,6 +3,7 @@
 ''' </summary>
 <Collection("Programa")>
 Public Class UtilitariosTests
+    Implements IDisposable
 
     ''' <summary>
     ''' Runs Acao once, on the first tick at which Condicao holds and no message box is open (a
@@ -13,9 +14,23 @@ Public Class UtilitariosTests
         AddHandler Relogio.Tick, Sub()
                                      If Not Condicao() OrElse System.Windows.Forms.Application.OpenForms.Cast(Of Form).Any(Function(F) F.GetType().Name = "MessageBoxForm") Then Exit Sub
                                      Relogio.Stop()
-                                     Acao()
+                                     Try
+                                         Acao()
+                                     Catch Ex As Exception
+                                         ' Kept for Dispose; the dialog is closed so the test goes on.
+                                         Falha = Ex
+                                         For Each F In System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(J) J.Modal).ToList()
+                                             F.Close()
+                                         Next
+                                     End Try
                                  End Sub
         Relogio.Start()
+    End Sub
+
+    Private Falha As Exception
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Falha IsNot Nothing Then Throw New Exception("A dialog's step failed", Falha)
     End Sub
 
     ''' <summary>Answers the login shown again by a restart (mdg_Iniciar), where the last user is filled in.</summary>
@@ -89,6 +104,7 @@ Public Class UtilitariosTests
             .opt_LogHabilitaSim.Checked = True
             Quando(Function() Forms.frm_Logotipo.Visible,
                    Sub()
+                       Escolher(Forms.frm_Logotipo, "/")
                        Escolher(Forms.frm_Logotipo, Logos)
                        Forms.frm_Logotipo.FileList.SelectedIndex = 0
                        Forms.frm_Logotipo.cmd_Seleciona.PerformClick()
@@ -145,13 +161,13 @@ Public Class UtilitariosTests
         dbg_Sistema.Execute("DELETE FROM Convenios WHERE NUMCON = 7")
         File.Delete(vag_PATHFO & "\1.fot")
         Assert.Equal(0, Convenios())
-        Dim Avisos As New List(Of String)
+        Dim Avisos As New List(Of String), Bloqueado As Boolean
         Quando(Function() Forms.frm_RecuperaBD.Visible,
                Sub()
-                   ' A folder with no copy in it: the code's own message, and Recuperar is locked.
-                   Escolher(Forms.frm_RecuperaBD, Path.Combine(Copia, "FOTOS"))
+                   ' The root, with no copy in it: the code's own message, and Recuperar is locked.
+                   Escolher(Forms.frm_RecuperaBD, "/")
                    Avisos.AddRange(Mensagens)
-                   Assert.False(Forms.frm_RecuperaBD.cmd_Recuperar.Enabled)
+                   Bloqueado = Not Forms.frm_RecuperaBD.cmd_Recuperar.Enabled
                    Escolher(Forms.frm_RecuperaBD, Copia)
                    Forms.frm_RecuperaBD.cmd_Recuperar.PerformClick()
                End Sub)
@@ -159,6 +175,7 @@ Public Class UtilitariosTests
         Relogar()
         Forms.frmMDI_Sistema.mnu_UtiRecBD.PerformClick()
         Assert.Contains(Avisos, Function(M) M.Contains("não tem arquivo de dados para recuperar"))
+        Assert.True(Bloqueado)
         Assert.Contains("RaltaZa: Recuperação BD realizada com sucesso.", Mensagens)
         Assert.True(vag_USULOG)
         Assert.Equal(1, Convenios())
