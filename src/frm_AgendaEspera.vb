@@ -380,7 +380,7 @@ CancelaAlt_AgendaEspera:
         ' Seek and Edit need this table-type recordset. The list recordset is read-only and is
         ' only used for display and reading.
         tbm_AgendaEspera = dbg_Sistema.OpenRecordset(Tabela, Type:=DAO.RecordsetTypeEnum.dbOpenTable, Options:=DAO.RecordsetOptionEnum.dbSeeChanges, LockEdit:=DAO.LockTypeEnum.dbOptimistic)
-        tbc_Pacientes = dbg_Sistema.OpenRecordset("Pacientes", Options:=DAO.RecordsetOptionEnum.dbReadOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset("Pacientes")
         tbc_Convenios = dbg_Sistema.OpenRecordset("Convenios", Options:=DAO.RecordsetOptionEnum.dbReadOnly)
         '
         AbrirTabelas = True

@@ -57,6 +57,7 @@ Friend Class frm_CadEspera
 				'Prepara inclusões e alterações
 				'
 				VariaveisLimpa()
+				NumMed = vag_MEDNUM
 				
 				' The new record stays in the edit buffer until EditarSalvarCadastro calls Update
 				' or CancelUpdate.

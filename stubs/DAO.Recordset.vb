@@ -230,12 +230,13 @@ Namespace DAO
             End Get
         End Property
 
-        ''' <summary>Table-type: the number of rows. Otherwise, as in Jet, the number of rows
-        ''' reached so far (all of them after MoveLast).</summary>
+        ''' <summary>The number of rows. Jet documents only the rows reached so far for a dynaset or
+        ''' snapshot, but fills the small results of a local database at once, and the callers
+        ''' rely on the full count (grids sized by it, "1 or more" messages).</summary>
         Public ReadOnly Property RecordCount As Integer
             Get
                 Refresh()
-                Return If(IsTable, Rows.Count, Math.Min(Visited, Rows.Count))
+                Return Rows.Count
             End Get
         End Property
 

@@ -52,6 +52,11 @@ Public Class AgendasTests
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
+    ''' <summary>The window gets the focus back (its Activated event), as when the one above it closes.</summary>
+    Private Shared Sub Ativar(Janela As Form)
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Janela, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>The rows of a table, read from the database file as the next start reads them.</summary>
     Private Shared Function Ler(Sql As String) As DAO.Recordset
         Return dbg_Sistema.OpenRecordset(Sql, DAO.RecordsetTypeEnum.dbOpenSnapshot)
@@ -211,6 +216,107 @@ Public Class AgendasTests
         Agenda.cmd_Excluir.PerformClick()
         Assert.Equal(0, Ler("select * from AgendaCompromissos").RecordCount)
         Agenda.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Recados_IncluiAdiaResolveEOMenuDeRecadoParaMedico()
+        AbrirPrograma()
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeRec)
+        Dim Agenda = Forms.frm_AgendaRecados
+        Agenda.cal_DataAgenda.SetDate(Dia1)
+        Clicar(Agenda.grd_Recado, 0)
+        Agenda.cmd_Incluir.PerformClick()
+        Dim Cad = Forms.frm_CadRecados
+        Assert.False(Cad.cbo_MEDICO.Visible)
+        Responder("OK")
+        Cad.cmd_Salvar.PerformClick()
+        Assert.Equal({"ATENÇÃO: Texto recado inválido "}, Mensagens)
+        Cad.txt_Recado.Text = "LIGAR PARA O LABORATORIO"
+        Cad.cmd_Salvar.PerformClick()
+        Assert.False(Cad.Visible)
+        Agenda.cmd_Atualiza.PerformClick()
+        Assert.Equal({"SUPERVISOR", "LIGAR PARA O LABORATORIO", ""}, {Agenda.grd_Recado(0, 0).Value, Agenda.grd_Recado(1, 0).Value, Agenda.grd_Recado(2, 0).Value})
+
+        ' Postponed to the next working day (Tuesday), where it is marked done.
+        Clicar(Agenda.grd_Recado, 0)
+        Agenda.cmd_Adiar.PerformClick()
+        Assert.Equal("", Agenda.grd_Recado(0, 0).Value)
+        Agenda.cmd_Proximo.PerformClick()
+        Assert.Equal("LIGAR PARA O LABORATORIO", Agenda.grd_Recado(1, 0).Value)
+        Clicar(Agenda.grd_Recado, 0)
+        Agenda.cmd_StatusOK.PerformClick()
+        Agenda.Close()
+
+        ' Utilitários/Cadastra recado p/Médico: today's note, the doctor chosen on the form.
+        Abrir(Forms.frmMDI_Sistema.mnu_UtiRec)
+        Cad = Forms.frm_CadRecados
+        Assert.True(Cad.cbo_MEDICO.Visible)
+        Assert.Equal("MEDICO", Cad.cbo_MEDICO.Text)
+        Cad.txt_Recado.Text = "RETORNAR A LIGACAO DA FARMACIA"
+        Cad.cmd_Salvar.PerformClick()
+        With Ler("select * from AgendaRecados order by NUMAGE")
+            Assert.Equal({Dia2, Today}, {CDate(.Fields("DATREC").Value), CDate(.Fields("DATORI").Value)})
+            Assert.Equal({1, 1}, {CInt(.Fields("STATUS").Value), CInt(.Fields("MEDICO").Value)})
+            .MoveNext()
+            Assert.Equal(Today, CDate(.Fields("DATREC").Value))
+            Assert.Equal({"RETORNAR A LIGACAO DA FARMACIA", "SUPERVISOR"}, {.Fields("TXTREC").Value, .Fields("DEEREC").Value})
+            Assert.Equal(1, CInt(.Fields("MEDICO").Value))
+            .MoveNext()
+            Assert.True(.EOF)
+        End With
+    End Sub
+
+    ''' <summary>A waiting-list entry typed on frm_CadEspera (type 1a.vez, a name not registered).</summary>
+    Private Shared Sub Esperar(Lista As frm_AgendaEspera, Dia As Date, Nome As String)
+        Clicar(Lista.grd_Consultas, Linha(Lista.grd_Consultas, 1, ""))
+        Lista.cmd_Incluir.PerformClick()
+        Dim Cad = Forms.frm_CadEspera
+        Cad.txt_Data.Value = Dia
+        Cad.txt_Paciente.Text = Nome
+        Cad.txt_Telefone.Text = "1144445555"
+        Cad.cmd_Salvar.PerformClick()
+        Ativar(Lista)
+    End Sub
+
+    <Fact>
+    Public Sub Espera_ListaPorDataCadastraOPacienteEAgendaAConsulta()
+        AbrirPrograma()
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeEsp)
+        Dim Lista = Forms.frm_AgendaEspera
+        Lista.cmd_Incluir.PerformClick()
+        Responder("OK")
+        Forms.frm_CadEspera.cmd_Salvar.PerformClick()
+        Assert.Equal({"ATENÇÃO: Nome paciente inválido !"}, Mensagens)
+        Forms.frm_CadEspera.txt_Paciente.Text = "ANA COSTA"
+        Forms.frm_CadEspera.txt_Data.Value = Dia2
+        Forms.frm_CadEspera.txt_Telefone.Text = "1144445555"
+        Forms.frm_CadEspera.cmd_Salvar.PerformClick()
+        Esperar(Lista, Dia1, "BRUNO LIMA")
+        Esperar(Lista, Dia2, "CARLA DIAS")
+        With Lista.grd_Consultas
+            Assert.Equal({"BRUNO LIMA", "ANA COSTA", "CARLA DIAS"}, {.Item(2, 0).Value, .Item(2, 1).Value, .Item(2, 2).Value})
+            Assert.Equal(Dia1, CDate(.Item(0, 0).Value))
+        End With
+
+        ' ANA COSTA becomes a registered patient, then gets her appointment.
+        Clicar(Lista.grd_Consultas, 1)
+        Lista.cmd_Cadastrar.PerformClick()
+        Clicar(Lista.grd_Consultas, 1)
+        Assert.NotEqual("0", CStr(Lista.grd_Consultas.Item(6, 1).Value))
+        Assert.True(Lista.cmd_Prontuario.Enabled)
+        Lista.cmd_Agendar.PerformClick()
+        Dim Cad = Forms.frm_CadConsultas
+        Assert.Equal({"ANA COSTA", "1144445555"}, {Cad.txt_Paciente.Text, Cad.txt_Telefone.Text})
+        Cad.cbo_Tipo.SelectedIndex = 1
+        Cad.cmd_Salvar.PerformClick()
+        With Ler("select * from AgendaConsultas")
+            Assert.Equal({"ANA COSTA", Dia2.AddHours(12).ToString()}, {.Fields("NOMPAC").Value, CDate(.Fields("DATCON").Value).AddMinutes(.Fields("HORCON").Value).ToString()})
+            Assert.Equal({1, 2}, {CInt(.Fields("MEDICO").Value), CInt(.Fields("TIPCON").Value)})
+            Assert.Equal(CInt(Lista.grd_Consultas.Item(6, 1).Value), CInt(.Fields("NUMPAC").Value))
+        End With
+        With Ler("select * from AgendaEspera order by NUMESP")
+            Assert.Equal({1, 1}, {CInt(.Fields("MEDICO").Value), CInt(.Fields("TIPCON").Value)})
+        End With
     End Sub
 
 End Class
