@@ -29,7 +29,7 @@ Public Class AgendasTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         RemoveHandler System.Windows.Forms.Application.ThreadException, AddressOf Falha
-        Usuario = "SUPERVISOR"
+        Usuario = "SUPERVISOR" : Senha = ""
         Assert.Empty(Falhas)
     End Sub
 
@@ -317,6 +317,127 @@ Public Class AgendasTests
         With Ler("select * from AgendaEspera order by NUMESP")
             Assert.Equal({1, 1}, {CInt(.Fields("MEDICO").Value), CInt(.Fields("TIPCON").Value)})
         End With
+    End Sub
+
+    ''' <summary>A user added in Arquivos/Usuários/Manutenção (group 2: secretary).</summary>
+    Private Shared Sub NovoUsuario(Nome As String, SenhaNova As String, Grupo As Integer)
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqUsuMan)
+        With Forms.frm_Usuarios
+            .cmd_Incluir.PerformClick()
+            .cbo_GRPUSU.SelectedIndex = Grupo
+            .txt_NOMUSU.Text = Nome
+            .txt_SENUSU.Text = SenhaNova
+            .cmd_Salvar.PerformClick()
+            .Close()
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub Secretarias_IncluiParaASecretariaAdiaEResolve()
+        AbrirPrograma()
+        NovoUsuario("ANA", "12345", 2)
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeSec)
+        Dim Agenda = Forms.frm_AgendaSecretaria
+        Agenda.cal_DataAgenda.SetDate(Dia1)
+        Clicar(Agenda.grd_Recado, 0)
+        Agenda.cmd_Incluir.PerformClick()
+        Dim Cad = Forms.frm_CadAgSecretaria
+        Assert.Equal("ANA", Cad.cbo_Para.Text)
+        Responder("OK")
+        Cad.cmd_Salvar.PerformClick()
+        Assert.Equal({"ATENÇÃO: Texto recado/compromisso inválido "}, Mensagens)
+        Cad.txt_Recado.Text = "CONFIRMAR AS CONSULTAS DE AMANHA"
+        Cad.cmd_Salvar.PerformClick()
+        Agenda.cmd_Atualiza.PerformClick()
+        With Agenda.grd_Recado
+            Assert.Equal({"SUPERVISOR", "ANA", "CONFIRMAR AS CONSULTAS DE AMANHA", ""}, {.Item(0, 0).Value, .Item(1, 0).Value, .Item(2, 0).Value, .Item(3, 0).Value})
+        End With
+        Clicar(Agenda.grd_Recado, 0)
+        Agenda.cmd_Adiar.PerformClick()
+        Assert.Equal("", Agenda.grd_Recado.Item(0, 0).Value)
+        Agenda.cmd_Proximo.PerformClick()
+        Clicar(Agenda.grd_Recado, 0)
+        Agenda.cmd_StatusOK.PerformClick()
+        Assert.Equal("OK", Agenda.grd_Recado.Item(3, 0).Value)
+        With Ler("select * from AgendaSecretaria")
+            Assert.Equal({Dia2, Today}, {CDate(.Fields("DATAGE").Value), CDate(.Fields("DATORI").Value)})
+            Assert.Equal({"SUPERVISOR", "ANA", "1"}, {.Fields("DEEAGE").Value, .Fields("PARAGE").Value, CStr(.Fields("STATUS").Value)})
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub Mensagem_DeixadaParaUmUsuarioApareceParaEle()
+        AbrirPrograma()
+        NovoUsuario("ANA", "12345", 2)
+        Abrir(Forms.frmMDI_Sistema.mnu_UtiMen)
+        Dim Janela = Forms.frm_Mensagem
+        Assert.Equal({"ANA"}, Janela.lbo_Usuarios.Items.Cast(Of Object).Select(Function(I) I.ToString()))
+        Responder("OK")
+        Janela.cmd_Enviar.PerformClick()
+        Assert.Equal({"ATENÇÃO: Nenhuma mensagem descrita, escreva a mensagem !"}, Mensagens)
+        Janela.txt_TXTMSG.Text = "A PACIENTE DAS 10H DESMARCOU"
+        Janela.lbo_Usuarios.SetItemChecked(0, True)
+        Janela.cmd_Enviar.PerformClick()
+        Assert.False(Janela.Visible)
+
+        ' The main window's timer shows nothing to the sender, then shows it to ANA once she logs in.
+        Dim Relogio = Forms.frmMDI_Sistema.tim_TimerMensagem
+        Dim Tique = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Responder()
+        Tique.Invoke(Relogio, {EventArgs.Empty})
+        Assert.Empty(Mensagens)
+        ' Trocar Usuário: the login shows the last name, which ANA types over.
+        Usuario = "ANA" : Senha = "12345"
+        Forms.frm_Acesso.txt_NOMUSU.Text = ""
+        Responder()
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqUsuUsu)
+        Assert.Equal("ANA", vag_NOMUSU)
+        Responder("OK")
+        Tique.Invoke(Relogio, {EventArgs.Empty})
+        Assert.Single(Mensagens)
+        Assert.StartsWith("MENSAGEM DO(a) SUPERVISOR (" & Format(Today, "dd/MM/yy") & "-", Mensagens(0))
+        Assert.EndsWith("): A PACIENTE DAS 10H DESMARCOU", Mensagens(0))
+        ' OK deletes it, so it shows only once.
+        Assert.True(Ler("select * from Mensagens").EOF)
+    End Sub
+
+    <Fact>
+    Public Sub Telefonica_IncluiContatosNavegaEEnviaEmail()
+        Dim Correio = Path.Combine(Path.GetTempPath(), "raltaza-agenda-correio")
+        If Directory.Exists(Correio) Then Directory.Delete(Correio, True)
+        Environment.SetEnvironmentVariable("RALTAZA_CORREIO", Correio)
+        AbrirPrograma()
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeTel)
+        Dim Agenda = Forms.frm_AgendaTelefonica
+        Agenda.cmd_Incluir.PerformClick()
+        Assert.Equal("1", Agenda.txt_NUMAGT.Text)
+        Responder("OK")
+        Agenda.cmd_Salvar.PerformClick()
+        Assert.Equal({"ATENÇÃO: Nome inválido !"}, Mensagens)
+        Agenda.txt_NOMAGT.Text = "LABORATORIO CENTRAL"
+        Agenda.txt_TE1AGT.Text = "1130304040"
+        Agenda.txt_EMAAGT.Text = "lab@central.example"
+        Agenda.cmd_Salvar.PerformClick()
+        Agenda.cmd_Incluir.PerformClick()
+        Agenda.txt_NOMAGT.Text = "FARMACIA BOA SAUDE"
+        Agenda.cbo_MEDAGT.SelectedIndex = 1
+        Agenda.cmd_Salvar.PerformClick()
+        Agenda.cmd_Primeiro.PerformClick()
+        Assert.Equal("LABORATORIO CENTRAL", Agenda.txt_NOMAGT.Text)
+        Agenda.cmd_Proximo.PerformClick()
+        Assert.Equal({"2", "FARMACIA BOA SAUDE", "MEDICO"}, {Agenda.txt_NUMAGT.Text, Agenda.txt_NOMAGT.Text, Agenda.cbo_MEDAGT.Text})
+
+        Agenda.cmd_Primeiro.PerformClick()
+        Assert.True(Agenda.cmd_Email.Enabled)
+        Responder("OK", "OK")
+        Agenda.cmd_Email.PerformClick()
+        Assert.Equal("ATENÇÃO: Envio do e-mail realizado com sucesso !", Mensagens.Last())
+        Dim Eml = File.ReadAllText(Directory.GetFiles(Correio, "*.eml").Single())
+        Assert.Contains("To: lab@central.example", Eml)
+        Assert.Contains("Subject: Aviso", Eml)
+        Dim Corpo = Eml.Substring(Eml.IndexOf("base64") + 6).Split({"--"}, StringSplitOptions.None)(0)
+        Assert.StartsWith("Prezado(a) LABORATORIO CENTRAL,", Text.Encoding.UTF8.GetString(Convert.FromBase64String(Corpo.Trim())))
+        Agenda.Close()
     End Sub
 
 End Class
