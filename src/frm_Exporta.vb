@@ -530,9 +530,9 @@ ExportaProntuario_Error:
                     WriteLine(NumArq, FormatDateTime(Tab1.Fields("DATCON").Value, DateFormat.ShortDate))
                     DatCon = Tab1.Fields("DATCON").Value
                 End If
-                ' Rows of type 5 are written only as their time followed by "Bloqueado", with no
+                ' Rows of type 8 are written only as their time followed by "Bloqueado", with no
                 ' patient, plan or status.
-                If Tab1.Fields("TIPCON").Value <> 5 Then
+                If Tab1.Fields("TIPCON").Value <> 8 Then
                     TxtLin = mdg_ConverteMinutosHorario(Tab1.Fields("HORCON").Value) & " " & _
                              vag_TPCONR(Tab1.Fields("TIPCON").Value) & " " & _
                              Trim(Tab1.Fields("NOMPAC").Value) & " (" & Tab1.Fields("NUMPAC").Value & ")" & _

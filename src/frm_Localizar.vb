@@ -427,7 +427,7 @@ Friend Class frm_Localizar
                 CondicaoPes = CondicaoPes & " and TIPMOD<>2"
 
             Case "AgendaConsultas"
-                CondicaoPes = CondicaoPes & " and TIPCON<>5"
+                CondicaoPes = CondicaoPes & " and TIPCON<>8"
         End Select
 
         ' "M" fields never get an ORDER BY. This matches OrdemPes being left empty for them.

@@ -67,19 +67,25 @@ Public Class AgendasTests
         dbg_Sistema.Execute("insert into Pacientes (NUMPAC, DTCPAC, MEDICO, NOMPAC, TE1PAC, NUMCON, EMAPAC) values (" & Num & ", #1/2/2030#, 1, '" & Nome & "', '" & Telefone & "', 1, '')")
     End Sub
 
-    ''' <summary>Answers the next search window (frm_Localizar) with its first row and Exibir.</summary>
-    Private Shared Sub Escolher()
+    ''' <summary>
+    ''' Answers the next search window (frm_Localizar) with its first row and Exibir; the rows it
+    ''' listed are returned.
+    ''' </summary>
+    Private Shared Function Escolher() As List(Of String)
+        Dim Lista As New List(Of String)
         Dim Relogio As New Timer With {.Interval = 50}
         AddHandler Relogio.Tick,
             Sub()
                 Dim Busca = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Localizar)().FirstOrDefault(Function(F) F.Visible)
                 If Busca Is Nothing OrElse Busca.lst_Procura.Items.Count = 0 Then Exit Sub
                 Relogio.Stop()
+                Lista.AddRange(Busca.lst_Procura.Items.Cast(Of Object).Select(Function(I) I.ToString()))
                 Busca.lst_Procura.SelectedIndex = 0
                 Busca.cmd_Exibir.PerformClick()
             End Sub
         Relogio.Start()
-    End Sub
+        Return Lista
+    End Function
 
     <Fact>
     Public Sub Consultas_MarcaMoveAtendeECancela()
@@ -438,6 +444,73 @@ Public Class AgendasTests
         Dim Corpo = Eml.Substring(Eml.IndexOf("base64") + 6).Split({"--"}, StringSplitOptions.None)(0)
         Assert.StartsWith("Prezado(a) LABORATORIO CENTRAL,", Text.Encoding.UTF8.GetString(Convert.FromBase64String(Corpo.Trim())))
         Agenda.Close()
+    End Sub
+
+    ''' <summary>A booking stored as frm_CadConsultas stores one (HORCON in minutes).</summary>
+    Private Shared Sub Consulta(Medico As Integer, Dia As Date, Minutos As Integer, Tipo As Integer, Nome As String)
+        dbg_Sistema.Execute("insert into AgendaConsultas (MEDICO, DATCON, HORCON, TIPCON, MODCON, NUMPAC, NOMPAC, TELPAC, CONNUM, EMAPAC, OBSCON, STATUS) values (" &
+                            Medico & ", #" & Format(Dia, "MM/dd/yyyy") & "#, " & Minutos & ", " & Tipo & ", 0, 0, '" & Nome & "', '', -1, '', '', 0)")
+    End Sub
+
+    ''' <summary>
+    ''' The day of one doctor: bookings of another day or of another doctor (a second doctor's rows,
+    ''' as a licence for more doctors keeps them) stay out; a booking on a slot takes its place, a
+    ''' second one at the same time is listed too (nothing refuses a time already taken), one off
+    ''' the slots sits between them; a blocked slot offers no change and the search leaves it out.
+    ''' </summary>
+    <Fact>
+    Public Sub Consultas_DiaMedicoHorariosEBloqueio()
+        AbrirPrograma()
+        Consulta(1, Dia1, 480, 1, "MARIA SILVA")
+        Consulta(1, Dia1, 480, 2, "JOSE SOUZA")
+        Consulta(1, Dia1, 490, 5, "PEDRO ALVES")
+        Consulta(1, Dia2, 480, 1, "OUTRO DIA")
+        Consulta(2, Dia1, 540, 1, "OUTRO MEDICO")
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeCon)
+        Dim Agenda = Forms.frm_AgendaConsultas
+        Agenda.cal_DataAgenda.SetDate(Dia1)
+        Dim Grade = Agenda.grd_Consulta
+        Assert.Equal({"08:00 MARIA SILVA", "08:00 JOSE SOUZA", "08:10 PEDRO ALVES", "08:30 ", "09:00 "},
+                     Enumerable.Range(0, 5).Select(Function(L) Grade.Item(0, L).Value & " " & Grade.Item(3, L).Value))
+        ' 08:00 to 18:00 every 30 minutes: 21 slots, one taken, plus the three bookings and three blank rows.
+        Assert.Equal(20 + 3 + 3, Grade.RowCount)
+        Assert.Equal(-1, Linha(Grade, 3, "OUTRO MEDICO"))
+
+        Clicar(Grade, 3)
+        Responder("Yes")
+        Agenda.cmd_Bloquear.PerformClick()
+        Assert.Equal({"08:30", "Bloqueado."}, {Grade.Item(0, 3).Value, Grade.Item(1, 3).Value})
+        Clicar(Grade, 3)
+        Assert.False(Agenda.cmd_Modificar.Enabled)
+        Assert.True(Agenda.cmd_Excluir.Enabled)
+
+        Dim Achadas = Escolher()
+        Agenda.cmd_Localizar.PerformClick()
+        Assert.Equal({"JOSE SOUZA", "MARIA SILVA", "OUTRO DIA", "PEDRO ALVES"}, Achadas.Select(Function(A) A.Split({"  "}, StringSplitOptions.None)(0)))
+        Agenda.Close()
+    End Sub
+
+    ''' <summary>
+    ''' FiltroDat and the doctor filter of Compromissos and Recados: the day's entries of the doctor
+    ''' and those of the whole practice (MEDICO 0) show; another day's or another doctor's do not.
+    ''' </summary>
+    <Fact>
+    Public Sub CompromissosERecados_FiltrosDoDiaEDoMedico()
+        AbrirPrograma()
+        For Each Linhas In {(1, Dia1, "DO MEDICO"), (0, Dia1, "DO CONSULTORIO"), (2, Dia1, "DE OUTRO MEDICO"), (1, Dia2, "DE OUTRO DIA")}
+            dbg_Sistema.Execute("insert into AgendaCompromissos (MEDICO, DATCOM, HORCOM, TIPCOM, NUMPAC, DETCOM, STATUS) values (" & Linhas.Item1 & ", #" & Format(Linhas.Item2, "MM/dd/yyyy") & "#, 600, 1, 0, '" & Linhas.Item3 & "', 0)")
+            dbg_Sistema.Execute("insert into AgendaRecados (MEDICO, DATORI, DATREC, HORREC, DEEREC, TXTREC, STATUS) values (" & Linhas.Item1 & ", #" & Format(Linhas.Item2, "MM/dd/yyyy") & "#, #" & Format(Linhas.Item2, "MM/dd/yyyy") & "#, 600, 'SUPERVISOR', '" & Linhas.Item3 & "', 0)")
+        Next
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeCom)
+        Forms.frm_AgendaCompromissos.cal_DataAgenda.SetDate(Dia1)
+        With Forms.frm_AgendaCompromissos.grd_Compromisso
+            Assert.Equal({"DO MEDICO", "DO CONSULTORIO", ""}, {.Item(5, 0).Value, .Item(5, 1).Value, .Item(5, 2).Value})
+        End With
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeRec)
+        Forms.frm_AgendaRecados.cal_DataAgenda.SetDate(Dia1)
+        With Forms.frm_AgendaRecados.grd_Recado
+            Assert.Equal({"DO MEDICO", "DO CONSULTORIO", ""}, {.Item(1, 0).Value, .Item(1, 1).Value, .Item(1, 2).Value})
+        End With
     End Sub
 
 End Class
