@@ -29,10 +29,11 @@ Public Class FormulariosTests
             {"frm_ResultadoLevantamento", {"frm_LevEstatisticos", "cmd_Processar"}}}
         ' The search dialog is modal: it closes once shown.
         Dim Modal As String = ""
-        AddHandler Forms.frm_Localizar.Shown, Sub(S, E)
-                                                  Modal = CType(S, Form).Name
-                                                  CType(S, Form).BeginInvoke(New Action(AddressOf CType(S, Form).Close))
-                                              End Sub
+        Dim Fecha As EventHandler = Sub(S, E)
+                                        Modal = CType(S, Form).Name
+                                        CType(S, Form).BeginInvoke(New Action(AddressOf CType(S, Form).Close))
+                                    End Sub
+        AddHandler Forms.frm_Localizar.Shown, Fecha
         AddHandler System.Windows.Forms.Application.ThreadException, Erro
         Dim Programa = GetType(frmMDI_Sistema).Assembly
         For Each Tipo In Programa.GetTypes().Where(Function(T) T.IsSubclassOf(GetType(Form)) AndAlso T IsNot GetType(frmMDI_Sistema)).OrderBy(Function(T) T.Name)
@@ -65,6 +66,7 @@ Public Class FormulariosTests
             Falhas.AddRange(Mensagens.Where(Function(M) M.StartsWith("Atenção ocorreu um erro")).Select(Function(M) Tipo.Name & ": " & M))
         Next
         RemoveHandler System.Windows.Forms.Application.ThreadException, Erro
+        RemoveHandler Forms.frm_Localizar.Shown, Fecha
         Assert.True(Falhas.Count = 0, String.Join(vbLf, Falhas))
     End Sub
 
