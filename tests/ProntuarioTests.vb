@@ -1,3 +1,5 @@
+Imports System.Drawing
+
 ''' <summary>Prontuário (histories, conducts, images), receipts and the financial listings.</summary>
 <Collection("Programa")>
 Public Class ProntuarioTests
@@ -31,7 +33,7 @@ Public Class ProntuarioTests
         Return L
     End Function
 
-    Private Sub Historico(P As frm_Prontuarios1, Data As Date, Texto As String)
+    Private Sub Historico(P As Object, Data As Date, Texto As String)
         P.cmd_Incluir.PerformClick()
         P.txt_DATHIS.Value = Data
         P.cbo_CONHIS.SelectedIndex = Enumerable.Range(0, P.cbo_CONHIS.Items.Count).First(Function(I) P.cbo_CONHIS.Items(I).ToString() = "UNIMED")
@@ -210,6 +212,116 @@ Public Class ProntuarioTests
         Assert.Equal("Um Real e Dez centavos", mdg_ValorExtenso(1.1D))
         Assert.Equal("Cinquenta centavos", mdg_ValorExtenso(0.5D))
         Assert.Equal("Zero Reais", mdg_ValorExtenso(0D))
+    End Sub
+
+    ''' <summary>Picks, in the next search window (frm_Localizar), the first row holding Texto.</summary>
+    Private Sub Escolher(Texto As String)
+        Dim Vigia As New Timer With {.Interval = 50}
+        AddHandler Vigia.Tick, Sub()
+                                   Dim L = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Localizar)().FirstOrDefault(Function(F) F.Visible)
+                                   If L Is Nothing OrElse L.lst_Procura.Items.Count = 0 Then Return
+                                   Vigia.Stop()
+                                   L.lst_Procura.SelectedIndex = L.lst_Procura.Items.Cast(Of Object).ToList().FindIndex(Function(I) I.ToString().Contains(Texto))
+                                   L.cmd_Exibir.PerformClick()
+                               End Sub
+        Vigia.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Arquivos/Prontuário opens the record with no patient; its Prontuário button opens the second
+    ''' record window (frm_Prontuarios2), where a patient is searched for and gets a history.
+    ''' </summary>
+    <Fact>
+    Public Sub Prontuario2_PeloMenuSemPacienteEDepoisComHistorico()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.Close()
+        Forms.frmMDI_Sistema.mnu_ArqPro.PerformClick()
+        Dim P1 = Forms.frm_Prontuarios1
+        ' The histories tab clicked before a patient is chosen: no plan is selected yet.
+        P1.SSTab1.SelectedIndex = 1
+        P1.SSTab1.SelectedIndex = 0
+        P1.cmd_Prontuario.PerformClick()
+        Dim P2 = Forms.frm_Prontuarios2
+        P2.SSTab1.SelectedIndex = 1
+        P2.SSTab1.SelectedIndex = 0
+        Escolher("MARIA")
+        P2.cmd_Paciente.PerformClick()
+        Assert.EndsWith("MARIA DA SILVA (Código: 1)", P2.Text)
+        P2.SSTab1.SelectedIndex = 1
+        Historico(P2, #12/01/2026#, "Febre")
+        Assert.Equal({"2026-12-01 00:00:00|1|2|3|1|150|Febre|1"},
+                     Linhas("select strftime('%Y-%m-%d %H:%M:%S', DATHIS), NUMPAC, NUMCON, TI1PRO, NU1PRO, VL1PRO, TXTHIS, NU1DIA from Historicos"))
+        Assert.Equal("Históricos (1)", P2.SSTab1.TabPages(1).Text)
+        P2.Close()
+        P1.Close()
+    End Sub
+
+    ''' <summary>Clicks the record's image button and, in frm_Fotografia, does Acao and selects the picture.</summary>
+    Private Sub Fotografia(P As frm_Prontuarios1, Acao As Action(Of frm_Fotografia))
+        Dim Vigia As New Timer With {.Interval = 50}
+        AddHandler Vigia.Tick, Sub()
+                                   Dim J = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Fotografia)().FirstOrDefault(Function(F) F.Visible)
+                                   If J Is Nothing Then Return
+                                   Vigia.Stop()
+                                   Acao(J)
+                                   J.cmd_Seleciona.PerformClick()
+                               End Sub
+        Vigia.Start()
+        P.cmd_Imagem.PerformClick()
+        Vigia.Stop()
+    End Sub
+
+    ''' <summary>Lets the program's events run until Condicao holds (at most three seconds).</summary>
+    Private Sub Esperar(Condicao As Func(Of Boolean))
+        Dim Fim = Date.Now.AddSeconds(3)
+        Do Until Condicao() OrElse Date.Now > Fim
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub Prontuario_ImagemDeArquivoEFotoDaCameraGuardadasMostradasEExcluida()
+        AbrirPrograma()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Dim P = Forms.frm_Prontuarios1
+        Dim Imagens As String = vag_PATHIM.Replace("\", "/")
+        Array.ForEach(Directory.GetFiles(Imagens), AddressOf File.Delete)
+        Using Arquivo As New Bitmap(200, 100)
+            Arquivo.Save(Path.Combine(vag_PATHFI, "exame.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        ' On the images tab: a file chosen in frm_Fotografia, then a photo from the test camera.
+        P.SSTab1.SelectedIndex = 3
+        P.cmd_Incluir.PerformClick()
+        Fotografia(P, Sub(J) J.FileList.SelectedItem = "exame.jpg")
+        P.txt_TEXIMG.Text = "Raio X"
+        P.cmd_Salvar.PerformClick()
+        P.cmd_Incluir.PerformClick()
+        Fotografia(P, Sub(J)
+                          Esperar(Function() J.PictureBox.Image IsNot Nothing)
+                          J.cmd_Fotografar.PerformClick()
+                      End Sub)
+        P.txt_TEXIMG.Text = "Lesão"
+        P.cmd_Salvar.PerformClick()
+        Assert.Equal({"1|1|Raio X", "2|1|Lesão"}, Linhas("select NUMIMG, NUMPAC, TEXIMG from Imagens"))
+        Assert.Equal({"I000001.ima", "I000002.ima"}, Directory.GetFiles(Imagens).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N))
+        ' Each shown again from its file.
+        P.cmd_Primeiro.PerformClick()
+        Esperar(Function() P.img_IMAGEM.Image IsNot Nothing AndAlso P.img_IMAGEM.Image.Size = New Size(200, 100))
+        Assert.Equal(New Size(200, 100), P.img_IMAGEM.Image.Size)
+        P.cmd_Proximo.PerformClick()
+        Esperar(Function() P.img_IMAGEM.Image IsNot Nothing AndAlso P.img_IMAGEM.Image.Size = New Size(320, 240))
+        Assert.Equal(New Size(320, 240), P.img_IMAGEM.Image.Size)
+        ' The photo deleted, with its file.
+        Responder("Yes")
+        P.cmd_Excluir.PerformClick()
+        Assert.Equal({"1|1|Raio X"}, Linhas("select NUMIMG, NUMPAC, TEXIMG from Imagens"))
+        Assert.Equal({Path.Combine(Imagens, "I000001.ima")}, Directory.GetFiles(Imagens))
+        Assert.Equal("Imagens (1)", P.SSTab1.TabPages(3).Text)
+        P.Close()
     End Sub
 
 End Class
