@@ -1868,7 +1868,7 @@ Erro_Arquivo:
 
                                 With frm_Prontuarios1
 
-                                    If frm_Prontuarios1.cbo_CONHIS.SelectedIndex = -1 OrElse GetItemDataCbox(frm_Prontuarios1.cbo_CONHIS, frm_Prontuarios1.cbo_CONHIS.SelectedIndex) < 2 Then
+                                    If GetItemDataCbox(frm_Prontuarios1.cbo_CONHIS, frm_Prontuarios1.cbo_CONHIS.SelectedIndex) < 2 Then
                                         .cmd_TISS.Enabled = False                                       ' BOTÃO PARA EXIBIR EM FRM_TISS
                                     Else
                                         If frm_Prontuarios1._SSTab1_TabPage4.Enabled Then
@@ -1884,7 +1884,7 @@ Erro_Arquivo:
 
                                 With frm_Prontuarios2
 
-                                    If frm_Prontuarios2.cbo_CONHIS.SelectedIndex = -1 OrElse GetItemDataCbox(frm_Prontuarios2.cbo_CONHIS, frm_Prontuarios2.cbo_CONHIS.SelectedIndex) < 2 Then
+                                    If GetItemDataCbox(frm_Prontuarios2.cbo_CONHIS, frm_Prontuarios2.cbo_CONHIS.SelectedIndex) < 2 Then
                                         .cmd_TISS.Enabled = False                                       ' BOTÃO PARA EXIBIR EM FRM_TISS
                                     Else
                                         If frm_Prontuarios2._SSTab1_TabPage4.Enabled Then

@@ -10,7 +10,7 @@ Partial Public Class frm_Prontuarios1
     Private Sub SSTab1_SelectedIndexChanged(eventSender As Object, eventArgs As EventArgs) Handles SSTab1.SelectedIndexChanged
         ' LastIndex keeps the tab shown before this change, so a refused switch can move back to
         ' it. Setting SelectedIndex back raises this handler again for the restored tab.
-        Static LastIndex As Short = SSTab1.SelectedIndex
+        Static LastIndex As Short = 0
         Dim index As Short = SSTab1.SelectedIndex
 
         ' Leaving the patient tab needs a patient name. Without one, the switch is undone.

@@ -4,10 +4,9 @@ Partial Public Class frm_Prontuarios2
 
     Private Sub SSTab1_SelectedIndexChanged(eventSender As Object, eventArgs As EventArgs) Handles SSTab1.SelectedIndexChanged
 
-        ' The initializer runs only on the first call, when SelectedIndex already holds the new
-        ' tab, so on that first switch Anterior equals the destination tab. After that, Static
-        ' keeps the value between calls and it is updated at the end of this handler.
-        Static Anterior As Short = CShort(SSTab1.SelectedIndex)
+        ' Anterior keeps the tab shown before this change (the first tab before any change); it is
+        ' updated at the end of this handler.
+        Static Anterior As Short = 0
         Dim codOrigem As Int16
 
         codOrigem = CShort(SSTab1.SelectedIndex)

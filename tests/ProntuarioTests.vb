@@ -239,13 +239,13 @@ Public Class ProntuarioTests
         Forms.frm_Pacientes.Close()
         Forms.frmMDI_Sistema.mnu_ArqPro.PerformClick()
         Dim P1 = Forms.frm_Prontuarios1
-        ' The histories tab clicked before a patient is chosen: no plan is selected yet.
+        ' The histories tab clicked before a patient is chosen: the record stays on the patient tab.
         P1.SSTab1.SelectedIndex = 1
-        P1.SSTab1.SelectedIndex = 0
+        Assert.Equal(0, P1.SSTab1.SelectedIndex)
         P1.cmd_Prontuario.PerformClick()
         Dim P2 = Forms.frm_Prontuarios2
         P2.SSTab1.SelectedIndex = 1
-        P2.SSTab1.SelectedIndex = 0
+        Assert.Equal(0, P2.SSTab1.SelectedIndex)
         Escolher("MARIA")
         P2.cmd_Paciente.PerformClick()
         Assert.EndsWith("MARIA DA SILVA (Código: 1)", P2.Text)
