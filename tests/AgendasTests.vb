@@ -489,9 +489,9 @@ Public Class AgendasTests
     <Fact>
     Public Sub CompromissosERecados_FiltrosDoDiaEDoMedico()
         AbrirPrograma()
-        For Each Linhas In {(1, Dia1, "DO MEDICO"), (0, Dia1, "DO CONSULTORIO"), (2, Dia1, "DE OUTRO MEDICO"), (1, Dia2, "DE OUTRO DIA")}
-            dbg_Sistema.Execute("insert into AgendaCompromissos (MEDICO, DATCOM, HORCOM, TIPCOM, NUMPAC, DETCOM, STATUS) values (" & Linhas.Item1 & ", #" & Format(Linhas.Item2, "MM/dd/yyyy") & "#, 600, 1, 0, '" & Linhas.Item3 & "', 0)")
-            dbg_Sistema.Execute("insert into AgendaRecados (MEDICO, DATORI, DATREC, HORREC, DEEREC, TXTREC, STATUS) values (" & Linhas.Item1 & ", #" & Format(Linhas.Item2, "MM/dd/yyyy") & "#, #" & Format(Linhas.Item2, "MM/dd/yyyy") & "#, 600, 'SUPERVISOR', '" & Linhas.Item3 & "', 0)")
+        For Each Entrada In {(1, Dia1, "DO MEDICO"), (0, Dia1, "DO CONSULTORIO"), (2, Dia1, "DE OUTRO MEDICO"), (1, Dia2, "DE OUTRO DIA")}
+            dbg_Sistema.Execute("insert into AgendaCompromissos (MEDICO, DATCOM, HORCOM, TIPCOM, NUMPAC, DETCOM, STATUS) values (" & Entrada.Item1 & ", #" & Format(Entrada.Item2, "MM/dd/yyyy") & "#, 600, 1, 0, '" & Entrada.Item3 & "', 0)")
+            dbg_Sistema.Execute("insert into AgendaRecados (MEDICO, DATORI, DATREC, HORREC, DEEREC, TXTREC, STATUS) values (" & Entrada.Item1 & ", #" & Format(Entrada.Item2, "MM/dd/yyyy") & "#, #" & Format(Entrada.Item2, "MM/dd/yyyy") & "#, 600, 'SUPERVISOR', '" & Entrada.Item3 & "', 0)")
         Next
         Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeCom)
         Forms.frm_AgendaCompromissos.cal_DataAgenda.SetDate(Dia1)

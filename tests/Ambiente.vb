@@ -122,4 +122,83 @@ Module Ambiente
         Return Pai.Controls.Cast(Of Control)().SelectMany(Function(C) {C}.Concat(Todos(C)))
     End Function
 
+    ''' <summary>A click on a button, menu item or (as a user's click does) a picture box.</summary>
+    Public Sub Clicar(Botao As Object)
+        If TypeOf Botao Is PictureBox Then
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Botao, {EventArgs.Empty})
+        Else
+            Botao.PerformClick()
+        End If
+        System.Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks Comando and, when the modal window named Janela shows, does Acao on it.</summary>
+    Public Sub Dialogo(Janela As String, Acao As Action(Of Object), Comando As Object)
+        Vigia = New Timer With {.Interval = 50}
+        AddHandler Vigia.Tick, Sub()
+                                   Dim J = System.Windows.Forms.Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(X) X.Name = Janela AndAlso X.Visible)
+                                   If J Is Nothing Then Return
+                                   Vigia.Stop()
+                                   Acao(J)
+                               End Sub
+        Vigia.Start()
+        Clicar(Comando)
+        Vigia.Stop()
+    End Sub
+    Private Vigia As Timer
+
+    ''' <summary>Lets the program's events run until Condicao holds (at most two seconds).</summary>
+    Public Sub Esperar(Condicao As Func(Of Boolean))
+        Dim Fim = Date.Now.AddSeconds(2)
+        Do Until Condicao() OrElse Date.Now > Fim
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>Picks, in frm_Localizar, the first listed record whose line holds Texto.</summary>
+    Public Sub Localizar(Texto As String, Comando As Object)
+        Dialogo("frm_Localizar",
+                Sub(L)
+                    For I As Integer = 0 To L.lst_Procura.Items.Count - 1
+                        If L.lst_Procura.Items(I).ToString().Contains(Texto) Then L.lst_Procura.SelectedIndex = I : Exit For
+                    Next
+                    L.cmd_Exibir.PerformClick()
+                End Sub, Comando)
+    End Sub
+
+    ''' <summary>The rows of a query, each as its fields joined by "|" (a NULL as ""), read through a new
+    ''' connection to the file, as a restarted program reads them.</summary>
+    Public Function Linhas(Sql As String, Optional Banco As String = "siscon.mdb") As List(Of String)
+        Dim Db = New DAO.DBEngine().OpenDatabase(Path.Combine(Pasta, Banco))
+        Dim Rs = Db.OpenRecordset(Sql)
+        Dim Lista As New List(Of String)
+        Do Until Rs.EOF
+            Lista.Add(String.Join("|", Enumerable.Range(0, Rs.Fields.Count).Select(Function(I) CStr(If(IsDBNull(Rs.Fields(I).Value), "", Rs.Fields(I).Value)))))
+            Rs.MoveNext()
+        Loop
+        Db.Close()
+        Return Lista
+    End Function
+
+    ''' <summary>Chooses, in frm_Fotografia, the picture from the test camera.</summary>
+    Public Sub Fotografar(J As frm_Fotografia)
+        Esperar(Function() J.PictureBox.Image IsNot Nothing)
+        J.cmd_Fotografar.PerformClick()
+        J.cmd_Seleciona.PerformClick()
+    End Sub
+
+    ''' <summary>Chooses, in frm_Fotografia, a file of the folder it lists.</summary>
+    Public Sub Escolher(J As frm_Fotografia, Arquivo As String)
+        J.FileList.SelectedItem = Arquivo
+        J.cmd_Seleciona.PerformClick()
+    End Sub
+
+    ''' <summary>A JPEG of the given size in the folder frm_Fotografia opens on.</summary>
+    Public Sub Retrato(Nome As String, Largura As Integer, Altura As Integer)
+        Using Arquivo As New Drawing.Bitmap(Largura, Altura)
+            Arquivo.Save(Path.Combine(If(Directory.Exists(vag_PATHFI), vag_PATHFI, vag_PATHDB), Nome), Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+    End Sub
+
 End Module

@@ -23,16 +23,6 @@ Public Class ProntuarioTests
         End With
     End Sub
 
-    Private Function Linhas(Sql As String) As List(Of String)
-        Dim R = dbg_Sistema.OpenRecordset(Sql, DAO.RecordsetTypeEnum.dbOpenSnapshot)
-        Dim L As New List(Of String)
-        Do Until R.EOF
-            L.Add(String.Join("|", Enumerable.Range(0, R.Fields.Count).Select(Function(I) CStr(If(IsDBNull(R.Fields(I).Value), "", R.Fields(I).Value)))))
-            R.MoveNext()
-        Loop
-        Return L
-    End Function
-
     Private Sub Historico(P As Object, Data As Date, Texto As String)
         P.cmd_Incluir.PerformClick()
         P.txt_DATHIS.Value = Data
@@ -214,19 +204,6 @@ Public Class ProntuarioTests
         Assert.Equal("Zero Reais", mdg_ValorExtenso(0D))
     End Sub
 
-    ''' <summary>Picks, in the next search window (frm_Localizar), the first row holding Texto.</summary>
-    Private Sub Escolher(Texto As String)
-        Dim Vigia As New Timer With {.Interval = 50}
-        AddHandler Vigia.Tick, Sub()
-                                   Dim L = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Localizar)().FirstOrDefault(Function(F) F.Visible)
-                                   If L Is Nothing OrElse L.lst_Procura.Items.Count = 0 Then Return
-                                   Vigia.Stop()
-                                   L.lst_Procura.SelectedIndex = L.lst_Procura.Items.Cast(Of Object).ToList().FindIndex(Function(I) I.ToString().Contains(Texto))
-                                   L.cmd_Exibir.PerformClick()
-                               End Sub
-        Vigia.Start()
-    End Sub
-
     ''' <summary>
     ''' Arquivos/Prontuário opens the record with no patient; its Prontuário button opens the second
     ''' record window (frm_Prontuarios2), where a patient is searched for and gets a history.
@@ -246,8 +223,7 @@ Public Class ProntuarioTests
         Dim P2 = Forms.frm_Prontuarios2
         P2.SSTab1.SelectedIndex = 1
         Assert.Equal(0, P2.SSTab1.SelectedIndex)
-        Escolher("MARIA")
-        P2.cmd_Paciente.PerformClick()
+        Localizar("MARIA", P2.cmd_Paciente)
         Assert.EndsWith("MARIA DA SILVA (Código: 1)", P2.Text)
         P2.SSTab1.SelectedIndex = 1
         Historico(P2, #12/01/2026#, "Febre")
@@ -258,30 +234,6 @@ Public Class ProntuarioTests
         P1.Close()
     End Sub
 
-    ''' <summary>Clicks the record's image button and, in frm_Fotografia, does Acao and selects the picture.</summary>
-    Private Sub Fotografia(P As frm_Prontuarios1, Acao As Action(Of frm_Fotografia))
-        Dim Vigia As New Timer With {.Interval = 50}
-        AddHandler Vigia.Tick, Sub()
-                                   Dim J = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Fotografia)().FirstOrDefault(Function(F) F.Visible)
-                                   If J Is Nothing Then Return
-                                   Vigia.Stop()
-                                   Acao(J)
-                                   J.cmd_Seleciona.PerformClick()
-                               End Sub
-        Vigia.Start()
-        P.cmd_Imagem.PerformClick()
-        Vigia.Stop()
-    End Sub
-
-    ''' <summary>Lets the program's events run until Condicao holds (at most three seconds).</summary>
-    Private Sub Esperar(Condicao As Func(Of Boolean))
-        Dim Fim = Date.Now.AddSeconds(3)
-        Do Until Condicao() OrElse Date.Now > Fim
-            System.Windows.Forms.Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     <Fact>
     Public Sub Prontuario_ImagemDeArquivoEFotoDaCameraGuardadasMostradasEExcluida()
         AbrirPrograma()
@@ -290,20 +242,15 @@ Public Class ProntuarioTests
         Dim P = Forms.frm_Prontuarios1
         Dim Imagens As String = vag_PATHIM.Replace("\", "/")
         Array.ForEach(Directory.GetFiles(Imagens), AddressOf File.Delete)
-        Using Arquivo As New Bitmap(200, 100)
-            Arquivo.Save(Path.Combine(vag_PATHFI, "exame.jpg"), Imaging.ImageFormat.Jpeg)
-        End Using
+        Retrato("exame.jpg", 200, 100)
         ' On the images tab: a file chosen in frm_Fotografia, then a photo from the test camera.
         P.SSTab1.SelectedIndex = 3
         P.cmd_Incluir.PerformClick()
-        Fotografia(P, Sub(J) J.FileList.SelectedItem = "exame.jpg")
+        Dialogo("frm_Fotografia", Sub(J) Escolher(J, "exame.jpg"), P.cmd_Imagem)
         P.txt_TEXIMG.Text = "Raio X"
         P.cmd_Salvar.PerformClick()
         P.cmd_Incluir.PerformClick()
-        Fotografia(P, Sub(J)
-                          Esperar(Function() J.PictureBox.Image IsNot Nothing)
-                          J.cmd_Fotografar.PerformClick()
-                      End Sub)
+        Dialogo("frm_Fotografia", Sub(J) Fotografar(J), P.cmd_Imagem)
         P.txt_TEXIMG.Text = "Lesão"
         P.cmd_Salvar.PerformClick()
         Assert.Equal({"1|1|Raio X", "2|1|Lesão"}, Linhas("select NUMIMG, NUMPAC, TEXIMG from Imagens"))

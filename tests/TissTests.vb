@@ -24,16 +24,6 @@ Public Class TissTests
         Tabelas()
     End Sub
 
-    Private Function Linhas(Sql As String) As List(Of String)
-        Dim R = dbg_Sistema.OpenRecordset(Sql, DAO.RecordsetTypeEnum.dbOpenSnapshot)
-        Dim L As New List(Of String)
-        Do Until R.EOF
-            L.Add(String.Join("|", Enumerable.Range(0, R.Fields.Count).Select(Function(I) CStr(If(IsDBNull(R.Fields(I).Value), "", R.Fields(I).Value)))))
-            R.MoveNext()
-        Loop
-        Return L
-    End Function
-
     ''' <summary>
     ''' Opens the patient's record as frm_Pacientes' Prontuário button does and saves a history of
     ''' the insurer on Data with a consultation (150), an exam (80) and a clinical treatment (60).
