@@ -126,6 +126,10 @@ Partial Friend Class frm_TISS
             End If
         End If
 
+        ' The procedures chosen on the two request tabs are kept as conducts of the patient.
+        SalvaSolicitacao(_tab_Guias_TabPage3, lbl_CaraterSolicitacao, cbo_CaraterSolicitacao, frm_SE, 0)
+        SalvaSolicitacao(_tab_Guias_TabPage4, lbl_CaraterInternacaO, cbo_CaraterInternacao, frm_SI, 5)
+
         SalvaGuias = True
         Cursor.Current = Cursors.Default
 

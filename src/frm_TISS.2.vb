@@ -104,12 +104,15 @@ Partial Friend Class frm_TISS
     End Sub
 
     ''' <summary>
-    ''' Runs the same checks and save as cmd_Salvar. No routine in these files draws the guide
-    ''' forms, so nothing is sent to the printer yet.
+    ''' Runs the same checks and save as cmd_Salvar, then prints the guides (ImprimeGuias) before
+    ''' it closes the form.
     ''' </summary>
     Private Sub cmd_Imprimir_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Imprimir.Click
         If VerificaGuias() = True Then
-            If SalvaGuias() = True Then Me.Close()
+            If SalvaGuias() = True Then
+                ImprimeGuias()
+                Me.Close()
+            End If
         End If
     End Sub
 

@@ -447,10 +447,8 @@ Partial Friend Class frm_TISS
             End If
         End If
 
-        ' Val, unlike CDbl above, reads only a period as the decimal point and stops at the first
-        ' character it cannot read. For example, "150,50" gives 150 and "1.234,56" gives 1.234,
-        ' while empty text gives 0. The participant total starts equal to the fee total.
-        ValorHonorariosTotal = Val(txt_VALPROH0.Text) + Val(txt_VALPROH1.Text) + Val(txt_VALPROH2.Text)
+        ' The participant total starts equal to the fee total.
+        ValorHonorariosTotal = CDbl(txt_VALPROH0.Text) + CDbl(txt_VALPROH1.Text) + CDbl(txt_VALPROH2.Text)
         ValorHonorariosParticipantes = ValorHonorariosTotal
         ' Format uses the current culture's separators. For example, 1234.5 shows as "1.234,50" in
         ' pt-BR and "1,234.50" in en-US, and 0 shows as "0,00" or "0.00".

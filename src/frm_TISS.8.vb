@@ -152,21 +152,21 @@ Partial Friend Class frm_TISS
             Case 0
                 ' CheckState 0 is Unchecked, so this branch removes the row's fee from the total.
                 If chk_Participantes0.CheckState = 0 Then
-                    ValorHonorariosParticipantes = ValorHonorariosParticipantes - Val(txt_VALPROH0.Text)
+                    ValorHonorariosParticipantes = ValorHonorariosParticipantes - CDbl(txt_VALPROH0.Text)
                 Else
-                    ValorHonorariosParticipantes = ValorHonorariosParticipantes + Val(txt_VALPROH0.Text)
+                    ValorHonorariosParticipantes = ValorHonorariosParticipantes + CDbl(txt_VALPROH0.Text)
                 End If
             Case 1
                 If chk_Participantes1.CheckState = 0 Then
-                    ValorHonorariosParticipantes = ValorHonorariosParticipantes - Val(txt_VALPROH1.Text)
+                    ValorHonorariosParticipantes = ValorHonorariosParticipantes - CDbl(txt_VALPROH1.Text)
                 Else
-                    ValorHonorariosParticipantes = ValorHonorariosParticipantes + Val(txt_VALPROH1.Text)
+                    ValorHonorariosParticipantes = ValorHonorariosParticipantes + CDbl(txt_VALPROH1.Text)
                 End If
             Case 2
                 If chk_Participantes2.CheckState = 0 Then
-                    ValorHonorariosParticipantes = ValorHonorariosParticipantes - Val(txt_VALPROH2.Text)
+                    ValorHonorariosParticipantes = ValorHonorariosParticipantes - CDbl(txt_VALPROH2.Text)
                 Else
-                    ValorHonorariosParticipantes = ValorHonorariosParticipantes + Val(txt_VALPROH2.Text)
+                    ValorHonorariosParticipantes = ValorHonorariosParticipantes + CDbl(txt_VALPROH2.Text)
                 End If
         End Select
 

@@ -10,7 +10,7 @@ Partial Friend Class frm_TISS_XML
 
         Dim XML_LinhaIni As Integer, Ind_IniFim As String, Ind_Where As String, SQL_Guias As String
         Dim Tot_Registros As Integer, XML_DataIni As Integer, XML_DataFim As Integer
-        Dim c_TotValor As Integer, z_Arquivo As String, Ind_Reprocessar As Boolean
+        Dim c_TotValor As Decimal, z_Arquivo As String, Ind_Reprocessar As Boolean
         Dim Tot_Arquivos As Short, x As Integer, y As String, Req As DAO.Recordset
 
         ' The wait cursor is restored on the empty-result and error paths.

@@ -16,7 +16,7 @@ Partial Friend Class frm_TISS_XML
         Dim Lote_Ultimo As Integer
         Dim I, x, Total_Registros As Integer
         Dim Quantos_Arquivos As Short
-        Dim ContaQuantosDetalhes, ContaTotalGeralHonorarios As Integer
+        Dim ContaQuantosDetalhes, ContaTotalGeralHonorarios As Decimal
         Dim CorrigeNumeroCPFMedico As String
         Dim Nome_Arquivo As String
         Dim Coringa As Object
@@ -488,10 +488,10 @@ Partial Friend Class frm_TISS_XML
                                     XML_Guia(ContaRegistro, 76 + (16 * (x - 1))) = "               <ans:valor>" & TrocaVirgulaPonto(tbm_GuiaHonorarios.Fields("ValorProcedimento" & CStr(x)).Value) & "</ans:valor>"
                                     ' The participant's total is the value times the percentage
                                     ' over 100, so 200 at 30 gives 60. The unit value stays at
-                                    ' full price.
+                                    ' full price. The guide's total adds it in cents, as written.
                                     XML_Guia(ContaRegistro, 77 + (16 * (x - 1))) = "               <ans:valorTotal>" & TrocaVirgulaPonto(tbm_GuiaHonorarios.Fields("ValorProcedimento" & CStr(x)).Value * tbm_GuiaHonorarios.Fields("PercentualParticipacao" & Participante).Value / 100) & "</ans:valorTotal>"
                                     XML_Guia(ContaRegistro, 78 + (16 * (x - 1))) = XML_Guia(ContaRegistro - 1, 78 + (16 * (x - 1)))
-                                    ContaTotalGeralHonorarios = ContaTotalGeralHonorarios + (tbm_GuiaHonorarios.Fields("ValorProcedimento" & CStr(x)).Value * tbm_GuiaHonorarios.Fields("PercentualParticipacao" & Participante).Value / 100)
+                                    ContaTotalGeralHonorarios = ContaTotalGeralHonorarios + Math.Round(tbm_GuiaHonorarios.Fields("ValorProcedimento" & CStr(x)).Value * tbm_GuiaHonorarios.Fields("PercentualParticipacao" & Participante).Value / 100, 2, MidpointRounding.AwayFromZero)
                                 Else
                                     For Coringa = 63 To 78
                                         XML_Guia(ContaRegistro, Coringa + (16 * (x - 1))) = ""

@@ -484,10 +484,10 @@ TratXML:
 
     End Function
 
-    Public Function TrocaVirgulaPonto(ByVal Valor As Integer) As String
+    Public Function TrocaVirgulaPonto(ByVal Valor As Decimal) As String
 
-        ' A value of 150 formats as "150,00" under a comma-decimal culture and is returned as
-        ' "150.00".
+        ' A value of 80,5 formats as "80,50" under a comma-decimal culture and is returned as
+        ' "80.50", its cents kept.
         TrocaVirgulaPonto = Format(Valor, "######0.00")
         TrocaVirgulaPonto = Replace(TrocaVirgulaPonto, ",", ".")
         Return TrocaVirgulaPonto

@@ -26,7 +26,7 @@ Public Class TissTests
 
     ''' <summary>
     ''' Opens the patient's record as frm_Pacientes' Prontuário button does and saves a history of
-    ''' the insurer on Data with a consultation (150), an exam (80) and a clinical treatment (60).
+    ''' the insurer on Data with a consultation (150), an exam (80,50) and a clinical treatment (45,75).
     ''' </summary>
     Private Function Prontuario(Data As Date) As frm_Prontuarios1
         vag_NUMPAC = 1 : vag_NOMPAC = "MARIA DA SILVA" : vag_MEDNUM = 1
@@ -40,10 +40,10 @@ Public Class TissTests
         P.txt_VALPRO0.Text = "150"
         P.cbo_TIPPRO1.SelectedIndex = 2     ' Exame
         P.cbo_NUMPRO1.SelectedIndex = 1
-        P.txt_VALPRO1.Text = "80"
+        P.txt_VALPRO1.Text = "80,50"
         P.cbo_TIPPRO2.SelectedIndex = 3     ' Trat.Clínico
         P.cbo_NUMPRO2.SelectedIndex = 1
-        P.txt_VALPRO2.Text = "60"
+        P.txt_VALPRO2.Text = "45,75"
         P.txt_TEXHIS.Text = "Curativo e hemograma"
         P.cmd_Salvar.PerformClick()
         Return P
@@ -105,13 +105,18 @@ Public Class TissTests
                     T.txt_PERDES1.Text = "50"
                     T.txt_VLUDES1.Text = "10"
                     Totais = T.txt_VLTDES0.Text & "|" & T.txt_VLTDES1.Text & "|" & T.txt_ValTotal.Text & "|" & T.txt_ValParticipantes.Text & "|" & T.txt_VALPAR0.Text
+                    ' The treatment taken out of the participants' base, then put back.
+                    T.chk_Participantes2.Checked = False
+                    Totais &= "|" & T.txt_ValParticipantes.Text & "|" & T.txt_VALPAR0.Text
+                    T.chk_Participantes2.Checked = True
                     T.cmd_Salvar.PerformClick()
                 End Sub)
-        Assert.Equal("31,00|15,00|140,00|140,00|42,00", Totais)
+        ' The fee totals keep their cents (80,50 + 45,75).
+        Assert.Equal("31,00|15,00|126,25|126,25|37,88|80,50|24,15", Totais)
         Dim NumHis = CInt(Linhas("select NUMHIS from Historicos")(0))
         Assert.Equal({NumHis * 100 & "|1|2|A|3|D|150"},
                      Linhas("select NumeroGuia, Paciente, Convenio, TipoDoenca, TempoDoenca, EscalaTempo, Valor from GuiaConsultaTISS"))
-        Assert.Equal({NumHis * 100 + 10 & "|A1B2C3|HOSPITAL CENTRAL|0|0|2|1|80|3|1|60|1|JOSE AUXILIAR|30"},
+        Assert.Equal({NumHis * 100 + 10 & "|A1B2C3|HOSPITAL CENTRAL|0|0|2|1|80,5|3|1|45,75|1|JOSE AUXILIAR|30"},
                      Linhas("select NumeroGuia, Senha, ContratanteLocalNome, TipoProcedimento1, ValorProcedimento1, TipoProcedimento2, CodigoProcedimento2, ValorProcedimento2, TipoProcedimento3, CodigoProcedimento3, ValorProcedimento3, TipoParticipacao1, NomeParticipacao1, PercentualParticipacao1 from GuiaHonorariosTISS"))
         Assert.Equal({NumHis * 100 + 20 & "|3|GAZE|2|100|15,5|2|DIPIRONA|3|50|10|0"},
                      Linhas("select NumeroGuia, TipoDespesa1, DescricaoDespesa1, Quantidade1, Percentual1, Valor1, TipoDespesa2, DescricaoDespesa2, Quantidade2, Percentual2, Valor2, TipoDespesa3 from GuiaDespesasTISS"))
@@ -184,7 +189,8 @@ Public Class TissTests
         Responder()
         X.cmd_XML.PerformClick()
         ' Lot 1 holds the consultations, lot 2 the fees guides and their participants' guides.
-        Assert.Equal({"1|2|0|1|2|300", "2|2|0|2|4|364"}, Linhas("select NumeroLote, Convenio, Contratado, TipoGuia, QtdGuias, ValorTotal from GuiaLotes order by NumeroLote"))
+        ' The fees lot's total keeps its cents: twice 126,25 + 37,88 (24,15 + 13,73).
+        Assert.Equal({"1|2|0|1|2|300", "2|2|0|2|4|328,26"}, Linhas("select NumeroLote, Convenio, Contratado, TipoGuia, QtdGuias, ValorTotal from GuiaLotes order by NumeroLote"))
         Assert.Equal({"1|1", "2|2"}, {"GuiaConsultaTISS", "GuiaHonorariosTISS"}.Select(Function(G) String.Join("|", Linhas("select NumeroLote from " & G))))
         Dim Arquivos = Directory.GetFiles(Pasta).Select(Function(A) Path.GetFileName(A)).OrderBy(Function(A) A).ToArray()
         Assert.Equal({"000000000001_" & Format(Today, "dd-MM-yy") & "_UNIMED_Consultas_002_01-12-26_a_31-12-26.xml",
@@ -204,8 +210,8 @@ Public Class TissTests
         Assert.Equal("A1B2C3|MEDICO RESPONSAVEL|JOSE AUXILIAR", Valores(Honorarios, "numeroGuiaPrincipal").Split("|"c)(0) & "|" & Valores(Honorarios, "nomeExecutante").Split("|"c)(0) & "|" & Valores(Honorarios, "nomeExecutante").Split("|"c)(1))
         Assert.Equal("40304361|20101015", Valores(Honorarios, "codigo").Substring(0, 17))
         ' The executant's procedures at full value, the participant's at his 30%.
-        Assert.Equal("80.00|80.00|60.00|60.00|80.00|24.00|60.00|18.00", String.Join("|", Honorarios.Descendants(Ans + "procedimentoRealizado").Take(4).SelectMany(Function(E) {E.Element(Ans + "valor").Value, E.Element(Ans + "valorTotal").Value})))
-        Assert.Equal("140.00|42.00|140.00|42.00", Valores(Honorarios, "totalGeralHonorario"))
+        Assert.Equal("80.50|80.50|45.75|45.75|80.50|24.15|45.75|13.73", String.Join("|", Honorarios.Descendants(Ans + "procedimentoRealizado").Take(4).SelectMany(Function(E) {E.Element(Ans + "valor").Value, E.Element(Ans + "valorTotal").Value})))
+        Assert.Equal("126.25|37.88|126.25|37.88", Valores(Honorarios, "totalGeralHonorario"))
         ' The epilogue's hash is the one read back from the file as the code reads it.
         For Each Arquivo In Arquivos
             Assert.Equal(XDocument.Load(Path.Combine(Pasta, Arquivo)).Descendants(Ans + "hash").Single().Value, X.Le_XML(Arquivo))
@@ -214,12 +220,74 @@ Public Class TissTests
         X.SSTab.SelectedIndex = 1
         X.txt_Lote.Text = "2"
         X.cmd_LocalizaLote.PerformClick()
-        Assert.Equal("Honorários Individuais|Consultório|4|364,00", X.txt_Tipo.Text & "|" & X.txt_Contratado.Text & "|" & X.txt_qtdGuias.Text & "|" & X.txt_Valor.Text)
+        Assert.Equal("Honorários Individuais|Consultório|4|328,26", X.txt_Tipo.Text & "|" & X.txt_Contratado.Text & "|" & X.txt_qtdGuias.Text & "|" & X.txt_Valor.Text)
         X.cmd_VerXML.PerformClick()
         Assert.True(Forms.frm_XML_Visualiza.Visible)
         Assert.EndsWith(Arquivos(1), vag_ArquivoLoteCompleto)
         Forms.frm_XML_Visualiza.Close()
         X.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Guias_SolicitacoesGuardadasNasCondutasDoProntuario()
+        Abrir()
+        Dim P = Prontuario(#12/10/2026#)
+        Tiss(P, Sub(T)
+                    Preenche(T)
+                    T.cbo_CaraterSolicitacao.SelectedIndex = 1  ' Urgência/Emergência
+                    T.cbo_TIPPRO0.SelectedIndex = 1              ' Exame
+                    T.cbo_NUMPRO0.SelectedIndex = 1
+                    T.cbo_TIPPRO5.SelectedIndex = 2              ' Clínico
+                    T.cbo_NUMPRO5.SelectedIndex = 1
+                    T.cmd_Salvar.PerformClick()
+                End Sub)
+        Assert.Equal({"Solicitação Exames e Procedimentos|Caráter da Solicitação: Urgência/Emergência" & vbCrLf & "Procedimentos Solicitados (Tipo / Descrição / Guia):" & vbCrLf & "Exame / HEMOGRAMA COMPLETO / 1",
+                      "Solicitação de Internação|Caráter de Internação: Eletiva" & vbCrLf & "Procedimentos Solicitados (Tipo / Descrição):" & vbCrLf & "Clínico / CURATIVO SIMPLES"},
+                     Linhas("select TIPCON, TEXCON from Condutas where NUMPAC = 1 and MEDICO = 1 order by NUMCON"))
+        P.SSTab1.SelectedIndex = 2
+        Assert.Equal("Condutas (2)|Solicitação de Internação", P.SSTab1.TabPages(2).Text & "|" & P.txt_TIPCON.Text)
+        ' Saved again with no request row chosen: nothing more is kept.
+        Tiss(P, Sub(T) T.cmd_Salvar.PerformClick())
+        Assert.Equal(2, Linhas("select NUMCON from Condutas").Count)
+        P.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Guias_ImpressasNasViasDeCadaGuia()
+        Dim Impressora = Path.Combine(Path.GetTempPath(), "raltaza-tiss-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Impressora)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        Abrir()
+        Dim P = Prontuario(#12/10/2026#)
+        Tiss(P, Sub(T)
+                    Preenche(T)
+                    T.cbo_TIPPAR0.SelectedIndex = 1          ' 1º Auxiliar, 30%
+                    T.txt_NOMPAR0.Text = "JOSE AUXILIAR"
+                    T.cbo_CRGPAR0.SelectedIndex = 1          ' CRM
+                    T.txt_CUFPAR0.Text = "RJ"
+                    T.txt_CRMPAR0.Text = "52123"
+                    T.cbo_NATDES0.SelectedIndex = 3
+                    T.txt_DESDES0.Text = "GAZE"
+                    T.txt_QTDDES0.Text = "2"
+                    T.txt_VLUDES0.Text = "15,5"
+                    T.cbo_ViasConsulta.SelectedIndex = 1
+                    T.cbo_ViasHonorario.SelectedIndex = 2
+                    T.cmd_Imprimir.PerformClick()
+                End Sub)
+        ' The consultation guide once, the fees guide twice (the last job), the expenses (0) not.
+        Dim Paginas = Directory.GetFiles(Impressora, "raltaza_*.png").Select(Function(A) Path.GetFileName(A)).OrderBy(Function(A) A)
+        Assert.Equal({1, 2}, Paginas.GroupBy(Function(A) A.Substring(0, A.LastIndexOf("_p"))).Select(Function(G) G.Count()))
+        Assert.Equal(2, printer.Textos.Length)
+        For Each Pagina In printer.Textos.Select(Function(T) Text.RegularExpressions.Regex.Replace(T, " {2,}", " "))
+            For Each Linha In {"Guia TISS - Honorários Individuais", "Paciente: MARIA DA SILVA", "Exame / HEMOGRAMA COMPLETO / U / C / 80,50",
+                               "Total: R$ 126,25", "1º Auxiliar / JOSE AUXILIAR / CRM RJ 52123 / 30 / 37,88", "MEDICO RESPONSAVEL"}
+                Assert.Contains(Linha, Pagina)
+            Next
+        Next
+        Assert.Equal(1, Linhas("select NumeroGuia from GuiaDespesasTISS").Count)
+        P.Close()
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Nothing)
+        Directory.Delete(Impressora, True)
     End Sub
 
     <Fact>

@@ -578,7 +578,7 @@ CREATE TABLE GuiaLotes (
     Contratado INTEGER,
     TipoGuia INTEGER,
     QtdGuias INTEGER,
-    ValorTotal INTEGER,
+    ValorTotal CURRENCY,
     Revisado BOOLEAN NOT NULL DEFAULT 0,
     Reprocessado BOOLEAN NOT NULL DEFAULT 0
 );
