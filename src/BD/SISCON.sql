@@ -478,7 +478,7 @@ CREATE TABLE GuiaConsultaTISS (
     Convenio INTEGER,
     DataAtendimento DATETIME,
     TipoConsulta INTEGER,
-    Valor INTEGER,
+    Valor CURRENCY,
     Revisado BOOLEAN NOT NULL DEFAULT 0
 );
 CREATE INDEX GuiaConsultaTISS__NumeroHistorico ON GuiaConsultaTISS (NumeroHistorico);
