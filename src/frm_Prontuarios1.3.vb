@@ -24,7 +24,7 @@ Partial Public Class frm_Prontuarios1
             If operacao = "" Then 'não está em inclusão/alteração
                 ' The name is checked again when it differs from the loaded record or when EXIPAC
                 ' is False. A failed check keeps the user on the patient tab.
-                If Trim(txt_NOMPAC.Text) <> Trim(tbc_Pacientes.Fields("NOMPAC").Value) Or EXIPAC = False Then
+                If EXIPAC = False OrElse Trim(txt_NOMPAC.Text) <> Trim(tbc_Pacientes.Fields("NOMPAC").Value) Then
                     If VerificaPaciente(txt_NOMPAC.Text) = False Then
                         SSTab1.SelectedIndex = LastIndex
                         Exit Sub

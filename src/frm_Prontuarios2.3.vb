@@ -27,7 +27,7 @@ Partial Public Class frm_Prontuarios2
                     ' The patient is verified again only if the typed name differs from the
                     ' current record's NOMPAC or EXIPAC is False. Re-entering an unchanged, known
                     ' patient does not repeat the lookup.
-                    If Trim(txt_NOMPAC.Text) <> Trim(tbc_Pacientes.Fields("NOMPAC").Value) Or Not EXIPAC Then
+                    If Not EXIPAC OrElse Trim(txt_NOMPAC.Text) <> Trim(tbc_Pacientes.Fields("NOMPAC").Value) Then
                         If VerificaPaciente(txt_NOMPAC.Text) = False Then
                             SSTab1.SelectedIndex = Anterior
                             Exit Sub

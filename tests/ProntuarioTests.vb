@@ -206,7 +206,8 @@ Public Class ProntuarioTests
 
     ''' <summary>
     ''' Arquivos/Prontuário opens the record with no patient; its Prontuário button opens the second
-    ''' record window (frm_Prontuarios2), where a patient is searched for and gets a history.
+    ''' record window (frm_Prontuarios2), where a typed unknown name is refused and a patient is
+    ''' searched for and gets a history.
     ''' </summary>
     <Fact>
     Public Sub Prontuario2_PeloMenuSemPacienteEDepoisComHistorico()
@@ -223,6 +224,15 @@ Public Class ProntuarioTests
         Dim P2 = Forms.frm_Prontuarios2
         P2.SSTab1.SelectedIndex = 1
         Assert.Equal(0, P2.SSTab1.SelectedIndex)
+        ' A typed name of no patient: both windows refuse it there.
+        For Each P In {P1, P2}
+            P.txt_NOMPAC.Text = "FULANO INEXISTENTE"
+            Responder()
+            P.SSTab1.SelectedIndex = 1
+            Assert.Contains("ATENÇÃO: Paciente inexistente !", Mensagens)
+            Assert.Equal(0, P.SSTab1.SelectedIndex)
+        Next
+        P2.txt_NOMPAC.Text = "MARIA"
         Localizar("MARIA", P2.cmd_Paciente)
         Assert.EndsWith("MARIA DA SILVA (Código: 1)", P2.Text)
         P2.SSTab1.SelectedIndex = 1
