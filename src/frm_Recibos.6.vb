@@ -104,13 +104,13 @@ L0:
                 Exit Function
             End If
         End If
-        ' VerificaPaciente leaves tbc_Pacientes on the patient, which MontaTexto reads below. A
-        ' name typed without the lookup takes that patient's number.
+        ' VerificaPaciente leaves tbc_Pacientes on the typed patient, which MontaTexto prints below;
+        ' the receipt takes that patient's number.
         If Not VerificaPaciente(txt_NOMPAC.Text) Then
             txt_NOMPAC.Focus()
             Exit Function
         End If
-        If NumPac = 0 Then NumPac = tbc_Pacientes.Fields("NUMPAC").Value
+        NumPac = tbc_Pacientes.Fields("NUMPAC").Value
         If Not VerificaValor(CDec(txt_VALTOT.Text)) Then
             cbo_TIPPRO0.Focus()
             Exit Function

@@ -220,6 +220,35 @@ Public Class ImpressoesTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Recibos prefills the patient open in Arquivos/Pacientes; another name typed over it is the
+    ''' patient printed and saved.
+    ''' </summary>
+    <Fact>
+    Public Sub Recibo_PacienteDigitadoSobreOAtual()
+        Abrir()
+        Forms.frmMDI_Sistema.mnu_ArqPac.PerformClick()
+        With Forms.frm_Pacientes
+            .cmd_Incluir.PerformClick()
+            .txt_NOMPAC.Text = "JOSE SOUZA"
+            .cmd_Salvar.PerformClick()
+            .cmd_Primeiro.PerformClick()
+            Assert.Equal("MARIA DA SILVA", .txt_NOMPAC.Text)
+        End With
+        Forms.frmMDI_Sistema.mnu_ImpRboImp.PerformClick()
+        With Forms.frm_Recibos
+            .cmd_Incluir.PerformClick()
+            Assert.Equal("MARIA DA SILVA", .txt_NOMPAC.Text)
+            .txt_NOMPAC.Text = "JOSE SOUZA"
+            .cbo_TIPPRO0.SelectedIndex = 1
+            .txt_VALPRO0.Text = "150"
+            .Cbo_Vias.SelectedIndex = 1
+            .cmd_Salvar.PerformClick()
+        End With
+        Assert.Contains("Recebemos do Sr(a). JOSE SOUZA", Assert.Single(Paginas()))
+        Assert.Equal({"2|JOSE SOUZA"}, Linhas("select Recibos.NUMPAC, NOMPAC from Recibos join Pacientes on Pacientes.NUMPAC = Recibos.NUMPAC"))
+    End Sub
+
     <Fact>
     Public Sub Agendas_ImprimeAsCincoAgendasDoDiaComHorariosVagos()
         Abrir()
