@@ -146,7 +146,8 @@ Partial Module FuncoesImpressao
         Dim qtditem As Integer
         Dim j1, j2 As Integer
         Dim VerBrr As Boolean = False
-        TEX_LOC = TEX
+        ' A text typed under Mono breaks its lines with LF alone: each becomes the CRLF looked for.
+        TEX_LOC = Replace(Replace(TEX, vbCrLf, vbLf), vbLf, vbCrLf)
         TAMTEX = Len(Trim(TEX_LOC))
         IFimp = 0
         TEXIMP = ""
@@ -175,9 +176,9 @@ Partial Module FuncoesImpressao
                     Txtimp(qtditem) = ""
                 End If
                 qtditem = qtditem + 1
-                ' a is where the CR sits, so TexI points at the LF of a CRLF pair and IImp resumes
-                ' just after it.
-                IImp = TexI + 1
+                ' a is where the CR sits, so TexI points at the LF of a CRLF pair, which is skipped,
+                ' or at the character after a lone CR, where IImp resumes.
+                IImp = TexI + IIf(Mid(TEX_LOC, TexI, 1) = vbLf, 1, 0)
                 TEXIMP = ""
             Else
                 If (TAMTEX - TexI) > 80 Then

@@ -221,6 +221,27 @@ Public Class ImpressoesTests
     End Sub
 
     ''' <summary>
+    ''' A text typed with Enter holds LF breaks under Mono: each line prints on its own line, so
+    ''' seventy lines go on to a second page.
+    ''' </summary>
+    <Fact>
+    Public Sub Prontuario_TextoDigitadoComEnterUmaLinhaPorLinha()
+        Abrir()
+        Incluir("Historicos", "NUMPAC", 1, "DATHIS", Dia, "MEDICO", 1, "TXTHIS", String.Join(vbLf, Enumerable.Range(1, 70).Select(Function(N) "Alergias: nenhuma " & N)))
+        Forms.frmMDI_Sistema.mnu_ImpPro.PerformClick()
+        With Forms.frm_ImpProntuario
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .chk_Historico.Checked = True
+            .cmd_Imprimir.PerformClick()
+        End With
+        Dim Texto = Paginas()
+        Assert.Equal(2, Texto.Length)
+        Assert.Contains("Histórico: Alergias: nenhuma 1" & vbLf & "Alergias: nenhuma 2" & vbLf, Texto(0))
+        Assert.Contains("continua...", Texto(0))
+        Assert.Contains(vbLf & "Alergias: nenhuma 70" & vbLf, Texto(1))
+    End Sub
+
+    ''' <summary>
     ''' Recibos prefills the patient open in Arquivos/Pacientes; another name typed over it is the
     ''' patient printed and saved.
     ''' </summary>
