@@ -597,7 +597,7 @@ TrataErro:
 					MOT = GetItemDataCbox(cbo_NUMDIA, cbo_NUMDIA.SelectedIndex)
 					If LocalizaDiagnostico(MOT) Then
 						If Trim(CidDia) <> "" Then
-							TEX = TEX & " por CID " & CidDia
+							TEX = TEX & " por CID " & Mid(CidDia, 1, Len(CidDia) - 1)
 						End If
 					End If
 				End If

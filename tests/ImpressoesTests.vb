@@ -183,15 +183,18 @@ Public Class ImpressoesTests
     End Sub
 
     <Fact>
-    Public Sub AtestadoDispensa_Imprime()
+    Public Sub AtestadoDispensa_ImprimeComCid()
         Abrir()
+        Incluir("Diagnosticos", "CIDDIA", "I10*", "NOMDIA", "Hipertensao essencial", "ESPECI", 0)
         Forms.frmMDI_Sistema.mnu_ImpAteDis.PerformClick()
         With Forms.frm_AtDispensa
             .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .cbo_NUMDIA.SelectedIndex = 1
             .opt_DispensaTrabalho.Checked = True
             .cmd_Imprimir.PerformClick()
         End With
-        RelatorioImpresso("ATESTADO MÉDICO", "Atesto para os devidos fins que a Sra. MARIA DA SILVA", "ao trabalho")
+        ' The CID without the * that marks it in the table.
+        RelatorioImpresso("ATESTADO MÉDICO", "Atesto para os devidos fins que a Sra. MARIA DA SILVA", "cuidados profissionais por CID I10 e", "ao trabalho")
     End Sub
 
     <Fact>
