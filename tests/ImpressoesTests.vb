@@ -183,15 +183,18 @@ Public Class ImpressoesTests
     End Sub
 
     <Fact>
-    Public Sub AtestadoDispensa_Imprime()
+    Public Sub AtestadoDispensa_ImprimeComCid()
         Abrir()
+        Incluir("Diagnosticos", "CIDDIA", "I10*", "NOMDIA", "Hipertensao essencial", "ESPECI", 0)
         Forms.frmMDI_Sistema.mnu_ImpAteDis.PerformClick()
         With Forms.frm_AtDispensa
             .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .cbo_NUMDIA.SelectedIndex = 1
             .opt_DispensaTrabalho.Checked = True
             .cmd_Imprimir.PerformClick()
         End With
-        RelatorioImpresso("ATESTADO MÉDICO", "Atesto para os devidos fins que a Sra. MARIA DA SILVA", "ao trabalho")
+        ' The CID without the * that marks it in the table.
+        RelatorioImpresso("ATESTADO MÉDICO", "Atesto para os devidos fins que a Sra. MARIA DA SILVA", "cuidados profissionais por CID I10 e", "ao trabalho")
     End Sub
 
     <Fact>
@@ -218,6 +221,56 @@ Public Class ImpressoesTests
                            "Condutas", "Dipirona 500 mg", "Imagens", "Comentários: Raio X do torax", "Pag. 01"}
             Assert.Contains(Texto, Pagina)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A text typed with Enter holds LF breaks under Mono: each line prints on its own line, so
+    ''' seventy lines go on to a second page.
+    ''' </summary>
+    <Fact>
+    Public Sub Prontuario_TextoDigitadoComEnterUmaLinhaPorLinha()
+        Abrir()
+        Incluir("Historicos", "NUMPAC", 1, "DATHIS", Dia, "MEDICO", 1, "TXTHIS", String.Join(vbLf, Enumerable.Range(1, 70).Select(Function(N) "Alergias: nenhuma " & N)))
+        Forms.frmMDI_Sistema.mnu_ImpPro.PerformClick()
+        With Forms.frm_ImpProntuario
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .chk_Historico.Checked = True
+            .cmd_Imprimir.PerformClick()
+        End With
+        Dim Texto = Paginas()
+        Assert.Equal(2, Texto.Length)
+        Assert.Contains("Histórico: Alergias: nenhuma 1" & vbLf & "Alergias: nenhuma 2" & vbLf, Texto(0))
+        Assert.Contains("continua...", Texto(0))
+        Assert.Contains(vbLf & "Alergias: nenhuma 70" & vbLf, Texto(1))
+    End Sub
+
+    ''' <summary>
+    ''' Recibos prefills the patient open in Arquivos/Pacientes; another name typed over it is the
+    ''' patient printed and saved.
+    ''' </summary>
+    <Fact>
+    Public Sub Recibo_PacienteDigitadoSobreOAtual()
+        Abrir()
+        Forms.frmMDI_Sistema.mnu_ArqPac.PerformClick()
+        With Forms.frm_Pacientes
+            .cmd_Incluir.PerformClick()
+            .txt_NOMPAC.Text = "JOSE SOUZA"
+            .cmd_Salvar.PerformClick()
+            .cmd_Primeiro.PerformClick()
+            Assert.Equal("MARIA DA SILVA", .txt_NOMPAC.Text)
+        End With
+        Forms.frmMDI_Sistema.mnu_ImpRboImp.PerformClick()
+        With Forms.frm_Recibos
+            .cmd_Incluir.PerformClick()
+            Assert.Equal("MARIA DA SILVA", .txt_NOMPAC.Text)
+            .txt_NOMPAC.Text = "JOSE SOUZA"
+            .cbo_TIPPRO0.SelectedIndex = 1
+            .txt_VALPRO0.Text = "150"
+            .Cbo_Vias.SelectedIndex = 1
+            .cmd_Salvar.PerformClick()
+        End With
+        Assert.Contains("Recebemos do Sr(a). JOSE SOUZA", Assert.Single(Paginas()))
+        Assert.Equal({"2|JOSE SOUZA"}, Linhas("select Recibos.NUMPAC, NOMPAC from Recibos join Pacientes on Pacientes.NUMPAC = Recibos.NUMPAC"))
     End Sub
 
     <Fact>
