@@ -459,8 +459,7 @@ Partial Friend Class frmMDI_Sistema
         LayoutMdi(MdiLayout.TileVertical)
     End Sub
     Public Sub mnu_JanOrg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_JanOrg.Click
-        ' Uses the same layout as the vertical tile item.
-        LayoutMdi(MdiLayout.TileVertical)
+        LayoutMdi(MdiLayout.ArrangeIcons)
     End Sub
     Public Sub mnu_SocCon_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_SocCon.Click
         mdg_AjudaConteudo()

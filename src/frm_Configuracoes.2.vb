@@ -500,6 +500,8 @@ Partial Friend Class frm_Configuracoes
     '
     'Cria objeto, adiciona e inicializa TreeView
     DirListBoxFI = New DirListBox.clsDirListBox(DirListBox.imIndex)
+    ' Mono leaves a tree made before its hidden tab page outside the page, so the page is made first.
+    Dim hPagina As IntPtr = _SSTab1_TabPage1.Handle
     _SSTab1_TabPage1.Controls.Add(DirListBoxFI.TreeViewControl)
     '
     With DirListBoxFI.TreeViewControl

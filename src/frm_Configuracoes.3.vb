@@ -187,8 +187,8 @@ ConfiguraImagens_Err:
         chk_FStrC1.CheckState = CInt(IIf(vag_FRISC1 = False, 0, 1))
         txt_FColC1.ForeColor = vag_FCORC1
         txt_ExemploC1.Font = CFonte(vag_FNOMC1, vag_FTAMC1, vag_FNEGC1, vag_FITAC1, vag_FSUBC1, vag_FRISC1)
-        ' The preview text takes its color from the swatch's background, so the two always match.
-        txt_ExemploC1.ForeColor = txt_FColC1.BackColor
+        ' The preview text takes the saved color the swatch keeps as its text color, so the two always match.
+        txt_ExemploC1.ForeColor = txt_FColC1.ForeColor
         txt_FNomC2.Text = vag_FNOMC2
         txt_FTamC2.Text = CStr(vag_FTAMC2)
         chk_FBolC2.CheckState = CInt(IIf(vag_FNEGC2 = False, 0, 1))
@@ -197,7 +197,7 @@ ConfiguraImagens_Err:
         chk_FStrC2.CheckState = CInt(IIf(vag_FRISC2 = False, 0, 1))
         txt_FColC2.ForeColor = vag_FCORC2
         txt_ExemploC2.Font = CFonte(vag_FNOMC2, vag_FTAMC2, vag_FNEGC2, vag_FITAC2, vag_FSUBC2, vag_FRISC2)
-        txt_ExemploC2.ForeColor = txt_FColC2.BackColor
+        txt_ExemploC2.ForeColor = txt_FColC2.ForeColor
     End Sub
     Public Sub ConfiguraObjetosFonteTitulosTextos()
         'TÍTULOS
@@ -209,7 +209,7 @@ ConfiguraImagens_Err:
         chk_FStrTi.CheckState = CInt(IIf(vag_FRISTI = False, 0, 1))
         txt_FColTi.ForeColor = vag_FCORTI
         txt_ExemploTi.Font = CFonte(vag_FNOMTI, vag_FTAMTI, vag_FNEGTI, vag_FITATI, vag_FSUBTI, vag_FRISTI)
-        txt_ExemploTi.ForeColor = txt_FColTi.BackColor
+        txt_ExemploTi.ForeColor = txt_FColTi.ForeColor
         'GERAL
         txt_FNomGe.Text = vag_FNOMGE
         txt_FTamGe.Text = CStr(vag_FTAMGE)
@@ -219,7 +219,7 @@ ConfiguraImagens_Err:
         chk_FStrGe.CheckState = CInt(IIf(vag_FRISGE = False, 0, 1))
         txt_FColGe.ForeColor = vag_FCORGE
         txt_ExemploGe.Font = CFonte(vag_FNOMGE, vag_FTAMGE, vag_FNEGGE, vag_FITAGE, vag_FSUBGE, vag_FRISGE)
-        txt_ExemploGe.ForeColor = txt_FColGe.BackColor
+        txt_ExemploGe.ForeColor = txt_FColGe.ForeColor
         'POSIÇÃO VERTICAL
         If vag_ALIVER = 0 Then
             ' Zero selects top alignment. Any other value in vag_ALIVER selects central.

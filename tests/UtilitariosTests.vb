@@ -80,6 +80,12 @@ Public Class UtilitariosTests
         AbrirPrograma()
         Forms.frmMDI_Sistema.mnu_ConOpc.PerformClick()
         With Forms.frm_Configuracoes
+            ' Each font sample shows the colour kept for it.
+            Assert.Equal({vag_FCORC1, vag_FCORC2, vag_FCORTI, vag_FCORGE}, {.txt_ExemploC1.ForeColor, .txt_ExemploC2.ForeColor, .txt_ExemploTi.ForeColor, .txt_ExemploGe.ForeColor})
+            ' The photo folder tree lies in its tab page on screen, as the database one does in its own.
+            .SSTab1.SelectedTab = ._SSTab1_TabPage1
+            Dim Desvio = Function(A As Control) A.PointToScreen(Drawing.Point.Empty) - CType(A.Parent.PointToScreen(A.Location), Drawing.Size)
+            Assert.Equal(Desvio(.DirListBoxBD), Desvio(.DirListBoxFI))
             ' A folder without the databases: the code's own message, and Salvar is locked.
             Responder()
             .DirListBoxBD.Open("", Path.Combine(Pasta, "FOTOS"))
@@ -370,12 +376,14 @@ Public Class UtilitariosTests
         Forms.frmMDI_Sistema.mnu_JanArrHor.PerformClick()
         Assert.All(Filhas, Sub(F) Assert.Equal(Area.Width, F.Width))
         Assert.NotEqual(Filhas(0).Top, Filhas(1).Top)
-        For Each Item In {Forms.frmMDI_Sistema.mnu_JanArrVer, Forms.frmMDI_Sistema.mnu_JanOrg}
-            Filhas(0).SetBounds(0, 0, 100, 100)
-            Item.PerformClick()
-            Assert.All(Filhas, Sub(F) Assert.Equal(Area.Height, F.Height))
-            Assert.NotEqual(Filhas(0).Left, Filhas(1).Left)
-        Next
+        Filhas(0).SetBounds(0, 0, 100, 100)
+        Forms.frmMDI_Sistema.mnu_JanArrVer.PerformClick()
+        Assert.All(Filhas, Sub(F) Assert.Equal(Area.Height, F.Height))
+        Assert.NotEqual(Filhas(0).Left, Filhas(1).Left)
+        ' Organizar Ícones arranges the minimised windows only: an open one keeps its place and size.
+        Filhas(0).SetBounds(0, 0, 100, 100)
+        Forms.frmMDI_Sistema.mnu_JanOrg.PerformClick()
+        Assert.Equal({0, 0, 100}, {Filhas(0).Left, Filhas(0).Top, Filhas(0).Height})
         Forms.frm_Calculadora.Close()
         Forms.frm_LevEstatisticos.Close()
     End Sub
