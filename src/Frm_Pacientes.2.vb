@@ -144,6 +144,7 @@ Partial Friend Class frm_Pacientes
     End If 'If (vag_NUMPAC)
     ' Runs on every activation, whichever branch was taken above.
     PacienteCorrente()
+    mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEPAC, operacao)
     '___________________________________________________________________________________________________
     'Manutenção: marcação de EXCLUIDO ou CANCELADO/OBITO
     'Seguradora Excluido
@@ -157,15 +158,15 @@ Partial Friend Class frm_Pacientes
 
   End Sub
   ''' <summary>
-  ''' On leaving the form the edit controls are disabled and toolbar item 22 and the menu entry are
-  ''' enabled again.
+  ''' On leaving the form the edit controls are disabled and the toolbar's Pacientes button and
+  ''' the menu entry are enabled again.
   ''' </summary>
   Private Sub frm_Pacientes_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Deactivate
     '-------------------------------------------------------------------------------------
     'modos dos objetos: DESABILITADO
     mdg_ObjetosEdicaoDesabilita()
     'Habilita Botão de Agenda do ToolBar Principal
-    frmMDI_Sistema.ToolbarPrincipal.Items(22).Enabled = True 'Pacientes
+    frmMDI_Sistema.ToolStripButtonPaciente.Enabled = True 'Pacientes
     frmMDI_Sistema.mnu_ArqPro.Enabled = True                  'Programação
 
   End Sub
@@ -214,7 +215,7 @@ Partial Friend Class frm_Pacientes
       'modos dos objetos: DESABILITADO
       mdg_ObjetosEdicaoDesabilita()
       'Habilita Botão de Agenda do ToolBar Principal
-      frmMDI_Sistema.ToolbarPrincipal.Items(22).Enabled = True 'Pacientes
+      frmMDI_Sistema.ToolStripButtonPaciente.Enabled = True 'Pacientes
       frmMDI_Sistema.mnu_ArqPro.Enabled = True                  'Programação
 
     End If 'If (e.Cancel <> True)

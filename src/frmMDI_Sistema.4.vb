@@ -18,7 +18,7 @@ Partial Friend Class frmMDI_Sistema
         ' one. A child whose Name matches none of these cases receives nothing, and no error is
         ' raised.
         Select Case XChild.Name
-            Case frm_Pacientes.Name
+            Case "frm_Pacientes"
                 ' This block acts on frm_Pacientes, not on XChild. The command reaches the window
                 ' on screen only while frm_Pacientes refers to that same active child, and the
                 ' same holds for every block below.
@@ -51,7 +51,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' frm_Prontuarios1, frm_Prontuarios2 and frm_ImagensDiversas take every command except
             ' imprimir, so a print command while one of them is active does nothing.
-            Case frm_Prontuarios1.Name
+            Case "frm_Prontuarios1"
                 With frm_Prontuarios1
                     Select Case Operacao
                         Case "proximo"
@@ -77,7 +77,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Prontuarios2.Name
+            Case "frm_Prontuarios2"
                 With frm_Prontuarios2
                     Select Case Operacao
                         Case "proximo"
@@ -103,7 +103,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImagensDiversas.Name
+            Case "frm_ImagensDiversas"
                 With frm_ImagensDiversas
                     Select Case Operacao
                         Case "proximo"
@@ -131,7 +131,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' frm_AgendaConsultas takes no primeiro, ultimo, cancelar or salvar. Only proximo and
             ' anterior step through it.
-            Case frm_AgendaConsultas.Name
+            Case "frm_AgendaConsultas"
                 With frm_AgendaConsultas
                     Select Case Operacao
                         Case "proximo"
@@ -154,7 +154,7 @@ Partial Friend Class frmMDI_Sistema
             ' frm_CadConsultas answers only cancelar and salvar. Navigation, search, add, edit,
             ' delete and print are all ignored while it is active. frm_CadCompromissos,
             ' frm_CadRecados, frm_CadEspera and frm_CadAgSecretaria follow the same rule.
-            Case frm_CadConsultas.Name
+            Case "frm_CadConsultas"
                 With frm_CadConsultas
                     Select Case Operacao
                         Case "cancelar"
@@ -166,7 +166,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' frm_AgendaCompromissos has no localizar, unlike frm_AgendaConsultas,
             ' frm_AgendaRecados and frm_AgendaSecretaria, so a search command is ignored here.
-            Case frm_AgendaCompromissos.Name
+            Case "frm_AgendaCompromissos"
                 With frm_AgendaCompromissos
                     Select Case Operacao
                         Case "proximo"
@@ -184,7 +184,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_CadCompromissos.Name
+            Case "frm_CadCompromissos"
                 With frm_CadCompromissos
                     Select Case Operacao
                         Case "cancelar"
@@ -194,7 +194,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_AgendaRecados.Name
+            Case "frm_AgendaRecados"
                 With frm_AgendaRecados
                     Select Case Operacao
                         Case "proximo"
@@ -214,7 +214,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_CadRecados.Name
+            Case "frm_CadRecados"
                 With frm_CadRecados
                     Select Case Operacao
                         Case "cancelar"
@@ -226,7 +226,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' frm_AgendaEspera takes no navigation commands at all. Only localizar, incluir,
             ' modificar, excluir and imprimir reach it.
-            Case frm_AgendaEspera.Name
+            Case "frm_AgendaEspera"
                 With frm_AgendaEspera
                     Select Case Operacao
                         Case "localizar"
@@ -242,7 +242,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_CadEspera.Name
+            Case "frm_CadEspera"
                 With frm_CadEspera
                     Select Case Operacao
                         Case "cancelar"
@@ -252,7 +252,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_AgendaSecretaria.Name
+            Case "frm_AgendaSecretaria"
                 With frm_AgendaSecretaria
                     Select Case Operacao
                         Case "proximo"
@@ -272,7 +272,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_CadAgSecretaria.Name
+            Case "frm_CadAgSecretaria"
                 With frm_CadAgSecretaria
                     Select Case Operacao
                         Case "cancelar"
@@ -284,7 +284,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' frm_AgendaTelefonica, frm_Convenios and frm_Indicacoes take all eleven commands, the
             ' same set as frm_Pacientes.
-            Case frm_AgendaTelefonica.Name
+            Case "frm_AgendaTelefonica"
                 With frm_AgendaTelefonica
                     Select Case Operacao
                         Case "proximo"
@@ -312,7 +312,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Convenios.Name
+            Case "frm_Convenios"
                 With frm_Convenios
                     Select Case Operacao
                         Case "proximo"
@@ -340,7 +340,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Indicacoes.Name
+            Case "frm_Indicacoes"
                 With frm_Indicacoes
                     Select Case Operacao
                         Case "proximo"
@@ -370,7 +370,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' frm_Especialidades and every window after it up to frm_Medicos take every command
             ' except imprimir.
-            Case frm_Especialidades.Name
+            Case "frm_Especialidades"
                 With frm_Especialidades
                     Select Case Operacao
                         Case "proximo"
@@ -396,7 +396,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Diagnosticos.Name
+            Case "frm_Diagnosticos"
                 With frm_Diagnosticos
                     Select Case Operacao
                         Case "proximo"
@@ -422,7 +422,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_TratClinicos.Name
+            Case "frm_TratClinicos"
                 With frm_TratClinicos
                     Select Case Operacao
                         Case "proximo"
@@ -448,7 +448,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_TratCirurgicos.Name
+            Case "frm_TratCirurgicos"
                 With frm_TratCirurgicos
                     Select Case Operacao
                         Case "proximo"
@@ -474,7 +474,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Exames.Name
+            Case "frm_Exames"
                 With frm_Exames
                     Select Case Operacao
                         Case "proximo"
@@ -500,7 +500,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Remedios.Name
+            Case "frm_Remedios"
                 With frm_Remedios
                     Select Case Operacao
                         Case "proximo"
@@ -526,7 +526,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Orientacoes.Name
+            Case "frm_Orientacoes"
                 With frm_Orientacoes
                     Select Case Operacao
                         Case "proximo"
@@ -552,7 +552,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Dietas.Name
+            Case "frm_Dietas"
                 With frm_Dietas
                     Select Case Operacao
                         Case "proximo"
@@ -578,7 +578,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Laudos.Name
+            Case "frm_Laudos"
                 With frm_Laudos
                     Select Case Operacao
                         Case "proximo"
@@ -604,7 +604,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Anamneses.Name
+            Case "frm_Anamneses"
                 With frm_Anamneses
                     Select Case Operacao
                         Case "proximo"
@@ -630,7 +630,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Anotacoes.Name
+            Case "frm_Anotacoes"
                 With frm_Anotacoes
                     Select Case Operacao
                         Case "proximo"
@@ -656,7 +656,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Recibos.Name
+            Case "frm_Recibos"
                 With frm_Recibos
                     Select Case Operacao
                         Case "proximo"
@@ -682,7 +682,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Usuarios.Name
+            Case "frm_Usuarios"
                 With frm_Usuarios
                     Select Case Operacao
                         Case "proximo"
@@ -708,7 +708,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_Medicos.Name
+            Case "frm_Medicos"
                 With frm_Medicos
                     Select Case Operacao
                         Case "proximo"
@@ -735,7 +735,7 @@ Partial Friend Class frmMDI_Sistema
                 End With
 
             ' frm_Licenca takes neither localizar nor imprimir. All other commands reach it.
-            Case frm_Licenca.Name
+            Case "frm_Licenca"
                 With frm_Licenca
                     Select Case Operacao
                         Case "proximo"
@@ -761,7 +761,7 @@ Partial Friend Class frmMDI_Sistema
 
             ' This window and every one below it answer only imprimir and cancelar. Navigation,
             ' search, add, edit, save and delete do nothing while one of them is active.
-            Case frm_ImpAgenda.Name
+            Case "frm_ImpAgenda"
                 With frm_ImpAgenda
                     Select Case Operacao
                         Case "imprimir"
@@ -771,7 +771,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpProntuario.Name
+            Case "frm_ImpProntuario"
                 With frm_ImpProntuario
                     Select Case Operacao
                         Case "imprimir"
@@ -781,7 +781,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpSolExame.Name
+            Case "frm_ImpSolExame"
                 With frm_ImpSolExame
                     Select Case Operacao
                         Case "imprimir"
@@ -791,7 +791,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpReceita.Name
+            Case "frm_ImpReceita"
                 With frm_ImpReceita
                     Select Case Operacao
                         Case "imprimir"
@@ -801,7 +801,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpDieta.Name
+            Case "frm_ImpDieta"
                 With frm_ImpDieta
                     Select Case Operacao
                         Case "imprimir"
@@ -811,7 +811,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpOrientacao.Name
+            Case "frm_ImpOrientacao"
                 With frm_ImpOrientacao
                     Select Case Operacao
                         Case "imprimir"
@@ -821,7 +821,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpLaudo.Name
+            Case "frm_ImpLaudo"
                 With frm_ImpLaudo
                     Select Case Operacao
                         Case "imprimir"
@@ -830,7 +830,7 @@ Partial Friend Class frmMDI_Sistema
                             .EditarCancelarCadastro()
                     End Select
                 End With
-            Case frm_AtComparecimento.Name
+            Case "frm_AtComparecimento"
                 With frm_AtComparecimento
                     Select Case Operacao
                         Case "imprimir"
@@ -840,7 +840,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_AtDispensa.Name
+            Case "frm_AtDispensa"
                 With frm_AtDispensa
                     Select Case Operacao
                         Case "imprimir"
@@ -850,7 +850,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpListagemMovimento.Name
+            Case "frm_ImpListagemMovimento"
                 With frm_ImpListagemMovimento
                     Select Case Operacao
                         Case "imprimir"
@@ -860,7 +860,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpListagemRecibos.Name
+            Case "frm_ImpListagemRecibos"
                 With frm_ImpListagemRecibos
                     Select Case Operacao
                         Case "imprimir"
@@ -870,7 +870,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpListagens.Name
+            Case "frm_ImpListagens"
                 With frm_ImpListagens
                     Select Case Operacao
                         Case "imprimir"
@@ -880,7 +880,7 @@ Partial Friend Class frmMDI_Sistema
                     End Select
                 End With
 
-            Case frm_ImpEtiquetas.Name
+            Case "frm_ImpEtiquetas"
                 With frm_ImpEtiquetas
                     Select Case Operacao
                         Case "imprimir"

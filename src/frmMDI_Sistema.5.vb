@@ -25,7 +25,7 @@ Partial Friend Class frmMDI_Sistema
                 Me.ActiveMdiChild.ActiveControl.Text = txt.Text
                 mnu_EdiCol.Enabled = True
 
-                ToolbarPrincipal.Items(19).Enabled = True
+                ToolStripButtonCola.Enabled = True
             End If
         End If
     End Sub
@@ -44,7 +44,7 @@ Partial Friend Class frmMDI_Sistema
                 My.Computer.Clipboard.SetText(Mid(txt.Text, cursorPosition + 1, lenChar))
                 mnu_EdiCol.Enabled = True
 
-                ToolbarPrincipal.Items(19).Enabled = True
+                ToolStripButtonCola.Enabled = True
             End If
         End If
     End Sub

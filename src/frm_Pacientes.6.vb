@@ -126,13 +126,11 @@ Partial Friend Class frm_Pacientes
             If chk_Obito.CheckState = CheckState.Checked Then txt_Status.Text = "Óbito"
             If chk_Cancela.CheckState = CheckState.Checked Then txt_Status.Text = "Cancelado"
             txt_Status.Visible = True
-            ' This addresses the toolbar item by position, so reordering the main toolbar changes
-            ' which button gets toggled.
-            frmMDI_Sistema.ToolbarPrincipal.Items(5).Enabled = False
+            frmMDI_Sistema.ToolStripButtonExclui.Enabled = False
             frmMDI_Sistema.mnu_EdiExc.Enabled = False
         Else
             txt_Status.Visible = False
-            frmMDI_Sistema.ToolbarPrincipal.Items(5).Enabled = True
+            frmMDI_Sistema.ToolStripButtonExclui.Enabled = True
             frmMDI_Sistema.mnu_EdiExc.Enabled = True
         End If
     End Sub
@@ -163,11 +161,11 @@ Partial Friend Class frm_Pacientes
             If chk_Obito.CheckState = CheckState.Checked Then txt_Status.Text = "Óbito"
             If chk_Cancela.CheckState = CheckState.Checked Then txt_Status.Text = "Cancelado"
             txt_Status.Visible = True
-            frmMDI_Sistema.ToolbarPrincipal.Items(5).Enabled = False
+            frmMDI_Sistema.ToolStripButtonExclui.Enabled = False
             frmMDI_Sistema.mnu_EdiExc.Enabled = False
         Else
             txt_Status.Visible = False
-            frmMDI_Sistema.ToolbarPrincipal.Items(5).Enabled = IIf(operacao <> "", False, True)
+            frmMDI_Sistema.ToolStripButtonExclui.Enabled = IIf(operacao <> "", False, True)
             frmMDI_Sistema.mnu_EdiExc.Enabled = IIf(operacao <> "", False, True)
         End If
     End Sub

@@ -377,12 +377,15 @@ Public Class CadastrosTests
         Reiniciar(True)
         Clicar(Barra.mnu_ArqTabDie)
         With Forms.frm_Dietas
+            My.Computer.Clipboard.Clear()
             Clicar(.cmd_Incluir)
             .ActiveControl = .txt_TITDIE
             .txt_TITDIE.Text = "DIETA LEVE"
             .txt_TITDIE.Select(6, 4)
+            Assert.False(Barra.ToolStripButtonCola.Enabled)
             Clicar(Barra.mnu_EdiRec)
             Assert.Equal("DIETA ", .txt_TITDIE.Text)
+            Assert.True(Barra.ToolStripButtonCola.Enabled)
             .txt_TITDIE.Select(0, 0)
             Clicar(Barra.mnu_EdiCol)
             Assert.Equal("LEVEDIETA ", .txt_TITDIE.Text)
@@ -396,6 +399,40 @@ Public Class CadastrosTests
             Clicar(.cmd_Cancelar)
             .Close()
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Right after Arquivos/Pacientes the Editar record commands and the toolbar's are on, but
+    ''' Excluir, which is off for a deceased patient and on again for the next one.
+    ''' </summary>
+    <Fact>
+    Public Sub Pacientes_ComandosAoAbrirEExcluirDoFalecido()
+        Reiniciar(True)
+        dbg_Sistema.Execute("insert into Pacientes (NUMPAC, MEDICO, NOMPAC, NUMCON, OBTPAC) values (1, 0, 'ANA', 0, -1)")
+        dbg_Sistema.Execute("insert into Pacientes (NUMPAC, MEDICO, NOMPAC, NUMCON) values (2, 0, 'BIA', 0)")
+        Clicar(Barra.mnu_ArqPac)
+        With Forms.frm_Pacientes
+            Clicar(.cmd_Primeiro)
+            Assert.Equal({True, True, True, True, True, True, True, False, False},
+                         {Barra.mnu_EdiAnt.Enabled, Barra.mnu_EdiPro.Enabled, Barra.mnu_EdiInc.Enabled, Barra.mnu_EdiLoc.Enabled, Barra.mnu_EdiImp.Enabled,
+                          Barra.ToolStripButtonPrimeiro.Enabled, Barra.ToolStripButtonUltimo.Enabled, Barra.mnu_EdiExc.Enabled, Barra.ToolStripButtonExclui.Enabled})
+            Clicar(.cmd_Proximo)
+            Assert.True(Barra.mnu_EdiExc.Enabled And Barra.ToolStripButtonExclui.Enabled)
+            .Close()
+        End With
+    End Sub
+
+    ''' <summary>A command from the toolbar leaves the record commands on while the form stays the
+    ''' active window.</summary>
+    <Fact>
+    Public Sub Especialidades_ComandosSeguemAtivosAposABarra()
+        Reiniciar(True)
+        dbg_Sistema.Execute("insert into Especialidades (NUMESP, NOMESP) values (1, 'CARDIOLOGIA')")
+        Clicar(Barra.mnu_ArqTabEsp)
+        Clicar(Barra.ToolStripButtonPrimeiro)
+        Assert.Equal("GERAL", Forms.frm_Especialidades.txt_NOMESP.Text)
+        Assert.True(Barra.ToolStripButtonProximo.Enabled And Barra.mnu_EdiPro.Enabled)
+        Forms.frm_Especialidades.Close()
     End Sub
 
     ''' <summary>
