@@ -475,6 +475,7 @@ TrataErro:
             VerificaPaciente = True
         Else
             VariaveisLimpaPaciente()
+            EXIPAC = False
             MsgBox("Paciente inexistente !", vbExclamation + vbOKOnly, "ATENÇÃO")
             VerificaPaciente = False
             Me.Text = "Cadastro de Prontuário"

@@ -15,6 +15,7 @@ Partial Public Class frm_Prontuarios2
             VerificaPaciente = True
         Else
             VariaveisLimpaPaciente()
+            EXIPAC = False
             MsgBox("Paciente inexistente !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             VerificaPaciente = False
             Me.Text = "Cadastro de Prontuário"

@@ -240,6 +240,12 @@ Public Class ProntuarioTests
         Assert.Equal({"2026-12-01 00:00:00|1|2|3|1|150|Febre|1"},
                      Linhas("select strftime('%Y-%m-%d %H:%M:%S', DATHIS), NUMPAC, NUMCON, TI1PRO, NU1PRO, VL1PRO, TXTHIS, NU1DIA from Historicos"))
         Assert.Equal("Históricos (1)", P2.SSTab1.TabPages(1).Text)
+        ' An unknown name typed over the loaded patient is refused too.
+        P2.SSTab1.SelectedIndex = 0
+        P2.txt_NOMPAC.Text = "FULANO INEXISTENTE"
+        Responder()
+        P2.SSTab1.SelectedIndex = 1
+        Assert.Equal(0, P2.SSTab1.SelectedIndex)
         P2.Close()
         P1.Close()
     End Sub
