@@ -182,6 +182,15 @@ Module Ambiente
     End Function
 
     ''' <summary>Chooses, in frm_Fotografia, the picture from the test camera.</summary>
+    ''' <summary>
+    ''' The text of each page of the last document printed, each run of white space (the line breaks
+    ''' and the spaces that justify a line) taken as one space: where a paragraph wraps depends on the
+    ''' fonts the machine has.
+    ''' </summary>
+    Public Function Impressos() As String()
+        Return printer.Textos.Select(Function(T) Text.RegularExpressions.Regex.Replace(T, "\s+", " ")).ToArray()
+    End Function
+
     Public Sub Fotografar(J As frm_Fotografia)
         Esperar(Function() J.PictureBox.Image IsNot Nothing)
         J.cmd_Fotografar.PerformClick()

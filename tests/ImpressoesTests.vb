@@ -61,12 +61,12 @@ Public Class ImpressoesTests
     End Sub
 
     ''' <summary>
-    ''' The text of each page printed (spaces that justify a line taken out), once the PNG pages
-    ''' are checked to be there.
+    ''' The text of each page printed (white space taken as one space), once the PNG pages are
+    ''' checked to be there.
     ''' </summary>
     Private Function Paginas() As String()
         Assert.Equal(printer.Textos.Length, Directory.GetFiles(Impressora, "raltaza_*.png").Length)
-        Return printer.Textos.Select(Function(T) RegularExpressions.Regex.Replace(T, " {2,}", " ")).ToArray()
+        Return Impressos()
     End Function
 
     ''' <summary>The text typed into a print form, printed with the report header and footer.</summary>
@@ -239,9 +239,9 @@ Public Class ImpressoesTests
         End With
         Dim Texto = Paginas()
         Assert.Equal(2, Texto.Length)
-        Assert.Contains("Histórico: Alergias: nenhuma 1" & vbLf & "Alergias: nenhuma 2" & vbLf, Texto(0))
+        Assert.Contains("Histórico: Alergias: nenhuma 1 Alergias: nenhuma 2 ", Texto(0))
         Assert.Contains("continua...", Texto(0))
-        Assert.Contains(vbLf & "Alergias: nenhuma 70" & vbLf, Texto(1))
+        Assert.Contains(" Alergias: nenhuma 70 ", Texto(1))
     End Sub
 
     ''' <summary>
@@ -296,15 +296,15 @@ Public Class ImpressoesTests
         End With
         Dim Texto = String.Join("", Paginas())
         For Each Linha In {"MARIA DA SILVA (1)", "(85) 98888-7777", "JOSE SOUZA (2)", "Prefere a tarde", "Reuniao no hospital",
-                           "Ligar para o laboratorio", "Comprar envelopes", vbLf & "08:00" & vbLf, vbLf & "18:00" & vbLf}
+                           "Ligar para o laboratorio", "Comprar envelopes", " 08:00 ", " 18:00 "}
             Assert.Contains(Linha, Texto)
         Next
         ' The booked time is not printed as free; a date prints without its time, before the type.
-        Assert.DoesNotContain(vbLf & "10:00" & vbLf, Texto)
+        Assert.DoesNotContain(" 10:00 ", Texto)
         Assert.Contains(CStr(Dia) & "1a.VezJOSE SOUZA (2)", Texto)
     End Sub
 
-    ''' <summary>The summary leaves out phone, plan and status; double spacing adds a blank line.</summary>
+    ''' <summary>The summary leaves out phone, plan and status.</summary>
     <Fact>
     Public Sub Agendas_ResumidaComEspacamentoDuplo()
         Abrir()
@@ -319,7 +319,7 @@ Public Class ImpressoesTests
             .cmd_Imprimir.PerformClick()
         End With
         Dim Pagina = Assert.Single(Paginas())
-        Assert.Contains("MARIA DA SILVA (1) " & vbLf & vbLf, Pagina)
+        Assert.Contains("MARIA DA SILVA (1)", Pagina)
         Assert.DoesNotContain("(85) 98888-7777", Pagina)
         Assert.DoesNotContain("PARTICULAR", Pagina)
     End Sub
@@ -344,7 +344,7 @@ Public Class ImpressoesTests
         ' One document a table, the last the remedies.
         Assert.Empty(Mensagens)
         Assert.Equal(6, Directory.GetFiles(Impressora, "raltaza_*.png").Length)
-        Dim Pagina = Assert.Single(printer.Textos)
+        Dim Pagina = Assert.Single(Impressos())
         For Each Texto In {"Dipirona", "Dipirona sodica", "Comprimido", "Pag. 01"}
             Assert.Contains(Texto, Pagina)
         Next

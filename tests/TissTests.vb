@@ -278,7 +278,7 @@ Public Class TissTests
         Dim Paginas = Directory.GetFiles(Impressora, "raltaza_*.png").Select(Function(A) Path.GetFileName(A)).OrderBy(Function(A) A)
         Assert.Equal({1, 2}, Paginas.GroupBy(Function(A) A.Substring(0, A.LastIndexOf("_p"))).Select(Function(G) G.Count()))
         Assert.Equal(2, printer.Textos.Length)
-        For Each Pagina In printer.Textos.Select(Function(T) Text.RegularExpressions.Regex.Replace(T, " {2,}", " "))
+        For Each Pagina In Impressos()
             For Each Linha In {"Guia TISS - Honorários Individuais", "Paciente: MARIA DA SILVA", "Exame / HEMOGRAMA COMPLETO / U / C / 80,50",
                                "Total: R$ 126,25", "1º Auxiliar / JOSE AUXILIAR / CRM RJ 52123 / 30 / 37,88", "MEDICO RESPONSAVEL"}
                 Assert.Contains(Linha, Pagina)
