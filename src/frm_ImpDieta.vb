@@ -300,6 +300,7 @@ TrataError:
 
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
+                NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             Else
                 ' The filtered lookup found nothing. A name-only lookup then decides which message
                 ' to show: no such patient, or a patient blocked as excluded, dead or cancelled.
@@ -674,7 +675,8 @@ TrataError:
 
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
-            ' NumPac, which is saved into Condutas, is set only here and in VariaveisLimpa.
+            ' NumPac, which is saved into Condutas, is set here, in VerificaPaciente and in
+            ' VariaveisLimpa.
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
         Else
             MsgBox("Paciente excluído por outro usuário !", vbExclamation, "ATENÇÃO")

@@ -358,6 +358,7 @@ TrataRetorno:
             ' exists.
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
+                NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             Else
 
                 ' The filtered query found nothing. An unfiltered lookup by name tells a name that

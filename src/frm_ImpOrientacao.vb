@@ -221,6 +221,7 @@ TrataErro:
             tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac,, DAO.RecordsetOptionEnum.dbAppendOnly)
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
+                NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             Else
                 If mdg_LocalizaBDNome("Pacientes", NOM).RecordCount = 0 Then
                     MsgBox("Paciente inexistente !" & Chr(13) & "Digite parcialmente o nome paciente e clique" & Chr(13) & "na Lupa ao lado para localizá-lo", MsgBoxStyle.Exclamation, "ATENÇÃO")
@@ -517,8 +518,8 @@ TrataErro:
         End If
     End Sub
     Sub LocalizaPaciente(ByRef Num As Object)
-        ' NumPac is set here or from vag_NUMPAC, and VariaveisSalvar writes it as the patient of
-        ' the saved record.
+        ' NumPac is set here, in VerificaPaciente or from vag_NUMPAC, and VariaveisSalvar writes it
+        ' as the patient of the saved record.
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
         tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac,, DAO.RecordsetOptionEnum.dbAppendOnly)

@@ -262,6 +262,7 @@ TrataErro:
             tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , RecordsetOptionEnum.dbAppendOnly)
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
+                NumPac = CInt(tbc_Pacientes.Fields("NUMPAC").Value)
             Else
                 ' No Pacientes row with this name at all gives "inexistente". A row that exists
                 ' but fails the filters gives the blocked message.

@@ -282,6 +282,7 @@ TrataErro:
             ' right after opening tells these apart, and callers then read that row.
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
+                NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             Else
                 ' A second lookup by name, without these filters, tells a name that does not exist
                 ' apart from one that exists but is filtered out.

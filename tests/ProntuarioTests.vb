@@ -191,6 +191,32 @@ Public Class ProntuarioTests
         Directory.Delete(Impressora, True)
     End Sub
 
+    ''' <summary>
+    ''' A prescription opened from one patient's record with another patient's name typed over
+    ''' it: the conduct kept after the print belongs to the patient the page names.
+    ''' </summary>
+    <Fact>
+    Public Sub Receita_PacienteDigitadoSobreODoProntuario()
+        Directory.CreateDirectory(Impressora)
+        Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Impressora)
+        AbrirPrograma()
+        NovoPaciente("JOSE SOUZA")
+        NovoPaciente("MARIA TESTE")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Forms.frm_Prontuarios1.cmd_Receita.PerformClick()
+        With Forms.frm_ImpReceita
+            Assert.Equal("MARIA TESTE", .txt_NOMPAC.Text)
+            .txt_NOMPAC.Text = "JOSE SOUZA"
+            .txt_TEXTOO.Text = "Dipirona 500 mg, 6/6 h"
+            Responder("Yes")
+            .cmd_Imprimir.PerformClick()
+        End With
+        Assert.Contains("JOSE SOUZA", Assert.Single(Impressos()))
+        Assert.Equal({"1|JOSE SOUZA"}, Linhas("select Condutas.NUMPAC, NOMPAC from Condutas join Pacientes on Pacientes.NUMPAC = Condutas.NUMPAC"))
+        Forms.frm_Prontuarios1.Close()
+        Directory.Delete(Impressora, True)
+    End Sub
+
     ''' <summary>The value in words a receipt prints (mdg_ValorExtenso).</summary>
     <Fact>
     Public Sub Recibos_ValorPorExtenso()
