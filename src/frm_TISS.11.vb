@@ -126,9 +126,12 @@ Partial Friend Class frm_TISS
             End If
         End If
 
-        ' The procedures chosen on the two request tabs are kept as conducts of the patient.
-        SalvaSolicitacao(_tab_Guias_TabPage3, lbl_CaraterSolicitacao, cbo_CaraterSolicitacao, frm_SE, 0)
-        SalvaSolicitacao(_tab_Guias_TabPage4, lbl_CaraterInternacaO, cbo_CaraterInternacao, frm_SI, 5)
+        ' The procedures chosen on the two request tabs are kept as conducts of the patient, with
+        ' what the tab's boxes hold.
+        SalvaSolicitacao(_tab_Guias_TabPage3, lbl_CaraterSolicitacao, cbo_CaraterSolicitacao, frm_SE, 0, lbl_IndicacaoClinicaSE.Text, txt_IndicacaoClinicaSE.Text, lbl_Data.Text, Format(txt_Data.Value, "dd/MM/yyyy"),
+                         lbl_TipoAtendimento.Text, cbo_TipoAtendimento.Text, lbl_obsSE.Text, txt_ObservacaoSE.Text)
+        SalvaSolicitacao(_tab_Guias_TabPage4, lbl_CaraterInternacaO, cbo_CaraterInternacao, frm_SI, 5, lbl_IndicacaoClinicaSI.Text, txt_IndicacaoClinicaSI.Text, lbl_TipoInternacao.Text, cbo_TipoInternacao.Text,
+                         lbl_RegimeInternacao.Text, cbo_RegimeInternacao.Text, lbl_QtdDiarias.Text, txt_QtdDiarias.Text, Label9.Text, txt_DataAdmissao.Text, lbl_obsSI.Text, txt_ObservacaoSI.Text)
 
         SalvaGuias = True
         Cursor.Current = Cursors.Default

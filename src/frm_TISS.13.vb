@@ -184,10 +184,11 @@ Trata_Erro:
 
     ''' <summary>
     ''' Keeps one request tab as a conduct (Salva_SE_SI): the tab's caption is its title; its text
-    ''' is the caráter and, under the frame's caption, each row with a procedure chosen (rows
-    ''' Primeira to Primeira + 4). Nothing is kept when no row is chosen.
+    ''' is the caráter, each of the tab's other boxes that holds something after its label (Campos:
+    ''' label, value, label, value...) and, under the frame's caption, each row with a procedure
+    ''' chosen (rows Primeira to Primeira + 4). Nothing is kept when no row is chosen.
     ''' </summary>
-    Private Sub SalvaSolicitacao(ByVal Aba As TabPage, ByVal Rotulo As Label, ByVal Carater As ComboBox, ByVal Quadro As GroupBox, ByVal Primeira As Integer)
+    Private Sub SalvaSolicitacao(ByVal Aba As TabPage, ByVal Rotulo As Label, ByVal Carater As ComboBox, ByVal Quadro As GroupBox, ByVal Primeira As Integer, ByVal ParamArray Campos() As String)
         Dim Tip() As ComboBox = {cbo_TIPPRO0, cbo_TIPPRO1, cbo_TIPPRO2, cbo_TIPPRO3, cbo_TIPPRO4, cbo_TIPPRO5, cbo_TIPPRO6, cbo_TIPPRO7, cbo_TIPPRO8, cbo_TIPPRO9}
         Dim Num() As ComboBox = {cbo_NUMPRO0, cbo_NUMPRO1, cbo_NUMPRO2, cbo_NUMPRO3, cbo_NUMPRO4, cbo_NUMPRO5, cbo_NUMPRO6, cbo_NUMPRO7, cbo_NUMPRO8, cbo_NUMPRO9}
         Dim Gui() As ComboBox = {cbo_GuiaSEno0, cbo_GuiaSEno1, cbo_GuiaSEno2, cbo_GuiaSEno3, cbo_GuiaSEno4}
@@ -196,7 +197,12 @@ Trata_Erro:
             ' The exam request rows also name their guide, as the frame's caption says.
             If Num(I).SelectedIndex > 0 Then Texto = Texto & vbCrLf & Tip(I).Text & " / " & Num(I).Text & If(I < 5, " / " & Gui(I).Text, "")
         Next
-        If Texto <> "" Then Salva_SE_SI((Aba.Text), Rotulo.Text & " " & Carater.Text & vbCrLf & Trim(Quadro.Text) & Texto)
+        Dim Dados As String = ""
+        For I As Integer = 0 To Campos.Length - 1 Step 2
+            ' An empty date box shows only its mask's slashes.
+            If Trim(Replace(Campos(I + 1), "/", "")) <> "" Then Dados = Dados & vbCrLf & Campos(I) & " " & Campos(I + 1)
+        Next
+        If Texto <> "" Then Salva_SE_SI((Aba.Text), Rotulo.Text & " " & Carater.Text & Dados & vbCrLf & Trim(Quadro.Text) & Texto)
     End Sub
 
     Private Sub tab_Honorarios_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles tab_Honorarios.MouseMove

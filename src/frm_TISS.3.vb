@@ -128,6 +128,7 @@ Partial Friend Class frm_TISS
         cbo_TipoInternacao.Items.Insert(3, "Pediatrica")
         cbo_TipoInternacao.Items.Insert(4, "Psiquiátrica")
 
+        cbo_RegimeInternacao.Items.Clear()
         cbo_RegimeInternacao.Items.Insert(0, "Hospitalar")
         cbo_RegimeInternacao.Items.Insert(1, "Hospitalal-Dia")
         cbo_RegimeInternacao.Items.Insert(2, "Domiciliar")
@@ -359,7 +360,9 @@ Partial Friend Class frm_TISS
         ValorHonorariosParticipantes = 0
         ' The type index in frm_Prontuarios1 decides what happens to the row. Above 1, the row is
         ' copied into the fee guide. Exactly 1, only its value feeds the consultation. 0 or -1
-        ' (nothing chosen), the row is neither.
+        ' (nothing chosen), the row is neither. Each row's type and number lists are emptied first,
+        ' so the row shows only this history's procedure, none when it is not copied.
+        cbo_TIPPROH0.Items.Clear() : cbo_NUMPROH0.Items.Clear()
         If frm_Prontuarios1.cbo_TIPPRO0.SelectedIndex > 1 Then
             ' The copied entry is inserted at position 0 and selected, so it is the one shown.
             cbo_TIPPROH0.Items.Insert(0, frm_Prontuarios1.cbo_TIPPRO0.Items(frm_Prontuarios1.cbo_TIPPRO0.SelectedIndex))
@@ -396,6 +399,7 @@ Partial Friend Class frm_TISS
             End If
         End If
 
+        cbo_TIPPROH1.Items.Clear() : cbo_NUMPROH1.Items.Clear()
         If frm_Prontuarios1.cbo_TIPPRO1.SelectedIndex > 1 Then
             cbo_TIPPROH1.Items.Insert(0, frm_Prontuarios1.cbo_TIPPRO1.Items(frm_Prontuarios1.cbo_TIPPRO1.SelectedIndex))
             cbo_TIPPROH1.SelectedIndex = 0
@@ -422,6 +426,7 @@ Partial Friend Class frm_TISS
             End If
         End If
 
+        cbo_TIPPROH2.Items.Clear() : cbo_NUMPROH2.Items.Clear()
         If frm_Prontuarios1.cbo_TIPPRO2.SelectedIndex > 1 Then
             cbo_TIPPROH2.Items.Insert(0, frm_Prontuarios1.cbo_TIPPRO2.Items(frm_Prontuarios1.cbo_TIPPRO2.SelectedIndex))
             cbo_TIPPROH2.SelectedIndex = 0

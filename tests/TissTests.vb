@@ -26,9 +26,10 @@ Public Class TissTests
 
     ''' <summary>
     ''' Opens the patient's record as frm_Pacientes' Prontuário button does and saves a history of
-    ''' the insurer on Data with a consultation (150), an exam (80,50) and a clinical treatment (45,75).
+    ''' the insurer on Data with a consultation (150), an exam (80,50) and a clinical treatment (45,75)
+    ''' (none with Tratamento False).
     ''' </summary>
-    Private Function Prontuario(Data As Date) As frm_Prontuarios1
+    Private Function Prontuario(Data As Date, Optional Tratamento As Boolean = True) As frm_Prontuarios1
         vag_NUMPAC = 1 : vag_NOMPAC = "MARIA DA SILVA" : vag_MEDNUM = 1
         Forms.frmMDI_Sistema.mnu_ArqPro.PerformClick()
         System.Windows.Forms.Application.DoEvents()
@@ -41,9 +42,11 @@ Public Class TissTests
         P.cbo_TIPPRO1.SelectedIndex = 2     ' Exame
         P.cbo_NUMPRO1.SelectedIndex = 1
         P.txt_VALPRO1.Text = "80,50"
-        P.cbo_TIPPRO2.SelectedIndex = 3     ' Trat.Clínico
-        P.cbo_NUMPRO2.SelectedIndex = 1
-        P.txt_VALPRO2.Text = "45,75"
+        If Tratamento Then
+            P.cbo_TIPPRO2.SelectedIndex = 3     ' Trat.Clínico
+            P.cbo_NUMPRO2.SelectedIndex = 1
+            P.txt_VALPRO2.Text = "45,75"
+        End If
         P.txt_TEXHIS.Text = "Curativo e hemograma"
         P.cmd_Salvar.PerformClick()
         Return P
@@ -235,14 +238,24 @@ Public Class TissTests
         Tiss(P, Sub(T)
                     Preenche(T)
                     T.cbo_CaraterSolicitacao.SelectedIndex = 1  ' Urgência/Emergência
+                    T.txt_IndicacaoClinicaSE.Text = "Suspeita de diabetes"
+                    T.txt_Data.Value = #12/10/2026#
+                    T.cbo_TipoAtendimento.SelectedIndex = 4      ' Exame
+                    T.txt_ObservacaoSE.Text = "Jejum de 8 horas"
                     T.cbo_TIPPRO0.SelectedIndex = 1              ' Exame
                     T.cbo_NUMPRO0.SelectedIndex = 1
+                    ' The admission date and the observation left empty are not kept.
+                    T.txt_IndicacaoClinicaSI.Text = "Ferida infectada"
+                    T.cbo_TipoInternacao.SelectedIndex = 1       ' Cirúrgica
+                    T.txt_QtdDiarias.Text = "2"
                     T.cbo_TIPPRO5.SelectedIndex = 2              ' Clínico
                     T.cbo_NUMPRO5.SelectedIndex = 1
                     T.cmd_Salvar.PerformClick()
                 End Sub)
-        Assert.Equal({"Solicitação Exames e Procedimentos|Caráter da Solicitação: Urgência/Emergência" & vbCrLf & "Procedimentos Solicitados (Tipo / Descrição / Guia):" & vbCrLf & "Exame / HEMOGRAMA COMPLETO / 1",
-                      "Solicitação de Internação|Caráter de Internação: Eletiva" & vbCrLf & "Procedimentos Solicitados (Tipo / Descrição):" & vbCrLf & "Clínico / CURATIVO SIMPLES"},
+        Assert.Equal({"Solicitação Exames e Procedimentos|Caráter da Solicitação: Urgência/Emergência" & vbCrLf & "Indicação Clínica: Suspeita de diabetes" & vbCrLf & "Data: 10/12/2026" & vbCrLf &
+                      "Tipo de Atendimento: Exame" & vbCrLf & "Observação (opcional): Jejum de 8 horas" & vbCrLf & "Procedimentos Solicitados (Tipo / Descrição / Guia):" & vbCrLf & "Exame / HEMOGRAMA COMPLETO / 1",
+                      "Solicitação de Internação|Caráter de Internação: Eletiva" & vbCrLf & "Indicação Clínica: Ferida infectada" & vbCrLf & "Tipo de Internação: Cirúrgica" & vbCrLf &
+                      "Regime de Internação: Hospitalar" & vbCrLf & "Quantidade de diárias solicitadas: 2" & vbCrLf & "Procedimentos Solicitados (Tipo / Descrição):" & vbCrLf & "Clínico / CURATIVO SIMPLES"},
                      Linhas("select TIPCON, TEXCON from Condutas where NUMPAC = 1 and MEDICO = 1 order by NUMCON"))
         P.SSTab1.SelectedIndex = 2
         Assert.Equal("Condutas (2)|Solicitação de Internação", P.SSTab1.TabPages(2).Text & "|" & P.txt_TIPCON.Text)
@@ -285,6 +298,20 @@ Public Class TissTests
             Next
         Next
         Assert.Equal(1, Linhas("select NumeroGuia from GuiaDespesasTISS").Count)
+        ' The next history has no treatment: its fees guide shows and prints only its exam, and the
+        ' regime list holds its three choices once.
+        P = Prontuario(#12/11/2026#, False)
+        Dim Procedimentos As String = ""
+        Tiss(P, Sub(T)
+                    Preenche(T)
+                    Procedimentos = String.Join("|", {T.cbo_TIPPROH1, T.cbo_NUMPROH1, T.cbo_TIPPROH2, T.cbo_NUMPROH2}.Select(Function(C) C.Items.Count & " " & C.Text)) & "|" & T.cbo_RegimeInternacao.Items.Count
+                    T.cbo_ViasHonorario.SelectedIndex = 1
+                    T.cmd_Imprimir.PerformClick()
+                End Sub)
+        Assert.Equal("1 Exame|1 HEMOGRAMA COMPLETO|0 |0 |3", Procedimentos)
+        Dim Guia = Text.RegularExpressions.Regex.Replace(Assert.Single(printer.Textos), "\s+", " ")
+        Assert.Contains("Procedimentos (Tipo / Descrição / Via / Técnica / Valor R$): Exame / HEMOGRAMA COMPLETO / U / C / 80,50 Total: R$ 80,50", Guia)
+        Assert.DoesNotContain("CURATIVO", Guia)
         P.Close()
         Environment.SetEnvironmentVariable("RALTAZA_IMPRESSORA", Nothing)
         Directory.Delete(Impressora, True)
