@@ -6,8 +6,8 @@ Partial Friend Class frm_ImpAgenda
         Call TabelaMedicos()
         Call cal_DataAgenda.SetDate(System.DateTime.Today)
         Call AtualizaData()
-        ' This requires TabelaMedicos to have added at least one entry, or setting index 0 throws.
-        cbo_MEDICO.SelectedIndex = 0
+        ' Index 0 is selected only when TabelaMedicos added at least one entry.
+        If cbo_MEDICO.Items.Count > 0 Then cbo_MEDICO.SelectedIndex = 0
         Call ConfiguraToolTipText()
         operacao = "impressão"
         ' Each list is enabled only when the user's access level for it is above zero.
