@@ -318,7 +318,7 @@ TrataErro:
         On Error GoTo TrataErro
 
         ' Tabelas de leitura/gravação
-        tbm_Orientacoes = dbg_Sistema.OpenRecordset("Orientacoes", , RecordsetOptionEnum.dbAppendOnly)
+        tbm_Orientacoes = dbg_Sistema.OpenRecordset("Orientacoes")
 
         ' Tabelas de consulta
         tbc_Orientacoes = dbg_Sistema.OpenRecordset("Orientacoes", , RecordsetOptionEnum.dbReadOnly)
