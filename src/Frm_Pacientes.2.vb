@@ -442,9 +442,9 @@ Partial Friend Class frm_Pacientes
     BODY = BODY + " " & vbCrLf & vbCrLf
     BODY = BODY + " " & vbCrLf & vbCrLf
     BODY = BODY + "Atenciosamente, " & vbCrLf & vbCrLf
-    ' Any nonzero index is treated as True and picks the signature from vag_NOMMED; index 0 signs
+    ' Any index above zero picks the signature from vag_NOMMED; index 0 or no selection signs
     ' with vag_USULIC.
-    If (Me.cbo_MEDPAC.SelectedIndex) Then
+    If (Me.cbo_MEDPAC.SelectedIndex > 0) Then
       BODY = BODY & vag_NOMMED(Me.cbo_MEDPAC.SelectedIndex) & vbCrLf
     Else
       BODY = BODY & vag_USULIC & vbCrLf
