@@ -16,7 +16,7 @@ Partial Module FuncoesBancoDeDados
         Cursor.Current = Cursors.WaitCursor
 
         strSql = "select * from Usuarios"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         ' MoveFirst raises an error on an empty recordset, so empty tables are skipped.
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
@@ -46,12 +46,14 @@ Partial Module FuncoesBancoDeDados
         '08-04-2021 /SS:1971
         'Alterar TIPCON da tabela Agenda consulta para 5
         strSql = "select * from AgendaConsultas where TIPCON=5"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         ' The move from 4 to 5 runs only while no appointment has TIPCON 5 yet. After one pass it
         ' is skipped, so rows later saved with 4 stay 4.
         If rdoT.RecordCount = 0 Then
             strSql = "select * from AgendaConsultas where TIPCON=4"
-            rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            FechaRecordset(rdoT)
+            rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
             If rdoT.RecordCount > 0 Then
                 rdoT.MoveFirst()
                 While rdoT.EOF = False
@@ -64,7 +66,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'Tabela Pacientes
         strSql = "select * from pacientes"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -80,7 +83,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'Tabela historicos
         strSql = "select * from historicos"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -94,7 +98,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'Tabela condutas
         strSql = "select * from condutas"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -108,7 +113,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'Tabela imagens
         strSql = "select * from imagens"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -123,7 +129,8 @@ Partial Module FuncoesBancoDeDados
 
         'Convenios
         strSql = "select * from Convenios"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -137,7 +144,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'Exames
         strSql = "select * from Exames"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -149,7 +157,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'TratClinicos
         strSql = "select * from TratClinicos"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -161,7 +170,8 @@ Partial Module FuncoesBancoDeDados
         End If
         'TratCirurgicos
         strSql = "select * from TratCirurgicos"
-        rdoT = dbg_Sistema.OpenRecordset(strSql, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        FechaRecordset(rdoT)
+        rdoT = dbg_Sistema.OpenRecordset(strSql, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If rdoT.RecordCount > 0 Then
             rdoT.MoveFirst()
             While rdoT.EOF = False
@@ -174,6 +184,7 @@ Partial Module FuncoesBancoDeDados
         'fim alteração SS:1971
         '============================================================================================================
 
+        FechaRecordset(rdoT)
         mdg_AlteraBD21_Tabelas = True
         Cursor.Current = Cursors.Default
         Exit Function
@@ -187,10 +198,18 @@ Trata_Erro:
         ' the function ends with False.
         If mdg_TrataErro(Err.Number, Err.Description, "Tabela") Then Resume
 
+        FechaRecordset(rdoT)
         mdg_AlteraBD21_Tabelas = False
         ' The cursor is reset on the failure path as well as on success.
         Cursor.Current = Cursors.Default
 
     End Function
+
+    Private Sub FechaRecordset(ByRef rdoT As DAO.Recordset)
+        If Not rdoT Is Nothing Then
+            rdoT.Close()
+            rdoT = Nothing
+        End If
+    End Sub
 
 End Module
