@@ -90,6 +90,7 @@ Partial Module FuncoesBancoDeDados
                                 Else
                                     TmpStr = TmpStr & "Exame: Inexistente"
                                 End If
+                                TabExa.Close()
                             Else
                                 TmpStr = TmpStr & "Exame"
                             End If
@@ -104,6 +105,7 @@ Partial Module FuncoesBancoDeDados
                                 Else
                                     TmpStr = TmpStr & "Trat.Clínico: Inexistente"
                                 End If
+                                TabCli.Close()
                             Else
                                 TmpStr = TmpStr & "Trat.Clínico"
                             End If
@@ -118,6 +120,7 @@ Partial Module FuncoesBancoDeDados
                                 Else
                                     TmpStr = TmpStr & "Trat.Cirúrgico: Inexistente"
                                 End If
+                                TabCir.Close()
                             Else
                                 TmpStr = TmpStr & "Trat.Cirúrgico"
                             End If
@@ -147,6 +150,7 @@ Partial Module FuncoesBancoDeDados
                         Else
                             TmpStr = TmpStr & "Diagnosticos(" & CStr(Ind) & "): " & "Inexistente" & vbCrLf
                         End If
+                        TabDia.Close()
 
                     End If
                 Next Ind
@@ -174,6 +178,8 @@ TrataErro:
         ' cursor is restored and the function returns Nothing.
         Btn = mdg_TrataErro(Err.Number, Err.Description, "Histórico")
         If Btn Then Resume
+
+        If Not TmpRst Is Nothing Then TmpRst.Close()
 
         Cursor.Current = Cursors.Default
 
@@ -256,6 +262,8 @@ TrataErro:
         ' cursor is restored and the function returns Nothing.
         Btn = mdg_TrataErro(Err.Number, Err.Description, "Condutas")
         If Btn Then Resume
+
+        If Not TmpRst Is Nothing Then TmpRst.Close()
 
         Cursor.Current = Cursors.Default
 
