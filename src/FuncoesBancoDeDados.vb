@@ -79,7 +79,7 @@ TrataErro:
             vag_BDSistemaExiste = False
             Exit Function
         End If
-        dbg_Sistema = DAODBEngine_definst.OpenDatabase("SISCON.MDB", False, False, ";pwd=" & "SUA_SENHA_AQUI")
+        dbg_Sistema = DAODBEngine_definst.OpenDatabase(vag_PATHDB & Separador & "SISCON.MDB", False, False, ";pwd=" & "SUA_SENHA_AQUI")
         tbg_Usuarios = dbg_Sistema.OpenRecordset("Usuarios", dao.RecordsetTypeEnum.dbOpenTable)
 
         vag_BDSistemaExiste = True
