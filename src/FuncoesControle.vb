@@ -13,8 +13,8 @@ Module FuncoesControle
         Dim i As Short
 
         mdg_Limpa_CPF_CNPJ = ""
-        Contar = Len(Trim(Texto))
-        ' The loop runs for the trimmed length but reads characters from the untrimmed text; only
+        Contar = Len(Texto)
+        ' The loop runs over the whole text, leading spaces included; only
         ' characters IsNumeric accepts are kept, and empty input returns "".
         For i = 1 To Contar
             If IsNumeric(Mid(Texto, i, 1)) Then mdg_Limpa_CPF_CNPJ = mdg_Limpa_CPF_CNPJ & Mid(Texto, i, 1)
@@ -27,7 +27,7 @@ Module FuncoesControle
         mdg_SoNumero = ""
         Dim Contar As Object
         Dim i As Short
-        Contar = Len(Trim(Texto))
+        Contar = Len(Texto)
         For i = 1 To Contar
             If IsNumeric(Mid(Texto, i, 1)) Then mdg_SoNumero = mdg_SoNumero & Mid(Texto, i, 1)
         Next
@@ -218,9 +218,9 @@ Module FuncoesControle
         'Todos os caracteres devem ser numéricos
         Dim i As Short
         For i = 1 To 14
-            ' Each suffix of the text must be numeric, from the last character up to the whole
-            ' string.
-            If Not IsNumeric(Right(CNPJ, i)) Then
+            ' Each character of the text must be numeric, checked one at a time from the first
+            ' to the last.
+            If Not IsNumeric(Mid(CNPJ, i, 1)) Then
                 mdg_VerificaCNPJ = False
                 Exit Function
             End If
@@ -381,7 +381,7 @@ Module FuncoesControle
                             mdg_ValidEMail = False
                             MsgBox("O e-mail foi iniciado com um ponto (.)!!!", MsgBoxStyle.Exclamation, "ATENÇÃO")
                             Exit Function
-                        ElseIf InStr(sEMail, ".") = Len(sEMail) Then
+                        ElseIf InStrRev(sEMail, ".") = Len(sEMail) Then
                             mdg_ValidEMail = False
                             MsgBox("O e-mail termina com um ponto (.)!!!", MsgBoxStyle.Exclamation, "ATENÇÃO")
                             Exit Function
@@ -392,9 +392,9 @@ Module FuncoesControle
                         Else
                             cont = 0
                             Ponto = 0
-                            ' Consecutive dots are rejected only when the first ".." lies after
+                            ' Consecutive dots are rejected only when a ".." lies after
                             ' the @; a ".." before the @ is not caught by this test.
-                            If InStr(sEMail, "..") > InStr(sEMail, "@") Then
+                            If InStrRev(sEMail, "..") > InStr(sEMail, "@") Then
                                 mdg_ValidEMail = False
                                 MsgBox("O e-mail contém pontos consecutivos (..) após o arroba (@)!!!", MsgBoxStyle.Exclamation, "ATENÇÃO")
                                 Exit Function
@@ -474,7 +474,7 @@ Module FuncoesControle
                         If InStr(sEMail, ".") = 1 Then
                             mdg_VerificaEmail = False
                             Exit Function
-                        ElseIf InStr(sEMail, ".") = Len(sEMail) Then
+                        ElseIf InStrRev(sEMail, ".") = Len(sEMail) Then
                             mdg_VerificaEmail = False
                             Exit Function
                         ElseIf InStr(InStr(sEMail, "@"), sEMail, ".") = 0 Then
@@ -483,7 +483,7 @@ Module FuncoesControle
                         Else
                             cont = 0
                             Ponto = 0
-                            If InStr(sEMail, "..") > InStr(sEMail, "@") Then
+                            If InStrRev(sEMail, "..") > InStr(sEMail, "@") Then
                                 mdg_VerificaEmail = False
                                 Exit Function
                             Else
