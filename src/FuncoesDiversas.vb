@@ -141,6 +141,9 @@ Module FuncoesDiversas
 			' DateDiff counts month boundaries crossed, not whole months. For example, 31 Jan to 1
 			' Feb already counts as 1.
 			Idade = DateDiff(DateInterval.Month, DatNas, DatAtu)
+			If DateAdd(DateInterval.Month, Idade, DatNas) > DatAtu Then
+				Idade = Idade - 1
+			End If
 			Idade1 = Int(Idade / 12)
 			Idade = Idade - (Idade1 * 12)
 
