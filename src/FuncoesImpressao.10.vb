@@ -92,6 +92,7 @@ Partial Module FuncoesImpressao
         Else
             MsgBox("Não há nenhum tratamento cirúrgico cadastro nas condições impostas !", vbExclamation, "ATENÇÃO")
         End If
+        TabTmp.Close()
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         mdg_ListaTratCirurgicos = True
@@ -103,6 +104,7 @@ TratarErro:
         If mdg_TrataErro(Err.Number, Err.Description, "TratCirúrgicos") Then
             Resume
         End If
+        If Not TabTmp Is Nothing Then TabTmp.Close()
         mdg_ListaTratCirurgicos = False
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -168,6 +170,7 @@ TratarErro:
         Else
             MsgBox("Não há nenhum exame cadastro nas condições impostas !", vbExclamation, "ATENÇÃO")
         End If
+        TabTmp.Close()
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         mdg_ListaExames = True
@@ -177,6 +180,7 @@ TratarErro:
         If mdg_TrataErro(Err.Number, Err.Description, "Exames") Then
             Resume
         End If
+        If Not TabTmp Is Nothing Then TabTmp.Close()
         mdg_ListaExames = False
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -249,6 +253,7 @@ TratarErro:
         Else
             MsgBox("Não há nenhum remédio cadastro nas condições impostas !", vbExclamation, "ATENÇÃO")
         End If
+        TabTmp.Close()
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         mdg_ListaRemedios = True
@@ -258,6 +263,7 @@ TratarErro:
         If mdg_TrataErro(Err.Number, Err.Description, "Remédios") Then
             Resume
         End If
+        If Not TabTmp Is Nothing Then TabTmp.Close()
         mdg_ListaRemedios = False
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -369,6 +375,7 @@ TratarErro:
         Else
             MsgBox("Não há nenhum Paciente cadastro nas condições impostas !", vbExclamation, "ATENÇÃO")
         End If
+        TabTmp.Close()
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         mdg_EtiquetaPacientes = True
@@ -378,6 +385,7 @@ TratarErro:
         If mdg_TrataErro(Err.Number, Err.Description, "Pacientes") Then
             Resume
         End If
+        If Not TabTmp Is Nothing Then TabTmp.Close()
         mdg_EtiquetaPacientes = False
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
