@@ -152,6 +152,7 @@ Partial Module FuncoesImpressao
         System.Windows.Forms.Cursor.Current = Cursors.Default
 
         mdg_EtiquetaPacientesEnvelope = CObj(True)
+        RsTemp.Close()
         Exit Function
 Trata_Erro:
         If mdg_TrataErro(Err.Number, Err.Description, "Pacientes") Then
@@ -162,6 +163,7 @@ Trata_Erro:
 
         ' The status message and cursor are reset here as well, because the normal reset before
         ' Exit Function is skipped on the error path.
+        If Not RsTemp Is Nothing Then RsTemp.Close()
         mdg_EtiquetaPacientesEnvelope = CObj(False)
 
         Msg = ""
@@ -290,12 +292,14 @@ Trata_Erro:
         System.Windows.Forms.Cursor.Current = Cursors.Default
 
         mdg_EtiquetaAgTelefonica = CObj(True)
+        RsTemp.Close()
         Exit Function
 Trata_Erro:
         If mdg_TrataErro(Err.Number, Err.Description, "Ag.Telefônica") Then
             Resume
         End If
 
+        If Not RsTemp Is Nothing Then RsTemp.Close()
         mdg_EtiquetaAgTelefonica = CObj(False)
 
         Msg = ""
@@ -423,12 +427,14 @@ Trata_Erro:
         System.Windows.Forms.Cursor.Current = Cursors.Default
 
         mdg_EtiquetaIndicacoes = CObj(True)
+        RsTemp.Close()
         Exit Function
 Trata_Erro:
         If mdg_TrataErro(Err.Number, Err.Description, "Indicação") Then
             Resume
         End If
 
+        If Not RsTemp Is Nothing Then RsTemp.Close()
         mdg_EtiquetaIndicacoes = CObj(False)
 
         Msg = ""
@@ -556,12 +562,14 @@ Trata_Erro:
         System.Windows.Forms.Cursor.Current = Cursors.Default
 
         mdg_EtiquetaConvenios = CObj(True)
+        RsTemp.Close()
         Exit Function
 Trata_Erro:
         If mdg_TrataErro(Err.Number, Err.Description, "Convênios") Then
             Resume
         End If
 
+        If Not RsTemp Is Nothing Then RsTemp.Close()
         mdg_EtiquetaConvenios = CObj(False)
 
         Msg = ""
