@@ -54,16 +54,17 @@ Partial Module FuncoesImpressao
                     ' Example: a margin of 10 gives 567.
                     PosX = vag_IMESQU * 56.7
                 Case 1 'Posição no Centro
-                    ' Example: a width of 2540 gives 1440, so X = (vag_LARPAG - 1440) / 2 + 1.
-                    PosX = ((vag_LARPAG - (RelatLogo.Width / 2540 * 1440)) / 2) + 1
+                    ' Example: a width of 96 gives about 1440, so X = (vag_LARPAG - 1440) / 2 + 1.
+                    PosX = ((vag_LARPAG - (RelatLogo.Width * 0.26458 * 56.7)) / 2) + 1
                 Case 2 'Posição na Direita
-                    PosX = (vag_LARPAG - (RelatLogo.Width / 2540 * 1440)) + 1 - (vag_IMDIRE * 56.7)
+                    PosX = (vag_LARPAG - (RelatLogo.Width * 0.26458 * 56.7)) + 1 - (vag_IMDIRE * 56.7)
             End Select
             printer.PaintPicture(RelatLogo, PosX, vag_IMSUPE * 56.7)
 
             ' 0.26458 * 56.7 is about 15 per pixel, so a height of 100 returns about 1500. Heights
-            ' above about 2184 overflow the Short result.
-            mdg_ImprimeLogotipo = RelatLogo.Height * 0.26458 * 56.7
+            ' above about 2184 are capped at the Short maximum.
+            mdg_ImprimeLogotipo = Math.Min(RelatLogo.Height * 0.26458 * 56.7, Short.MaxValue)
+            RelatLogo.Dispose()
             ' This runs after painting, so the reduced printer setup applies only to what is
             ' printed after the logo.
             mdg_InicializaImpressoraReduzida(vag_IPTIPO,
@@ -359,11 +360,11 @@ Partial Module FuncoesImpressao
         Select Case vag_IRODBA
             Case 1 'Borda Simples
                 mdg_AlturaRodapeRelatorio = mdg_AlturaRodapeRelatorio _
-                            + (vag_IRODBA * vag_IRODBE) + 60
-            ' Example: a double border of 3 lines adds 2 * 3 + 60 + 28 = 94.
+                            + (vag_IRODBA * (vag_IRODBE + 28)) + 60
+            ' Example: a double border of 3 lines adds 2 * (3 + 28) + 60 = 122.
             Case 2 'Borda Dupla
                 mdg_AlturaRodapeRelatorio = mdg_AlturaRodapeRelatorio _
-                            + (vag_IRODBA * vag_IRODBE) + 60 + 28
+                            + (vag_IRODBA * (vag_IRODBE + 28)) + 60
         End Select
     End Function
 
