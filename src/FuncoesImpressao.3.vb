@@ -232,6 +232,9 @@ Partial Module FuncoesImpressao
 
             End If
 
+            Rst_age.Close()
+            cse_con.Close()
+
         End If
 
         'Agendamento de Esperas
@@ -325,6 +328,9 @@ Partial Module FuncoesImpressao
                 MsgBox("Não há nenhuma espera agendada !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             End If
 
+            Rst_AgeEsPac.Close()
+            cse_con.Close()
+
         End If
 
         'Agendamento de Compromissos
@@ -409,6 +415,9 @@ Partial Module FuncoesImpressao
             Else
                 MsgBox("Não há nenhum compromisso agendado para o dia selecionado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             End If
+
+            Rst_AgeCom.Close()
+            cse_cmp.Close()
 
         End If
 
@@ -509,6 +518,8 @@ Partial Module FuncoesImpressao
             Else
                 MsgBox("Não há nenhum recado agendado para o dia selecionado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             End If
+
+            Rst_AgeRec.Close()
 
         End If
 
@@ -613,6 +624,8 @@ Partial Module FuncoesImpressao
             Else
                 MsgBox("Não há nenhum recado/compromisso agendado para secretária no dia selecionado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             End If
+
+            Rst_AgeSec.Close()
 
         End If
 
