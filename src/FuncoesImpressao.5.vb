@@ -28,6 +28,7 @@ Partial Module FuncoesImpressao
         Dim AltImp As Single
 
         Dim ResMsg As Boolean
+        Dim ImpIni As Boolean
 
         Dim NomFon As String
         Dim TamFon As Single
@@ -55,6 +56,7 @@ Partial Module FuncoesImpressao
             CorFon = 9
             NegFon = True
             mdg_InicializaImpressora(CorFon, NegFon, 15, 15, 15, 15)
+            ImpIni = True
 
             ' TabInd and TabCon get an empty string when the patient has no link. They are read
             ' later only under the same IsDBNull test, so that string is never used as a
@@ -347,6 +349,7 @@ Partial Module FuncoesImpressao
                             ' CurrentY is moved below the image by hand so the comments and the
                             ' next image start under it rather than over it.
                             printer.CurrentY = (LinAux + (objImage.Height * 15) * FatAux)
+                            objImage.Dispose()
 
                         Else
                             printer.Print("Imagem inexistente")
@@ -394,14 +397,19 @@ Partial Module FuncoesImpressao
                         TabImg.MoveNext()
                     End While
                 End If
+                TabImg.Close()
             End If
 
             ' The last page gets its footer before EndDoc sends the job. Every earlier page got
             ' its footer just before NewPage.
             mdg_ImprimeRodapeGeral(True)
             printer.EndDoc()
+            ImpIni = False
+            If Not IsDBNull(TabPac.Fields("NUMIND").Value) Then TabInd.Close()
+            If Not IsDBNull(TabPac.Fields("NUMCON").Value) Then TabCon.Close()
         Else
         End If
+        TabPac.Close()
 
         TexCab = ""
         mdg_MostraMensagem(TexCab)
@@ -420,6 +428,7 @@ Trata_Erro:
         End If
 
         mdg_ImprimirProntuario = False
+        If ImpIni Then printer.KillDoc()
 
         ' The message and cursor are cleared here as well, so an error does not leave the wait
         ' cursor showing.
