@@ -163,6 +163,8 @@ Partial Module FuncoesImpressao
       Else
          MsgBox("Não há nenhum recibo emitido no período !", MsgBoxStyle.Exclamation, "ATENÇÃO")
       End If
+      rst1.Close()
+      rst.Close()
       mdg_MostraMensagem("")
       Cursor.Current = Cursors.Default
 
@@ -174,6 +176,8 @@ Erro_mdg_ListaRecibos:
       ' When mdg_TrataErro returns True, Resume retries the statement that failed.
       If mdg_TrataErro(Err.Number, Err.Description, "Recibos") Then Resume
       mdg_ListaRecibos = False
+      If rst1 IsNot Nothing Then rst1.Close()
+      If rst IsNot Nothing Then rst.Close()
       mdg_MostraMensagem("")
       Cursor.Current = Cursors.Default
 
