@@ -57,7 +57,7 @@ Partial Module FuncoesImpressao
             ' A visit matches when any of its three procedure slots has the requested type.
             If TipPro <> 0 Then
                 SQl = SQl & " and ( TI1PRO = " & TipPro & " or TI2PRO = " & TipPro & " or TI3PRO = " & TipPro & " )"
-                If TipPro > 2 And NumPro > 1 Then
+                If TipPro > 1 And NumPro > 0 Then
                     Select Case TipPro
                         Case 2
                             TabExa = mdg_LocalizaBDNumero("Exames", NumPro)
@@ -75,7 +75,7 @@ Partial Module FuncoesImpressao
                                 ExaAmb = TabExa.Fields("AMBCIR").Value
                             End If
                     End Select
-                    SQl = SQl & " and ( NU1PRO = " & ExaAmb & " or NU2PRO = " & ExaAmb & " or NU3PRO = " & ExaAmb & " )"
+                    SQl = SQl & " and ( NU1PRO = " & NumPro & " or NU2PRO = " & NumPro & " or NU3PRO = " & NumPro & " )"
                 End If
             End If
             ' The report is a control-break listing. Rows must come grouped by professional, then
@@ -85,6 +85,7 @@ Partial Module FuncoesImpressao
             TabHis = dbg_Sistema.OpenRecordset(defin, , DAO.RecordsetOptionEnum.dbReadOnly)
             TabPac = dbg_Sistema.OpenRecordset("Pacientes", , DAO.RecordsetOptionEnum.dbReadOnly)
             TabCon = dbg_Sistema.OpenRecordset("Convenios", , DAO.RecordsetOptionEnum.dbReadOnly)
+            FechaTabelaMovimentos(TabExa)
             TabExa = dbg_Sistema.OpenRecordset("Exames", , DAO.RecordsetOptionEnum.dbReadOnly)
             TabTr1 = dbg_Sistema.OpenRecordset("TratClinicos", , DAO.RecordsetOptionEnum.dbReadOnly)
             TabTr2 = dbg_Sistema.OpenRecordset("TratCirurgicos", , DAO.RecordsetOptionEnum.dbReadOnly)
@@ -239,6 +240,7 @@ Partial Module FuncoesImpressao
                                         ValHis = ValHis + TabHis.Fields("VL" & QtdReg & "PRO").Value
                                         ContQtd += 1
                                     Case 2 And (TipPro = 0 Or TipPro = 2)
+                                        FechaTabelaMovimentos(TabExa)
                                         TabExa = mdg_LocalizaBDNumero("Exames", TabHis.Fields("NU" & QtdReg & "PRO").Value)
                                         If TabExa.RecordCount <> 0 Then
                                             printer.Write("Exame (" & mdg_CodigoCIDAMB(TabExa.Fields("AMBEXA").Value) & ")")
@@ -251,6 +253,7 @@ Partial Module FuncoesImpressao
                                         ValHis = ValHis + TabHis.Fields("VL" & QtdReg & "PRO").Value
                                         ContQtd += 1
                                     Case 3 And (TipPro = 0 Or TipPro = 3)
+                                        FechaTabelaMovimentos(TabExa)
                                         TabExa = mdg_LocalizaBDNumero("TratClinicos", TabHis.Fields("NU" & QtdReg & "PRO").Value)
                                         If TabExa.RecordCount <> 0 Then
                                             printer.Write("Trat.Clínico (" & mdg_CodigoCIDAMB(TabExa.Fields("AMBCLI").Value) & ")")
@@ -263,6 +266,7 @@ Partial Module FuncoesImpressao
                                         ValHis = ValHis + TabHis.Fields("VL" & QtdReg & "PRO").Value
                                         ContQtd += 1
                                     Case 4 And (TipPro = 0 Or TipPro = 4)
+                                        FechaTabelaMovimentos(TabExa)
                                         TabExa = mdg_LocalizaBDNumero("TratCirurgicos", TabHis.Fields("NU" & QtdReg & "PRO").Value)
                                         If TabExa.RecordCount <> 0 Then
                                             printer.Write("Trat.Cirúrgico (" & mdg_CodigoCIDAMB(TabExa.Fields("AMBCIR").Value) & ")")
@@ -382,6 +386,12 @@ Partial Module FuncoesImpressao
             Else
                 MsgBox("Não há nenhum movimento realizado no período !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             End If
+            FechaTabelaMovimentos(TabHis)
+            FechaTabelaMovimentos(TabPac)
+            FechaTabelaMovimentos(TabCon)
+            FechaTabelaMovimentos(TabExa)
+            FechaTabelaMovimentos(TabTr1)
+            FechaTabelaMovimentos(TabTr2)
             mdg_MostraMensagem("")
             Cursor.Current = Cursors.Default
             mdg_ListaMovimentos = True
@@ -392,7 +402,20 @@ TrataErro:
             Continua = mdg_TrataErro(Err.Number, Err.Description, "Históricos")
             If Continua = True Then Resume
             mdg_ListaMovimentos = False
+            FechaTabelaMovimentos(TabHis)
+            FechaTabelaMovimentos(TabPac)
+            FechaTabelaMovimentos(TabCon)
+            FechaTabelaMovimentos(TabExa)
+            FechaTabelaMovimentos(TabTr1)
+            FechaTabelaMovimentos(TabTr2)
             mdg_MostraMensagem("")
             Cursor.Current = Cursors.Default
         End Function
+
+        Private Sub FechaTabelaMovimentos(ByRef Tabela As DAO.Recordset)
+            If Not Tabela Is Nothing Then
+                Tabela.Close()
+                Tabela = Nothing
+            End If
+        End Sub
     End Module
