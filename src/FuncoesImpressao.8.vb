@@ -259,7 +259,7 @@ Partial Module FuncoesImpressao
                 printer.CurrentX = TamCar * 7
 
                 PlaTab.Seek("=", ConTab.Fields("NUMCON").Value)
-                printer.Write(IIf(PlaTab.NoMatch, "Inexistente", PlaTab.Fields("SIGCON").Value & " / " & ConTab.Fields("RGCPAC").Value & " / " & ConTab.Fields("DVCPAC").Value))
+                printer.Write(If(PlaTab.NoMatch, "Inexistente", PlaTab.Fields("SIGCON").Value & " / " & ConTab.Fields("RGCPAC").Value & " / " & ConTab.Fields("DVCPAC").Value))
 
                 printer.CurrentX = TamCar * 52
                 printer.Print(ConTab.Fields("OBSPAC").Value)
@@ -283,6 +283,9 @@ Partial Module FuncoesImpressao
 
         Cursor.Current = Cursors.Default
 
+        ConTab.Close()
+        PlaTab.Close()
+
         mdg_ListaPacientes = True
 
         Exit Function
@@ -293,6 +296,9 @@ ErrorHandler:
         ' A True result from mdg_TrataErro retries the failing statement. Otherwise the function
         ' falls through and returns False.
         If Sair Then Resume
+
+        If Not ConTab Is Nothing Then ConTab.Close()
+        If Not PlaTab Is Nothing Then PlaTab.Close()
 
         mdg_ListaPacientes = False
 
@@ -435,6 +441,8 @@ ErrorHandler:
 
         Cursor.Current = Cursors.Default
 
+        ConTab.Close()
+
         mdg_ListaAgTelefonicas = True
 
         Exit Function
@@ -445,6 +453,8 @@ ErrorHandler:
         ' A True result from mdg_TrataErro retries the failing statement. Otherwise the function
         ' returns False.
         If Sair Then Resume
+
+        If Not ConTab Is Nothing Then ConTab.Close()
 
         mdg_ListaAgTelefonicas = False
 
