@@ -62,6 +62,8 @@ Partial Module FuncoesImpressao
         Else
             MsgBox("Não há nenhuma Agenda Telefônica cadastra nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
+        rstTmp.Close()
+        rstTmp = Nothing
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
         ' The function also returns True when nothing matched and only the warning was shown.
@@ -73,6 +75,7 @@ TrataErro:
         ' list stops and the function returns False.
         If mdg_TrataErro(Err.Number, Err.Description, "Convênios") Then Resume
         mdg_ListaConvenios = False
+        If Not rstTmp Is Nothing Then rstTmp.Close()
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
     End Function
@@ -161,6 +164,8 @@ TrataErro:
         Else
             MsgBox("Não há nenhuma Indicação cadastra nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
+        rstTmp.Close()
+        rstTmp = Nothing
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
         mdg_ListaIndicacoes = True
@@ -168,6 +173,7 @@ Exit Function
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, "Indicações") Then Resume
         mdg_ListaIndicacoes = False
+        If Not rstTmp Is Nothing Then rstTmp.Close()
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
     End Function
@@ -236,6 +242,8 @@ TrataErro:
         Else
             MsgBox("Não há nenhuma especialidade cadastra nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
+        rstTmp.Close()
+        rstTmp = Nothing
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
         mdg_ListaEspecialidades = True
@@ -243,6 +251,7 @@ Exit Function
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, "Especialidades") Then Resume
         mdg_ListaEspecialidades = False
+        If Not rstTmp Is Nothing Then rstTmp.Close()
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
     End Function
@@ -299,6 +308,8 @@ TrataErro:
         Else
             MsgBox("Não há nenhum diagnósticos cadastro nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
+        rstTmp.Close()
+        rstTmp = Nothing
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
         mdg_ListaDiagnosticos = True
@@ -306,6 +317,7 @@ Exit Function
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, "Diagnósticos") Then Resume
         mdg_ListaDiagnosticos = False
+        If Not rstTmp Is Nothing Then rstTmp.Close()
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
     End Function
@@ -367,6 +379,8 @@ TrataErro:
         Else
             MsgBox("Não há nenhum tratamento clínico cadastro nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
+        rstTmp.Close()
+        rstTmp = Nothing
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
         mdg_ListaTratClinicos = True
@@ -374,6 +388,7 @@ Exit Function
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, "TratClínicos") Then Resume
         mdg_ListaTratClinicos = False
+        If Not rstTmp Is Nothing Then rstTmp.Close()
         mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
     End Function
