@@ -381,17 +381,18 @@ Module FuncoesInicializacao
         Dim reg063 As Object = ""
         Dim reg064 As Object = ""
         Dim reg065 As Object = ""
-        Dim reg066 As Object = " "
-        Dim reg067 As Object = " "
-        Dim reg068 As Object = " "
-        Dim reg069 As Object = " "
-        Dim reg070 As Object = " "
-        Dim reg071 As Object = " "
-        Dim reg072 As Object = " "
-        Dim reg073 As Object = " "
-        Dim reg074 As Object = " "
-        Dim reg075 As Object = " "
-        Dim reg076 As Object = ""
+        ' A line missing from an older file keeps its default, written as the file stores it.
+        Dim reg066 As Object = """0"""
+        Dim reg067 As Object = """55"""
+        Dim reg068 As Object = """"""
+        Dim reg069 As Object = """1"""
+        Dim reg070 As Object = """"""
+        Dim reg071 As Object = """"""
+        Dim reg072 As Object = """"""
+        Dim reg073 As Object = """"""
+        Dim reg074 As Object = """"""
+        Dim reg075 As Object = """"""
+        Dim reg076 As Object = """24"""
 
         Dim Barra As String = ""
         Dim I As Short
@@ -411,6 +412,8 @@ Module FuncoesInicializacao
         NumArquivo = FreeFile()
 
         FileOpen(NumArquivo, ArquivoNome, OpenMode.Input)
+
+        On Error Resume Next
 
         Do Until EOF(NumArquivo)
 
@@ -500,6 +503,8 @@ Module FuncoesInicializacao
             reg076 = LineInput(NumArquivo)
 
         Loop
+
+        On Error GoTo Inicio_Erro
 
         FileClose(NumArquivo)
 
@@ -2051,6 +2056,8 @@ Erro_Arquivo:
         Dim VersoesResponse As Net.WebResponse = VersoesRequest.GetResponse
         Dim VersoesReader As New IO.StreamReader(VersoesResponse.GetResponseStream, System.Text.Encoding.Default)
         TextoVersoesAtuais = VersoesReader.ReadToEnd()
+        VersoesReader.Close()
+        VersoesResponse.Close()
 
         ' Verificação de Avisos
         If Not UrlAvisosAtuais.StartsWith("http://", StringComparison.OrdinalIgnoreCase) Then
@@ -2061,6 +2068,8 @@ Erro_Arquivo:
         Dim AvisosResponse As Net.WebResponse = AvisosRequest.GetResponse
         Dim AvisosReader As New IO.StreamReader(AvisosResponse.GetResponseStream, System.Text.Encoding.Default)
         TextoAvisosAtuais = AvisosReader.ReadToEnd()
+        AvisosReader.Close()
+        AvisosResponse.Close()
 
         ' Tratando informações do site das versões.
         vag_ULVANO = Strings.Trim(Strings.Mid(TextoVersoesAtuais, 1, 4))                    ' Ano última versão
@@ -2076,11 +2085,11 @@ Erro_Arquivo:
 
         ' Verificar se o aviso e da versão é para exibic
 
-        If CLng(vag_ULVRNU) > CLng(Strings.Mid("4.0 (Dez/21)", 1, 3)) Then          ' Tem nova versão, verificar se exibe
+        If Val(vag_ULVRNU) > Val(Strings.Mid("4.0 (Dez/21)", 1, 3)) Then          ' Tem nova versão, verificar se exibe
 
             DiasDecorridos = DateValue(Today).ToOADate - DateValue(vag_ULVDAT).ToOADate
 
-            While DiasDecorridos > vag_ULVREP
+            While vag_ULVREP > 0 AndAlso DiasDecorridos > vag_ULVREP
                 DiasDecorridos = DiasDecorridos - vag_ULVREP
             End While
 
@@ -2170,9 +2179,9 @@ Verifica_Versao_Site_Erro:
         ' Verificar se a versão do windows é 64bits ou 32bits
 
         If IntPtr.Size = 4 Then
-            vag_Win64bits = True
-        Else
             vag_Win64bits = False
+        Else
+            vag_Win64bits = True
         End If
 
     End Sub
