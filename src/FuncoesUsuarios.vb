@@ -76,8 +76,8 @@ Module FuncoesUsuarios
          vag_ACEUSU = IIf(Not vag_SISNOR And .Fields("ACEUSU").Value > 1, 1, .Fields("ACEUSU").Value)
          ' Unlike the rights above, a null ACECOP becomes 0, and when vag_SISNOR is False a value
          ' above 1 drops to 0 instead of 1.
-         vag_ACECOP = IIf(IsDBNull(.Fields("ACECOP").Value), 0, IIf(Not vag_SISNOR And .Fields("ACECOP").Value > 1, 0, .Fields("ACECOP").Value))
-         vag_ACEREC = IIf(IsDBNull(.Fields("ACEREC").Value), 0, IIf(Not vag_SISNOR And .Fields("ACEREC").Value > 1, 0, .Fields("ACEREC").Value))
+         vag_ACECOP = If(IsDBNull(.Fields("ACECOP").Value), 0, IIf(Not vag_SISNOR And .Fields("ACECOP").Value > 1, 0, .Fields("ACECOP").Value))
+         vag_ACEREC = If(IsDBNull(.Fields("ACEREC").Value), 0, IIf(Not vag_SISNOR And .Fields("ACEREC").Value > 1, 0, .Fields("ACEREC").Value))
          vag_ACIPRO = .Fields("ACIPRO").Value
          vag_ACIAGE = .Fields("ACIAGE").Value
          vag_ACIAGC = .Fields("ACIAGC").Value
