@@ -135,9 +135,17 @@ TrataErro:
                 If printer.CurrentY > vag_ALTPAG - var_AltRod - var_AltDta - printer.TextHeight("X") Then
                     printer.CurrentX = vag_LARPAG - printer.TextWidth("continua...")
                     printer.Print("continua...")
-                    mdg_ImprimeRodapeRelatorio(MedNum, vag_CTPMED(MedNum))
+                    If MedNum <> 0 Then
+                        mdg_ImprimeRodapeRelatorio(MedNum, vag_CTPMED(MedNum))
+                    Else
+                        mdg_ImprimeRodapeRelatorio(1, 1)
+                    End If
                     printer.NewPage()
-                    mdg_ImprimeCabecalhoRelatorio(MedNum, vag_CTPMED(MedNum))
+                    If MedNum <> 0 Then
+                        mdg_ImprimeCabecalhoRelatorio(MedNum, vag_CTPMED(MedNum))
+                    Else
+                        mdg_ImprimeCabecalhoRelatorio(1, 1)
+                    End If
                     printer.Print()
                     mdg_ConfiguraFonteTitulo()
                     mdg_ImprimeCentro(TitImp)
@@ -164,7 +172,6 @@ TrataErro:
             Else
                 mdg_ImprimeRodapeRelatorio(1, 1)
             End If
-            mdg_ImprimeRodapeRelatorio(MedNum, vag_CTPMED(MedNum))
             If QtdVia > var_QtdVia Then
                 printer.NewPage()
             End If
@@ -195,7 +202,7 @@ TrataErro:
             ' The receipt header and footer use the caller's TipCab instead of vag_CTPMED(MedNum).
             mdg_ImprimeCabecalhoRelatorio(MedNum, TipCab)
             Dim var_AltRod As Short
-            var_AltRod = mdg_AlturaRodapeRelatorio(MedNum, vag_CTPMED(MedNum))
+            var_AltRod = mdg_AlturaRodapeRelatorio(MedNum, TipCab)
             Dim var_AltDta As Short
             var_AltDta = mdg_AlturaDataCidadeMedico(MedNum, 0)
             mdg_ConfiguraFonteGeral()
