@@ -32,19 +32,19 @@ Module WhatsAppSMS
                 ' The footer is added only for the Nice and WhatsMate gateways. The other services
                 ' send the text exactly as given.
                 yourMessage = yourMessage + mensRodaPe
-                SendMessageNice(vag_yourIDNice, yourMobile, yourMessage)
+                SendMessageWhatsAPPorSMS = SendMessageNice(vag_yourIDNice, yourMobile, yourMessage)
                 '
             Case 3
                 yourMessage = yourMessage + mensRodaPe
-                SendMessageMate(vag_yourInstanceMate, vag_yourIdMate, vag_yourSecretMate, yourMobile, yourMessage)
+                SendMessageWhatsAPPorSMS = SendMessageMate(vag_yourInstanceMate, vag_yourIdMate, vag_yourSecretMate, yourMobile, yourMessage)
                 '
             'UrlChatAPI
             'TokenChatAPI
             Case 4
-                SendMessageChatAPI(vag_yourUrlChatAPI, vag_yourTokenChatAPI, yourMobile, yourMessage)
+                SendMessageWhatsAPPorSMS = SendMessageChatAPI(vag_yourUrlChatAPI, vag_yourTokenChatAPI, yourMobile, yourMessage)
                 '
             Case 5
-                SendMessageZapi(vag_yourIdZapi, vag_yourSecretZapi, yourMobile, yourMessage)
+                SendMessageWhatsAPPorSMS = SendMessageZapi(vag_yourIdZapi, vag_yourSecretZapi, yourMobile, yourMessage)
                 '
             Case Else
                 ' Any value not handled above falls through to this configuration prompt.
@@ -61,6 +61,7 @@ Module WhatsAppSMS
         Dim cont As Integer
         Dim retorno As Boolean
         Dim msgSaldo As String
+        Dim saldo As Double
         '
         If AddNumberNice(yourId, yourMobile) Then
             'Mensagem
@@ -79,12 +80,13 @@ Module WhatsAppSMS
         Else
             MsgErroEnvioMessage()
         End If
+        SendMessageNice = retorno
         '
         msgSaldo = GetCreditNice(yourId)
         ' The length guard skips the check when the balance request failed and returned an empty
         ' string. Otherwise the last three characters are dropped and the remainder is divided by
         ' 100. For example, "500000" becomes "500", which is 5, so the warning appears.
-        If Len(msgSaldo) > 3 AndAlso CShort(Mid(msgSaldo, 1, Len(msgSaldo) - 3)) / 100 < 100 Then
+        If Len(msgSaldo) > 3 AndAlso Double.TryParse(Mid(msgSaldo, 1, Len(msgSaldo) - 3), saldo) AndAlso saldo / 100 < 100 Then
             MsgBox("Saldo baixo (" + msgSaldo + "), isto poderá bloquear o envio das suas mensagens !", vbExclamation + vbOKOnly, "ATENÇÃO")
         End If
         '
@@ -214,16 +216,20 @@ Module WhatsAppSMS
             ' In that case nothing is logged, but the error box still appears.
             Dim response As HttpWebResponse = ex.Response
             If response IsNot Nothing Then
-                Dim stream As Stream = response.GetResponseStream
-                Dim sr As New StreamReader(stream)
-                Dim respBody = sr.ReadToEnd
-                Console.WriteLine(CInt(response.StatusCode))
-                Console.WriteLine(respBody)
+                Using response
+                    Dim stream As Stream = response.GetResponseStream
+                    Dim sr As New StreamReader(stream)
+                    Dim respBody = sr.ReadToEnd
+                    Console.WriteLine(CInt(response.StatusCode))
+                    Console.WriteLine(respBody)
+                End Using
             End If
             '
             SendMessageMate = False
             MsgErroEnvioMessage()
             '
+        Finally
+            client.Dispose()
         End Try
         '
     End Function
@@ -252,9 +258,14 @@ Module WhatsAppSMS
         '
         Dim retorno As Object
         Dim metodo As String = "sendMessage"
-        ' This calls the two-argument Async overload. Its Task is not awaited here, so no send
-        ' outcome reaches the caller.
-        retorno = SendMessageChatAPI(yourMobile, yourMessage)
+        ' This calls the two-argument Async overload on a pool thread and waits for its result.
+        Try
+            retorno = Task.Run(Function() SendMessageChatAPI(yourMobile, yourMessage)).Result
+            SendMessageChatAPI = True
+        Catch ex As Exception
+            SendMessageChatAPI = False
+            MsgErroEnvioMessage()
+        End Try
         '
     End Function
 
@@ -289,7 +300,7 @@ Module WhatsAppSMS
             Dim req As HttpWebRequest = HttpWebRequest.Create(url)
             req.Method = "POST"
             req.Headers.Add("cache-control", "no-cache")
-            req.Headers.Add("content-type", "multipart/form-data; boundary=----WebKitFormBoundary7MA4YWxkTrZu0gW")
+            req.ContentType = "multipart/form-data; boundary=----WebKitFormBoundary7MA4YWxkTrZu0gW"
 
             Using stNice = New StreamWriter(req.GetRequestStream)
                 stNice.Write(True)
