@@ -162,7 +162,7 @@ Partial Friend Class frmMDI_Sistema
     End Sub
     Public Sub mnu_EdiLim_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_EdiLim.Click
         ' Only a TextBox is cleared. Any other kind of active control is left unchanged.
-        If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
+        If Me.ActiveMdiChild IsNot Nothing AndAlso TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
             Me.ActiveMdiChild.ActiveControl.Text = ""
         End If
     End Sub
@@ -425,7 +425,7 @@ Partial Friend Class frmMDI_Sistema
             vag_OPERAC = "inclusão"
             vag_MEDNUM = 0
             vag_DATAGE = Today
-            vag_HORAGE = CStr(Format(TimeOfDay, "hh:mm"))
+            vag_HORAGE = CStr(Format(TimeOfDay, "HH:mm"))
             ' A note is opened with vag_ACEAGR, the same value the notes agenda uses.
             mdg_LerFormulario(frm_CadRecados, 0, vag_ACEAGR)
         Else
