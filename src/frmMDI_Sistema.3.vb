@@ -34,7 +34,7 @@ Partial Class frmMDI_Sistema
             vag_OPERAC = "inclusão"
             vag_MEDNUM = 0
             vag_DATAGE = Today
-            vag_HORAGE = Format(TimeOfDay, "hh:mm")
+            vag_HORAGE = Format(TimeOfDay, "HH:mm")
             mdg_LerFormulario(frm_CadRecados, 0, vag_ACEAGR)
         Else
             MsgBox("Operação não autorizada !", +MsgBoxStyle.Exclamation, "ATENÇÃO")
