@@ -54,7 +54,7 @@ Partial Friend Class frmMDI_Sistema
             Dim txt = CType(Me.ActiveMdiChild.ActiveControl, TextBox)
             Dim strt As Integer
             strt = txt.SelectionStart
-            txt.Text = txt.Text.Insert(strt, My.Computer.Clipboard.GetText)
+            txt.Text = txt.Text.Remove(strt, txt.SelectionLength).Insert(strt, My.Computer.Clipboard.GetText)
             ' Puts the caret just after the pasted text.
             txt.SelectionStart = strt + Len(My.Computer.Clipboard.GetText)
             Me.ActiveMdiChild.ActiveControl.Text = txt.Text
