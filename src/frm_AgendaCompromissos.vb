@@ -63,6 +63,15 @@ Friend Class frm_AgendaCompromissos
         FuncoesInicializacao.mdg_ObjetosEdicaoDesabilita()
     End Sub
 
+    Private Sub frm_AgendaCompromissos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbc_AgendaCompromissos Is Nothing Then tbc_AgendaCompromissos.Close()
+        If Not tbm_AgendaCompromissos Is Nothing Then tbm_AgendaCompromissos.Close()
+        If Not tbc_Pacientes Is Nothing Then tbc_Pacientes.Close()
+        tbc_AgendaCompromissos = Nothing
+        tbm_AgendaCompromissos = Nothing
+        tbc_Pacientes = Nothing
+    End Sub
+
     Private Sub grd_Recado_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd_Compromisso.Click
         ' MultiSelect is off and FullRowSelect is on, so SelectedRows(0) is the single current
         ' row.
@@ -335,6 +344,7 @@ Trata_Erro:
         SelectAge = "select * from AgendaCompromissos where " & FiltroMed & " and " & FiltroDat & " order by HORCOM asc"
         ' This read-only result only fills the grid; all changes go through
         ' tbm_AgendaCompromissos.
+        If Not tbc_AgendaCompromissos Is Nothing Then tbc_AgendaCompromissos.Close()
         tbc_AgendaCompromissos = dbg_Sistema.OpenRecordset(SelectAge,, DAO.RecordsetOptionEnum.dbReadOnly)
     End Sub
 
@@ -451,6 +461,7 @@ Trata_Erro:
         Dim Pos, HorCom As Short
         Cont = 0
 
+        If Not tbc_AgendaCompromissos.EOF Then tbc_AgendaCompromissos.MoveLast()
         Quantos = tbc_AgendaCompromissos.RecordCount
         Cont = 0
 
