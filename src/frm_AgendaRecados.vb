@@ -72,6 +72,13 @@ Friend Class frm_AgendaRecados
         mdg_ObjetosEdicaoDesabilita()
     End Sub
 
+    Private Sub frm_AgendaRecados_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If tbc_AgendaRecados IsNot Nothing Then tbc_AgendaRecados.Close()
+        tbc_AgendaRecados = Nothing
+        If tbm_AgendaRecados IsNot Nothing Then tbm_AgendaRecados.Close()
+        tbm_AgendaRecados = Nothing
+    End Sub
+
     Private Sub grd_Recado_Click(sender As Object, e As System.EventArgs) Handles grd_Recado.Click
         Pos = grd_Recado.SelectedRows(0).Index
         Call AtivaControles()
@@ -328,6 +335,7 @@ TrataErro:
         FiltroDat = "str(DATREC) = '" & cal_DataAgenda.SelectionRange.Start & "'"
 
         SelectAge = "select * from AgendaRecados where " & FiltroMed & " and " & FiltroDat & " order by DATORI, HORREC, NUMAGE asc"
+        If tbc_AgendaRecados IsNot Nothing Then tbc_AgendaRecados.Close()
         tbc_AgendaRecados = dbg_Sistema.OpenRecordset(SelectAge, , DAO.RecordsetOptionEnum.dbReadOnly)
 
     End Sub
@@ -404,6 +412,7 @@ TrataErro:
         Dim hora_rec As Short
         On Error GoTo TrataErro
 
+        If Not tbc_AgendaRecados.EOF Then tbc_AgendaRecados.MoveLast()
         num_reg = tbc_AgendaRecados.RecordCount
         contador = 0
 
@@ -508,6 +517,9 @@ TrataErro:
             If IsNumeric(grd_Recado(3, idx - 1).Value) Then
                 If CInt(grd_Recado(3, idx - 1).Value) = Num Then
                     I = idx - 1
+                    Pos = I
+                    grd_Recado(0, Pos).Selected = True
+                    Call AtivaControles()
                     Exit For
                 End If
             End If
