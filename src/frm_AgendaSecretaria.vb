@@ -47,6 +47,13 @@ Friend Class frm_AgendaSecretaria
     Private Sub frm_AgendaSecretaria_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Call mdg_ObjetosEdicaoDesabilita()
     End Sub
+
+    Private Sub frm_AgendaSecretaria_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If Not tbc_AgendaSecretaria Is Nothing Then tbc_AgendaSecretaria.Close()
+        tbc_AgendaSecretaria = Nothing
+        If Not tbm_AgendaSecretaria Is Nothing Then tbm_AgendaSecretaria.Close()
+        tbm_AgendaSecretaria = Nothing
+    End Sub
     Private Sub grd_Recado_Click(sender As Object, e As EventArgs) Handles grd_Recado.Click
         Pos = grd_Recado.SelectedRows(0).Index
         Call AtivaControles()
@@ -220,6 +227,7 @@ TrataErro:
     Sub AtivarFiltros()
         FiltroDat = "str(DATAGE) = '" & CStr(cal_DataAgenda.SelectionRange.Start) & "'"
         SelectAge = "select * from AgendaSecretaria where " & FiltroDat & " order by DATAGE, HORAGE, NUMAGE asc"
+        If Not tbc_AgendaSecretaria Is Nothing Then tbc_AgendaSecretaria.Close()
         tbc_AgendaSecretaria = dbg_Sistema.OpenRecordset(SelectAge, , DAO.RecordsetOptionEnum.dbReadOnly)
     End Sub
 
@@ -287,6 +295,7 @@ TrataErro:
         Dim k As Integer
         Dim TempHora As Short
 
+        If Not tbc_AgendaSecretaria.EOF Then tbc_AgendaSecretaria.MoveLast()
         qtdReg = tbc_AgendaSecretaria.RecordCount
         k = 0
         grd_Recado.Columns(3).Frozen = True
@@ -353,9 +362,12 @@ TrataErro:
         Dim j As Object
         Dim Linha As Short
         For j = 1 To grd_Recado.RowCount Step 1
-            If IsNumeric(grd_Recado.Item(5, j - 1).Value) Then
-                If CInt(grd_Recado.Item(5, j - 1).Value) = Num Then
+            If IsNumeric(grd_Recado.Item(4, j - 1).Value) Then
+                If CInt(grd_Recado.Item(4, j - 1).Value) = Num Then
                     Linha = j - 1
+                    Pos = Linha
+                    grd_Recado.Item(0, Linha).Selected = True
+                    Call AtivaControles()
                     Exit For
                 End If
             End If
@@ -481,7 +493,7 @@ TrataErro:
     Function LocalizaRegistro(ByRef Num As Object) As Boolean
         tbm_AgendaSecretaria.Index = "NUMAGE"
         tbm_AgendaSecretaria.Seek("=", Num)
-        If Not tbm_AgendaSecretaria.EOF Then
+        If Not tbm_AgendaSecretaria.NoMatch Then
             LocalizaRegistro = True
             cal_DataAgenda.SetDate(tbm_AgendaSecretaria.Fields("DATAGE").Value)
             Call AtualizaAgenda()
