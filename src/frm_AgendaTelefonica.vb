@@ -190,9 +190,9 @@ Friend Class frm_AgendaTelefonica
                 Texto = Texto & " " & vbNewLine & vbNewLine
                 Texto = Texto & "Atenciosamente, " & vbNewLine & vbNewLine
                 ' Index 0, the practice-wide entry, signs with vag_USULIC. Any other selection
-                ' signs with the doctor's name at that list position.
+                ' signs with the selected doctor's name.
                 If cbo_MEDAGT.SelectedIndex <> 0 Then
-                    Texto = Texto & vag_NOMMED(cbo_MEDAGT.SelectedIndex) & vbNewLine
+                    Texto = Texto & NomeMedicoSelecionado() & vbNewLine
                 Else
                     Texto = Texto & vag_USULIC & vbNewLine
                 End If
@@ -779,10 +779,10 @@ TrataErro:
     End Sub
 
     Function ProximoNumero() As Integer
-        ' The check uses the filtered one-row recordset, but the highest number is taken from the
-        ' whole table's NUMAGT index. New numbers are therefore unique across all doctors. For
+        ' The check and the highest number both use the whole table's NUMAGT index. New numbers
+        ' are therefore unique across all doctors. For
         ' example, a highest NUMAGT of 41 gives 42.
-        If tbm_AgTelefonica.RecordCount > 0 Then
+        If tbc_AgTelefonica.RecordCount > 0 Then
             tbc_AgTelefonica.Index = "NUMAGT"
             tbc_AgTelefonica.MoveLast()
             ProximoNumero = tbc_AgTelefonica.Fields("NUMAGT").Value + 1
@@ -803,6 +803,19 @@ TrataErro:
         ' After Exit For, i holds the matching index. If no item carries the code, the
         ' practice-wide entry (0) is selected.
         ProcuraMedico = IIf(achei, i, 0)
+    End Function
+
+    Private Function NomeMedicoSelecionado() As String
+        Dim Itens As Short
+        Dim med As Short
+        med = GetItemDataCbox(cbo_MEDAGT, cbo_MEDAGT.SelectedIndex)
+        NomeMedicoSelecionado = ""
+        For Itens = 1 To vag_QTDMED
+            If vag_NUMMED(Itens) = med Then
+                NomeMedicoSelecionado = vag_NOMMED(Itens)
+                Exit For
+            End If
+        Next
     End Function
 
     Sub EditarAnteriorCadastro()
@@ -1149,7 +1162,7 @@ TrataErro:
         Dim SQL As String
         Dim NOMMED As String
         If cbo_MEDAGT.SelectedIndex <> 0 Then
-            NOMMED = vag_NOMMED(cbo_MEDAGT.SelectedIndex)
+            NOMMED = NomeMedicoSelecionado()
         Else
             NOMMED = "Consultório"
         End If
