@@ -108,7 +108,7 @@ Friend Class frm_AlteraSenha
         '   TABELAS 'DESNECESSARIAS'. SOMENTE AS USADA NA ROTINA
         On Error GoTo Erro
 
-        tbm_usuarios = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset("Usuarios", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_usuarios = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset("Usuarios", DAO.RecordsetTypeEnum.dbOpenTable)
 
         Return True
 
