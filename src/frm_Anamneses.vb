@@ -372,7 +372,7 @@ TrataErro:
 
         ' tbm_Anamneses is used for browsing and changes, tbc_Anamneses only for duplicate title
         ' lookups. If any open fails, Load sets vag_SITFRM to False.
-        tbm_Anamneses = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Anamneses = dbg_Sistema.OpenRecordset(Tabela)
         tbc_Anamneses = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
 
