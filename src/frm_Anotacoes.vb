@@ -265,7 +265,7 @@ Erro001:
         ' vag_SITFRM to False and skip all setup.
         On Error GoTo Erro001
 
-        tbm_Anotacoes = dbg_Sistema.OpenRecordset("Anotacoes", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Anotacoes = dbg_Sistema.OpenRecordset("Anotacoes")
         tbc_Anotacoes = dbg_Sistema.OpenRecordset("Anotacoes", , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
         Return True
