@@ -162,7 +162,7 @@ Partial Class frm_AtComparecimento
         Me.txt_HoraFim.Cursor = System.Windows.Forms.Cursors.Hand
         Me.txt_HoraFim.CustomFormat = "HH:mm"
         Me.txt_HoraFim.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txt_HoraFim.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.txt_HoraFim.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.txt_HoraFim.Location = New System.Drawing.Point(190, 81)
         Me.txt_HoraFim.Name = "txt_HoraFim"
         Me.txt_HoraFim.ShowUpDown = True
@@ -174,7 +174,7 @@ Partial Class frm_AtComparecimento
         Me.txt_HoraInicio.Cursor = System.Windows.Forms.Cursors.Hand
         Me.txt_HoraInicio.CustomFormat = "HH:mm"
         Me.txt_HoraInicio.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txt_HoraInicio.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.txt_HoraInicio.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.txt_HoraInicio.Location = New System.Drawing.Point(110, 81)
         Me.txt_HoraInicio.Name = "txt_HoraInicio"
         Me.txt_HoraInicio.ShowUpDown = True
