@@ -138,8 +138,8 @@ Friend Class frm_AtComparecimento
         If Hour(TimeOfDay()) < 23 Then
             txt_HoraFim.Value = Today & " " & Hour(TimeOfDay()) + 1 & ":00:00"
         Else
-            ' Hour 24 is not valid, so after 23h the end wraps to 00:00 of the same date.
-            txt_HoraFim.Value = Today & " " & "00:00:00"
+            ' Hour 24 is not valid, so after 23h the end wraps to 00:00 of the next date.
+            txt_HoraFim.Value = Today.AddDays(1)
         End If
         'Acompanhante
         txt_NOMACO.Text = ""
@@ -298,6 +298,7 @@ Friend Class frm_AtComparecimento
         Dim I, QDia As Short
         SelectDia = "select * from Diagnosticos where " & FiltroEsp & " order by NOMDIA"
         tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, DAO.RecordsetTypeEnum.dbOpenDynaset, DAO.RecordsetOptionEnum.dbAppendOnly)
+        If Not tbc_Diagnosticos.EOF Then tbc_Diagnosticos.MoveLast()
         QDia = tbc_Diagnosticos.RecordCount
         cbo_NUMDIA.Items.Clear()
         cbo_NUMDIA.Items.Add(New MeuItemData(0, "<Nenhum>"))
