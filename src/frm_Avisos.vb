@@ -27,11 +27,9 @@ Friend Class frm_Avisos
 			End If
 
 			If VB.Len(Trim(vag_AVINOT)) > 2 Then
-				If VB.Len(vag_ULVNOT) > 350 Then
+				If VB.Len(vag_AVINOT) > 350 Then
 					lbl_avisos.Font = New System.Drawing.Font(lbl_avisos.Font.FontFamily, 8.5, FontStyle.Bold)
-					lbl_atualizacao.Font = New System.Drawing.Font(lbl_atualizacao.Font.FontFamily, 8.5, FontStyle.Bold)
 				Else
-					lbl_atualizacao.Font = New System.Drawing.Font(lbl_atualizacao.Font.FontFamily, 9.5, FontStyle.Bold)
 					lbl_avisos.Font = New System.Drawing.Font(lbl_avisos.Font.FontFamily, 9.5, FontStyle.Bold)
 				End If
 				lbl_avisos.Text = vag_AVINOT
