@@ -56,17 +56,19 @@ Friend Class frm_Browser
 	Private Sub cboAddress_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboAddress.SelectedIndexChanged
 		Dim Index As Short
 		Dim Duplicate As Boolean
+		Dim Address As String
 		
 		' While the flag is set, changing the selection only changes the text and does not
 		' navigate.
 		If mbDontNavigateNow Then Exit Sub
-        brwWebBrowser.Navigate(cboAddress.Text)
+        Address = cboAddress.Text
+        brwWebBrowser.Navigate(Address)
         ' Navigate returns before the page loads, so this title can still be the previous page's;
         ' DocumentCompleted replaces the caption afterwards.
         Me.Text = "Internet (" & brwWebBrowser.DocumentTitle & ")"
 
 		For Index = 0 To cboAddress.Items.Count - 1
-			If FuncoesDiversas.GetItemStringCbox(cboAddress, Index) = brwWebBrowser.Url.ToString() Then
+			If FuncoesDiversas.GetItemStringCbox(cboAddress, Index) = Address Then
 				Duplicate = True
 				Exit For
 			End If
@@ -75,7 +77,11 @@ Friend Class frm_Browser
 		' Index is only meaningful when a match was found; otherwise the loop left it one past the
 		' last item.
 		If Duplicate Then
+			mbDontNavigateNow = True
 			cboAddress.Items.RemoveAt(Index)
+			cboAddress.Items.Insert(0, Address)
+			cboAddress.SelectedIndex = 0
+			mbDontNavigateNow = False
         End If
 
 
