@@ -108,6 +108,7 @@ TrataErro:
 		Cmd = "select * from Usuarios where GRPUSU=2 order by NOMUSU"
 		' 2-secretaria
 		tbc_Usuarios = dbg_Sistema.OpenRecordset(Cmd, , DAO.RecordsetOptionEnum.dbReadOnly)
+		If Not tbc_Usuarios.EOF Then tbc_Usuarios.MoveLast()
 		QtdUSU = tbc_Usuarios.RecordCount
 		cbo_Para.Items.Clear()
 		If QtdUSU > 0 Then
@@ -316,6 +317,13 @@ TrataErro:
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
             Resume
+        End If
+        If Not EditarSalvarCadastro Then
+            If tbm_AgendaSecretaria.EditMode <> DAO.EditModeEnum.dbEditNone Then
+                tbm_AgendaSecretaria.CancelUpdate(1)
+            End If
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Exit Function
         End If
         Resume Next
     End Function
