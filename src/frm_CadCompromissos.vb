@@ -12,6 +12,7 @@ Friend Class frm_CadCompromissos
 	
 	Dim Medico As Short
 	Dim NumPac As Integer
+	Dim NomPac As String
 	Public operacao As String
 	
 	Const Tabela As String = "CadCompromissos"
@@ -387,14 +388,17 @@ Erro_Enviar:
         End If
         Err.Description = Err_Description
         Err.Number = Erro
+        If Not tbl_Mensagens Is Nothing Then tbl_Mensagens.Close()
         MsgBox("Mensagem não foi enviada !", MsgBoxStyle.Exclamation, "ATENÇÃO")
 		Exit Sub
 		
 	End Sub
 	
 	''' <summary>
-	''' Only the name is checked here. The NUMPAC that gets saved is whichever one LocalizaPaciente
-	''' last loaded.
+	''' Checks the name and, when an active patient matches, loads its NUMPAC for saving, unless the
+	''' name is still that of the patient LocalizaPaciente last loaded (a namesake chosen in the
+	''' search stays). Otherwise the NUMPAC that gets saved is whichever one LocalizaPaciente last
+	''' loaded.
 	''' </summary>
 	Public Function VerificaPaciente(ByRef NOM As String) As Boolean
         Dim Rst_Consultas As DAO.Recordset
@@ -409,11 +413,13 @@ Erro_Enviar:
 			' Single quotes are doubled so the name stays inside the SQL string literal.
 			FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
+			If Not tbc_Pacientes Is Nothing Then tbc_Pacientes.Close()
 			tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
 			
 			If tbc_Pacientes.RecordCount > 0 Then
 				
 				'Nome existente não exluído, óbito ou transferido para outro médico
+				If StrComp(Trim(NOM), Trim(NomPac), CompareMethod.Text) <> 0 Then NumPac = tbc_Pacientes.Fields("NUMPAC").Value
 				VerificaPaciente = True
 				
 			Else
@@ -440,6 +446,7 @@ Erro_Enviar:
 				'Ajusta o Select de acesso de acesso a tabela de pacientes
                 SelectManPac = SelectGerPac & " where " & FiltroMed
 				'Refaz acesso a tabela de Pacientes
+                tbc_Pacientes.Close()
                 tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
 				
 			End If
@@ -501,8 +508,14 @@ Erro_Salva_Cadastro:
         End If
         Err.Description = Err_Description
         Err.Number = Erro
-        ' After an unhandled error, execution goes on at the statement after the failing one
-        ' instead of leaving the function.
+        ' After an unhandled error before the record is saved, the function leaves without
+        ' clearing the operation or closing the form; once it is saved, execution goes on at the
+        ' statement after the failing one.
+        If Not EditarSalvarCadastro Then
+            If tbm_AgendaCompromissos.EditMode <> DAO.EditModeEnum.dbEditNone Then tbm_AgendaCompromissos.CancelUpdate(1)
+            Cursor.Current = Cursors.Default
+            Exit Function
+        End If
         Resume Next
 		
 	End Function
@@ -573,6 +586,7 @@ Erro_Salva_Cadastro:
 		'Localiza Paciente no BD
         FiltroManPac = " and NUMPAC = " & Trim(CStr(Num))
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
+        If Not tbc_Pacientes Is Nothing Then tbc_Pacientes.Close()
         tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
 		
 		'Verifica se o Paciente ainda existe
@@ -582,6 +596,7 @@ Erro_Salva_Cadastro:
 			
 			'Inicializar dados do Paciente
 			txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
+			NomPac = txt_Paciente.Text
 			
 		Else
 			' An empty result also covers a patient who is now outside FiltroMed, not only a
