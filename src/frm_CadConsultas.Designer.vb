@@ -290,7 +290,7 @@ Partial Class frm_CadConsultas
 		Me.txt_Hora.Cursor = System.Windows.Forms.Cursors.Hand
 		Me.txt_Hora.CustomFormat = "HH:mm"
 		Me.txt_Hora.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.txt_Hora.Format = System.Windows.Forms.DateTimePickerFormat.Time
+		Me.txt_Hora.Format = System.Windows.Forms.DateTimePickerFormat.Custom
 		Me.txt_Hora.Location = New System.Drawing.Point(109, 31)
 		Me.txt_Hora.Name = "txt_Hora"
 		Me.txt_Hora.ShowUpDown = True
