@@ -198,7 +198,7 @@ Friend Class frm_CadConsultas
         '   abertura padrão das tabelas
         tbm_AgendaConsultas = dbg_Sistema.OpenRecordset("AgendaConsultas", DAO.RecordsetTypeEnum.dbOpenTable, DAO.RecordsetOptionEnum.dbSeeChanges, DAO.LockTypeEnum.dbOptimistic)
         tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
-        tbc_Convenios = dbg_Sistema.OpenRecordset(SelectManCon, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Convenios = dbg_Sistema.OpenRecordset(SelectManCon, , DAO.RecordsetOptionEnum.dbReadOnly)
         AbrirTabelas = True
         Exit Function
 TrataErro:
@@ -246,6 +246,7 @@ TrataErro:
         '
         '   varre tabela para preencher estrutura de combo order
         tbc_Convenios.Requery()
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         Y = tbc_Convenios.RecordCount
         cbo_Convenios.Items.Clear()
         If Y > 0 Then
@@ -644,6 +645,8 @@ TrataErro:
             ' Discards the pending AddNew or Edit so the table-type recordset is left without an
             ' open edit.
             tbm_AgendaConsultas.CancelUpdate()
+            Cursor.Current = Cursors.Default
+            Exit Function
         End If
         '
         operacao = ""
@@ -657,8 +660,13 @@ TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
             Resume
         End If
-        ' On an error not retried, execution continues at the statement after the one that failed.
-        Resume Next
+        ' On an error not retried, any pending edit is discarded and the form stays open.
+        If tbm_AgendaConsultas.EditMode <> DAO.EditModeEnum.dbEditNone Then
+            tbm_AgendaConsultas.CancelUpdate()
+        End If
+        EditarSalvarCadastro = False
+        Cursor.Current = Cursors.Default
+        Exit Function
     End Function
 
     Public Sub EditarCancelarCadastro()
@@ -714,13 +722,13 @@ TrataErro:
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
         ' This replaces the form-level patient recordset opened in AbrirTabelas.
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
         If tbc_Pacientes.RecordCount > 0 Then
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
-            txt_Telefone.Text = tbc_Pacientes.Fields("TE1PAC").Value
+            txt_Telefone.Text = IIf(IsDBNull(tbc_Pacientes.Fields("TE1PAC").Value), "", tbc_Pacientes.Fields("TE1PAC").Value)
             cbo_Convenios.SelectedIndex = ProcuraConvenio(tbc_Pacientes.Fields("NUMCON").Value)
-            txt_Email.Text = tbc_Pacientes.Fields("EMAPAC").Value
+            txt_Email.Text = IIf(IsDBNull(tbc_Pacientes.Fields("EMAPAC").Value), "", tbc_Pacientes.Fields("EMAPAC").Value)
         Else
             NumPac = 0
             MsgBox("Paciente excluído por outro usuário !", MsgBoxStyle.Exclamation, "ATENÇÃO")
@@ -730,7 +738,7 @@ TrataErro:
 
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
         If tbc_Pacientes.RecordCount > 0 Then
             ProcuraPaciente = True
         Else
