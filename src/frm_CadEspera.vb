@@ -272,6 +272,7 @@ L0:
         ' Requery reloads the plans so changes made elsewhere appear on each activation.
         tbc_Convenios.Requery()
 
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         NumReg = tbc_Convenios.RecordCount
 
         '
@@ -365,7 +366,7 @@ L0:
     End Function
     Sub VariaveisLimpa()
 
-        NumMed = 0
+        NumMed = vag_MEDNUM
         NumPac = 0
 
         txt_Data.Value = Today
@@ -462,7 +463,7 @@ L0:
                 '
                 FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
                 SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-                tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
                 If tbc_Pacientes.RecordCount > 0 Then
                     'Paciente já cadastrado, mudou tipo consulta para consulta padrão
                     'Possivelmente já existe paciente excluído cadastrado com o mesmo nome
@@ -481,7 +482,7 @@ L0:
             '
             FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
             If tbc_Pacientes.RecordCount > 0 Then
                 'Paciente Cadastrado
                 'Verificação terminada, ok
@@ -625,7 +626,7 @@ L0:
 
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
         '
         'Verifica se já estava na tabela associada e se foi apagado ou alycançado deslimite
         '
@@ -654,7 +655,7 @@ L0:
         '
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
 
         If tbc_Pacientes.RecordCount > 0 Then
             ProcuraPaciente = True
