@@ -217,9 +217,9 @@ TrataErro:
 		On Error GoTo TrataErro
 		
 		' Nothing is sent when the current user is the recipient.
-		If Trim(DeclaraVariaveisGlobais.vag_NOMUSU) <> Trim(DeclaraVariaveisGlobais.vag_SIGMED(cbo_MEDICO.SelectedIndex + 1)) Then
+		If Trim(DeclaraVariaveisGlobais.vag_NOMUSU) <> Trim(DeclaraVariaveisGlobais.vag_SIGMED(IndiceMedico())) Then
 			DeclaraVariaveisGlobais.tbg_Usuarios.Index = "NOMUSU"
-			DeclaraVariaveisGlobais.tbg_Usuarios.Seek("=", DeclaraVariaveisGlobais.vag_SIGMED(cbo_MEDICO.SelectedIndex + 1))
+			DeclaraVariaveisGlobais.tbg_Usuarios.Seek("=", DeclaraVariaveisGlobais.vag_SIGMED(IndiceMedico()))
 			If Not DeclaraVariaveisGlobais.tbg_Usuarios.NoMatch Then
 				' Nothing is sent unless the recipient has RECAVI set.
 				If DeclaraVariaveisGlobais.tbg_Usuarios.Fields("RECAVI").Value Then
@@ -228,7 +228,7 @@ TrataErro:
 					tbm_Mensagens.Fields("DATMSG").Value = VB.Today
 					tbm_Mensagens.Fields("HORMSG").Value = VB.TimeOfDay
 					tbm_Mensagens.Fields("REMMSG").Value = DeclaraVariaveisGlobais.vag_NOMUSU
-					tbm_Mensagens.Fields("DESMSG").Value = DeclaraVariaveisGlobais.vag_SIGMED(cbo_MEDICO.SelectedIndex + 1)
+					tbm_Mensagens.Fields("DESMSG").Value = DeclaraVariaveisGlobais.vag_SIGMED(IndiceMedico())
 					If operacao = "inclusão" Then
 						tbm_Mensagens.Fields("TXTMSG").Value = "Inclui um recado para você no dia " & txt_Data.Value & "," & Chr(13) & "conforme segue abaixo:" & Chr(13) & Chr(13) & txt_Recado.Text
 					Else
@@ -244,6 +244,7 @@ TrataErro:
 TrataErro: 
 		If mdg_TrataErro(Err.Number, Err.Description, "Mensagem") Then Resume 
 		MsgBox("Mensagem não foi enviada !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+		If Not tbm_Mensagens Is Nothing Then tbm_Mensagens.Close()
 	End Sub
 	
 	Function VerificaRecado(ByRef Txt As String) As Boolean
@@ -271,13 +272,15 @@ TrataErro:
 			' CancelUpdate below discards it.
 			tbm_AgendaRecados.Update(1)
 			EditarSalvarCadastro = True
-			If mdg_VerificaSeUsuarioEstaLogado(DeclaraVariaveisGlobais.vag_SIGMED(cbo_MEDICO.SelectedIndex + 1)) Then
+			If mdg_VerificaSeUsuarioEstaLogado(DeclaraVariaveisGlobais.vag_SIGMED(IndiceMedico())) Then
 				' A notification goes out only when the doctor is logged in and the message is new
 				' or has STATUS 0.
 				If tbm_AgendaRecados.Fields("STATUS").Value = 0 Or operacao = "inclusão" Then EnviaMensagem()
 			End If
 		Else
 			tbm_AgendaRecados.CancelUpdate(1)
+			System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+			Exit Function
 		End If
 		
 		' Clearing operacao first makes FormClosing skip its "Salva Recado ?" prompt when Me.Close
@@ -289,8 +292,13 @@ TrataErro:
 		Exit Function
 TrataErro: 
 		If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume 
-		' After an unretried error, execution continues with the statement that follows the
-		' failing one.
+		If Not EditarSalvarCadastro Then
+			If tbm_AgendaRecados.EditMode <> DAO.EditModeEnum.dbEditNone Then tbm_AgendaRecados.CancelUpdate(1)
+			System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+			Exit Function
+		End If
+		' After an unretried error once the record is saved, execution continues with the
+		' statement that follows the failing one.
 		Resume Next
 	End Function
 	
@@ -339,6 +347,17 @@ TrataErro:
 		' If no entry matches, the first doctor is selected.
 		ProcuraMedico = IIf(Achei, Item, 0)
 		
+	End Function
+	
+	Private Function IndiceMedico() As Short
+		Dim I As Short
+		IndiceMedico = 0
+		For I = 1 To DeclaraVariaveisGlobais.vag_QTDMED
+			If DeclaraVariaveisGlobais.vag_NUMMED(I) = GetItemDataCbox(cbo_MEDICO, cbo_MEDICO.SelectedIndex) Then
+				IndiceMedico = I
+				Exit For
+			End If
+		Next
 	End Function
 	
 	Sub ConfiguraToolTipText()
