@@ -169,7 +169,7 @@ Partial Friend Class frm_Configuracoes
                  "tenha efeito você precisa reiniciar o sistema." & Chr(13) & Chr(13) & _
                  "Portanto esta operação fechará todas as janelas ativas no" & Chr(13) & _
                  "momento." & Chr(13) & Chr(13) & _
-                 "Deseja continuar ?", vbYesNo + vbQuestion + vbCritical + vbDefaultButton2, "ATENÇÃO") = vbYes Then
+                 "Deseja continuar ?", vbYesNo + vbQuestion + vbDefaultButton2, "ATENÇÃO") = vbYes Then
            '
            vag_JanelasFechadas = 1
            ' The main window's message timer is stopped before the database is closed and the
