@@ -18,6 +18,7 @@ Partial Friend Class frm_Configuracoes
                 If Not IsDBNull(vag_ENDTIP) And vag_ENDTIP <> 0 Then
                     rst = FuncoesBancoDeDados.mdg_LocalizaBDNumero("TipoLogradouro", vag_ENDTIP)
                     tipo = rst.Fields("Descricao").Value
+                    rst.Close()
                 Else
                     tipo = ""
                 End If
@@ -68,6 +69,7 @@ Partial Friend Class frm_Configuracoes
                 If Not IsDBNull(vag_ENDTIP) And vag_ENDTIP <> 0 Then
                     rst = FuncoesBancoDeDados.mdg_LocalizaBDNumero("TipoLogradouro", vag_ENDTIP)
                     tipo = rst.Fields("Descricao").Value
+                    rst.Close()
                 Else
                     tipo = ""
                 End If
@@ -319,11 +321,11 @@ trata_erro:
             DirListBoxBD.Nodes(0).Expand()
         End If
         Exit Sub
-' After the message, execution continues with the next statement. A drive that failed to open
-' therefore still reaches the expand call.
+' After the message, the handler ends. A drive that failed to open
+' therefore does not reach the expand call.
 trata_erro:
         MsgBox("Drive não está pronto!" & Chr(13) & "Erro: " & Err.Description & " (" & Err.Number & ")", vbExclamation, "ATENÇÃO")
-        Resume Next
+        Exit Sub
     End Sub
 
     Private Sub ComboDriveFI_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboDriveFI.SelectedIndexChanged
