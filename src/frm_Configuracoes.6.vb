@@ -91,8 +91,8 @@ Partial Friend Class frm_Configuracoes
     Private Sub cmd_DiretorioBD_Click(sender As Object, e As EventArgs) Handles cmd_DiretorioBD.Click
         Dim sgSelectedPath As String
 
-        ' Any error from here on jumps to Trata_Erro and the handler ends without a message,
-        ' leaving whatever was already applied.
+        ' Any error from here on jumps to Trata_Erro, which shows the error message and ends the
+        ' handler, leaving whatever was already applied.
         On Error GoTo Trata_Erro
         ' The dialog starts in the folder shown in the tree when that folder still exists.
         ' Otherwise it starts at the drive root of vag_PATHDB, its first three characters:
@@ -117,6 +117,7 @@ Partial Friend Class frm_Configuracoes
 
         Exit Sub
 Trata_Erro:
+        MsgBox("Erro ao abrir o diretório: " & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>
@@ -143,6 +144,7 @@ Trata_Erro:
 
         Exit Sub
 Trata_Erro:
+        MsgBox("Erro ao abrir o diretório: " & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     ''' <summary>
