@@ -210,7 +210,7 @@ Erro_VariaveisSalva:
 				If tbc_Convenios.NoMatch Then
 					VerificaSigla = True
 				Else
-					If PLA = tbc_Convenios.Fields("PLACON").Value Then
+					If ProcuraPlano("SIGCON", SIG, PLA) Then
 						Dim Numero As Integer = tbc_Convenios.Fields("NUMCON").Value
 						Dim Medico As String = RTrim(tbc_Convenios.Fields("MEDICO").Value)
 						MsgBox("Convênio (No. " & Numero & " / Med. " & Medico & ") já cadastrado com esta sigla e plano !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -236,7 +236,7 @@ Erro_VariaveisSalva:
 			tbc_Convenios.Index = "SIGCON"
 			tbc_Convenios.Seek("=", SIG)
 			If Not tbc_Convenios.NoMatch Then
-				If PLA = tbc_Convenios.Fields("PLACON").Value Then
+				If ProcuraPlano("SIGCON", SIG, PLA) Then
 					Dim Numero As Integer = tbc_Convenios.Fields("NUMCON").Value
 					Dim Medico As String = RTrim(tbc_Convenios.Fields("MEDICO").Value)
 					MsgBox("Convênio (No. " & Numero & " / Med. " & Medico & ") já cadastrado com esta sigla e plano !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -247,7 +247,7 @@ Erro_VariaveisSalva:
 			tbc_Convenios.Index = "NOMCON"
 			tbc_Convenios.Seek("=", NOM)
 			If Not tbc_Convenios.NoMatch Then
-				If PLA = tbc_Convenios.Fields("PLACON").Value Then
+				If ProcuraPlano("NOMCON", NOM, PLA) Then
 					Dim Numero As Integer = tbc_Convenios.Fields("NUMCON").Value
 					Dim Medico As String = RTrim(tbc_Convenios.Fields("MEDICO").Value)
 					MsgBox("Convênio (No. " & Numero & " / Med. " & Medico & ") já cadastrado com este nome e plano !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -268,7 +268,7 @@ Erro_VariaveisSalva:
 				If tbc_Convenios.NoMatch Then
 					VerificaNome = True
 				Else
-					If PLA = tbc_Convenios.Fields("PLACON").Value Then
+					If ProcuraPlano("NOMCON", NOM, PLA) Then
 						Dim Numero As Integer = tbc_Convenios.Fields("NUMCON").Value
 						Dim Medico As String = RTrim(tbc_Convenios.Fields("MEDICO").Value)
 						MsgBox("Convênio (No. " & Numero & " / Med. " & Medico & ") já cadastrado com este nome e plano !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -284,6 +284,16 @@ Erro_VariaveisSalva:
 			MsgBox("Nome inválido !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
 			VerificaNome = False
 		End If
+	End Function
+	' Walks the records from the current Seek match while the key still equals Valor, and stops on
+	' the first one with plan PLA, leaving tbc_Convenios on it.
+	Private Function ProcuraPlano(ByVal Campo As String, ByVal Valor As String, ByVal PLA As String) As Boolean
+		Do While Not tbc_Convenios.EOF
+			If StrComp(Trim(tbc_Convenios.Fields(Campo).Value), Trim(Valor), CompareMethod.Text) <> 0 Then Exit Do
+			If Not IsDBNull(tbc_Convenios.Fields("PLACON").Value) AndAlso PLA = tbc_Convenios.Fields("PLACON").Value Then Return True
+			tbc_Convenios.MoveNext()
+		Loop
+		Return False
 	End Function
 #End Region 
 End Class
