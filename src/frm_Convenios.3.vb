@@ -164,11 +164,11 @@ TrataErro:
         End If
     End Sub
     Function ProximoNumero() As Integer
-        If tbm_Convenios.RecordCount > 0 Then
+        If tbc_Convenios.RecordCount > 0 Then
             tbc_Convenios.Index = "NUMCON"
             tbc_Convenios.MoveLast()
             ' This is the highest NUMCON in the whole table plus one, so 17 gives 18. The empty
-            ' check is made on the filtered one-row recordset, so an empty filter result returns
+            ' check is made on the whole table, so only an empty table returns
             ' 1.
             ProximoNumero = tbc_Convenios.Fields("NUMCON").Value + 1
         Else
