@@ -267,7 +267,7 @@ TrataErro:
 		' Opens a new recordset holding only rows that match the current code, ordered by the
 		' chosen key; the other order button is then re-enabled.
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
 		VariaveisRecupera()
 
@@ -282,7 +282,7 @@ TrataErro:
 		' an empty box gives 0. Only a number reaches the SQL.
 		FiltroMan = FiltroMed & " and NUMCON = " & CStr(CLng(Val(txt_NUMCON.Text)))
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
 		VariaveisRecupera()
 
