@@ -22,7 +22,7 @@ Friend Class frm_CopiaBD
         Dim pva_UnidadeAplicacao As System.IO.DriveInfo
         Dim pva_UnidadeAplicacaoDisco As System.IO.DriveInfo()
 
-        pva_Subdiretorio = IIf(Mid(vag_PATHDB, Len(vag_PATHDB) - 1, 1) = "\", "", "\")
+        pva_Subdiretorio = IIf(Mid(vag_PATHDB, Len(vag_PATHDB), 1) = "\", "", "\")
         TamBDS = FileLen(vag_PATHDB & pva_Subdiretorio & "conreg.mdb")
         TamBDS += FileLen(vag_PATHDB & pva_Subdiretorio & "siscon.mdb")
 
@@ -180,9 +180,10 @@ Friend Class frm_CopiaBD
 
         Exit Sub
 Trata_Erro:
-        MsgBox("Drive não está pronto!" & Chr(13) & "Erro: " & Err.Description & " (" & Err.Number & ")", MsgBoxStyle.Exclamation, "ATENÇÃO")
-        ' Resume runs Open again, so the message keeps returning until the drive is ready.
-        Resume
+        ' Retry runs Open again; Cancel leaves the tree as it is.
+        If MsgBox("Drive não está pronto!" & Chr(13) & "Erro: " & Err.Description & " (" & Err.Number & ")", MsgBoxStyle.Exclamation Or MsgBoxStyle.RetryCancel, "ATENÇÃO") = MsgBoxResult.Retry Then
+            Resume
+        End If
 
     End Sub
 
