@@ -443,7 +443,7 @@ Partial Class frm_Diagnosticos
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me.cmd_Importar
+        Me.CancelButton = Me.cmd_Fechar
         Me.ClientSize = New System.Drawing.Size(544, 163)
         Me.Controls.Add(Me.cmd_Importar)
         Me.Controls.Add(Me.cmd_Fechar)
