@@ -351,7 +351,7 @@ L_mdc_TrataErro:
         ' tbm_Diagnosticos is the recordset the form navigates and writes. tbc_Diagnosticos is a
         ' second, read-only view of the same table, used for duplicate checks and numbering
         ' without moving the first one.
-        tbm_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos")
         tbc_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos", , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
         AbrirTabelas = True
