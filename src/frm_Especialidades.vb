@@ -394,7 +394,7 @@ Erro_Variaveis_Salva:
 		
 		On Error GoTo Erro_AbrirTabelas
 		
-		tbm_Especialidades = dbg_Sistema.OpenRecordset(Tabela, Options:=DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Especialidades = dbg_Sistema.OpenRecordset(Tabela)
 		
 		tbc_Especialidades = dbg_Sistema.OpenRecordset(Tabela, Options:=DAO.RecordsetOptionEnum.dbReadOnly)
 		
