@@ -479,7 +479,7 @@ Trata_Erro:
 		
 		' Duplicate checks seek on the separate read-only tbc_Exames, so the cursor of tbm_Exames
 		' stays on the record being added or edited.
-		tbm_Exames = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Exames = dbg_Sistema.OpenRecordset(Tabela)
 		tbc_Exames = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbReadOnly)
 		tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
 		
@@ -667,8 +667,8 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
-		' Insert, modify and delete are refused when vag_ACECLI is below 2.
-		If vag_ACECLI < 2 Then
+		' Insert, modify and delete are refused when vag_ACEEXA is below 2.
+		If vag_ACEEXA < 2 Then
 			MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly + MsgBoxStyle.DefaultButton1, "ATENÇÃO")
 		Else
 			' Kept for the duplicate checks. With operacao set to "inclusão" they are always
@@ -703,7 +703,7 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
-		If vag_ACECLI < 2 Then
+		If vag_ACEEXA < 2 Then
 			MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly + MsgBoxStyle.DefaultButton1, "ATENÇÃO")
 		Else
 			If tbm_Exames.RecordCount > 0 Then
@@ -742,7 +742,7 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
-		If vag_ACECLI < 2 Then
+		If vag_ACEEXA < 2 Then
 			MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly + MsgBoxStyle.DefaultButton1, "ATENÇÃO")
 		Else
 			If tbm_Exames.RecordCount > 0 Then
