@@ -107,7 +107,7 @@ Friend Class frm_Exporta
             If vag_MEDUSU = 0 Then
                 SelFilGeral = "MEDICO > -1" ' Filtro para médico de todos
             Else
-                SelFilGeral = "(MEDICO = 0 or MEDICO = " & vag_MEDUSU & ")" ' Filtro para médico ver dados do consultório mais do médico logado
+                SelFilGeral = "(MEDICO = 0 or MEDICO = " & vag_NUMMED(vag_MEDUSU) & ")" ' Filtro para médico ver dados do consultório mais do médico logado
             End If
         Else
             If cbo_Medicos.SelectedIndex = 1 Then
@@ -246,7 +246,7 @@ Friend Class frm_Exporta
         Cursor.Current = Cursors.WaitCursor
         mensagem = " Exportando Pacientes"
         Call mdg_MostraMensagem(mensagem)
-        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - 1, 1) = "\", "EXPORTA\", "\EXPORTA\")
+        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath), 1) = "\", "EXPORTA\", "\EXPORTA\")
         ' OpenMode.Output replaces any earlier file with this name on each export. The EXPORTA
         ' folder is not created here; if it is missing, FileOpen raises an error that goes to the
         ' error handler.
@@ -340,6 +340,8 @@ Friend Class frm_Exporta
         Call mdg_MostraMensagem(mensagem)
         Cursor.Current = Cursors.Default
         '
+        Tab1.Close()
+        TabCon.Close()
         ExportaPacientes = True
         Exit Function
         '
@@ -352,6 +354,9 @@ ExportaPacientes_Error:
             ' the function returns False, and the message and cursor are reset.
             Resume
         End If
+        If NumArq <> 0 Then FileClose(NumArq)
+        If Not Tab1 Is Nothing Then Tab1.Close()
+        If Not TabCon Is Nothing Then TabCon.Close()
         ExportaPacientes = False
         Call mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
@@ -372,7 +377,7 @@ ExportaPacientes_Error:
         Cursor.Current = Cursors.WaitCursor
         mensagem = " Exportando Prontuarios"
         Call mdg_MostraMensagem(mensagem)
-        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - 1, 1) = "\", "EXPORTA\", "\EXPORTA\")
+        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath), 1) = "\", "EXPORTA\", "\EXPORTA\")
         NomArq = My.Application.Info.DirectoryPath & NomDir & "Prontuario.txt"
         NumArq = FreeFile()
         '
@@ -474,6 +479,8 @@ ExportaPacientes_Error:
         Call mdg_MostraMensagem(mensagem)
         Cursor.Current = Cursors.Default
         '
+        Tab1.Close()
+        TabCon.Close()
         ExportaProntuario = True
         Exit Function
         '
@@ -484,6 +491,9 @@ ExportaProntuario_Error:
         If mdg_TrataErro(Err.Number, Err.Description, "Pacientes") Then
             Resume
         End If
+        If NumArq <> 0 Then FileClose(NumArq)
+        If Not Tab1 Is Nothing Then Tab1.Close()
+        If Not TabCon Is Nothing Then TabCon.Close()
         ExportaProntuario = False
         Call mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
@@ -507,7 +517,7 @@ ExportaProntuario_Error:
         Cursor.Current = Cursors.WaitCursor
         mensagem = " Exportando Agenda Consultas"
         Call mdg_MostraMensagem(mensagem)
-        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - 1, 1) = "\", "EXPORTA\", "\EXPORTA\")
+        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath), 1) = "\", "EXPORTA\", "\EXPORTA\")
         NomArq = My.Application.Info.DirectoryPath & NomDir & "AgendaConsultas.txt"
         NumArq = FreeFile()
         '
@@ -566,6 +576,8 @@ ExportaProntuario_Error:
         Call mdg_MostraMensagem(mensagem)
         Cursor.Current = Cursors.Default
         '
+        Tab1.Close()
+        TabCon.Close()
         ExportaAgendaConsultas = True
         Exit Function
         '
@@ -576,6 +588,9 @@ ExportaAgendaConsultas_Error:
         If mdg_TrataErro(Err.Number, Err.Description, "Agendas") Then
             Resume
         End If
+        If NumArq <> 0 Then FileClose(NumArq)
+        If Not Tab1 Is Nothing Then Tab1.Close()
+        If Not TabCon Is Nothing Then TabCon.Close()
         ExportaAgendaConsultas = False
         Call mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
@@ -598,7 +613,7 @@ ExportaAgendaConsultas_Error:
         Cursor.Current = Cursors.WaitCursor
         mensagem = " Exportando Agenda Recados"
         Call mdg_MostraMensagem(mensagem)
-        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - 1, 1) = "\", "EXPORTA\", "\EXPORTA\")
+        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath), 1) = "\", "EXPORTA\", "\EXPORTA\")
         NomArq = My.Application.Info.DirectoryPath & NomDir & "AgendaRecados.txt"
         NumArq = FreeFile()
         '
@@ -633,6 +648,7 @@ ExportaAgendaConsultas_Error:
         Call mdg_MostraMensagem(mensagem)
         Cursor.Current = Cursors.Default
         '
+        Tab1.Close()
         ExportaAgendaRecados = True
         Exit Function
         '
@@ -643,6 +659,8 @@ ExportaAgendaRecados_Error:
         If mdg_TrataErro(Err.Number, Err.Description, "Agendas") Then
             Resume
         End If
+        If NumArq <> 0 Then FileClose(NumArq)
+        If Not Tab1 Is Nothing Then Tab1.Close()
         ExportaAgendaRecados = False
         Call mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
@@ -666,7 +684,7 @@ ExportaAgendaRecados_Error:
         Cursor.Current = Cursors.WaitCursor
         mensagem = " Exportando Agenda Compromissos"
         Call mdg_MostraMensagem(mensagem)
-        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath) - 1, 1) = "\", "EXPORTA\", "\EXPORTA\")
+        NomDir = IIf(Mid(My.Application.Info.DirectoryPath, Len(My.Application.Info.DirectoryPath), 1) = "\", "EXPORTA\", "\EXPORTA\")
         NomArq = My.Application.Info.DirectoryPath & NomDir & "AgendaCompromissos.txt"
         NumArq = FreeFile()
         '
@@ -692,8 +710,10 @@ ExportaAgendaRecados_Error:
                 ' are looked up in Pacientes. An unknown number writes "Inexistente" instead.
                 TabPac.Seek("=", Tab1.Fields("NUMPAC"))
                 If TabPac.NoMatch = False Then
-                    TxtLin = TxtLin & Trim(TabPac.Fields("NOMPAC").Value) & " (" & TabPac.Fields("NUMPAC").Value & ")" & _
-                             " " & Trim(TabPac.Fields("TE1PAC").Value)
+                    TxtLin = TxtLin & Trim(TabPac.Fields("NOMPAC").Value) & " (" & TabPac.Fields("NUMPAC").Value & ")"
+                    If IsDBNull(TabPac.Fields("TE1PAC").Value) = False Then
+                        TxtLin = TxtLin & " " & Trim(TabPac.Fields("TE1PAC").Value)
+                    End If
                 Else
                     TxtLin = TxtLin & "Inexistente"
                 End If
@@ -712,6 +732,8 @@ ExportaAgendaRecados_Error:
         Call mdg_MostraMensagem(mensagem)
         Cursor.Current = Cursors.Default
         '
+        Tab1.Close()
+        TabPac.Close()
         ExportaAgendaCompromissos = True
         Exit Function
         '
@@ -722,6 +744,9 @@ ExportaAgendaCompromissos_Error:
         If mdg_TrataErro(Err.Number, Err.Description, "Agendas") Then
             Resume
         End If
+        If NumArq <> 0 Then FileClose(NumArq)
+        If Not Tab1 Is Nothing Then Tab1.Close()
+        If Not TabPac Is Nothing Then TabPac.Close()
         ExportaAgendaCompromissos = False
         Call mdg_MostraMensagem("")
         Cursor.Current = Cursors.Default
