@@ -223,7 +223,7 @@ ErroSalvaVariaveis:
     Function AbrirTabelas() As Boolean
         On Error GoTo ErroAbrirTabelas
         SelectGer = "select ALL * from ImagensDiversas"
-        tbm_ImagensDiversas = dbg_Sistema.OpenRecordset(SelectGer, , dbAppendOnly)
+        tbm_ImagensDiversas = dbg_Sistema.OpenRecordset(SelectGer)
         tbc_ImagensDiversas = dbg_Sistema.OpenRecordset(SelectGer, , dbReadOnly)
         Return True
 ErroAbrirTabelas:
@@ -387,6 +387,7 @@ ErroModificarCadastro:
     Sub EditarExcluirCadastro()
         On Error GoTo ErroExcluirCadastro
         Dim Num As Integer
+        Dim Excluido As Boolean = False
         If vag_ACEIMG < 2 Then
             MsgBox("Operação não autorizada !", vbExclamation + vbOKOnly, "ATENÇÃO")
             Exit Sub
@@ -397,6 +398,7 @@ ErroModificarCadastro:
                 ' longer be read.
                 Num = tbm_ImagensDiversas.Fields("NUMIMG").Value
                 Call tbm_ImagensDiversas.Delete()
+                Excluido = True
                 NomImg = vag_PATHIM & "\D" & Format(Num, "000000") & ".ima"
                 If Dir(NomImg, vbNormal) <> "" Then Kill(NomImg)
                 If tbm_ImagensDiversas.RecordCount > 0 Then
@@ -416,7 +418,7 @@ ErroModificarCadastro:
         Exit Sub
 ErroExcluirCadastro:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
-        Resume Next
+        If Excluido Then Resume Next
     End Sub
 
     Function EditarSalvarCadastro() As Boolean
