@@ -423,7 +423,7 @@ Friend Class frm_ImpEtiquetas
                     txt_IntervaloFim.Focus()
                     Exit Sub
                 End If
-                If CType(txt_IntervaloFim.Text, Int16) < CType(txt_IntervaloInicio.Text, Int16) Or CType(txt_IntervaloInicio.Text, Int16) > 12 Then
+                If CType(txt_IntervaloFim.Text, Int16) < CType(txt_IntervaloInicio.Text, Int16) Or CType(txt_IntervaloFim.Text, Int16) > 12 Then
                     MsgBox("Mês inválido, digite valor de " & CType(txt_IntervaloInicio.Text, Int16) & " à 12 !", MsgBoxStyle.Exclamation, "ATENÇÃO")
                     txt_IntervaloFim.Focus()
                     Exit Sub
