@@ -57,6 +57,11 @@ Friend Class frm_ImpListagemMovimento
 
         operacao = ""
 
+        If tbc_Exames IsNot Nothing Then
+            tbc_Exames.Close()
+            tbc_Exames = Nothing
+        End If
+
         mdg_ObjetosEdicaoDesabilita()
 
     End Sub
@@ -123,6 +128,10 @@ Friend Class frm_ImpListagemMovimento
 
         ' The Index is set to the name column, so the list comes out in alphabetical order by
         ' name.
+        If tbc_Exames IsNot Nothing Then
+            tbc_Exames.Close()
+            tbc_Exames = Nothing
+        End If
         tbc_Exames = dbg_Sistema.OpenRecordset("Exames")
         tbc_Exames.Index = "NOMEXA"
 
@@ -384,6 +393,7 @@ TrataErro:
 
         Dim qtdcon As Short
 
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         qtdcon = tbc_Convenios.RecordCount
 
         cbo_Convenios.Items.Clear()
@@ -493,7 +503,7 @@ TrataErro:
             Case 1 ' Atendimentos
                 PROCEDIMENTO = 0
 
-            Case 2, 7 ' Exames, Afastamentos
+            Case 2, 3, 4, 7 ' Exames, Tratamentos Clínicos, Tratamentos Cirúrgicos, Afastamentos
                 PROCEDIMENTO = GetItemDataCbox(Me.cbo_NUMPRO, cbo_NUMPRO.SelectedIndex)
 
         End Select
@@ -533,7 +543,7 @@ TrataErro:
             Case 1 ' Atendimentos
                 PROCEDIMENTO = 0
 
-            Case 2, 7 ' Exames, Afastamentos
+            Case 2, 3, 4, 7 ' Exames, Tratamentos Clínicos, Tratamentos Cirúrgicos, Afastamentos
                 PROCEDIMENTO = GetItemDataCbox(Me.cbo_NUMPRO, cbo_NUMPRO.SelectedIndex)
 
         End Select
