@@ -207,7 +207,7 @@ L0:
             FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
             SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
 
-            tbc_Pacientes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectManPac, DAO.RecordsetTypeEnum.dbOpenSnapshot)
             If tbc_Pacientes.RecordCount > 0 Then
 				NumPac = tbc_Pacientes.Fields("NUMPAC").Value
 				VerificaPaciente = True
@@ -357,7 +357,7 @@ L0:
 
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
 
-        tbc_Pacientes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectManPac, DAO.RecordsetTypeEnum.dbOpenSnapshot)
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
