@@ -623,7 +623,7 @@ TrataErro:
 				If Trim(tbc_Exames.Fields("ORIEXA").Value) <> "" Then
 					' After the assignment above the selection is empty, so reading SelectedText
 					' gives "" and this inserts the orientation on a new line after the exam name.
-					txt_TEXTOO.SelectedText = txt_TEXTOO.SelectedText & vbCrLf & "Orientação" & Trim(tbc_Exames.Fields("ORIEXA").Value)
+					txt_TEXTOO.SelectedText = txt_TEXTOO.SelectedText & vbCrLf & "Orientação: " & Trim(tbc_Exames.Fields("ORIEXA").Value)
 				End If
 			End If
 		Else
