@@ -155,6 +155,7 @@ Friend Class frm_ImportaTabelas
                 tbc_Especialidades.MoveNext()
             Next
         End If
+        tbc_Especialidades.Close()
         Exit Sub
 TrataErro:
         Dim VarErrNum As Short = CShort(Err.Number)
@@ -332,10 +333,10 @@ TrataErro:
     Private Sub rbo_Alfa_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbo_Alfa.CheckedChanged
         If rbo_Alfa.Checked Then
             rbo_Codi.Checked = False
-            Call Ordem_Checked(0)
+            Call Ordem_Checked(1)
         Else
             rbo_Codi.Checked = True
-            Call Ordem_Checked(1)
+            Call Ordem_Checked(0)
         End If
     End Sub
     ''' <summary>
@@ -582,7 +583,9 @@ TrataErro:
                     End If
                 End If
             End If
+            tbc_CID.Close()
         Next
+        tbm_Diagnosticos.Close()
         VarMsg = ""
         mdg_MostraMensagem(VarMsg)
         Cursor.Current = Cursors.Default
@@ -645,7 +648,9 @@ TrataErro:
                     End If
                 End If
             End If
+            tbc_PRO.Close()
         Next
+        tbm_AMB.Close()
         VarMsg = ""
         mdg_MostraMensagem(VarMsg)
         Cursor.Current = Cursors.Default
@@ -720,7 +725,9 @@ TrataErro:
                 tbm_Remedios.Fields("ESPECI").Value = GetItemDataCbox(cbo_ESPECI, cbo_ESPECI.SelectedIndex)
                 tbm_Remedios.Update(1, False)
             End If
+            tbc_Remedios.Close()
         Next
+        tbm_Remedios.Close()
         VarMsg = ""
         mdg_MostraMensagem(VarMsg)
         Cursor.Current = Cursors.Default
