@@ -205,7 +205,7 @@ Partial Friend Class frm_Indicacoes
 				Texto = Texto & "Atenciosamente, " & vbCrLf & vbCrLf
 				' Index 0 is the shared entry, so the licensee signs instead of a practitioner.
 				If cbo_MEDIND.SelectedIndex <> 0 Then
-					Texto = Texto & vag_NOMMED(cbo_MEDIND.SelectedIndex) & vbCrLf
+					Texto = Texto & vag_NOMMED(IndiceMedico()) & vbCrLf
 				Else
 					Texto = Texto & vag_USULIC & vbCrLf
 				End If
@@ -779,7 +779,7 @@ AbrirTabelas_error:
 	Function ProximoNumero() As Integer
 		' The current row count is used only as a non-empty test. The highest code comes from the
 		' NUMIND index: for example, a last entry of 57 proposes 58.
-		If tbm_Indicacoes.RecordCount > 0 Then
+		If tbc_Indicacoes.RecordCount > 0 Then
 			tbc_Indicacoes.Index = "NUMIND"
 			tbc_Indicacoes.MoveLast()
 			ProximoNumero = tbc_Indicacoes.Fields("NUMIND").Value + 1
@@ -807,6 +807,23 @@ AbrirTabelas_error:
 		
 		' After Exit For, Cont still holds the matching position.
 		ProcuraMedico = IIf(Achou = True, Cont, 0)
+	End Function
+	
+	''' <summary>
+	''' This returns the practitioner array position whose number equals the selected item data,
+	''' or 0 when none matches.
+	''' </summary>
+	Private Function IndiceMedico() As Short
+		Dim Med As Short
+		Dim NUM As Short
+		
+		NUM = FuncoesDiversas.GetItemDataCbox(cbo_MEDIND, cbo_MEDIND.SelectedIndex)
+		For Med = 1 To DeclaraVariaveisGlobais.vag_QTDMED
+			If DeclaraVariaveisGlobais.vag_NUMMED(Med) = NUM Then
+				Return Med
+			End If
+		Next Med
+		Return 0
 	End Function
 	
     Sub EditarAnteriorCadastro()
@@ -1210,7 +1227,7 @@ EditarCancelarCadastro_error:
         Dim Nome As String
 
         If cbo_MEDIND.SelectedIndex <> 0 Then
-            Nome = DeclaraVariaveisGlobais.vag_NOMMED(cbo_MEDIND.SelectedIndex)
+            Nome = DeclaraVariaveisGlobais.vag_NOMMED(IndiceMedico())
         Else
             Nome = "Consultório"
         End If
