@@ -75,6 +75,13 @@ Friend Class frm_LevEstatisticos
         frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Levantamentos Estatísticos")
     End Sub
 
+    Private Sub frm_LevEstatisticos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Not tbc_Exames Is Nothing Then
+            tbc_Exames.Close()
+            tbc_Exames = Nothing
+        End If
+    End Sub
+
     ''' <summary>
     ''' A result of 0 from mdg_NumeroInteiro drops the keystroke.
     ''' </summary>
@@ -183,7 +190,7 @@ Friend Class frm_LevEstatisticos
         ' With no month given, Case Else allows any day up to 31.
         Select Case Trim(txt_Mes.Text)
             Case 1, 3, 5, 7, 8, 10, 12 : DiaDoMes = 31
-            Case 2 : DiaDoMes = 28
+            Case 2 : DiaDoMes = 29
             Case 4, 6, 9, 11 : DiaDoMes = 30
             Case Else : DiaDoMes = 31
         End Select
@@ -382,6 +389,7 @@ Friend Class frm_LevEstatisticos
         ' plan.
         SelectCon = "select all NUMCON, SIGCON, PLACON, STATUS from Convenios where NUMCON > -1 order by SIGCON, PLACON"
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         x = tbc_Convenios.RecordCount
         cbo_NUMCON.Items.Clear()
         cbo_NUMCON.Items.Add(New MeuItemData(0, "<Todos>"))
@@ -400,10 +408,8 @@ Friend Class frm_LevEstatisticos
                     End If
                 Else
                     If IsDBNull(tbc_Convenios.Fields("PLACON").Value) Then
-                        cbo_NUMCON.Items.Insert(j, Trim(tbc_Convenios.Fields("SIGCON").Value) & " (Inativo)")
                         cbo_NUMCON.Items.Add(New MeuItemData(tbc_Convenios.Fields("NUMCON").Value, Trim(tbc_Convenios.Fields("SIGCON").Value) & " (Inativo)"))
                     Else
-                        cbo_NUMCON.Items.Insert(j, Trim(tbc_Convenios.Fields("SIGCON").Value) & IIf(Trim(tbc_Convenios.Fields("PLACON").Value) <> "", "-" & Trim(tbc_Convenios.Fields("PLACON").Value), "") & " (Inativo)")
                         cbo_NUMCON.Items.Add(New MeuItemData(tbc_Convenios.Fields("NUMCON").Value, Trim(tbc_Convenios.Fields("SIGCON").Value) & IIf(Trim(tbc_Convenios.Fields("PLACON").Value) <> "", "-" & Trim(tbc_Convenios.Fields("PLACON").Value), "") & " (Inativo)"))
                     End If
                 End If
@@ -445,10 +451,13 @@ TrataErro:
         On Error GoTo TrataErro
 
         SelectExa = "select all * from Exames where NUMEXA > 0 order by NOMEXA"
+        If Not tbc_Exames Is Nothing Then
+            tbc_Exames.Close()
+            tbc_Exames = Nothing
+        End If
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbReadOnly)
         x = tbc_Exames.RecordCount
         cbo_NUMPRO.Items.Clear()
-        cbo_NUMPRO.Items.Insert(0, "<Todos>")
         cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Todos>"))
 
         If x > 0 Then
