@@ -340,7 +340,7 @@ Friend Class frm_Localizar
                 Dim TamTxt As Short
 
                 TamTxt = Len(Trim(Texto))
-                If TamTxt = 0 Then
+                If TamTxt < 8 Then
                     Val_Renamed = ""
                     ' Assigning True to the string gives "True", and a WHERE clause of True keeps
                     ' every row. Its length is over 1, so the caller's filter is still appended
@@ -361,7 +361,7 @@ Friend Class frm_Localizar
                 Dim TamTxt As Short
 
                 TamTxt = Len(Trim(Texto))
-                If TamTxt = 0 Then
+                If TamTxt <= 4 Then
                     Val_Renamed = ""
                     CondicaoPes = True
                 ElseIf TamTxt > 4 Then
@@ -443,6 +443,7 @@ Friend Class frm_Localizar
             SelectPes = "Select ALL " & SelectPes
         Else : SelectPes = "Select top 150 " & SelectPes
         End If
+        If Not tbc_Pesquisa Is Nothing Then tbc_Pesquisa.Close()
         Select Case vag_BDAPES
             Case "Sistema"
                 tbc_Pesquisa = dbg_Sistema.OpenRecordset(SelectPes, , DAO.RecordsetOptionEnum.dbReadOnly)
