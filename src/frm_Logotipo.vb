@@ -109,6 +109,7 @@ Friend Class frm_Logotipo
 
     Private Sub cmd_Seleciona_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Seleciona.Click
         Dim DIR As String
+        If FileList.SelectedIndex < 0 Then Exit Sub
         DIR = Me.DirListBox.GetAbsoluteDirectory
         ' The folder is stored without a trailing backslash. The Load handler adds one back before
         ' appending the file name.
@@ -138,11 +139,11 @@ Friend Class frm_Logotipo
         Else
             dir = dir & myfile
         End If
-        img_Logo.Image = System.Drawing.Image.FromFile(dir)
+        TrocaImagem(System.Drawing.Image.FromFile(dir))
 
         Dim Logo_Largura As Object
         Dim Fator As Double, tam_logo As Double
-        Dim Logo_Altura As Short
+        Dim Logo_Altura As Integer
 
         ' An empty item clears the preview and disables Selecionar.
         If myfile <> "" Then
@@ -152,7 +153,7 @@ Friend Class frm_Logotipo
             ' The preview stays hidden while it is resized, and is shown again after the new size
             ' is set.
             img_Logo.Visible = False
-            img_Logo.Image = System.Drawing.Image.FromFile(dir)
+            TrocaImagem(System.Drawing.Image.FromFile(dir))
             Logo_Altura = mdg_PixelsToTwips(img_Logo.Height)
             Logo_Largura = mdg_PixelsToTwips(img_Logo.Width)
             ' Each factor is the amount the logo exceeds its limit (1500 twips high, 6500 wide),
@@ -175,9 +176,9 @@ Friend Class frm_Logotipo
                 frm_Visualizacao.Text = "Visualização (" & Format(100 / tam_logo, "##0") & "%)"
             End If
             img_Logo.Visible = True
-            img_Logo.Image = System.Drawing.Image.FromFile(dir)
+            TrocaImagem(System.Drawing.Image.FromFile(dir))
         Else
-            img_Logo.Image = Nothing
+            TrocaImagem(Nothing)
             cmd_Seleciona.Enabled = False
         End If
         Exit Sub
@@ -189,6 +190,12 @@ TrataErro:
                 Resume
         End Select
         MsgBox("Logotipo não recuperada.", MsgBoxStyle.Exclamation, "ATENÇÃO")
+    End Sub
+
+    Private Sub TrocaImagem(ByVal novaImagem As System.Drawing.Image)
+        Dim anterior As System.Drawing.Image = img_Logo.Image
+        img_Logo.Image = novaImagem
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
 
     Function LocalizarLogo() As Boolean
@@ -276,7 +283,7 @@ TrataErro:
 TrataErro:
         MsgBox("Drive não está pronto!" & vbCrLf & "Erro: " & Err.Description & " (" & Err.Number & ")", _
          MsgBoxStyle.Critical, "ATENÇÃO")
-        Resume
+        Exit Sub
 
     End Sub
 
