@@ -306,7 +306,9 @@ Partial Friend Class frm_Medicos
     Private Sub txt_PPAMED_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_PPAMED.Leave
         ' CSng and Format both follow the current culture. Under a comma-decimal culture, typing
         ' 1234,5 becomes "1.234,50" when the field loses focus.
-        txt_PPAMED.Text = Format(CSng(txt_PPAMED.Text), "###,##0.00")
+        If IsNumeric(txt_PPAMED.Text) Then
+            txt_PPAMED.Text = Format(CSng(txt_PPAMED.Text), "###,##0.00")
+        End If
     End Sub
     ' ajusta para aceitar números positivos com 2 casas decimais
     Private Sub txt_PCOMED_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_PCOMED.KeyPress
@@ -318,7 +320,9 @@ Partial Friend Class frm_Medicos
         End If
     End Sub
     Private Sub txt_PCOMED_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_PCOMED.Leave
-        txt_PCOMED.Text = Format(CSng(txt_PCOMED.Text), "###,##0.00")
+        If IsNumeric(txt_PCOMED.Text) Then
+            txt_PCOMED.Text = Format(CSng(txt_PCOMED.Text), "###,##0.00")
+        End If
     End Sub
 
     Public Sub VariaveisLimpa()
