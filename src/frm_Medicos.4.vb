@@ -74,9 +74,9 @@ Partial Friend Class frm_Medicos
         Else
             txt_CBIMED.Text = Trim(tbm_Medicos.Fields("CBIMED").Value)
         End If
-        txt_TITMED_1.Text = IIf(IsDBNull(tbm_Medicos.Fields("TI1MED").Value), "", Trim(tbm_Medicos.Fields("TI1MED").Value))
-        txt_TITMED_2.Text = IIf(IsDBNull(tbm_Medicos.Fields("TI2MED").Value), "", Trim(tbm_Medicos.Fields("TI2MED").Value))
-        txt_TITMED_3.Text = IIf(IsDBNull(tbm_Medicos.Fields("TI3MED").Value), "", Trim(tbm_Medicos.Fields("TI3MED").Value))
+        txt_TITMED_1.Text = If(IsDBNull(tbm_Medicos.Fields("TI1MED").Value), "", Trim(tbm_Medicos.Fields("TI1MED").Value))
+        txt_TITMED_2.Text = If(IsDBNull(tbm_Medicos.Fields("TI2MED").Value), "", Trim(tbm_Medicos.Fields("TI2MED").Value))
+        txt_TITMED_3.Text = If(IsDBNull(tbm_Medicos.Fields("TI3MED").Value), "", Trim(tbm_Medicos.Fields("TI3MED").Value))
         If IsDBNull(tbm_Medicos.Fields("EMAMED").Value) Then
             txt_EMAMED.Text = ""
         Else
