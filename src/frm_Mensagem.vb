@@ -70,6 +70,7 @@ Friend Class frm_Mensagem
             tbm_Mensagens = dbg_Sistema.OpenRecordset("Mensagens", , DAO.RecordsetOptionEnum.dbAppendOnly)
 
             Dim i, Usu As Short
+            Try
             For i = 0 To (Me.lbo_Usuarios.Items.Count - 1)
                 If Me.lbo_Usuarios.GetItemChecked(i) = True Then
 
@@ -96,6 +97,9 @@ Friend Class frm_Mensagem
 
                 End If
             Next i
+            Finally
+                tbm_Mensagens.Close()
+            End Try
 
             ' ***************************
             ' FECHA FORMULÁRIO
@@ -148,6 +152,7 @@ Friend Class frm_Mensagem
         ' ****************************
         ' SELECIONA TODOS OS REGISTROS DA TABELA DE USUÁRIOS
         ' ****************************
+        Call tbc_Usuarios.MoveLast()
         vl_TotalRegistros = tbc_Usuarios.RecordCount
         Call tbc_Usuarios.MoveFirst()
 
@@ -183,6 +188,7 @@ Friend Class frm_Mensagem
             End If
             Call tbc_Usuarios.MoveNext()
         Next
+        tbc_Usuarios.Close()
 
     End Sub
 
