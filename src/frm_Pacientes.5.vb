@@ -27,10 +27,10 @@ Partial Friend Class frm_Pacientes
                         Dim NOMPAC As String = RTrim(tbc_Pacientes.Fields("NOMPAC").Value)
                         Dim SigMed As String
                         ' MEDICO 0 marks a patient of the practice as a whole, shown as
-                        ' "Consultório"; otherwise the position from ProcuraMedico picks the label
-                        ' in cbo_MUCPAC.
+                        ' "Consultório"; otherwise the doctor's own position in cbo_MUCPAC picks
+                        ' the label.
                         If tbc_Pacientes.Fields("MEDICO").Value <> 0 Then
-                            SigMed = Trim(GetItemStringCbox(.cbo_MUCPAC, ProcuraMedico(tbc_Pacientes.Fields("MEDICO").Value)))
+                            SigMed = Trim(GetItemStringCbox(.cbo_MUCPAC, ProcuraMedicoTodos(tbc_Pacientes.Fields("MEDICO").Value)))
                         Else
                             SigMed = "Consultório"
                         End If
@@ -70,7 +70,7 @@ Partial Friend Class frm_Pacientes
                         Dim NUMPAC As Integer = tbc_Pacientes.Fields("NUMPAC").Value
                         Dim SigMed As String
                         If tbc_Pacientes.Fields("MEDICO").Value <> 0 Then
-                            SigMed = Trim(GetItemStringCbox(.cbo_MUCPAC, ProcuraMedico(tbc_Pacientes.Fields("MEDICO").Value)))
+                            SigMed = Trim(GetItemStringCbox(.cbo_MUCPAC, ProcuraMedicoTodos(tbc_Pacientes.Fields("MEDICO").Value)))
                         Else
                             SigMed = "Consultório"
                         End If
@@ -197,6 +197,16 @@ Partial Friend Class frm_Pacientes
         ProcuraMedico = IIf(achou, Ind, 0)
 
     End Function
+    Private Function ProcuraMedicoTodos(ByVal CON As Short) As Short
+        'Retorna a posição do médico em cbo_MUCPAC, ou 0 se ausente
+
+        Dim Pos As Short
+        For Pos = 0 To cbo_MUCPAC.Items.Count - 1
+            If GetItemDataCbox(cbo_MUCPAC, Pos) = CON Then Return Pos
+        Next
+        Return 0
+
+    End Function
     ''' <summary>
     ''' FiltroMedPac and OrderBy must be set before this runs, since both are concatenated into the
     ''' SQL; TabelaMedicos sets the filter.
@@ -319,7 +329,7 @@ Erro_Abertura_Tabela:
             TabelaConvenios()
 
             ' Atualiza os valores
-            .cbo_NUMCON.SelectedIndex = ProcuraConvenio(CodCon)
+            If .cbo_NUMCON.Items.Count > 0 Then .cbo_NUMCON.SelectedIndex = ProcuraConvenio(CodCon)
         End With
 
     End Sub
@@ -335,6 +345,7 @@ Erro_Abertura_Tabela:
             'Tabela principal --------------------------------------------------
             SelectCon = "select all NUMCON, SIGCON, PLACON, STATUS from Convenios where " & FiltroMedTab & " order by SIGCON, PLACON"
             tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, , DAO.RecordsetOptionEnum.dbReadOnly)
+            If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
             Dim tabelaCnt As Short = tbc_Convenios.RecordCount
 
             .cbo_NUMCON.Items.Clear()
@@ -449,6 +460,7 @@ Erro_Preencher_Tabela:
             SelectInd = "select all NUMIND, NOMIND from Indicacoes where " & FiltroMedTab & " order by NOMIND"
             tbc_Indicacoes = dbg_Sistema.OpenRecordset(SelectInd, , DAO.RecordsetOptionEnum.dbReadOnly)
             Dim tabelaCnt As Short
+            If Not tbc_Indicacoes.EOF Then tbc_Indicacoes.MoveLast()
             tabelaCnt = tbc_Indicacoes.RecordCount
 
             .cbo_NUMIND.Items.Clear()
