@@ -219,8 +219,8 @@ Partial Friend Class frm_Pacientes
     Public Function ProximoNumero() As Integer
         Dim varProxNumero As Integer
         ' Example: if the highest NUMPAC is 57, this returns 58; it returns 1 when the count is
-        ' zero. The count is read from tbm_Pacientes, but the number comes from tbc_Pacientes.
-        If tbm_Pacientes.RecordCount > 0 Then
+        ' zero. Both the count and the number come from tbc_Pacientes.
+        If tbc_Pacientes.RecordCount > 0 Then
             ' The NUMPAC index makes MoveLast land on the highest code, and it leaves
             ' tbc_Pacientes positioned there.
             tbc_Pacientes.Index = "NUMPAC"
@@ -246,7 +246,7 @@ Partial Friend Class frm_Pacientes
             End Select
 
             SelectMan = SelectGer & " where " & FiltroManPac & " order by " & OrderBy & " desc"
-            tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+            tbm_Pacientes = ReabrePacientes()
             If tbm_Pacientes.RecordCount = 0 Then
                 MsgBox("Não existe Paciente anterior ao atual !", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 Select Case OrderBy
@@ -258,7 +258,7 @@ Partial Friend Class frm_Pacientes
                         FiltroManPac = FiltroMedPac & " and NOMPAC >= '" & Replace(Trim(txt_NOMPAC.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroManPac & " order by " & OrderBy
-                tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+                tbm_Pacientes = ReabrePacientes()
             End If
             If tbm_Pacientes.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -282,7 +282,7 @@ Partial Friend Class frm_Pacientes
                     FiltroManPac = FiltroMedPac & " and NOMPAC > '" & Replace(Trim(txt_NOMPAC.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroManPac & " order by " & OrderBy
-            tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+            tbm_Pacientes = ReabrePacientes()
             If tbm_Pacientes.RecordCount = 0 Then
                 MsgBox("Não existe Paciente próximo ao atual !", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 Select Case OrderBy
@@ -292,7 +292,7 @@ Partial Friend Class frm_Pacientes
                         FiltroManPac = FiltroMedPac & " and NOMPAC <= '" & Replace(Trim(txt_NOMPAC.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroManPac & " order by " & OrderBy & " desc"
-                tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+                tbm_Pacientes = ReabrePacientes()
             End If
             If tbm_Pacientes.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -305,9 +305,14 @@ Partial Friend Class frm_Pacientes
             MsgBox("Não há nenhum Paciente cadastrado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
     End Sub
+    Private Function ReabrePacientes() As DAO.Recordset
+        Dim novo As DAO.Recordset = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+        If tbm_Pacientes IsNot Nothing Then tbm_Pacientes.Close()
+        Return novo
+    End Function
     Public Sub EditarPrimeiroCadastro()
         SelectMan = SelectGer & " where " & FiltroMedPac & " order by " & OrderBy & " asc"
-        tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+        tbm_Pacientes = ReabrePacientes()
         If tbm_Pacientes.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -317,7 +322,7 @@ Partial Friend Class frm_Pacientes
     End Sub
     Public Sub EditarUltimoCadastro()
         SelectMan = SelectGer & " where " & FiltroMedPac & " order by " & OrderBy & " desc"
-        tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, Missing.Value, RecordsetOptionEnum.dbReadOnly)
+        tbm_Pacientes = ReabrePacientes()
         If tbm_Pacientes.RecordCount > 0 Then
             VariaveisRecupera()
         Else
