@@ -184,7 +184,7 @@ Trata_Erro:
 
         ' Entry 0 of cbo_MEDPAC stands for the office as a whole; other entries index vag_NOMMED
         ' by the same position, so both lists must stay aligned.
-        If cbo_MEDPAC.SelectedIndex <> 0 Then
+        If cbo_MEDPAC.SelectedIndex > 0 Then
             NomMed = vag_NOMMED(cbo_MEDPAC.SelectedIndex)
         Else
             NomMed = "Consultório"
@@ -216,7 +216,9 @@ Trata_Erro:
         SelectMan = SelectGer & " where " & FiltroMedPac & FiltroManPac & " order by " & OrderBy
 
         'Cria uma Pasta de Trabalho
+        Dim Anterior As DAO.Recordset = tbm_Pacientes
         tbm_Pacientes = dbg_Sistema.OpenRecordset(SelectMan, RecordsetTypeEnum.dbOpenDynaset, RecordsetOptionEnum.dbSeeChanges, LockTypeEnum.dbOptimistic)
+        If Anterior IsNot Nothing Then Anterior.Close()
 
         'Verifica se encontrou  
         If tbm_Pacientes.RecordCount > 0 Then
@@ -273,6 +275,7 @@ Trata_Erro:
         TabErr = "Historicos"
 
         SelectPro = "select * from Historicos where NUMPAC=" & Num
+        If tbc_Historicos IsNot Nothing Then tbc_Historicos.Close()
         tbc_Historicos = dbg_Sistema.OpenRecordset(SelectPro, , RecordsetOptionEnum.dbReadOnly)
         If tbc_Historicos.RecordCount > 0 Then
             If MsgBox("Existem históricos para este paciente. Confirma  exclusão ?", vbYesNo + vbQuestion + vbDefaultButton2, "ATENÇÃO") = vbNo Then
@@ -284,6 +287,7 @@ Trata_Erro:
         TabErr = "Condutas"
 
         SelectPro = "select * from Condutas where NUMPAC=" & Num
+        If tbc_Condutas IsNot Nothing Then tbc_Condutas.Close()
         tbc_Condutas = dbg_Sistema.OpenRecordset(SelectPro, , RecordsetOptionEnum.dbReadOnly)
         If tbc_Condutas.RecordCount > 0 Then
             If MsgBox("Existem condutas para este paciente. Confirma  exclusão ?", vbYesNo + vbQuestion + vbDefaultButton2, "ATENÇÃO") = vbNo Then
@@ -295,6 +299,7 @@ Trata_Erro:
         TabErr = "Imagens"
 
         SelectPro = "select * from Imagens where NUMPAC=" & Num
+        If tbc_Imagens IsNot Nothing Then tbc_Imagens.Close()
         tbc_Imagens = dbg_Sistema.OpenRecordset(SelectPro, , RecordsetOptionEnum.dbReadOnly)
         If tbc_Imagens.RecordCount > 0 Then
             If MsgBox("Existem imagens para este paciente. Confirma  exclusão ?", vbYesNo + vbQuestion + vbDefaultButton2, "ATENÇÃO") = vbNo Then
@@ -306,14 +311,14 @@ Trata_Erro:
 
         Exit Function
 
-' If mdg_TrataErro returns False, execution falls through to End Function and returns the value
-' held so far, which is True unless a No was answered, so the caller goes on to mark the patient
-' deleted.
+' If mdg_TrataErro returns False, the function returns False, so the caller does not mark the
+' patient deleted.
 Trata_Erro:
         'Trata o erro
         If mdg_TrataErro(Err.Number, Err.Description, TabErr) Then
             Resume
         End If
+        VerificaProntuario = False
 
     End Function
 
