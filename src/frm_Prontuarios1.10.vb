@@ -102,7 +102,7 @@ Partial Public Class frm_Prontuarios1
 									Bloqueado = True
 								End If
 							Else
-								If DateDiff(DateInterval.DayOfYear, CDate(tbm_Condutas.Fields("DATCON").Value), Now) > vag_BLOQUE * 24 Then
+								If DateDiff(DateInterval.DayOfYear, CDate(tbm_Condutas.Fields("DATCON").Value), Now) * 24 > vag_BLOQUE Then
 									Bloqueado = True
 								End If
 							End If
@@ -197,7 +197,7 @@ ErroExcHistorico:
 		End If
 		
 ErroExcConduta: 
-		If mdg_TrataErro(Err.Number, Err.Description, "Históricos") Then
+		If mdg_TrataErro(Err.Number, Err.Description, "Condutas") Then
 			Resume 
 		Else
 			Resume Next
