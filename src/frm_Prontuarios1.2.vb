@@ -84,8 +84,10 @@ Partial Public Class frm_Prontuarios1
                     End If
                 End If
             End If
-            ' Runs for every nonzero vag_NUMPAC, including while an edit is open.
-            Call LocalizaCondutas(vag_NUMPAC)
+            ' Runs for every nonzero vag_NUMPAC, except for another patient while an edit is open.
+            If operacao = "" Or vag_NUMPAC = NumPac Then
+                Call LocalizaCondutas(vag_NUMPAC)
+            End If
         Else
             SSTab1.SelectTab(0)
         End If
