@@ -17,15 +17,15 @@ Partial Public Class frm_Prontuarios1
         valor = 0
 
         If IsNumeric(txt_VALPRO0.Text) Then
-            valor = valor + CSng(txt_VALPRO0.Text)
+            valor = valor + CDec(txt_VALPRO0.Text)
         End If
 
         If IsNumeric(txt_VALPRO1.Text) Then
-            valor = valor + CSng(txt_VALPRO1.Text)
+            valor = valor + CDec(txt_VALPRO1.Text)
         End If
 
         If IsNumeric(txt_VALPRO2.Text) Then
-            valor = valor + CSng(txt_VALPRO2.Text)
+            valor = valor + CDec(txt_VALPRO2.Text)
         End If
 
         txt_VALTOT.Text = Format(valor, "###,###,##0.00")
@@ -125,6 +125,7 @@ Partial Public Class frm_Prontuarios1
                 ' "A/C: ", the doctor, CrLf, then the body. Example: "Título: RX" & CrLf & "A/C:
                 ' Dr" & CrLf & "corpo" & CrLf gives T = 11, title "RX", f = 20, doctor "Dr", body
                 ' "corpo".
+                f = -1
                 If Mid(txt_TEXCON.Text, 1, 8) = "Título: " Then
                     ' If no CrLf is found, T ends at Len + 1 and the title runs to the end of the
                     ' text.
@@ -132,6 +133,7 @@ Partial Public Class frm_Prontuarios1
                         If Mid(txt_TEXCON.Text, T, 2) = vbCrLf Then Exit For
                     Next
                     Titulo_do_Laudo = Mid(txt_TEXCON.Text, 9, T - 1 - 8)
+                    f = T
                     If Mid(txt_TEXCON.Text, T + 2, 5) = "A/C: " Then
 
                         ' The scan starts on the space after "A/C:", so f lands on the CR that
@@ -147,10 +149,11 @@ Partial Public Class frm_Prontuarios1
                 If frm_ImpLaudo.txt_TEXTOO.Text = "" Then
                     frm_ImpLaudo.txt_NOMMED.Text = Medico_do_Laudo
                     frm_ImpLaudo.txt_TITLAU.Text = Titulo_do_Laudo
-                    ' The body starts after the doctor line's CrLf, and the length Len - f - 3
+                    ' The body starts after the last header line's CrLf (at the start when there
+                    ' is no header), and the length Len - f - 3
                     ' leaves off the last two characters of the text, which is a trailing CrLf
                     ' when the text ends with one.
-                    frm_ImpLaudo.txt_TEXTOO.Text = Mid(txt_TEXCON.Text, f + 2, Len(txt_TEXCON.Text) - f - 2 - 1)
+                    frm_ImpLaudo.txt_TEXTOO.Text = Mid(txt_TEXCON.Text, f + 2, Math.Max(0, Len(txt_TEXCON.Text) - f - 2 - 1))
                 Else
                     MsgBox("Laudo/Relatório Médico ou Profissional não replicado, pois no momento existe um Laudo/Relatório Médico ou Profissional sendo editada, conclu-o primeiro e tente novamente.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "ATENÇÃO")
                 End If
