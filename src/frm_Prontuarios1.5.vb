@@ -119,7 +119,7 @@ Partial Public Class frm_Prontuarios1
         '====================================================================================================
         ' Coloca o filtro para separar os Exames do Particular
         FiltroTab = "(TABEXA = 0 or TABEXA = " & TABCON & ")"
-        SelectExa = "select * from Exames where " & FiltroEsp & " order by NOMEXA"
+        SelectExa = "select * from Exames where " & FiltroEsp & " and " & FiltroTab & " order by NOMEXA"
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, RecordsetTypeEnum.dbOpenSnapshot)
         Dim REC = tbc_Exames.RecordCount
         Select Case IND
@@ -174,7 +174,7 @@ Erro:
         '====================================================================================================
         ' Coloca o filtro para separar os TratClinicos do Particular
         FiltroTab = "(TABCLI = 0 or TABCLI = " & TABCON & ")"
-        SelectCli = "select * from TratClinicos where " & FiltroEsp & " order by NOMCLI"
+        SelectCli = "select * from TratClinicos where " & FiltroEsp & " and " & FiltroTab & " order by NOMCLI"
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, RecordsetTypeEnum.dbOpenSnapshot)
         Dim REC = tbc_TratClinicos.RecordCount
         Select Case IND
@@ -227,7 +227,7 @@ Erro:
         '====================================================================================================
         ' Coloca o filtro para separar os TratCirurgicos do Particular
         FiltroTab = "(TABCIR = 0 or TABCIR = " & TABCON & ")"
-        SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " order by NOMCIR"
+        SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " and " & FiltroTab & " order by NOMCIR"
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, RecordsetTypeEnum.dbOpenSnapshot)
         Dim REC = tbc_TratCirurgicos.RecordCount
         Select Case IND
