@@ -84,8 +84,15 @@ Partial Public Class frm_Prontuarios1
 
         End If
 
-        QtdHis = tbm_Historicos.RecordCount
-        SSTab1.TabPages(1).Text = "Históricos (" & CStr(tbm_Historicos.RecordCount) & ")"
+        If tbm_Historicos.RecordCount > 0 Then
+            Dim Contagem As DAO.Recordset = tbm_Historicos.Clone()
+            Contagem.MoveLast()
+            QtdHis = Contagem.RecordCount
+            Contagem.Close()
+        Else
+            QtdHis = 0
+        End If
+        SSTab1.TabPages(1).Text = "Históricos (" & CStr(QtdHis) & ")"
 
     End Function
 
