@@ -318,7 +318,7 @@ TrataErro3:
                     End If
                 End If
                 If Bloq = True Then
-                    If MsgBox("Atenção: Operação proibida pelo C.F.M. (Conselho Federal de Medicina), " & "sendo de sua total responsabilidade tal alteração." & vbCr & vbCr & "Confirma alteração do histórico ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+                    If MsgBox("Atenção: Operação proibida pelo C.F.M. (Conselho Federal de Medicina), " & "sendo de sua total responsabilidade tal alteração." & vbCr & vbCr & "Confirma alteração da imagem ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
                         Bloq = False
                     End If
                 End If
