@@ -305,9 +305,13 @@ Partial Public Class frm_Prontuarios2
             Else
                 vag_NUMPRO(0) = 0
             End If
-            ' CDec throws on empty or non-numeric text in the value box. The format turns 1234.5
+            ' Empty or non-numeric text in the value box gives 0. The format turns 1234.5
             ' into "1,234.50", with separators from the current culture.
-            vag_VALPRO(0) = VB.Format(CDec(txt_VALPRO0.Text), "###,###,##0.00")
+            If IsNumeric(txt_VALPRO0.Text) Then
+                vag_VALPRO(0) = VB.Format(CDec(txt_VALPRO0.Text), "###,###,##0.00")
+            Else
+                vag_VALPRO(0) = 0
+            End If
         Else
             vag_NUMPRO(0) = 0
             vag_VALPRO(0) = 0
