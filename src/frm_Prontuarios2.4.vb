@@ -8,15 +8,15 @@ Partial Public Class frm_Prontuarios2
         'Valor procedimento ao lado
         If IsNumeric(txt_VALPRO0.Text) Then
             ' Empty or non-numeric boxes add nothing to the total.
-            SOMA = SOMA + CSng(txt_VALPRO0.Text)
+            SOMA = SOMA + CDec(txt_VALPRO0.Text)
         End If
         'Valor procedimento primeira linha
         If IsNumeric(txt_VALPRO1.Text) Then
-            SOMA = SOMA + CSng(txt_VALPRO1.Text)
+            SOMA = SOMA + CDec(txt_VALPRO1.Text)
         End If
         'Valor procedimento segunda linha
         If IsNumeric(txt_VALPRO2.Text) Then
-            SOMA = SOMA + CSng(txt_VALPRO2.Text)
+            SOMA = SOMA + CDec(txt_VALPRO2.Text)
         End If
         ' Separators follow the current culture, e.g. 1234.5 shows as "1,234.50" under en-US.
         txt_VALTOT.Text = Format(SOMA, "###,###,##0.00")
@@ -100,6 +100,7 @@ Partial Public Class frm_Prontuarios2
                         End If
                     Next idx1
                     Titulo = Mid(txt_TEXCON.Text, 9, idx1 - 1 - 8)
+                    idx2 = idx1
                     If Mid(txt_TEXCON.Text, idx1 + 2, 5) = "A/C: " Then
                         For idx2 = idx1 + 2 + 4 To Len(txt_TEXCON.Text)
                             If Mid(txt_TEXCON.Text, idx2, 2) = vbCrLf Then
@@ -117,7 +118,7 @@ Partial Public Class frm_Prontuarios2
                     ' The body starts two places after the second CRLF and drops the final two
                     ' characters. In the example above, length = 31 - 24 - 3 = 4, giving "body"
                     ' without the trailing CRLF.
-                    frm_ImpLaudo.txt_TEXTOO.Text = Mid(txt_TEXCON.Text, idx2 + 2, Len(txt_TEXCON.Text) - idx2 - 2 - 1)
+                    frm_ImpLaudo.txt_TEXTOO.Text = If(idx2 = 0, txt_TEXCON.Text, Mid(txt_TEXCON.Text, idx2 + 2, Math.Max(0, Len(txt_TEXCON.Text) - idx2 - 2 - 1)))
                 Else
                     MsgBox("Laudo/Relatório Médico ou Profissional não replicado, pois no momento existe um Laudo/Relatório Médico ou Profissional sendo editada, conclu-o primeiro e tente novamente.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
                 End If
@@ -183,6 +184,7 @@ Partial Public Class frm_Prontuarios2
         ' is built.
         SelectCon = "select all * from Convenios where " & FiltroMed & " order by SIGCON, PLACON"
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         qtd = tbc_Convenios.RecordCount
         Call cbo_CONHIS.Items.Clear()
         If qtd > 0 Then
