@@ -142,7 +142,8 @@ Partial Public Class frm_Prontuarios2
 
         FiltroTab = "(TABEXA = 0 or TABEXA = " & TABCON & ")"
         SelectExa = "select * from Exames where " & FiltroEsp & " order by NOMEXA"
-        tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If tbc_Exames.RecordCount > 0 Then tbc_Exames.MoveLast()
         ' QtdReg is a Short, so a RecordCount above 32767 raises an overflow, and control passes
         ' to TrataErro.
         Dim QtdReg As Short = tbc_Exames.RecordCount
@@ -203,7 +204,8 @@ TrataErro:
 
         FiltroTab = "(TABCLI = 0 or TABCLI = " & TABCON & ")"
         SelectCli = "select * from TratClinicos where " & FiltroEsp & " order by NOMCLI"
-        tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If tbc_TratClinicos.RecordCount > 0 Then tbc_TratClinicos.MoveLast()
         Dim QtdReg As Short = tbc_TratClinicos.RecordCount
         Select Case IND
             Case 0
@@ -257,7 +259,8 @@ TrataErro:
 
         FiltroTab = "(TABCIR = 0 or TABCIR = " & TABCON & ")"
         SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " order by NOMCIR"
-        tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If tbc_TratCirurgicos.RecordCount > 0 Then tbc_TratCirurgicos.MoveLast()
         Dim QtdReg As Short = tbc_TratCirurgicos.RecordCount
         Select Case IND
             Case 0
@@ -339,6 +342,7 @@ TrataErro:
         On Error GoTo TrataErro
         SelectDia = "select * from Diagnosticos where " & FiltroEsp & " order by NOMDIA"
         tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If tbc_Diagnosticos.RecordCount > 0 Then tbc_Diagnosticos.MoveLast()
         Dim QtdReg As Short = tbc_Diagnosticos.RecordCount
         cbo_NUMDIA0.Items.Clear()
         cbo_NUMDIA1.Items.Clear()
