@@ -346,7 +346,7 @@ TrataErro:
         ' query always gets digits. A non-numeric code raises an error that this function does not
         ' handle, and a fractional code is rounded to even, e.g. 12.5 becomes 12.
         SelectPac = "select * from Pacientes where " & FiltroMed & " and NUMPAC = " & Trim(CStr(CLng(Num)))
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, Missing.Value, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, Missing.Value, Missing.Value)
         ' ** Verifica se o resultado possui dados, caso não possua é encerrada a rotina retornando Falso
         If tbc_Pacientes.RecordCount > 0 Then
             ' Only records with TCTD False and a DTCPAC after vag_DTLGPD are blocked. A record
@@ -420,9 +420,9 @@ TrataErro:
             ' ** Preenche título para cadastro de Prontuários
             Text = "Cadastro de Prontuário"
             ' ** Não libera o cadastro de Exames e Receitas
-            For Num = 1 To 5
-                SSTab1.TabPages(Num).Enabled = False
-            Next Num
+            For i = 1 To 5
+                SSTab1.TabPages(i).Enabled = False
+            Next i
         End If
     End Function
 
