@@ -76,6 +76,7 @@ Partial Public Class frm_Prontuarios2
         ' Requery comes first so the search sees rows other users have added or deleted since the
         ' recordset was opened.
         tbm_Historicos.Requery()
+        If tbm_Historicos.RecordCount > 0 Then tbm_Historicos.MoveLast()
         ' A negative Num asks for no particular record and falls back to EditarUltimoCadastro when
         ' any rows exist.
         If Num >= 0 Then
@@ -141,6 +142,7 @@ Partial Public Class frm_Prontuarios2
     Public Function LocalizarConduta(ByRef Num As Integer) As Boolean
         Dim Param As String
         tbm_Condutas.Requery()
+        If tbm_Condutas.RecordCount > 0 Then tbm_Condutas.MoveLast()
         If Num >= 0 Then
             If tbm_Condutas.RecordCount <> 0 Then
                 Param = "NUMCON = " & Num
@@ -198,6 +200,7 @@ Partial Public Class frm_Prontuarios2
     Public Function LocalizarImagem(ByVal Num As Integer) As Boolean
         Dim Param As String
         tbm_Imagens.Requery()
+        If tbm_Imagens.RecordCount > 0 Then tbm_Imagens.MoveLast()
         If Num >= 0 Then
             If tbm_Imagens.RecordCount <> 0 Then
                 ' Str gives positive numbers a leading space, for example Str(5) is " 5". The
