@@ -295,7 +295,7 @@ ERRO1:
                 End If
                 If MesmoDia Then
                     If MsgBox("Atenção: Operação proibida pelo C.F.M. (Conselho Federal de Medicina), sendo de sua total responsabilidade tal alteração." & vbCr & vbCr &
-                           "Confirma alteração do histórico ?", vbQuestion + vbDefaultButton2 + vbYesNo, "ATENÇÃO") = vbYes Then
+                           "Confirma alteração da imagem ?", vbQuestion + vbDefaultButton2 + vbYesNo, "ATENÇÃO") = vbYes Then
                         MesmoDia = False
                     End If
                 End If
@@ -614,7 +614,7 @@ ERRO1:
         ' updates.
         Resume Next
 ERRO2:
-        If mdg_TrataErro(Err.Number, Err.Description, "Históricos") Then
+        If mdg_TrataErro(Err.Number, Err.Description, "Condutas") Then
             Resume
         End If
         Resume Next
