@@ -162,6 +162,7 @@ TrataErro:
 
         ' DEFINE TABELA DE CONVÊNIOS
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
+        If tbc_Convenios.RecordCount > 0 Then tbc_Convenios.MoveLast()
 
         ' CONTAGEM DE CONVÊNIOS COM FILTRO ATIVO
         totreg = tbc_Convenios.RecordCount
@@ -516,6 +517,7 @@ TrataErro:
 
         ' DEFINE TABELA DE EXAMES
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa)
+        If tbc_Exames.RecordCount > 0 Then tbc_Exames.MoveLast()
 
         ' CONTAGEM DE EXAMES COM FILTRO ATIVO
         totreg = tbc_Exames.RecordCount
@@ -598,6 +600,7 @@ TrataErro:
 
         ' DEFINE TABELA DE TRATAMENTOS CLÍNICOS
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli)
+        If tbc_TratClinicos.RecordCount > 0 Then tbc_TratClinicos.MoveLast()
 
         ' CONTAGEM DE TRATAMENTOS CLÍNICOS COM FILTRO ATIVO
         totreg = tbc_TratClinicos.RecordCount
