@@ -252,7 +252,7 @@ L0:
             SelectPac = "select * from Pacientes where " & FiltroMedTab & vag_FilPacExcObtCan & FiltroPac
             ' tbc_Pacientes stays on the matched patient; MontaTexto reads CPFPAC and SEXPAC
             ' from it, so this check must run before the text is built.
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, DAO.RecordsetTypeEnum.dbOpenDynaset)
             If tbc_Pacientes.RecordCount <= 0 Then
                 ' A second lookup by name alone tells a name that does not exist apart from a
                 ' patient left out by the filters.
@@ -285,9 +285,9 @@ L0:
         End If
     End Function
     Public Function ProximoNumero() As Integer
-        ' The emptiness test is on tbm_Recibos while the number is read from tbc_Recibos; with
-        ' no rows, numbering starts at 1.
-        If tbm_Recibos.RecordCount > 0 Then
+        ' The emptiness test and the number both use tbc_Recibos; with no rows, numbering
+        ' starts at 1.
+        If tbc_Recibos.RecordCount > 0 Then
             ' Index only works on a table-type recordset; on the NUMREC index, MoveLast
             ' reaches the highest number, so 57 yields 58.
             tbc_Recibos.Index = "NUMREC"
@@ -332,7 +332,7 @@ L0:
                         aux = Trim(txt_CPFTER.Text)
                         ' Company numbers split 8, 4 and 2: 12345678000195 becomes
                         ' 12345678/0001-95.
-                        aux = " (CPF: " & Mid(aux, 1, 8) & "/" & Mid(aux, 9, 4) & "-" & Mid(aux, 13, 2) & ")"
+                        aux = " (CNPJ: " & Mid(aux, 1, 8) & "/" & Mid(aux, 9, 4) & "-" & Mid(aux, 13, 2) & ")"
                     End If
                 End If
             End If
