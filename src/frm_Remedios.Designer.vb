@@ -107,7 +107,7 @@ Partial Class frm_Remedios
         '
         Me.cmd_Importar.BackColor = System.Drawing.SystemColors.Control
         Me.cmd_Importar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmd_Importar.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmd_Importar.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmd_Importar.Location = New System.Drawing.Point(452, 377)
@@ -685,7 +685,7 @@ Partial Class frm_Remedios
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me.cmd_Importar
+        Me.CancelButton = Me.cmd_Fechar
         Me.ClientSize = New System.Drawing.Size(570, 449)
         Me.Controls.Add(Me.cmd_Importar)
         Me.Controls.Add(Me.txt_CINREM)
