@@ -205,7 +205,10 @@ Partial Friend Class frm_Remedios
         ' Tells the import window which table to fill.
         vag_TABELA = "Remedios"
         Call FuncoesDiversas.mdg_LerFormulario(frm_ImportaTabelas, 1, 9)
-        tbm_Remedios.MoveLast()
+        If tbm_Remedios.RecordCount > 0 Then
+            tbm_Remedios.MoveLast()
+            Call VariaveisRecupera()
+        End If
     End Sub
     Private Sub cmd_Fechar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Fechar.Click
         Call EditarFecharCadastro() ' FECHA A JANELA DE EDIÇÃO
@@ -470,7 +473,7 @@ L0:
         '=========================================================
         On Error GoTo L0
         '= ABRE TABELA "REMÉDIOS" PARA ADIÇÃO
-        tbm_Remedios = dbg_Sistema.OpenRecordset("Remedios", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Remedios = dbg_Sistema.OpenRecordset("Remedios")
         '= ABRE TABELA "REMÉDIOS" PARA CONTROLE
         tbc_Remedios = dbg_Sistema.OpenRecordset("Remedios", , DAO.RecordsetOptionEnum.dbReadOnly)
         '= ABRE TABELA "ESPECIALIDADES" PARA CONTROLE
@@ -1144,6 +1147,9 @@ L0:
                             '********************************************
                             '** SE ENCONTROU O REGISTRO ATUAL; SETA TODAS AS VARIÁVEIS
                             '********************************************
+                            Do While tbm_Remedios.Fields.Item("NUMREM").Value <> Num
+                                tbm_Remedios.MoveNext()
+                            Loop
                             Call VariaveisRecupera()
 
                         Else
