@@ -115,6 +115,7 @@ Friend Class frm_ResultadoLevantamento
 		
 		' The slices are all period histories, matching rows and distinct patients, e.g. 40, 12
 		' and 5.
+		MSChart1.Series("Valores").Points.Clear()
 		MSChart1.Series("Valores").Points.Add(QTD_createls).LegendText = "Históricos no Período (" & QTD_createls & ")"
         MSChart1.Series("Valores").Points.Add(QTD_atendidos).LegendText = "Históricos que atenderam (" & QTD_atendidos & ")"
         MSChart1.Series("Valores").Points.Add(QTD_ProntuAtendidos).LegendText = "Pacientes que atenderam (" & QTD_ProntuAtendidos & ")"
