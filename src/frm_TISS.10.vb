@@ -447,6 +447,7 @@ Partial Friend Class frm_TISS
                 ' Val("0,5") is 0, so a fractional percentage typed with a comma fails here.
                 If Val(Trim(txt_PERDES0.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES0.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -486,6 +487,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES1.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES1.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -524,6 +526,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES2.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES2.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -562,6 +565,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES3.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES3.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -600,6 +604,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES4.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES4.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -638,6 +643,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES5.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES5.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
