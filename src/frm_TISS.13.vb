@@ -282,7 +282,7 @@ Trata_Erro:
         Dim qdf_GuiaLotes As DAO.QueryDef
         qdf_GuiaLotes = dbg_Sistema.CreateQueryDef("", SelGuiaLotes)
         qdf_GuiaLotes.Parameters("pLote").Value = Lote
-        tbm_GuiaLotes = qdf_GuiaLotes.OpenRecordset(, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaLotes = qdf_GuiaLotes.OpenRecordset(DAO.RecordsetTypeEnum.dbOpenDynaset)
         ' RecordCount above zero means at least one row matched.
         If tbm_GuiaLotes.RecordCount > 0 Then
             tbm_GuiaLotes.Edit()
