@@ -162,7 +162,7 @@ TrataErro:
         tbc_GuiaDespesas = dbg_Sistema.OpenRecordset(SelectGuiaDespesas, , RecordsetOptionEnum.dbAppendOnly)
 
         SelectHis = "select all * from Historicos" & " where NUMHIS=" & vag_HistoricoGuia
-        tbc_Historicos = dbg_Sistema.OpenRecordset(SelectHis, , RecordsetOptionEnum.dbAppendOnly)
+        tbc_Historicos = dbg_Sistema.OpenRecordset(SelectHis, , RecordsetOptionEnum.dbReadOnly)
 
         ' Must follow the Historicos query, because the patient and insurer keys are read from
         ' that record's NUMPAC and NUMCON fields.
