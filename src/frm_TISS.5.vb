@@ -99,8 +99,8 @@ Partial Friend Class frm_TISS
                 ' A non-numeric council value falls back to index 0 instead of raising a
                 ' conversion error.
                 cbo_CRGPAR0.SelectedIndex = CInt(IIf(IsNumeric(tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value), tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value, 0))
-                txt_CUFPAR0.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
-                txt_CRMPAR0.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
+                txt_CUFPAR0.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
+                txt_CRMPAR0.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
                 ' Participation types with index 6 or above show a money value instead of the
                 ' stored percentage. For example, ValorHonorariosParticipantes 1500 and a
                 ' percentage of 20 give 1500 * 20 / 100 = 300, formatted with two decimals and the
@@ -118,8 +118,8 @@ Partial Friend Class frm_TISS
                 cbo_TIPPAR1.SelectedIndex = tbm_GuiaHonorarios.Fields("TipoParticipacao" & I).Value
                 txt_NOMPAR1.Text = Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & I).Value)
                 cbo_CRGPAR1.SelectedIndex = CInt(IIf(IsNumeric(tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value), tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value, 0))
-                txt_CUFPAR1.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
-                txt_CRMPAR1.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
+                txt_CUFPAR1.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
+                txt_CRMPAR1.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
                 If cbo_TIPPAR1.SelectedIndex < 6 Then txt_PERPAR1.Text = tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value Else txt_VALPAR1.Text = Format(ValorHonorariosParticipantes * CDbl(tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value) / 100, "#,###,##0.00")
             Else
                 cbo_TIPPAR1.SelectedIndex = 0 : txt_NOMPAR1.Text = "" : cbo_CRGPAR1.SelectedIndex = 0 : txt_CUFPAR1.Text = "" : txt_CRMPAR1.Text = "" : txt_PERPAR1.Text = ""
@@ -133,8 +133,8 @@ Partial Friend Class frm_TISS
                 cbo_TIPPAR2.SelectedIndex = tbm_GuiaHonorarios.Fields("TipoParticipacao" & I).Value
                 txt_NOMPAR2.Text = Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & I).Value)
                 cbo_CRGPAR2.SelectedIndex = CInt(IIf(IsNumeric(tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value), tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value, 0))
-                txt_CUFPAR2.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
-                txt_CRMPAR2.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
+                txt_CUFPAR2.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
+                txt_CRMPAR2.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
                 If cbo_TIPPAR2.SelectedIndex < 6 Then txt_PERPAR2.Text = tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value Else txt_VALPAR2.Text = Format(ValorHonorariosParticipantes * CDbl(tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value) / 100, "#,###,##0.00")
             Else
                 cbo_TIPPAR2.SelectedIndex = 0 : txt_NOMPAR2.Text = "" : cbo_CRGPAR2.SelectedIndex = 0 : txt_CUFPAR2.Text = "" : txt_CRMPAR2.Text = "" : txt_PERPAR2.Text = ""
@@ -148,8 +148,8 @@ Partial Friend Class frm_TISS
                 cbo_TIPPAR3.SelectedIndex = tbm_GuiaHonorarios.Fields("TipoParticipacao" & I).Value
                 txt_NOMPAR3.Text = Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & I).Value)
                 cbo_CRGPAR3.SelectedIndex = CInt(IIf(IsNumeric(tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value), tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value, 0))
-                txt_CUFPAR3.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
-                txt_CRMPAR3.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
+                txt_CUFPAR3.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
+                txt_CRMPAR3.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
                 If cbo_TIPPAR3.SelectedIndex < 6 Then txt_PERPAR3.Text = tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value Else txt_VALPAR3.Text = Format(ValorHonorariosParticipantes * CDbl(tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value) / 100, "#,###,##0.00")
             Else
                 cbo_TIPPAR3.SelectedIndex = 0 : txt_NOMPAR3.Text = "" : cbo_CRGPAR3.SelectedIndex = 0 : txt_CUFPAR3.Text = "" : txt_CRMPAR3.Text = "" : txt_PERPAR3.Text = ""
@@ -163,8 +163,8 @@ Partial Friend Class frm_TISS
                 cbo_TIPPAR4.SelectedIndex = tbm_GuiaHonorarios.Fields("TipoParticipacao" & I).Value
                 txt_NOMPAR4.Text = Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & I).Value)
                 cbo_CRGPAR4.SelectedIndex = CInt(IIf(IsNumeric(tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value), tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value, 0))
-                txt_CUFPAR4.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
-                txt_CRMPAR4.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
+                txt_CUFPAR4.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
+                txt_CRMPAR4.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
                 If cbo_TIPPAR4.SelectedIndex < 6 Then txt_PERPAR4.Text = tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value Else txt_VALPAR4.Text = Format(ValorHonorariosParticipantes * CDbl(tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value) / 100, "#,###,##0.00")
             Else
                 cbo_TIPPAR4.SelectedIndex = 0 : txt_NOMPAR4.Text = "" : cbo_CRGPAR4.SelectedIndex = 0 : txt_CUFPAR4.Text = "" : txt_CRMPAR4.Text = "" : txt_PERPAR4.Text = ""
@@ -178,8 +178,8 @@ Partial Friend Class frm_TISS
                 cbo_TIPPAR5.SelectedIndex = tbm_GuiaHonorarios.Fields("TipoParticipacao" & I).Value
                 txt_NOMPAR5.Text = Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & I).Value)
                 cbo_CRGPAR5.SelectedIndex = CInt(IIf(IsNumeric(tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value), tbm_GuiaHonorarios.Fields("ConselhoRegional" & I).Value, 0))
-                txt_CUFPAR5.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
-                txt_CRMPAR5.Text = IIf(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
+                txt_CUFPAR5.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalUF" & I).Value))
+                txt_CRMPAR5.Text = If(IsDBNull(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value), "", Trim(tbm_GuiaHonorarios.Fields("ConselhoRegionalNumero" & I).Value))
                 If cbo_TIPPAR5.SelectedIndex < 6 Then txt_PERPAR5.Text = tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value Else txt_VALPAR5.Text = Format(ValorHonorariosParticipantes * CDbl(tbm_GuiaHonorarios.Fields("PercentualParticipacao" & I).Value) / 100, "#,###,##0.00")
             Else
                 cbo_TIPPAR5.SelectedIndex = 0 : txt_NOMPAR5.Text = "" : cbo_CRGPAR5.SelectedIndex = 0 : txt_CUFPAR5.Text = "" : txt_CRMPAR5.Text = "" : txt_PERPAR5.Text = ""
