@@ -381,7 +381,8 @@ Erro_Recupera_Guia_Despesas:
 
             ' This replaces tbc_GuiaHonorarios with a recordset holding only the chosen guide. Any
             ' later code that reads tbc_GuiaHonorarios sees just that record.
-            tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_GuiaHonorarios.Close()
+            tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, DAO.RecordsetTypeEnum.dbOpenDynaset)
             txt_LocalNome.Text = Trim(tbc_GuiaHonorarios.Fields("ContratanteLocalNome").Value)
             txt_LocalCNPJ.Text = Trim(tbc_GuiaHonorarios.Fields("ContratanteLocalCNPJ").Value)
             txt_LocalCNES.Text = Trim(tbc_GuiaHonorarios.Fields("ContratanteLocalCNES").Value)
