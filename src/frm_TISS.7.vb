@@ -42,7 +42,7 @@ Partial Friend Class frm_TISS
 
                 ' The picked NumeroHistorico is joined in unquoted, as a number.
                 SelectGuiaHonorarios = "select all * from GuiaHonorariosTISS where NumeroHistorico=" & vag_RETPES(0)
-                tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
                 ' The six slots are separate controls, so each needs its own branch. An Index
                 ' outside 0 to 5 matches no case and fills nothing.
