@@ -15,6 +15,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR1.Enabled = False
             txt_CRMPAR1.Enabled = False
             cmd_LocalizaParticipante1.Enabled = False
+            txt_VALPAR1.Enabled = False
             txt_PERPAR1.Enabled = False
 
             txt_NOMPAR1.Text = ""
@@ -23,9 +24,10 @@ Partial Friend Class frm_TISS
             cbo_CRGPAR1.SelectedIndex = 0
             txt_CUFPAR1.Text = ""
             txt_CRMPAR1.Text = ""
-            ' Clearing the percentage fires txt_PERPAR1_TextChanged. Index 0 is below 6, so that
-            ' handler also empties txt_VALPAR1.
+            ' Clearing the percentage fires txt_PERPAR1_TextChanged only when it held text, so the
+            ' fee is emptied directly as well.
             txt_PERPAR1.Text = ""
+            txt_VALPAR1.Text = ""
         Else
             txt_NOMPAR1.Enabled = True
             cmd_LocalizaParticipante1.Enabled = True
@@ -93,6 +95,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR2.Enabled = False
             txt_CRMPAR2.Enabled = False
             cmd_LocalizaParticipante2.Enabled = False
+            txt_VALPAR2.Enabled = False
             txt_PERPAR2.Enabled = False
 
             txt_NOMPAR2.Text = ""
@@ -100,6 +103,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR2.Text = ""
             txt_CRMPAR2.Text = ""
             txt_PERPAR2.Text = ""
+            txt_VALPAR2.Text = ""
         Else
             txt_NOMPAR2.Enabled = True
             cmd_LocalizaParticipante2.Enabled = True
@@ -156,6 +160,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR3.Enabled = False
             txt_CRMPAR3.Enabled = False
             cmd_LocalizaParticipante3.Enabled = False
+            txt_VALPAR3.Enabled = False
             txt_PERPAR3.Enabled = False
 
             txt_NOMPAR3.Text = ""
@@ -163,6 +168,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR3.Text = ""
             txt_CRMPAR3.Text = ""
             txt_PERPAR3.Text = ""
+            txt_VALPAR3.Text = ""
         Else
             txt_NOMPAR3.Enabled = True
             cmd_LocalizaParticipante3.Enabled = True
@@ -219,6 +225,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR4.Enabled = False
             txt_CRMPAR4.Enabled = False
             cmd_LocalizaParticipante4.Enabled = False
+            txt_VALPAR4.Enabled = False
             txt_PERPAR4.Enabled = False
 
             txt_NOMPAR4.Text = ""
@@ -226,6 +233,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR4.Text = ""
             txt_CRMPAR4.Text = ""
             txt_PERPAR4.Text = ""
+            txt_VALPAR4.Text = ""
         Else
             txt_NOMPAR4.Enabled = True
             cmd_LocalizaParticipante4.Enabled = True
@@ -282,6 +290,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR5.Enabled = False
             txt_CRMPAR5.Enabled = False
             cmd_LocalizaParticipante5.Enabled = False
+            txt_VALPAR5.Enabled = False
             txt_PERPAR5.Enabled = False
 
             txt_NOMPAR5.Text = ""
@@ -289,6 +298,7 @@ Partial Friend Class frm_TISS
             txt_CUFPAR5.Text = ""
             txt_CRMPAR5.Text = ""
             txt_PERPAR5.Text = ""
+            txt_VALPAR5.Text = ""
         Else
             txt_NOMPAR5.Enabled = True
             cmd_LocalizaParticipante5.Enabled = True
