@@ -140,7 +140,7 @@ TratErro:
 
         ' This replaces the form-level recordset, so later calls to SalvaLoteGuiaConsulta edit the
         ' current row of this filtered set.
-        tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(StrSQL, System.Reflection.Missing.Value, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(StrSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
         If tbm_GuiaConsulta.RecordCount > 0 Then
             tbm_GuiaConsulta.MoveFirst()
@@ -223,7 +223,7 @@ TratErro:
 
         StrSQL = "select * from GuiaHonorariosTISS where NUMEROLOTE = " & CLng(Lote)
 
-        tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(StrSQL, System.Reflection.Missing.Value, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(StrSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
         If tbm_GuiaHonorarios.RecordCount > 0 Then
             tbm_GuiaHonorarios.MoveFirst()
@@ -272,7 +272,7 @@ TraErro:
         ' that number.
         If Reprocessar = True Then
             Dim StrSQL = "select * from GuiaLotes where NUMEROLOTE = " & CLng(Lote)
-            tbm_GuiaLotes = dbg_Sistema.OpenRecordset(StrSQL, System.Reflection.Missing.Value, DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_GuiaLotes = dbg_Sistema.OpenRecordset(StrSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
             tbm_GuiaLotes.Edit()
             tbm_GuiaLotes("Revisado").Value = False
             tbm_GuiaLotes("Reprocessado").Value = True
@@ -339,12 +339,12 @@ TratErro:
         Dim vaNameXml As String
 
         'Determina o caminho onde são gravados os arquivos XML
-        vaPath = IIf(Mid(vag_PATHDB, Len(vag_PATHDB) - 1, 1) = "\", "", "\") & "XML\"
+        vaPath = IIf(Microsoft.VisualBasic.Right(vag_PATHDB, 1) = "\", "", "\") & "XML\"
         'Determina a última pasta gerada onde os arquivos XML foram gravados
         vaNameXml = vag_PATHDB & vaPath & Format(Lote, "000000000000") & "*"
 
         SelGuiaLotes = "select * from GuiaLotes where NUMEROLOTE = " & CLng(Lote)
-        tbm_GuiaLotes = dbg_Sistema.OpenRecordset(SelGuiaLotes, System.Reflection.Missing.Value, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaLotes = dbg_Sistema.OpenRecordset(SelGuiaLotes, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
         If tbm_GuiaLotes.RecordCount > 0 Then
             ' The row is deleted before the files. If Kill fails, the batch row is already gone.
@@ -421,7 +421,7 @@ TraErro:
         vaMd5 = ""
 
         'Determina o caminho onde são gravados os arquivos XML
-        vaPath = IIf(Mid(vag_PATHDB, Len(vag_PATHDB) - 1, 1) = "\", "", "\") & "XML\"
+        vaPath = IIf(Microsoft.VisualBasic.Right(vag_PATHDB, 1) = "\", "", "\") & "XML\"
         vaFileName = vag_PATHDB & vaPath & Nome
 
         vaArquivo = CreateObject("Scripting.FileSystemObject").OpenTextFile(vaFileName, 1)
@@ -440,7 +440,7 @@ TraErro:
 TratXML:
 
         'Fecha o arquivo XML
-        vaArquivo.Close()
+        If Not vaArquivo Is Nothing Then vaArquivo.Close()
 
         ' These two error codes resume at the statement after the one that failed instead of
         ' aborting the read.
@@ -476,8 +476,8 @@ TratXML:
             ' the next "<". Tag names, attributes and whitespace between adjacent tags are
             ' dropped.
             If Mid(Texto, vaPos, 1) = "<" Then vaChar = False
-            If Mid(Texto, vaPos, 1) = ">" And Mid(Texto, vaPos + 1, 1) <> "<" Then vaChar = True
             If vaChar Then vaTexto = vaTexto & Mid(Texto, vaPos, 1)
+            If Mid(Texto, vaPos, 1) = ">" And Mid(Texto, vaPos + 1, 1) <> "<" Then vaChar = True
         Next vaPos
 
         Return vaTexto
