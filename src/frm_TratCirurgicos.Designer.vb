@@ -112,7 +112,7 @@ Partial Class frm_TratCirurgicos
         '
         Me.cmd_Importar.BackColor = System.Drawing.SystemColors.Control
         Me.cmd_Importar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmd_Importar.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmd_Importar.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmd_Importar.Location = New System.Drawing.Point(444, 119)
@@ -569,7 +569,7 @@ Partial Class frm_TratCirurgicos
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me.cmd_Importar
+        Me.CancelButton = Me.cmd_Fechar
         Me.ClientSize = New System.Drawing.Size(545, 192)
         Me.Controls.Add(Me.cbo_TABCIR)
         Me.Controls.Add(Me.cmd_Importar)
