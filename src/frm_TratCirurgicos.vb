@@ -105,6 +105,11 @@ Friend Class frm_TratCirurgicos
             FuncoesInicializacao.mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
+    Private Sub frm_TratCirurgicos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_TratCirurgicos Is Nothing Then tbm_TratCirurgicos.Close()
+        If Not tbc_TratCirurgicos Is Nothing Then tbc_TratCirurgicos.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         EditarAnteriorCadastro()
     End Sub
@@ -156,7 +161,12 @@ Friend Class frm_TratCirurgicos
         vag_TABELA = "TratCirurgicos"
         Call mdg_LerFormulario(frm_ImportaTabelas, 1, 9)
         ' After the import form closes, the recordset moves to its last record.
-        tbm_TratCirurgicos.MoveLast()
+        If tbm_TratCirurgicos.RecordCount > 0 Then
+            tbm_TratCirurgicos.MoveLast(0)
+            VariaveisRecupera()
+        Else
+            VariaveisLimpa()
+        End If
     End Sub
     Private Sub cmd_Fechar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Fechar.Click
         EditarFecharCadastro()
@@ -198,7 +208,7 @@ Friend Class frm_TratCirurgicos
     Private Sub txt_QCHCIR_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_QCHCIR.Leave
         ' The number is redisplayed with digit grouping when the field loses focus. For example,
         ' 12345 becomes "12,345" with the current locale's separators.
-        txt_QCHCIR.Text = Format(Val(txt_QCHCIR.Text), "###,###,##0")
+        txt_QCHCIR.Text = Format(If(IsNumeric(txt_QCHCIR.Text), CDbl(txt_QCHCIR.Text), 0), "###,###,##0")
     End Sub
     Private Sub txt_AUXCIR_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_AUXCIR.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
@@ -396,7 +406,7 @@ TrataErro:
         ' tbm_TratCirurgicos is used for navigation and edits, and tbc_TratCirurgicos for
         ' duplicate lookups. Keeping them separate lets a lookup seek without moving the record on
         ' screen.
-        tbm_TratCirurgicos = dbg_Sistema.OpenRecordset("TratCirurgicos", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_TratCirurgicos = dbg_Sistema.OpenRecordset("TratCirurgicos")
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset("TratCirurgicos", , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
         Return True
