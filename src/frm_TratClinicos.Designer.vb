@@ -470,7 +470,7 @@ Partial Class frm_TratClinicos
 		Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.BackColor = System.Drawing.SystemColors.Control
-		Me.CancelButton = Me.cmd_Importar
+		Me.CancelButton = Me.cmd_Fechar
 		Me.ClientSize = New System.Drawing.Size(546, 192)
 		Me.Controls.Add(Me.cbo_TABCLI)
 		Me.Controls.Add(Me.cmd_Importar)
