@@ -148,7 +148,10 @@ Partial Friend Class frm_TratClinicos
         vag_TABELA = "TratClinicos"
         Call mdg_LerFormulario(frm_ImportaTabelas, 1, 9)
         ' After the import, the recordset is moved to the last record in the current order.
-        tbm_TratClinicos.MoveLast()
+        If tbm_TratClinicos.RecordCount > 0 Then
+            tbm_TratClinicos.MoveLast()
+            VariaveisRecupera()
+        End If
     End Sub
 
     Private Sub cmd_Fechar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Fechar.Click
@@ -392,7 +395,7 @@ TrataErro:
         ' Two recordsets are opened on the same table. tbm_TratClinicos is used for browsing and
         ' editing, and tbc_TratClinicos is used for duplicate lookups without moving the record
         ' being edited.
-        tbm_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos")
         tbc_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos", , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
         AbrirTabelas = True
