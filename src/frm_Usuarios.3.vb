@@ -120,7 +120,7 @@ Erro_VariaveisSalva:
 
        On Error GoTo Erro_AbrirTabelas
 
-        tbm_usuarios = dbg_Sistema.OpenRecordset("Usuarios", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_usuarios = dbg_Sistema.OpenRecordset("Usuarios", DAO.RecordsetTypeEnum.dbOpenTable)
         tbc_Usuarios = dbg_Sistema.OpenRecordset("Usuarios", , DAO.RecordsetOptionEnum.dbReadOnly)
 
         ' Se passar por todos os comandos sem erro retorna True
