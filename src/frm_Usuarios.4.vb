@@ -217,10 +217,9 @@ L0:
         Exit Sub
 
 L0:
-        ' When retry is declined, execution continues after the failing statement, unlike the
-        ' other handlers.
+        ' When retry is declined, the sub ends, like the other handlers.
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then Resume
-        Resume Next
+        Exit Sub
 
     End Sub
 
