@@ -206,7 +206,7 @@ Partial Friend Class frm_VisListagemMovimentos
                         ' A record with several procedure slots gets one extra row per further
                         ' slot. Doctor, insurer, date and patient appear only on its first row,
                         ' and the receipt only on its last.
-                        If ContPro > 0 Then
+                        If ContPro > 0 And (TipPro = 0 Or TipPro = tbc_Historicos.Fields("TI" & CamVal & "PRO").Value) Then
                             'verifica se tem mais de um tipo de procedimento e cria um registro a mais para cada conjunto tipo e valor
                             RegPro = RegPro + 1
                             grd_Mostra.RowCount = grd_Mostra.RowCount + 1
