@@ -149,11 +149,13 @@ Friend Class frm_VisListagemRecibos
             ' With no matching receipts the form closes at once and the function returns False.
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             grd_Mostra.Visible = False
+            Call FechaTabelas()
             Me.Close()
             Exit Function
         End If
         grd_Mostra.Visible = True
         MostraRecibos = True
+        Call FechaTabelas()
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         Exit Function
@@ -168,10 +170,17 @@ Erro_Form_Activate:
         Err.Number = intCodErro
         ' When mdg_TrataErro returns True the failing statement runs again.
         If blnReturn Then Resume
+        Call FechaTabelas()
         Call mdg_MostraMensagem("")
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         Exit Function
     End Function
+	Private Sub FechaTabelas()
+		If Not tbc_Recibos Is Nothing Then tbc_Recibos.Close()
+		tbc_Recibos = Nothing
+		If Not tbc_Pacientes Is Nothing Then tbc_Pacientes.Close()
+		tbc_Pacientes = Nothing
+	End Sub
 	Public Sub ConfiguraToolTipText()
 		
 		ToolTip1.SetToolTip(cmd_Fechar, "Fecha visualização da listagem")
