@@ -13,7 +13,7 @@ Friend Class frm_VisualizaImagens
     Private Sub frm_VisualizaImagens_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         On Error GoTo Erro
 
-        Dim AlturaVisualizacao, LarguraVisualizacao As Short
+        Dim AlturaVisualizacao, LarguraVisualizacao As Integer
         Dim PerRedAltura, PerRedLargura As Single
 
         'Modo de Apresentação
@@ -134,6 +134,7 @@ Erro:
 	
 	Private Sub ReduzirImagem(ByRef IndPerRed As Single)
 		Dim mnuConf As New System.Windows.Forms.MenuStrip
+		Dim Largura As Integer
 		
 		' Index 0 gives 1.5 times the fitted size, 5 gives 1.0 and 10 gives 0.5. With
 		' PerRedInicial 0.8 and index 3, PerRed is 0.8 × 1.2 = 0.96, so the title shows 96%
@@ -151,7 +152,7 @@ Erro:
 		img_Imagem.Load()
 		
 		Altura = mdg_PixelsToTwips(img_Imagem.Height) + (20 * 19) + (13 * 20)
-		' Largura is a Short, so a result above 32767 twips overflows here.
+		' Largura is a local Integer here, so wide zoomed images fit in it.
 		Largura = mdg_PixelsToTwips(img_Imagem.Width) + (20 * 4)
 		
 		' The window never shrinks below 1000 by 4000 twips, whatever the zoom.
