@@ -42,9 +42,11 @@ Namespace DAO
         Private Loaded As Integer                 ' Database.Stamp(Table) when the rows were read
         Private Closed As Boolean
         Private _NoMatch As Boolean
+        Private ReadOnly Opened As Object()       ' the source, type and options it was opened with
 
         Friend Sub New(Db As Database, Source As String, Type As Object, Options As Object, Params As Parameters)
             Me.Db = Db
+            Opened = {Source, Type, Options}
             Me.Params = Params
             Dim TypeVal As Integer = OptionalValue(Type), OptionVal As Integer = OptionalValue(Options)
             IsReadOnly = (OptionVal And RecordsetOptionEnum.dbReadOnly) <> 0 OrElse TypeVal = RecordsetTypeEnum.dbOpenSnapshot
@@ -522,6 +524,17 @@ Namespace DAO
             CurrentDeleted = True
             Mode = 0
         End Sub
+
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                Return CType(Mode, EditModeEnum)
+            End Get
+        End Property
+
+        ''' <summary>Another recordset over the same rows, with its own current record.</summary>
+        Public Function Clone() As Recordset
+            Return Db.Track(New Recordset(Db, CStr(Opened(0)), Opened(1), Opened(2), Params))
+        End Function
 
         Public Sub Close()
             If Closed Then Return

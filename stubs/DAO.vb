@@ -32,6 +32,12 @@ Namespace DAO
         dbUpdateRegular = 1
     End Enum
 
+    Public Enum EditModeEnum
+        dbEditNone = 0
+        dbEditInProgress = 1
+        dbEditAdd = 2
+    End Enum
+
     ''' <summary>DAO's global constants, which files importing DAO use unqualified.</summary>
     Public Module DAOConstants
         Public Const dbOpenDynaset As RecordsetTypeEnum = RecordsetTypeEnum.dbOpenDynaset

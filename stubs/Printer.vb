@@ -293,6 +293,24 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
             CurrentY = 0
         End Sub
 
+        ''' <summary>Drops the document in progress: none of its pages is written.</summary>
+        Public Sub KillDoc()
+            If vPagina IsNot Nothing Then
+                vGrafico.Dispose()
+                vPagina.Dispose()
+                vPagina = Nothing
+            End If
+            For Each vFolha In vPaginas
+                vFolha.Dispose()
+            Next
+            vPaginas.Clear()
+            vTextos.Clear()
+            vTextoPagina = ""
+            vPage = 1
+            CurrentX = 0
+            CurrentY = 0
+        End Sub
+
         ''' <summary>
         ''' Ends the document: each page becomes raltaza_(time)_p(n).png in the printer folder, and
         ''' the object starts afresh for the next document (fonts and scale are kept).
