@@ -24,6 +24,24 @@ Public Class InicioTests
         Assert.Equal(Pasta, vag_PATHDB)
     End Sub
 
+    ''' <summary>A Siscon.ini of an older version, without the last lines, keeps its options; the
+    ''' lines it lacks take their defaults.</summary>
+    <Fact>
+    Public Sub Inicio_SisconIniDeVersaoAnteriorMantemAsOpcoes()
+        Preparar()
+        vag_MSGINT = 3
+        mdg_ConfiguracoesSalvar()
+        Dim Ini = Path.Combine(Pasta, "Siscon.ini")
+        Dim Linhas = File.ReadAllLines(Ini)
+        File.WriteAllLines(Ini, Linhas.Take(Linhas.Length - 11))
+        vag_MSGINT = 0 : vag_BLOQUE = 0
+        Responder()
+        Assert.True(mdg_LerConfiguracaoInicial())
+        Assert.Empty(Mensagens)
+        Assert.Equal(3S, vag_MSGINT)
+        Assert.Equal(24, vag_BLOQUE)
+    End Sub
+
     <Fact>
     Public Sub Inicio_AoFecharOsBancosOUsuarioSaiDoSistema()
         ' How Sair and the main window's close box end, after Application.Exit (which would end
