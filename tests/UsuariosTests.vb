@@ -85,6 +85,20 @@ Public Class UsuariosTests
         Assert.EndsWith("""SUPERVISOR"",""True"",""True"",""True""", File.ReadAllLines(Path.Combine(Pasta, "login.txt")).Last())
     End Sub
 
+    ''' <summary>A user whose copy and receipt rights are empty, as in a database of an older version,
+    ''' is read at the login with neither right.</summary>
+    <Fact>
+    Public Sub Login_DireitosDeCopiaERecibosVaziosLidosComoNenhum()
+        Iniciar()
+        dbg_Sistema.Execute("update Usuarios set ACECOP = null, ACEREC = null where NOMUSU = 'SUPERVISOR'")
+        dbg_Sistema.Close()
+        Assert.True(mdg_AbrirBDSistema())
+        vag_ACECOP = 1 : vag_ACEREC = 1
+        mdg_LerUsuario("SUPERVISOR")
+        Assert.Equal(0, vag_ACECOP)
+        Assert.Equal(0, vag_ACEREC)
+    End Sub
+
     <Fact>
     Public Sub Usuarios_DoisUsuariosComAcessosDiferentesValemNosMenusAposTrocarUsuario()
         AbrirPrograma()
