@@ -9,7 +9,7 @@ Partial Friend Class frmMDI_Sistema
         End Select
     End Sub
     Private Sub Recorta()
-        If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
+        If Me.ActiveMdiChild IsNot Nothing AndAlso TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
             Dim txt = CType(Me.ActiveMdiChild.ActiveControl, TextBox)
             Dim cursorPosition As Integer = txt.SelectionStart
             Dim lenChar As Integer = txt.SelectionLength
@@ -30,7 +30,7 @@ Partial Friend Class frmMDI_Sistema
         End If
     End Sub
     Private Sub Copia()
-        If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
+        If Me.ActiveMdiChild IsNot Nothing AndAlso TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
             Dim txt = CType(Me.ActiveMdiChild.ActiveControl, TextBox)
 
             Dim cursorPosition As Integer = txt.SelectionStart
@@ -50,7 +50,7 @@ Partial Friend Class frmMDI_Sistema
     End Sub
 
     Private Sub Cola()
-        If TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
+        If Me.ActiveMdiChild IsNot Nothing AndAlso TypeOf Me.ActiveMdiChild.ActiveControl Is TextBox Then
             Dim txt = CType(Me.ActiveMdiChild.ActiveControl, TextBox)
             Dim strt As Integer
             strt = txt.SelectionStart
