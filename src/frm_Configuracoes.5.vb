@@ -339,7 +339,7 @@ trata_erro:
         Exit Sub
 trata_erro:
         MsgBox("Drive não está pronto!" & Chr(13) & "Erro: " & Err.Description & " (" & Err.Number & ")", vbExclamation, "ATENÇÃO")
-        Resume Next
+        Exit Sub
     End Sub
     Private Sub LocalizaDriveBD(ByVal Drive As String)
         Dim i As Short
