@@ -282,7 +282,7 @@ Partial Friend Class frmMDI_Sistema
             MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "ATENÇÃO")
         Else
             ' DefaultButton2 makes No the default, so pressing Enter does not start the backup.
-            vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
+            vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
             If vlb_Fechar Then
                 ' vag_JanelasFechadas is set and the message timer is stopped before the database
                 ' is closed. This keeps a tick from running mdg_VerificaMensagem while the
@@ -317,7 +317,7 @@ Partial Friend Class frmMDI_Sistema
         If vag_ACEREC < 1 Then
             MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "ATENÇÃO")
         Else
-            vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
+            vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
             If vlb_Fechar Then
                 vag_JanelasFechadas = True
                 tim_TimerMensagem.Enabled = False
@@ -341,7 +341,7 @@ Partial Friend Class frmMDI_Sistema
     Public Sub mnu_UtiComBD_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_UtiComBD.Click
 
         ' The prompt warns that compaction cannot be interrupted. No is the default button.
-        If MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Esta operação não poderá ser interrompida de forma alguma." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
+        If MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Esta operação não poderá ser interrompida de forma alguma." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
             vag_JanelasFechadas = True
             tim_TimerMensagem.Enabled = False
 
@@ -362,7 +362,7 @@ Partial Friend Class frmMDI_Sistema
     Public Sub mnu_UtiTem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_UtiTem.Click
         Dim vlb_Fechar As Boolean
 
-        vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
+        vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
         If vlb_Fechar Then
             vag_JanelasFechadas = True
             tim_TimerMensagem.Enabled = False
@@ -384,7 +384,7 @@ Partial Friend Class frmMDI_Sistema
     Public Sub mnu_UtiAtuBD_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_UtiAtuBD.Click
         Dim vlb_Fechar As Boolean
 
-        vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
+        vlb_Fechar = (MsgBox("Esta operação fechará todas as janelas ativas no momento." & Chr(13) & Chr(13) & "Para que esta operação seja realizada com sucesso, não pode haver " & Chr(13) & "outro usuário utilizando o sistema no momento." & Chr(13) & Chr(13) & "Deseja continuar ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes)
         If vlb_Fechar Then
             vag_JanelasFechadas = True
             tim_TimerMensagem.Enabled = False
