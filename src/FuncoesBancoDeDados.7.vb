@@ -14,7 +14,7 @@ Partial Module FuncoesBancoDeDados
         Dim vlh_Comando As String
 
         vlh_Comando = "select * from Recibos"
-        vtb_Recibos = dbg_Sistema.OpenRecordset(vlh_Comando, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        vtb_Recibos = dbg_Sistema.OpenRecordset(vlh_Comando)
         ' The copy runs only while the table has rows and its sixth field is still SNTERC. After
         ' the DROP the field is no longer there, so a second run changes nothing.
         If vtb_Recibos.RecordCount > 0 And vtb_Recibos.Fields(5).Name = "SNTERC" Then
@@ -32,6 +32,8 @@ Partial Module FuncoesBancoDeDados
             vdb_Base = dbg_Sistema
             vdb_Base.Execute("ALTER TABLE Recibos DROP COLUMN SNTERC INTEGER")
             vdb_Base = Nothing
+        Else
+            vtb_Recibos.Close()
         End If
         mdg_AlteraBD24_Tabelas = True
         Cursor.Current = Cursors.Default
@@ -124,7 +126,7 @@ mdg_TrataErro:
         vtb_Licenca.Update()
 
         Dim vtb_Usuarios As DAO.Recordset
-        vtb_Usuarios = dbg_Sistema.OpenRecordset("Usuarios", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        vtb_Usuarios = dbg_Sistema.OpenRecordset("Usuarios")
         vtb_Usuarios.MoveFirst()
         While Not vtb_Usuarios.EOF
             vtb_Usuarios.Edit()
@@ -145,9 +147,10 @@ mdg_TrataErro:
             vtb_Usuarios.Update()
             vtb_Usuarios.MoveNext()
         End While
+        vtb_Usuarios.Close()
 
         Dim vtb_AgendaConsultas As DAO.Recordset
-        vtb_AgendaConsultas = dbg_Sistema.OpenRecordset("AgendaConsultas", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        vtb_AgendaConsultas = dbg_Sistema.OpenRecordset("AgendaConsultas")
         vtb_AgendaConsultas.MoveFirst()
         While Not vtb_AgendaConsultas.EOF
             vtb_AgendaConsultas.Edit()
@@ -157,9 +160,10 @@ mdg_TrataErro:
             vtb_AgendaConsultas.Update()
             vtb_AgendaConsultas.MoveNext()
         End While
+        vtb_AgendaConsultas.Close()
 
         Dim vtb_Historicos As DAO.Recordset
-        vtb_Historicos = dbg_Sistema.OpenRecordset("Historicos", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        vtb_Historicos = dbg_Sistema.OpenRecordset("Historicos")
         vtb_Historicos.MoveFirst()
         While Not vtb_Historicos.EOF
             vtb_Historicos.Edit()
@@ -168,6 +172,7 @@ mdg_TrataErro:
             vtb_Historicos.Update()
             vtb_Historicos.MoveNext()
         End While
+        vtb_Historicos.Close()
 
         MsgBox("Conversão do Banco de Dados realizada com sucesso.", MsgBoxStyle.Exclamation, "ATENÇÃO")
 
