@@ -273,8 +273,9 @@ Trata_Erro:
             DirListBox.Nodes(0).Expand()
         End If
         Exit Sub
-' Any error ends the handler without a message.
+' Any error shows its message and ends the handler.
 Falhou:
+        MsgBox("Erro ao abrir o diretório: " & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Public Sub ConfiguraToolTipText()
