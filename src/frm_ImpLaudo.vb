@@ -352,7 +352,7 @@ TrataRetorno:
 
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
 
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac,,RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 
             ' The base query is "top 1", so RecordCount is 0 or 1 and only tells whether a match
             ' exists.
@@ -818,7 +818,7 @@ TrataErro:  '// TRATAMENTO DE ERROS //
 
         SelectManInd = SelectGerInd & " where " & FiltroMed & FiltroManInd
 
-        tbc_Indicacoes = dbg_Sistema.OpenRecordset(SelectManInd,,RecordsetOptionEnum.dbAppendOnly)
+        tbc_Indicacoes = dbg_Sistema.OpenRecordset(SelectManInd)
         If tbc_Indicacoes.RecordCount > 0 Then
             ' The referral name chosen in the search goes into the A/C field.
             txt_NOMMED.Text = tbc_Indicacoes.Fields("NOMIND").Value
@@ -869,7 +869,7 @@ TrataErro:  '// TRATAMENTO DE ERROS //
 
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
 
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac,,RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
@@ -885,7 +885,7 @@ TrataErro:  '// TRATAMENTO DE ERROS //
         Dim Cont As Short
 
         SelectManLau = SelectGerLau & " where " & FiltroEsp
-        tbc_Laudos = dbg_Sistema.OpenRecordset(SelectManLau,,RecordsetOptionEnum.dbAppendOnly)
+        tbc_Laudos = dbg_Sistema.OpenRecordset(SelectManLau)
 
 
         ReDim vag_CAMPES(1)                                                         'Redimensionando para que a quantidade de colunas que serão ocultas da tela de pesquisa
@@ -942,7 +942,7 @@ TrataErro:  '// TRATAMENTO DE ERROS //
 
         SelectManLau = SelectGerLau & " where " & FiltroEsp & FiltroManLau
 
-        tbc_Laudos = dbg_Sistema.OpenRecordset(SelectManLau,,RecordsetOptionEnum.dbAppendOnly)
+        tbc_Laudos = dbg_Sistema.OpenRecordset(SelectManLau)
         If tbc_Laudos.RecordCount > 0 Then
             ' Coloca o Cabeçalho novo da Laudos no texto do Relatório
             If Not Trim(tbc_Laudos.Fields("CABLAU").Value) = "" And Trim(txt_TITLAU.Text) = "" Then
