@@ -259,7 +259,7 @@ TrataErro:
             ' A patient must pass the doctor filter and vag_FilPacExcObtCan as well as match the
             ' name. Otherwise the patient is rejected even though the name exists.
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
                 NumPac = CInt(tbc_Pacientes.Fields("NUMPAC").Value)
@@ -584,7 +584,7 @@ TrataErro:
         ' applies.
         FiltroManPac = " and NUMPAC = " & Trim(CStr(Num))
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = CStr(tbc_Pacientes.Fields("NOMPAC").Value)
             NumPac = CInt(tbc_Pacientes.Fields("NUMPAC").Value)
@@ -599,7 +599,7 @@ TrataErro:
         SelectManRem = SelectGerRem & " where " & FiltroEsp
         ' This only checks that some medicine passes the specialty filter before the search form
         ' is opened.
-        tbc_Remedios = dbg_Sistema.OpenRecordset(SelectManRem, , RecordsetOptionEnum.dbAppendOnly)
+        tbc_Remedios = dbg_Sistema.OpenRecordset(SelectManRem)
         ReDim vag_CAMPES(4)
         ReDim vag_ORDPES(4, 3)
         If tbc_Remedios.RecordCount > 0 Then
@@ -645,7 +645,7 @@ TrataErro:
 
         FiltroManRem = " and NUMREM = " & Trim(CStr(Num))
         SelectManRem = SelectGerRem & " where " & FiltroEsp & FiltroManRem
-        tbc_Remedios = dbg_Sistema.OpenRecordset(SelectManRem, , RecordsetOptionEnum.dbAppendOnly)
+        tbc_Remedios = dbg_Sistema.OpenRecordset(SelectManRem)
         If tbc_Remedios.RecordCount > 0 Then
             txt_TEXTOO.Focus()
             ' Clearing SelectedText first makes the inserted medicine replace any selection. Each
