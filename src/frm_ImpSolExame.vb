@@ -277,7 +277,7 @@ TrataErro:
             FiltroManPac = " and NOMPAC = " & "'" & Replace(Trim(NOM), "'", "''") & "'"
             ' FiltroManPac starts with " and", so FiltroMed must come right after " where ".
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
             ' SelectGerPac is "top 1", so the recordset holds zero or one row. RecordCount read
             ' right after opening tells these apart, and callers then read that row.
             If tbc_Pacientes.RecordCount > 0 Then
@@ -571,7 +571,7 @@ TrataErro:
 	Sub LocalizaPaciente(ByRef Num As Object)
 		FiltroManPac = " and NUMPAC = " & Trim(Num)
 		SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-		tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 		If tbc_Pacientes.RecordCount > 0 Then
 			txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
 			NumPac = tbc_Pacientes.Fields("NUMPAC").Value
@@ -581,7 +581,7 @@ TrataErro:
 	End Sub
 	Sub LocalizarExame()
 		SelectManExa = SelectGerExa & " where " & FiltroEsp
-		tbc_Exames = dbg_Sistema.OpenRecordset(SelectManExa, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_Exames = dbg_Sistema.OpenRecordset(SelectManExa)
 		' ReDim without Preserve drops whatever search setup the patient lookup left behind.
 		ReDim vag_CAMPES(1)
 		ReDim vag_ORDPES(1, 3)
@@ -615,7 +615,7 @@ TrataErro:
     Sub LocalizaExame(ByRef Num As Object)
 		FiltroManExa = " and NUMEXA = " & Trim(Num)
 		SelectManExa = SelectGerExa & " where " & FiltroEsp & FiltroManExa
-		tbc_Exames = dbg_Sistema.OpenRecordset(SelectManExa, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_Exames = dbg_Sistema.OpenRecordset(SelectManExa)
 		If tbc_Exames.RecordCount > 0 Then
 			txt_TEXTOO.Focus()
 			txt_TEXTOO.SelectedText = Trim(tbc_Exames.Fields("NOMEXA").Value) & ""
