@@ -218,7 +218,7 @@ TrataErro:
             ' name that exists in Pacientes, the user gets the blocked-patient message instead of
             ' the not-found one.
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac,, DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
                 NumPac = tbc_Pacientes.Fields("NUMPAC").Value
@@ -522,7 +522,7 @@ TrataErro:
         ' as the patient of the saved record.
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac,, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
@@ -532,7 +532,7 @@ TrataErro:
     End Sub
     Sub LocalizarOrientacao()
         SelectManOri = SelectGerOri & " where " & FiltroEsp
-        tbc_Orientacoes = dbg_Sistema.OpenRecordset(SelectManOri,, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Orientacoes = dbg_Sistema.OpenRecordset(SelectManOri)
 
         ' The shared search arrays are resized to two result columns and two sort options for the
         ' template lookup.
@@ -573,7 +573,7 @@ TrataErro:
     Sub LocalizaOrientacao(ByRef Num As Object)
         FiltroManOri = " and NUMORI = " & Trim(Num)
         SelectManOri = SelectGerOri & " where " & FiltroEsp & FiltroManOri
-        tbc_Orientacoes = dbg_Sistema.OpenRecordset(SelectManOri,, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Orientacoes = dbg_Sistema.OpenRecordset(SelectManOri)
 
         If tbc_Orientacoes.RecordCount > 0 Then
             txt_TEXTOO.Focus()
