@@ -296,7 +296,7 @@ TrataError:
             ' vag_FilPacExcObtCan holds is joined directly after FiltroMed, so it must be empty or
             ' begin with its own conjunction.
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
@@ -671,7 +671,7 @@ TrataError:
         'Localiza paciente invocando por codigo
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
@@ -688,7 +688,7 @@ TrataError:
         'Emite relacao de dietas
 
         SelectManDie = SelectGerDie & " where " & FiltroEsp
-        tbc_Dietas = dbg_Sistema.OpenRecordset(SelectManDie, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Dietas = dbg_Sistema.OpenRecordset(SelectManDie)
 
         ReDim vag_CAMPES(1)
         ReDim vag_ORDPES(1, 3)
@@ -732,7 +732,7 @@ TrataError:
         'Localiza Dieta invocando por codigo
         FiltroManDie = " and NUMDIE = " & Trim(Num)
         SelectManDie = SelectGerDie & " where " & FiltroEsp & FiltroManDie
-        tbc_Dietas = dbg_Sistema.OpenRecordset(SelectManDie, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Dietas = dbg_Sistema.OpenRecordset(SelectManDie)
 
         If tbc_Dietas.RecordCount > 0 Then
             ' Focus first so SelectedText inserts at the caret. Any selected text is replaced.
