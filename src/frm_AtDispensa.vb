@@ -338,7 +338,7 @@ TrataErro:
 			' becomes D''ÁVILA.
 			FiltroPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
 			SelectPac = "select * from Pacientes where " & FiltroMed & vag_FilPacExcObtCan & FiltroPac
-			tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+			tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
 			If tbc_Pacientes.RecordCount > 0 Then
 				VerificaPaciente = True
 			Else
@@ -462,7 +462,7 @@ TrataErro:
 		' Only FiltroMed is used here, so a patient loaded this way is still checked by
 		' VerificaPaciente before printing.
 		SelectPac = "select * from Pacientes where " & FiltroMed & FiltroPac
-		tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
 		If tbc_Pacientes.RecordCount > 0 Then
 			txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
 		Else
@@ -526,7 +526,7 @@ TrataErro:
 	End Function
 	Public Function LocalizaExame(ByRef Num As Integer) As Boolean
 		SelectExa = "select * from Exames where " & FiltroEsp & " and NUMEXA = " & Trim(CStr(Num))
-		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa)
 		If tbc_Exames.RecordCount > 0 Then
 			LocalizaExame = True
 			' nompro is set only on success, and MontaTexto reads it only when this returns True.
@@ -538,7 +538,7 @@ TrataErro:
 	End Function
 	Public Function LocalizaTratClinico(ByRef Num As Integer) As Boolean
 		SelectCli = "select * from TratClinicos where " & FiltroEsp & " and NUMCLI = " & Trim(CStr(Num))
-		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli)
 		If tbc_TratClinicos.RecordCount > 0 Then
 			LocalizaTratClinico = True
 			nompro = Trim(tbc_TratClinicos.Fields("NOMCLI").Value)
@@ -549,7 +549,7 @@ TrataErro:
 	End Function
 	Public Function LocalizaTratCirurgico(ByRef Num As Integer) As Boolean
 		SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " and NUMCIR = " & Trim(CStr(Num))
-		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir)
 		If tbc_TratCirurgicos.RecordCount > 0 Then
 			LocalizaTratCirurgico = True
 			nompro = Trim(tbc_TratCirurgicos.Fields("NOMCIR").Value)
@@ -561,7 +561,7 @@ TrataErro:
 	Public Function LocalizaDiagnostico(ByRef Num As Object) As Boolean
 		FiltroDia = " and NUMDIA = " & Trim(CStr(Num))
 		SelectDia = "select * from Diagnosticos where " & FiltroEsp & FiltroDia
-		tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia)
 		If tbc_Diagnosticos.RecordCount > 0 Then
 			' This sets the class-level CidDia that MontaTexto reads.
 			CidDia = Trim(tbc_Diagnosticos.Fields("CIDDIA").Value)
