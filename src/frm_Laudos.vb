@@ -298,7 +298,7 @@ TrataErro:
 		'Esta função abre as tabelas que serão utilizadas neste programa
 		On Error GoTo TrataErro
 		
-		tbm_Laudos = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Laudos = dbg_Sistema.OpenRecordset(Tabela)
 		' Separate recordsets let searches run without moving the record on screen.
 		tbc_Laudos = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbReadOnly)
 		tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
