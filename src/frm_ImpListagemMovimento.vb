@@ -61,6 +61,14 @@ Friend Class frm_ImpListagemMovimento
             tbc_Exames.Close()
             tbc_Exames = Nothing
         End If
+        If tbc_TratClinicos IsNot Nothing Then
+            tbc_TratClinicos.Close()
+            tbc_TratClinicos = Nothing
+        End If
+        If tbc_TratCirurgicos IsNot Nothing Then
+            tbc_TratCirurgicos.Close()
+            tbc_TratCirurgicos = Nothing
+        End If
 
         mdg_ObjetosEdicaoDesabilita()
 
@@ -178,6 +186,10 @@ TrataErro:
 
         CON = 0
 
+        If tbc_TratClinicos IsNot Nothing Then
+            tbc_TratClinicos.Close()
+            tbc_TratClinicos = Nothing
+        End If
         tbc_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos")
         tbc_TratClinicos.Index = "NOMCLI"
 
@@ -221,6 +233,10 @@ TrataErro:
 
         CON = 0
 
+        If tbc_TratCirurgicos IsNot Nothing Then
+            tbc_TratCirurgicos.Close()
+            tbc_TratCirurgicos = Nothing
+        End If
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset("TratCirurgicos")
         tbc_TratCirurgicos.Index = "NOMCIR"
 
