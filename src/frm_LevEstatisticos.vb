@@ -80,6 +80,14 @@ Friend Class frm_LevEstatisticos
             tbc_Exames.Close()
             tbc_Exames = Nothing
         End If
+        If Not tbc_TratClinicos Is Nothing Then
+            tbc_TratClinicos.Close()
+            tbc_TratClinicos = Nothing
+        End If
+        If Not tbc_TratCirurgicos Is Nothing Then
+            tbc_TratCirurgicos.Close()
+            tbc_TratCirurgicos = Nothing
+        End If
     End Sub
 
     ''' <summary>
@@ -485,6 +493,10 @@ TrataErro:
         On Error GoTo TrataErro
 
         SelectCli = "select * from TratClinicos where NUMCLI > 0 order by NOMCLI"
+        If Not tbc_TratClinicos Is Nothing Then
+            tbc_TratClinicos.Close()
+            tbc_TratClinicos = Nothing
+        End If
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbReadOnly)
         x = tbc_TratClinicos.RecordCount
         cbo_NUMPRO.Items.Clear()
@@ -514,6 +526,10 @@ TrataErro:
         On Error GoTo TrataErro
 
         SelectCir = "select all * from TratCirurgicos where NUMCIR > 0 order by NOMCIR"
+        If Not tbc_TratCirurgicos Is Nothing Then
+            tbc_TratCirurgicos.Close()
+            tbc_TratCirurgicos = Nothing
+        End If
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbReadOnly)
         x = tbc_TratCirurgicos.RecordCount
         cbo_NUMPRO.Items.Clear()
