@@ -464,6 +464,7 @@ TrataErro:
             tbc_Exames = Nothing
         End If
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If Not tbc_Exames.EOF Then tbc_Exames.MoveLast()
         x = tbc_Exames.RecordCount
         cbo_NUMPRO.Items.Clear()
         cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Todos>"))
@@ -498,6 +499,7 @@ TrataErro:
             tbc_TratClinicos = Nothing
         End If
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If Not tbc_TratClinicos.EOF Then tbc_TratClinicos.MoveLast()
         x = tbc_TratClinicos.RecordCount
         cbo_NUMPRO.Items.Clear()
         cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Todos>"))
@@ -531,6 +533,7 @@ TrataErro:
             tbc_TratCirurgicos = Nothing
         End If
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If Not tbc_TratCirurgicos.EOF Then tbc_TratCirurgicos.MoveLast()
         x = tbc_TratCirurgicos.RecordCount
         cbo_NUMPRO.Items.Clear()
         cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Todos>"))
@@ -560,6 +563,7 @@ TrataErro:
 
         SelectDia = "select * from Diagnosticos where NUMDIA > 0 order by NOMDIA"
         tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, , DAO.RecordsetOptionEnum.dbReadOnly)
+        If Not tbc_Diagnosticos.EOF Then tbc_Diagnosticos.MoveLast()
         x = tbc_Diagnosticos.RecordCount
         cbo_NUMDIA.Items.Clear()
         cbo_NUMDIA.Items.Add(New MeuItemData(0, "<Todos>"))
