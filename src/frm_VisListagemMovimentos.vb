@@ -86,7 +86,7 @@ Partial Friend Class frm_VisListagemMovimentos
             ' A history record holds up to three procedures, and it matches when any of its three
             ' type slots has the chosen type.
             FilHis = FilHis & " and ( TI1PRO = " & TipPro & " or TI2PRO = " & TipPro & " or TI3PRO = " & TipPro & " )"
-            If TipPro > 2 And NumPro > 1 Then                                                      '  getcode do procedimento eh opcional
+            If TipPro > 1 And NumPro > 0 Then                                                      '  getcode do procedimento eh opcional
                 '  obter o GETCODE do procedimento em questao para criar um filtro no Historicos
                 '  isto eh necessario, pois o GETCODE do procedimento pode ser proprio ou do AMB90
                 Select Case TipPro
@@ -100,9 +100,8 @@ Partial Friend Class frm_VisListagemMovimentos
                         tbc_PROCED = mdg_LocalizaBDNumero("TratCirurgicos", NumPro)
                         If tbc_PROCED.RecordCount Then PrePro = tbc_PROCED.Fields("AMBCIR").Value
                 End Select
-                ' The history slots hold the code read from the procedure's own table, not NumPro
-                ' itself.
-                FilHis = FilHis & " and ( NU1PRO = " & PrePro & " or NU2PRO = " & PrePro & " or NU3PRO = " & PrePro & " )"
+                ' The history slots hold the procedure's own number, NumPro.
+                FilHis = FilHis & " and ( NU1PRO = " & NumPro & " or NU2PRO = " & NumPro & " or NU3PRO = " & NumPro & " )"
             End If
         End If
         ' Sorting by doctor, then insurer, then date keeps each doctor's lines grouped by insurer.
