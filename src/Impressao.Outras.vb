@@ -204,7 +204,7 @@ TrataErro:
             Dim var_AltRod As Short
             var_AltRod = mdg_AlturaRodapeRelatorio(MedNum, TipCab)
             Dim var_AltDta As Short
-            var_AltDta = mdg_AlturaDataCidadeMedico(MedNum, 0)
+            var_AltDta = mdg_AlturaDataCidadeMedico(MedNum, TipCab)
             mdg_ConfiguraFonteGeral()
             Dim TexJus
             TexJus = mdg_JustificaTextoLinha(TexImp, vag_LARPAG) 'Aqui foi agrupado os paragrafos de mesmo estilo
