@@ -350,6 +350,38 @@ Public Class ImpressoesTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The movement of one clinical treatment, printed and previewed, lists only the visits with it
+    ''' (the histories keep the treatment's number).
+    ''' </summary>
+    <Fact>
+    Public Sub Movimento_DeUmTratamentoClinicoListaSoAsConsultasComEle()
+        Abrir()
+        Incluir("Pacientes", "NUMPAC", 2, "NOMPAC", "JOSE SOUZA", "RGCPAC", "")
+        Incluir("TratClinicos", "AMBCLI", "10101012", "NOMCLI", "CURATIVO")
+        Incluir("TratClinicos", "AMBCLI", "30101018", "NOMCLI", "SUTURA")
+        For Each Consulta In {({1, 1}), ({2, 2})}
+            Incluir("Historicos", "NUMPAC", Consulta(0), "DATHIS", Dia, "MEDICO", 1, "NUMCON", 0, "TI1PRO", 3, "NU1PRO", Consulta(1), "VL1PRO", 100, "NUMREC", 0)
+        Next
+        Forms.frmMDI_Sistema.mnu_ImpMov.PerformClick()
+        With Forms.frm_ImpListagemMovimento
+            .txt_DataInicio.Value = Dia
+            .txt_DataFim.Value = Dia
+            .cbo_TIPPRO.SelectedIndex = 3       ' Trat.Clínico
+            .cbo_NUMPRO.SelectedIndex = 1       ' CURATIVO
+            .cmd_Imprimir.PerformClick()
+            .cmd_Visualizar.PerformClick()
+        End With
+        Dim Texto = String.Join(" ", Paginas())
+        Assert.Contains("MARIA DA SILVA", Texto)
+        Assert.DoesNotContain("JOSE SOUZA", Texto)
+        With Forms.frm_VisListagemMovimentos
+            Assert.Equal({"MARIA DA SILVA"}, Enumerable.Range(0, .grd_Mostra.RowCount).Select(Function(L) CStr(.grd_Mostra.Item(3, L).Value)))
+            .Close()
+        End With
+        Forms.frm_ImpListagemMovimento.Close()
+    End Sub
+
     <Fact>
     Public Sub Etiquetas_ImprimeOEnderecoDosPacientes()
         Abrir()
