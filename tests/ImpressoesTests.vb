@@ -382,6 +382,18 @@ Public Class ImpressoesTests
         Forms.frm_ImpListagemMovimento.Close()
     End Sub
 
+    ''' <summary>A patient whose plan is no longer in Convênios is printed with the plan "Inexistente".</summary>
+    <Fact>
+    Public Sub FichaPaciente_ConvenioQueNaoExisteMaisImprimeInexistente()
+        Abrir()
+        dbg_Sistema.Execute("update Pacientes set NUMCON = 5 where NUMPAC = 1")
+        Responder()
+        Assert.True(mdg_ListaPacientes("select * from Pacientes where NUMPAC = 1", "Consultório"))
+        Dim Pagina = Assert.Single(Paginas())
+        Assert.Contains("MARIA DA SILVA", Pagina)
+        Assert.Contains("Inexistente", Pagina)
+    End Sub
+
     <Fact>
     Public Sub Etiquetas_ImprimeOEnderecoDosPacientes()
         Abrir()
