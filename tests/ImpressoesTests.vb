@@ -394,6 +394,22 @@ Public Class ImpressoesTests
         Assert.Contains("Inexistente", Pagina)
     End Sub
 
+    ''' <summary>
+    ''' The privacy term of a patient of the office (no doctor) that runs onto a second page prints
+    ''' the office's footer on each page.
+    ''' </summary>
+    <Fact>
+    Public Sub TermoLGPD_DoConsultorioComRodapeEmCadaPagina()
+        Abrir()
+        vag_TJLGPD = Nothing
+        Dim Texto = String.Join(vbCrLf, Enumerable.Range(1, 80).Select(Function(N) "Clausula " & N & " do termo."))
+        Assert.True(mdg_ImprimirTermoLGPD("TERMO DE CONSENTIMENTO", Texto, Dia, 0, "MARIA DA SILVA", "________________", 1))
+        Dim Folhas = Paginas()
+        Assert.Equal(2, Folhas.Length)
+        Assert.All(Folhas, Sub(Pagina) Assert.Contains("Rodape livre da Clinica", Pagina))
+        vag_TJLGPD = Nothing
+    End Sub
+
     <Fact>
     Public Sub Etiquetas_ImprimeOEnderecoDosPacientes()
         Abrir()
