@@ -224,6 +224,31 @@ Public Class ImpressoesTests
     End Sub
 
     ''' <summary>
+    ''' A record whose printing stops on an error (an image file that is not an image) leaves none of
+    ''' its pages in the next printout.
+    ''' </summary>
+    <Fact>
+    Public Sub Prontuario_InterrompidoNaoEntraNaImpressaoSeguinte()
+        Abrir()
+        Incluir("Imagens", "NUMPAC", 1, "TEXIMG", "Raio X do torax")
+        Dim Imagem = Replace(vag_PATHIM & "\I000001.ima", "\", "/")
+        Directory.CreateDirectory(Path.GetDirectoryName(Imagem))
+        File.WriteAllText(Imagem, "danificada")
+        Forms.frmMDI_Sistema.mnu_ImpPro.PerformClick()
+        With Forms.frm_ImpProntuario
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .chk_Imagens.Checked = True
+            Responder()
+            .cmd_Imprimir.PerformClick()
+            Assert.Contains("ATENÇÃO: Prontuário não impresso corretamente !", Mensagens)
+            .chk_Imagens.Checked = False
+            .chk_Historico.Checked = True
+            .cmd_Imprimir.PerformClick()
+        End With
+        Assert.DoesNotContain("Imagens", Assert.Single(Paginas()))
+    End Sub
+
+    ''' <summary>
     ''' A text typed with Enter holds LF breaks under Mono: each line prints on its own line, so
     ''' seventy lines go on to a second page.
     ''' </summary>
