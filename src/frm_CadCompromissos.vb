@@ -490,6 +490,8 @@ Erro_Enviar:
 			
 		Else
 			tbm_AgendaCompromissos.CancelUpdate(1)
+			Cursor.Current = Cursors.Default
+			Exit Function
 		End If
 		
 		'Inicializar variável para indicar que nenhuma operação está sendo feita neste formulário
