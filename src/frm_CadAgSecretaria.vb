@@ -308,6 +308,8 @@ TrataErro:
             End If
         Else
             tbm_AgendaSecretaria.CancelUpdate(1)
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Exit Function
         End If
         ' operacao must be cleared before Close, or FormClosing asks to save again.
         operacao = ""
