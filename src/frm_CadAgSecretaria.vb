@@ -263,6 +263,7 @@ TrataErro:
             Resume
         End If
         MsgBox("Mensagem não foi enviada !", vbExclamation, "ATENÇÃO")
+        If Not Msg Is Nothing Then Msg.Close()
     End Sub
     Function Verificadata(ByRef DAT As String) As Boolean
         If Not IsDate(DAT) And DAT <> "" Then
