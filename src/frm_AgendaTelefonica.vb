@@ -253,7 +253,7 @@ TrataErro:
         ' NUMAGT.
         FiltroMan = FiltroMed & " and NOMAGT = '" & Replace(txt_NOMAGT.Text, "'", "''") & "'"
         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         VariaveisRecupera()
         cmd_OrdCodigo.Enabled = True
         cmd_OrdNome.Enabled = False
@@ -265,7 +265,7 @@ TrataErro:
         ' number exactly.
         FiltroMan = FiltroMed & " and NUMAGT = " & Val(txt_NUMAGT.Text)
         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         VariaveisRecupera()
         cmd_OrdCodigo.Enabled = False
         cmd_OrdNome.Enabled = True
@@ -646,7 +646,7 @@ TrataErro:
         ' starts the form on the highest-numbered contact.
         SelectGer = "select top 1 * from AgendaTelefonica"
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         ' The whole table, unfiltered and read-only, is kept for index lookups. Index and Seek in
         ' ProximoNumero, VerificaNumero and VerificaNome run against this recordset, so those
         ' checks cover every doctor's contacts, not only the ones FiltroMed lets this user see.
@@ -831,7 +831,7 @@ TrataErro:
                     FiltroMan = FiltroMed & " and NOMAGT < '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             If tbm_AgTelefonica.RecordCount = 0 Then
                 MsgBox("Não existe Agenda Telefônica anterior a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
                 ' If nothing comes before, the form re-reads with ">=" in ascending order so it
@@ -845,7 +845,7 @@ TrataErro:
                         FiltroMan = FiltroMed & " and NOMAGT >= '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             End If
             If tbm_AgTelefonica.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -872,7 +872,7 @@ TrataErro:
                     FiltroMan = FiltroMed & " and NOMAGT > '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             If tbm_AgTelefonica.RecordCount = 0 Then
                 MsgBox("Não existe Agenda Telefônica próxima a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
                 Select Case OrderBy
@@ -882,7 +882,7 @@ TrataErro:
                         FiltroMan = FiltroMed & " and NOMAGT <= '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             End If
             If tbm_AgTelefonica.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -899,7 +899,7 @@ TrataErro:
     Sub EditarPrimeiroCadastro()
 
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " asc"
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_AgTelefonica.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -911,7 +911,7 @@ TrataErro:
 
     Sub EditarUltimoCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_AgTelefonica.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -980,7 +980,7 @@ TrataErro:
                                 FiltroMan = FiltroMed & " and NOMAGT < '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                         End Select
                         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
                         If tbm_AgTelefonica.RecordCount = 0 Then
                             Select Case OrderBy
                                 Case "NUMAGT"
@@ -989,7 +989,7 @@ TrataErro:
                                     FiltroMan = FiltroMed & " and NOMAGT >= '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                             End Select
                             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
                         End If
                         If tbm_AgTelefonica.RecordCount > 0 Then
                             VariaveisRecupera()
@@ -1182,9 +1182,8 @@ TrataErro:
 
         FiltroMan = " and NUMAGT = " & Val(Num)
         SelectMan = SelectGer & " where " & FiltroMed & FiltroMan & " order by " & OrderBy
-        ' The navigation queries open with dbAppendOnly, which in DAO only allows AddNew. Modify
-        ' and delete must first reopen the row here as an optimistic dynaset so that Edit and
-        ' Delete are allowed on it. FiltroMan starts with " and " because it is appended straight
+        ' Modify and delete first reopen the row here as an optimistic dynaset so that Edit and
+        ' Delete run on it. FiltroMan starts with " and " because it is appended straight
         ' after FiltroMed.
         tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, RecordsetTypeEnum.dbOpenDynaset, RecordsetOptionEnum.dbSeeChanges, LockTypeEnum.dbOptimistic)
         If tbm_AgTelefonica.RecordCount > 0 Then
