@@ -182,7 +182,7 @@ Friend Class frm_CadCompromissos
         SelectManPac = SelectGerPac & " where " & FiltroMed
 		'Faz acesso as tabelas deste formulário
         tbm_AgendaCompromissos = dbg_Sistema.OpenRecordset("AgendaCompromissos", DAO.RecordsetTypeEnum.dbOpenTable, DAO.RecordsetOptionEnum.dbSeeChanges, DAO.LockTypeEnum.dbOptimistic)
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 		AbrirTabelas = True
 		Exit Function
 		
@@ -414,7 +414,7 @@ Erro_Enviar:
 			FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
 			If Not tbc_Pacientes Is Nothing Then tbc_Pacientes.Close()
-			tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+			tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 			
 			If tbc_Pacientes.RecordCount > 0 Then
 				
@@ -447,7 +447,7 @@ Erro_Enviar:
                 SelectManPac = SelectGerPac & " where " & FiltroMed
 				'Refaz acesso a tabela de Pacientes
                 tbc_Pacientes.Close()
-                tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 				
 			End If
 			
@@ -589,7 +589,7 @@ Erro_Salva_Cadastro:
         FiltroManPac = " and NUMPAC = " & Trim(CStr(Num))
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
         If Not tbc_Pacientes Is Nothing Then tbc_Pacientes.Close()
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac)
 		
 		'Verifica se o Paciente ainda existe
 		If tbc_Pacientes.RecordCount > 0 Then
