@@ -217,6 +217,24 @@ Public Class AgendasTests
         Agenda.Close()
     End Sub
 
+    ''' <summary>A patient's whole name typed without the search books the appointment for that patient.</summary>
+    <Fact>
+    Public Sub Compromissos_NomeDigitadoGravaOPaciente()
+        AbrirPrograma()
+        Paciente(7, "JOAO PEREIRA", "1133334444")
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeCom)
+        Dim Agenda = Forms.frm_AgendaCompromissos
+        Agenda.cal_DataAgenda.SetDate(Dia1)
+        Clicar(Agenda.grd_Compromisso, 0)
+        Agenda.cmd_Incluir.PerformClick()
+        Dim Cad = Forms.frm_CadCompromissos
+        Cad.txt_Paciente.Text = "JOAO PEREIRA"
+        Cad.cmd_Salvar.PerformClick()
+        Assert.False(Cad.Visible)
+        Assert.Equal(7, CInt(Ler("select * from AgendaCompromissos").Fields("NUMPAC").Value))
+        Agenda.Close()
+    End Sub
+
     <Fact>
     Public Sub Recados_IncluiAdiaResolveEOMenuDeRecadoParaMedico()
         AbrirPrograma()
@@ -263,6 +281,27 @@ Public Class AgendasTests
             .MoveNext()
             Assert.True(.EOF)
         End With
+    End Sub
+
+    ''' <summary>A message found by the search is the one selected, so Modificar opens it.</summary>
+    <Fact>
+    Public Sub Recados_LocalizarSelecionaORecadoAchado()
+        AbrirPrograma()
+        For Each Entrada In {(700, "SEGUNDO DO DIA"), (600, "PRIMEIRO DO DIA")}
+            dbg_Sistema.Execute("insert into AgendaRecados (MEDICO, DATORI, DATREC, HORREC, DEEREC, TXTREC, STATUS) values (1, #" & Format(Dia1, "MM/dd/yyyy") & "#, #" & Format(Dia1, "MM/dd/yyyy") & "#, " & Entrada.Item1 & ", 'SUPERVISOR', '" & Entrada.Item2 & "', 0)")
+        Next
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeRec)
+        Dim Agenda = Forms.frm_AgendaRecados
+        Agenda.cal_DataAgenda.SetDate(Dia2)
+        Dim Achados = Escolher()
+        Agenda.cmd_Localizar.PerformClick()
+        Assert.StartsWith("SEGUNDO DO DIA", Achados(0))
+        Assert.Equal({"PRIMEIRO DO DIA", "SEGUNDO DO DIA"}, {Agenda.grd_Recado(1, 0).Value, Agenda.grd_Recado(1, 1).Value})
+        Agenda.cmd_Modificar.PerformClick()
+        Assert.Equal("SEGUNDO DO DIA", Forms.frm_CadRecados.txt_Recado.Text)
+        Responder("Yes")
+        Forms.frm_CadRecados.cmd_Cancelar.PerformClick()
+        Agenda.Close()
     End Sub
 
     ''' <summary>A waiting-list entry typed on frm_CadEspera (type 1a.vez, a name not registered).</summary>
@@ -362,6 +401,28 @@ Public Class AgendasTests
             Assert.Equal({Dia2, Today}, {CDate(.Fields("DATAGE").Value), CDate(.Fields("DATORI").Value)})
             Assert.Equal({"SUPERVISOR", "ANA", "1"}, {.Fields("DEEAGE").Value, .Fields("PARAGE").Value, CStr(.Fields("STATUS").Value)})
         End With
+    End Sub
+
+    ''' <summary>A message found by the search is the one selected, so Modificar opens it.</summary>
+    <Fact>
+    Public Sub Secretarias_LocalizarSelecionaORecadoAchado()
+        AbrirPrograma()
+        NovoUsuario("ANA", "12345", 2)
+        For Each Entrada In {(700, "ARQUIVAR OS EXAMES"), (600, "LIGAR PARA O HOSPITAL")}
+            dbg_Sistema.Execute("insert into AgendaSecretaria (DATAGE, DATORI, HORAGE, DEEAGE, PARAGE, TXTAGE, STATUS) values (#" & Format(Dia1, "MM/dd/yyyy") & "#, #" & Format(Dia1, "MM/dd/yyyy") & "#, " & Entrada.Item1 & ", 'SUPERVISOR', 'ANA', '" & Entrada.Item2 & "', 0)")
+        Next
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeSec)
+        Dim Agenda = Forms.frm_AgendaSecretaria
+        Agenda.cal_DataAgenda.SetDate(Dia2)
+        Dim Achados = Escolher()
+        Agenda.cmd_Localizar.PerformClick()
+        Assert.StartsWith("ARQUIVAR OS EXAMES", Achados(0))
+        Assert.Equal({"LIGAR PARA O HOSPITAL", "ARQUIVAR OS EXAMES"}, {Agenda.grd_Recado.Item(2, 0).Value, Agenda.grd_Recado.Item(2, 1).Value})
+        Agenda.cmd_Modificar.PerformClick()
+        Assert.Equal("ARQUIVAR OS EXAMES", Forms.frm_CadAgSecretaria.txt_Recado.Text)
+        Responder("Yes")
+        Forms.frm_CadAgSecretaria.cmd_Cancelar.PerformClick()
+        Agenda.Close()
     End Sub
 
     <Fact>
