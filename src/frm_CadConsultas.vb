@@ -482,9 +482,9 @@ TrataErro:
                 If NumPac = 0 Then
                     NumPac = tbc_Pacientes.Fields("NUMPAC").Value
                     txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
-                    txt_Telefone.Text = tbc_Pacientes.Fields("TE1PAC").Value
+                    txt_Telefone.Text = IIf(IsDBNull(tbc_Pacientes.Fields("TE1PAC").Value), "", tbc_Pacientes.Fields("TE1PAC").Value)
                     cbo_Convenios.SelectedIndex = ProcuraConvenio(tbc_Pacientes.Fields("NUMCON").Value)
-                    txt_Email.Text = tbc_Pacientes.Fields("EMAPAC").Value
+                    txt_Email.Text = IIf(IsDBNull(tbc_Pacientes.Fields("EMAPAC").Value), "", tbc_Pacientes.Fields("EMAPAC").Value)
                 End If
             Else
                 ' Found by name only outside the filtered query means excluded, deceased or
