@@ -156,7 +156,7 @@ Friend Class frm_AtComparecimento
             ' The match is exact on the trimmed name.
             FiltroPac = " and NOMPAC = '" & Replace(Trim$(NOM), "'", "''") & "'"
             SelectPac = "select * from Pacientes where " & FiltroMed & vag_FilPacExcObtCan & FiltroPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
             If tbc_Pacientes.RecordCount > 0 Then
                 VerificaPaciente = True
             Else
@@ -273,7 +273,7 @@ Friend Class frm_AtComparecimento
     Sub LocalizaPaciente(ByRef Num As Object)
         FiltroPac = " and NUMPAC = " & Trim$(Num)
         SelectPac = "select * from Pacientes where " & FiltroMed & FiltroPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
         If tbc_Pacientes.RecordCount > 0 Then
             txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
         Else
@@ -297,7 +297,7 @@ Friend Class frm_AtComparecimento
         On Error GoTo TrataErro
         Dim I, QDia As Short
         SelectDia = "select * from Diagnosticos where " & FiltroEsp & " order by NOMDIA"
-        tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, DAO.RecordsetTypeEnum.dbOpenDynaset, DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If Not tbc_Diagnosticos.EOF Then tbc_Diagnosticos.MoveLast()
         QDia = tbc_Diagnosticos.RecordCount
         cbo_NUMDIA.Items.Clear()
@@ -340,7 +340,7 @@ TrataErro:
         ' not found.
         FiltroDia = " and NUMDIA = " & Trim$(Num)
         SelectDia = "select * from Diagnosticos where " & FiltroEsp & FiltroDia
-        tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia)
         If tbc_Diagnosticos.RecordCount > 0 Then
             CidDia = Trim$(tbc_Diagnosticos.Fields("CIDDIA").Value)
             LocalizaDiagnostico = True
