@@ -493,7 +493,7 @@ L0:
                     'Não existia paciente anterior ao cadastro da espera
                     NumPac = tbc_Pacientes.Fields("NUMPAC").Value
                     txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
-                    txt_Telefone.Text = tbc_Pacientes.Fields("TE1PAC").Value
+                    txt_Telefone.Text = IIf(IsDBNull(tbc_Pacientes.Fields("TE1PAC").Value), "", tbc_Pacientes.Fields("TE1PAC").Value)
                     cbo_Convenios.SelectedIndex = ProcuraConvenio(tbc_Pacientes.Fields("NUMCON").Value)
                 End If
             Else
@@ -634,7 +634,7 @@ L0:
             'Paciente Cadastrado
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
-            txt_Telefone.Text = tbc_Pacientes.Fields("TE1PAC").Value
+            txt_Telefone.Text = IIf(IsDBNull(tbc_Pacientes.Fields("TE1PAC").Value), "", tbc_Pacientes.Fields("TE1PAC").Value)
             cbo_Convenios.SelectedIndex = ProcuraConvenio(tbc_Pacientes.Fields("NUMCON").Value)
 
         Else
