@@ -548,12 +548,14 @@ L0:
         Exit Function
 
 L0:
-        ' Resume retries the failing line. Otherwise execution goes on with the next line.
+        ' Resume retries the failing line. Otherwise the entry stays pending and the form open,
+        ' so the user can save again or cancel.
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) = True Then
             Resume 'Executa a linha onde ocorreu o erro
-        Else
-            Resume Next 'Executa a próxima linha de código
         End If
+
+        Cursor.Current = Cursors.Default
+        Return False
 
     End Function
     Sub EditarCancelarCadastro()
