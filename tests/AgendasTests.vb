@@ -166,6 +166,27 @@ Public Class AgendasTests
         Agenda.Close()
     End Sub
 
+    ''' <summary>A registered patient with no phone or e-mail on record, picked in the search.</summary>
+    <Fact>
+    Public Sub Consultas_PacienteSemTelefoneNemEmail()
+        AbrirPrograma()
+        dbg_Sistema.Execute("insert into Pacientes (NUMPAC, DTCPAC, MEDICO, NOMPAC, NUMCON) values (8, #1/2/2030#, 1, 'LUIZA ROCHA', 1)")
+        Abrir(Forms.frmMDI_Sistema.mnu_ArqAgeCon)
+        Dim Agenda = Forms.frm_AgendaConsultas
+        Agenda.cal_DataAgenda.SetDate(Dia1)
+        Clicar(Agenda.grd_Consulta, 2)
+        Agenda.cmd_Incluir.PerformClick()
+        Dim Cad = Forms.frm_CadConsultas
+        Cad.cbo_Tipo.SelectedIndex = 1
+        Cad.txt_Paciente.Text = "LUIZA"
+        Escolher()
+        Cad.cmd_Pacientes.PerformClick()
+        Assert.Equal({"LUIZA ROCHA", "", ""}, {Cad.txt_Paciente.Text, Cad.txt_Telefone.Text, Cad.txt_Email.Text})
+        Cad.cmd_Salvar.PerformClick()
+        Assert.Equal(8, CInt(Ler("select * from AgendaConsultas").Fields("NUMPAC").Value))
+        Agenda.Close()
+    End Sub
+
     <Fact>
     Public Sub Compromissos_IncluiAlteraResolveEExclui()
         AbrirPrograma()
