@@ -515,6 +515,27 @@ Public Class ImpressoesTests
         End Using
     End Sub
 
+    ''' <summary>The Chat-API gateway is down (nothing listens at its address): the user is told.</summary>
+    <Fact>
+    Public Sub WhatsApp_GatewayForaDoArAvisaQueNaoEnviou()
+        Abrir()
+        Dim Livre As New TcpListener(IPAddress.Loopback, 0)
+        Livre.Start()
+        Dim Porta = CType(Livre.LocalEndpoint, IPEndPoint).Port
+        Livre.Stop()
+        vag_yourTipMessage = 4
+        vag_yourUrlChatAPI = "http://127.0.0.1:" & Porta & "/"
+        vag_yourTokenChatAPI = "token-de-teste"
+        Forms.frmMDI_Sistema.mnu_ImpRta.PerformClick()
+        With Forms.frm_ImpReceita
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .txt_TEXTOO.Text = "Dipirona 500 mg"
+            Responder("OK", "No")
+            .cmd_EnvioWhatsAppSMS.PerformClick()
+        End With
+        Assert.Contains(Mensagens, Function(M) M.StartsWith("ATENÇÃO: Mensagem não enviada"))
+    End Sub
+
     ''' <summary>
     ''' A text longer than a page goes on with "continua..." and "...continuação" on a new page
     ''' that repeats header, title and footer, and each copy asked for starts on its own page.
