@@ -24,7 +24,7 @@ Partial Friend Class frm_Convenios
         ' filter and an order, so the sort direction decides which neighbour is fetched. With desc
         ' here, the form opens on the highest key.
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
         ' This is a table-type recordset opened by name. ProximoNumero relies on it, because Index
         ' can only be set on this kind of recordset.
         tbc_Convenios = dbg_Sistema.OpenRecordset("Convenios", , DAO.RecordsetOptionEnum.dbReadOnly)
@@ -199,7 +199,7 @@ TrataErro:
                     FiltroMan = FiltroMed & " and SIGCON < '" & Replace(Trim(txt_SIGCON.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-            tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
             If tbm_Convenios.RecordCount = 0 Then
                 MsgBox("Não existe Convênio anterior ao atual !", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 Select Case OrderBy
@@ -211,7 +211,7 @@ TrataErro:
                         FiltroMan = FiltroMed & " and SIGCON >= '" & Replace(Trim(txt_SIGCON.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
             End If
             If tbm_Convenios.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -233,7 +233,7 @@ TrataErro:
                     FiltroMan = FiltroMed & " and SIGCON > '" & Replace(Trim(txt_SIGCON.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-            tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
             If tbm_Convenios.RecordCount = 0 Then
                 MsgBox("Não existe Convênio próximo ao atual !", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 Select Case OrderBy
@@ -245,7 +245,7 @@ TrataErro:
                         FiltroMan = FiltroMed & " and SIGCON <= '" & Replace(Trim(txt_SIGCON.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
             End If
             If tbm_Convenios.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -260,7 +260,7 @@ TrataErro:
     End Sub
     Sub EditarPrimeiroCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " asc"
-        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If tbm_Convenios.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -270,7 +270,7 @@ TrataErro:
     End Sub
     Sub EditarUltimoCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
         If tbm_Convenios.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -336,7 +336,7 @@ TrataErro:
                             FiltroMan = FiltroMed & " and SIGCON < '" & Replace(Trim(txt_SIGCON.Text), "'", "''") & "'"
                     End Select
                     SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                    tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                    tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
                     If tbm_Convenios.RecordCount = 0 Then
                         Select Case OrderBy
                             Case "NUMCON"
@@ -345,7 +345,7 @@ TrataErro:
                                 FiltroMan = FiltroMed & " and SIGCON >= '" & Replace(Trim(txt_SIGCON.Text), "'", "''") & "'"
                         End Select
                         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                        tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
                     End If
                     If tbm_Convenios.RecordCount > 0 Then
                         VariaveisRecupera()
