@@ -272,7 +272,7 @@ cmd_Email_Click_error:
 		' the SQL literal.
 		FiltroMan = FiltroMed & " and NOMIND = '" & Replace(txt_NOMIND.Text, "'", "''") & "'"
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 		Call VariaveisRecupera()
 		cmd_OrdCodigo.Enabled = True
 		cmd_OrdNome.Enabled = False
@@ -283,7 +283,7 @@ cmd_Email_Click_error:
 		' Switching to code order reopens on the current entry by its number.
 		FiltroMan = FiltroMed & " and NUMIND = " & Val(txt_NUMIND.Text)
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 		Call VariaveisRecupera()
 		cmd_OrdCodigo.Enabled = False
 		cmd_OrdNome.Enabled = True
@@ -643,7 +643,7 @@ VariaveisSalva_error:
         SelectGer = "select top 1 * from Indicacoes"
         ' The form opens on the highest code, because of the "desc" ordering.
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
         ' This is an unfiltered, read-only recordset over the whole table. It serves Seek and the
         ' highest-number lookup, so duplicate checks span all practitioners, not just FiltroMed.
         tbc_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset("Indicacoes", , DAO.RecordsetOptionEnum.dbReadOnly)
@@ -839,7 +839,7 @@ AbrirTabelas_error:
             ' With "desc" and "top 1", this gives the nearest earlier row. For example, current
             ' code 10 gives "NUMIND < 10 order by NUMIND desc" and returns 9 if it exists.
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 
             If tbm_Indicacoes.RecordCount = 0 Then
                 MsgBox("Não existe Indicação anterior a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -852,7 +852,7 @@ AbrirTabelas_error:
                         FiltroMan = FiltroMed & " and NOMIND >= '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
             End If
 
             If tbm_Indicacoes.RecordCount > 0 Then
@@ -877,7 +877,7 @@ AbrirTabelas_error:
 					FiltroMan = FiltroMed & " and NOMIND > '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
 			End Select
 			SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-			tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+			tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 			
 			If tbm_Indicacoes.RecordCount = 0 Then 
 				MsgBox("Não existe Indicação próxima a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -890,7 +890,7 @@ AbrirTabelas_error:
 						FiltroMan = FiltroMed & " and NOMIND <= '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
 				End Select
 				SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-				tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+				tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 			End If
 			
 			If tbm_Indicacoes.RecordCount > 0 Then 
@@ -907,7 +907,7 @@ AbrirTabelas_error:
 	
     Sub EditarPrimeiroCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " asc"
-        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_Indicacoes.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -918,7 +918,7 @@ AbrirTabelas_error:
 	
     Sub EditarUltimoCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_Indicacoes.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -1004,7 +1004,7 @@ EditarIncluirCadastro_error:
                                 FiltroMan = FiltroMed & " and NOMIND < '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
                         End Select
                         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 
                         If tbm_Indicacoes.RecordCount = 0 Then
                             Select Case OrderBy
@@ -1014,7 +1014,7 @@ EditarIncluirCadastro_error:
                                     FiltroMan = FiltroMed & " and NOMIND >= '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
                             End Select
                             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
                         End If
 
                         If tbm_Indicacoes.RecordCount > 0 Then
