@@ -542,7 +542,7 @@ TrataErro:
         mdg_MostraMensagem(VarMsg)
         Dim regi As Short
         Dim cod As Integer
-        tbm_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+        tbm_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos")
         Dim vx As String
         Dim vy As String
         For regi = 0 To lbo_Destino.Items.Count - 1
@@ -601,13 +601,13 @@ TrataErro:
         Select Case vag_TABELA
             Case "TratClinicos"
                 CAMPONOME = "CLI"
-                tbm_AMB = dbg_Sistema.OpenRecordset("TratClinicos", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+                tbm_AMB = dbg_Sistema.OpenRecordset("TratClinicos")
             Case "TratCirurgicos"
                 CAMPONOME = "CIR"
-                tbm_AMB = dbg_Sistema.OpenRecordset("TratCirurgicos", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+                tbm_AMB = dbg_Sistema.OpenRecordset("TratCirurgicos")
             Case "Exames"
                 CAMPONOME = "EXA"
-                tbm_AMB = dbg_Sistema.OpenRecordset("Exames", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+                tbm_AMB = dbg_Sistema.OpenRecordset("Exames")
         End Select
         Dim regi As Short
         Dim cod As Integer
