@@ -109,7 +109,7 @@ Partial Class frm_TratClinicos
 		Me.cbo_TABCLI.TabIndex = 15
 		Me.cmd_Importar.BackColor = System.Drawing.SystemColors.Control
 		Me.cmd_Importar.Cursor = System.Windows.Forms.Cursors.Hand
-		Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.Cancel
+		Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.None
 		Me.cmd_Importar.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.cmd_Importar.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.cmd_Importar.Location = New System.Drawing.Point(444, 120)
