@@ -203,7 +203,10 @@ Friend Class frm_Exames
         vag_TABELA = Tabela
         mdg_LerFormulario(My.Forms.frm_ImportaTabelas, 1, 9)
         ' After the import the cursor is moved to the last record.
-        tbm_Exames.MoveLast()
+        If tbm_Exames.RecordCount > 0 Then
+            tbm_Exames.MoveLast()
+            VariaveisRecupera()
+        End If
 
     End Sub
 	
