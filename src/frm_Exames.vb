@@ -263,13 +263,13 @@ Friend Class frm_Exames
 	End Sub
 	
 	''' <summary>
-	''' Val of a blank box gives 0, so leaving it empty shows "0". For example, 1234567 becomes
+	''' A blank box gives 0, so leaving it empty shows "0". For example, 1234567 becomes
 	''' "1,234,567" with the culture's group separator.
 	''' </summary>
 	Private Sub txt_QCHEXA_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_QCHEXA.Leave
 		' EVENTO LOST FOCUS DA CAIXA DE TEXTO QUANTIDADE DE CH'S
 		
-		txt_QCHEXA.Text = Format(Val(txt_QCHEXA.Text), "###,###,##0")
+		txt_QCHEXA.Text = Format(If(IsNumeric(txt_QCHEXA.Text), CDbl(txt_QCHEXA.Text), 0), "###,###,##0")
 		
 	End Sub
 	
