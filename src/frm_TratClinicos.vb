@@ -195,10 +195,10 @@ Partial Friend Class frm_TratClinicos
     End Sub
 
     Private Sub txt_QCHCLI_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_QCHCLI.Leave
-        ' Val reads the leading digits and gives 0 for text that does not start with a number. The
+        ' Text that is not a number, such as an empty box, gives 0; the group separator is read back. The
         ' result is shown with group separators, so 1234567 is displayed as "1,234,567" under the
         ' current culture.
-        txt_QCHCLI.Text = Format(Val(txt_QCHCLI.Text), "###,###,##0")
+        txt_QCHCLI.Text = Format(If(IsNumeric(txt_QCHCLI.Text), CDbl(txt_QCHCLI.Text), 0), "###,###,##0")
     End Sub
 
     Private Sub txt_AUXCLI_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_AUXCLI.KeyPress
