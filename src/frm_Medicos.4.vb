@@ -102,8 +102,8 @@ Partial Friend Class frm_Medicos
         Next
         ' A null percentage shows as 100 with a comma decimal. A stored 12.5 is formatted as
         ' "12,50" or "12.50" depending on the culture.
-        txt_PPAMED.Text = IIf(IsDBNull(tbm_Medicos.Fields("PPAMED").Value), "100,00", Format(tbm_Medicos.Fields("PPAMED").Value, "##0.00"))
-        txt_PCOMED.Text = IIf(IsDBNull(tbm_Medicos.Fields("PCOMED").Value), "100,00", Format(tbm_Medicos.Fields("PCOMED").Value, "##0.00"))
+        txt_PPAMED.Text = If(IsDBNull(tbm_Medicos.Fields("PPAMED").Value), "100,00", Format(tbm_Medicos.Fields("PPAMED").Value, "##0.00"))
+        txt_PCOMED.Text = If(IsDBNull(tbm_Medicos.Fields("PCOMED").Value), "100,00", Format(tbm_Medicos.Fields("PCOMED").Value, "##0.00"))
         'variáveis do check boxes
         chk_CANMED.CheckState = IIf(tbm_Medicos.Fields("CANMED").Value, 1, 0)
         VariaveisRecupera = True
