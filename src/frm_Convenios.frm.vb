@@ -208,10 +208,10 @@ Partial Friend Class frm_Convenios
 				Mensagem = Mensagem & " " & vbNewLine & vbNewLine
 				Mensagem = Mensagem & " " & vbNewLine & vbNewLine
 				Mensagem = Mensagem & "Atenciosamente, " & vbNewLine & vbNewLine
-				' Index 0 of the doctor list means no doctor, so the licensee signs. vag_NOMMED is
-				' read with the combo index, so both lists must keep the same order.
+				' Index 0 of the doctor list means no doctor, so the licensee signs. Otherwise the
+				' selected doctor's number gives the position in vag_NOMMED.
 				If cbo_MEDCON.SelectedIndex <> 0 Then
-					Mensagem = Mensagem & vag_NOMMED(cbo_MEDCON.SelectedIndex) & vbNewLine
+					Mensagem = Mensagem & vag_NOMMED(IndiceMedico()) & vbNewLine
 				Else
 					Mensagem = Mensagem & vag_USULIC & vbNewLine
 				End If
@@ -245,6 +245,17 @@ TrataErro:
 		End If
 
 	End Sub
+	''' <summary>
+	''' The position in vag_NOMMED of the doctor whose number is the selected item data, or 0
+	''' when none matches.
+	''' </summary>
+	Private Function IndiceMedico() As Short
+		Dim Med As Short
+		For Med = 1 To vag_QTDMED
+			If vag_NUMMED(Med) = GetItemDataCbox(cbo_MEDCON, cbo_MEDCON.SelectedIndex) Then Return Med
+		Next Med
+		Return 0
+	End Function
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
 		EditarAnteriorCadastro()
 	End Sub
