@@ -118,6 +118,11 @@ Friend Class frm_Orientacoes
             FuncoesInicializacao.mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
+    Private Sub frm_Orientacoes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Orientacoes Is Nothing Then tbm_Orientacoes.Close()
+        If Not tbc_Orientacoes Is Nothing Then tbc_Orientacoes.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
 
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         EditarAnteriorCadastro()
