@@ -115,6 +115,11 @@ Partial Friend Class frm_Anamneses
         End If
 
     End Sub
+    Private Sub frm_Anamneses_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Anamneses Is Nothing Then tbm_Anamneses.Close()
+        If Not tbc_Anamneses Is Nothing Then tbc_Anamneses.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
 
     Private Sub cmd_Anterior_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_Anterior.Click
 
