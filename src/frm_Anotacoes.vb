@@ -92,6 +92,11 @@ Partial Friend Class frm_Anotacoes
             Call mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
+    Private Sub frm_Anotacoes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Anotacoes Is Nothing Then tbm_Anotacoes.Close()
+        If Not tbc_Anotacoes Is Nothing Then tbc_Anotacoes.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
     ''----------------------------------------------------------
     ''-----------COMANDOS----------- Define Comandos de botões da tela
     ''----------------------------------------------------------
