@@ -97,6 +97,10 @@ Partial Friend Class frm_Convenios
 		End If
 
 	End Sub
+	Private Sub frm_Convenios_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Convenios Is Nothing Then tbm_Convenios.Close()
+		If Not tbc_Convenios Is Nothing Then tbc_Convenios.Close()
+	End Sub
 
 	Private Sub cmd_Endereco_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Endereco.Click
 
