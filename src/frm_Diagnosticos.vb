@@ -91,6 +91,11 @@ Friend Class frm_Diagnosticos
             End Select
         End If
     End Sub
+    Private Sub frm_Diagnosticos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Diagnosticos Is Nothing Then tbm_Diagnosticos.Close()
+        If Not tbc_Diagnosticos Is Nothing Then tbc_Diagnosticos.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
     '----------------------------------------------------------------------------------------------------------------
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         EditarAnteriorCadastro()
