@@ -116,6 +116,11 @@ Friend Class frm_Dietas
 				End Select
 		End Select
 	End Sub
+	Private Sub frm_Dietas_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Dietas Is Nothing Then tbm_Dietas.Close()
+		If Not tbc_Dietas Is Nothing Then tbc_Dietas.Close()
+		If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+	End Sub
 	
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
 		
