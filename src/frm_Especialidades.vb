@@ -115,6 +115,10 @@ Friend Class frm_Especialidades
 		End Select
 		
 	End Sub
+	Private Sub frm_Especialidades_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Especialidades Is Nothing Then tbm_Especialidades.Close()
+		If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+	End Sub
 	
 	
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
