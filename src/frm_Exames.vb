@@ -102,6 +102,11 @@ Friend Class frm_Exames
 		End Select
 		
 	End Sub
+	Private Sub frm_Exames_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Exames Is Nothing Then tbm_Exames.Close()
+		If Not tbc_Exames Is Nothing Then tbc_Exames.Close()
+		If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+	End Sub
 	
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
 		' EVENTO CLICK DO BOTAO ANTERIOR
