@@ -111,6 +111,10 @@ Partial Friend Class frm_Indicacoes
 				End Select
 		End Select
 	End Sub
+	Private Sub frm_Indicacoes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Indicacoes Is Nothing Then tbm_Indicacoes.Close()
+		If Not tbc_Indicacoes Is Nothing Then tbc_Indicacoes.Close()
+	End Sub
 	
     Private Sub cmd_Endereco_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_Endereco.Click
 		' The lookup form reads two sort options, each with three columns (index 1 to 3), and
