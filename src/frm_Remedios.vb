@@ -148,6 +148,11 @@ Partial Friend Class frm_Remedios
         End If
 
     End Sub
+    Private Sub frm_Remedios_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Remedios Is Nothing Then tbm_Remedios.Close()
+        If Not tbc_Remedios Is Nothing Then tbc_Remedios.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         Call EditarAnteriorCadastro()
     End Sub
