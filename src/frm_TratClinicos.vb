@@ -80,6 +80,11 @@ Partial Friend Class frm_TratClinicos
             mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
+    Private Sub frm_TratClinicos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_TratClinicos Is Nothing Then tbm_TratClinicos.Close()
+        If Not tbc_TratClinicos Is Nothing Then tbc_TratClinicos.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
 
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         EditarAnteriorCadastro()
