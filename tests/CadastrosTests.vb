@@ -505,4 +505,68 @@ Public Class CadastrosTests
         Assert.Equal(26, Linhas("select NUMPAC from Pacientes").Count)
     End Sub
 
+    ''' <summary>Two medicines sharing a chemical name, browsed in that order: the one shown is the one deleted.</summary>
+    <Fact>
+    Public Sub Remedios_ExcluiOMostradoEntreOsDeMesmoNomeQuimico()
+        Reiniciar(True)
+        dbg_Sistema.Execute("insert into Remedios (NUMREM, NOCREM, NOQREM) values (1, 'NOVALGINA', 'DIPIRONA')")
+        dbg_Sistema.Execute("insert into Remedios (NUMREM, NOCREM, NOQREM) values (2, 'DORFLEX', 'DIPIRONA')")
+        Clicar(Barra.mnu_ArqTabRem)
+        With Forms.frm_Remedios
+            Clicar(.cmd_OrdNomeQuimico)
+            Clicar(.cmd_Ultimo)
+            Assert.Equal("DORFLEX", .txt_NOCREM.Text.Trim())
+            Responder("Yes")
+            Clicar(.cmd_Excluir)
+            .Close()
+        End With
+        Assert.Equal({"NOVALGINA"}, Linhas("select NOCREM from Remedios"))
+    End Sub
+
+    ''' <summary>The import window closed without importing, the table still empty: the form stays blank.</summary>
+    <Fact>
+    Public Sub Remedios_ImportarNadaComATabelaVazia()
+        Reiniciar(True)
+        Clicar(Barra.mnu_ArqTabRem)
+        With Forms.frm_Remedios
+            Dialogo("frm_ImportaTabelas", Sub(J) J.cmd_Cancelar.PerformClick(), .cmd_Importar)
+            Assert.Equal("", .txt_NOCREM.Text)
+            .Close()
+        End With
+    End Sub
+
+    ''' <summary>A quantity of CHs shown with its group separator keeps its value when the field is left again.</summary>
+    <Fact>
+    Public Sub TratCirurgicos_QuantidadeDeMilharesMantida()
+        Reiniciar(True)
+        Clicar(Barra.mnu_ArqTabCir)
+        With Forms.frm_TratCirurgicos
+            Clicar(.cmd_Incluir)
+            .txt_AMBCIR.Text = "30101010" : .txt_NOMCIR.Text = "SUTURA" : .txt_AUXCIR.Text = "1" : .txt_PORCIR.Text = "2"
+            .txt_QCHCIR.Text = "1234"
+            For Vez As Integer = 1 To 2
+                GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.txt_QCHCIR, {EventArgs.Empty})
+            Next
+            Assert.Equal("1.234", .txt_QCHCIR.Text)
+            Clicar(.cmd_Salvar)
+            .Close()
+        End With
+        Assert.Equal({"1234"}, Linhas("select QCHCIR from TratCirurgicos"))
+    End Sub
+
+    ''' <summary>Exams are included under the user's right on exams, not the one on clinical treatments.</summary>
+    <Fact>
+    Public Sub Exames_IncluirPeloAcessoAExames()
+        Reiniciar(True)
+        Clicar(Barra.mnu_ArqTabExa)
+        vag_ACECLI = 1
+        With Forms.frm_Exames
+            Clicar(.cmd_Incluir)
+            Assert.Equal("inclusão", .operacao)
+            Clicar(.cmd_Cancelar)
+            .Close()
+        End With
+        vag_ACECLI = 9
+    End Sub
+
 End Class
