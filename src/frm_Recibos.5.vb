@@ -246,7 +246,7 @@ TrataErro:
 		'Cria o filtro da Localiza‡Æo
 		SelectPac = "Select * from Pacientes where " & FiltroMedTab & " And NUMPAC = " & Trim(Num)
 
-		tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
 		If tbc_Pacientes.RecordCount > 0 Then
 			LocalizaPaciente = True
 			NumPac = tbc_Pacientes.Fields("NUMPAC").Value
@@ -265,7 +265,7 @@ TrataErro:
 		'Cria o filtro da Localiza‡Æo
 		SelectCon = "Select * from Convenios where " & FiltroMedTab & " And NUMCON = " & Trim(Num)
 
-		tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
 		If tbc_Convenios.RecordCount > 0 Then
 			LocalizaConvenio = True
 			VALCON = tbc_Convenios.Fields("VCOCON").Value
@@ -283,7 +283,7 @@ TrataErro:
 
 		SelectExa = "Select * from Exames where " & FiltroEsp & " And NUMEXA = " & Trim(Num)
 
-		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa)
 		If tbc_Exames.RecordCount > 0 Then
 			LocalizaExame = True
 			' QTDCHS is shared by exam and treatment lookups, so the last lookup wins. A miss
@@ -305,7 +305,7 @@ TrataErro:
 
 		SelectExa = "Select * from Exames where NUMEXA = " & Trim(Num)
 
-		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa)
         If tbc_Exames.RecordCount > 0 Then
             Return Trim(tbc_Exames.Fields("NOMEXA").Value)
         Else
@@ -318,7 +318,7 @@ TrataErro:
 
 		SelectCli = "Select * from TratClinicos where " & FiltroEsp & " And NUMCLI = " & Trim(Num)
 
-		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli)
 		If tbc_TratClinicos.RecordCount > 0 Then
 			LocalizaTratClinico = True
 			QTDCHS = tbc_TratClinicos.Fields("QCHCLI").Value
@@ -334,7 +334,7 @@ TrataErro:
 
 		SelectCli = "Select * from TratClinicos where NUMCLI = " & Trim(Num)
 
-		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli)
         If tbc_TratClinicos.RecordCount > 0 Then
             Return Trim(tbc_TratClinicos.Fields("NOMCLI").Value)
         Else
@@ -347,7 +347,7 @@ TrataErro:
 
 		SelectCir = "Select * from TratCirurgicos where " & FiltroEsp & " And NUMCIR = " & Trim(Num)
 
-		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir)
 		If tbc_TratCirurgicos.RecordCount > 0 Then
 			LocalizaTratCirurgico = True
 			QTDCHS = tbc_TratCirurgicos.Fields("QCHCIR").Value
@@ -363,7 +363,7 @@ TrataErro:
 
 		SelectCir = "Select * from TratCirurgicos where NUMCIR = " & Trim(Num)
 
-		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , RecordsetOptionEnum.dbAppendOnly)
+		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir)
         If tbc_TratCirurgicos.RecordCount > 0 Then
             Return Trim(tbc_TratCirurgicos.Fields("NOMCIR").Value)
         Else
@@ -376,7 +376,7 @@ TrataErro:
 
         SelectDia = "Select * from Diagnosticos where NUMDIA = " & Trim(Num)
 
-        tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, RecordsetOptionEnum.dbAppendOnly)
+        tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia)
         If tbc_Diagnosticos.RecordCount > 0 Then
             Return tbc_Diagnosticos.Fields("NOMDIA").Value
         Else
