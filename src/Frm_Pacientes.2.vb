@@ -445,7 +445,7 @@ Partial Friend Class frm_Pacientes
     ' Any index above zero picks the signature from vag_NOMMED; index 0 or no selection signs
     ' with vag_USULIC.
     If (Me.cbo_MEDPAC.SelectedIndex > 0) Then
-      BODY = BODY & vag_NOMMED(Me.cbo_MEDPAC.SelectedIndex) & vbCrLf
+      BODY = BODY & vag_NOMMED(ProcuraMedicoTodos(MedPac(Me.cbo_MEDPAC.SelectedIndex))) & vbCrLf
     Else
       BODY = BODY & vag_USULIC & vbCrLf
     End If
