@@ -182,10 +182,10 @@ Trata_Erro:
         Dim SQL As String
         Dim NomMed As String
 
-        ' Entry 0 of cbo_MEDPAC stands for the office as a whole; other entries index vag_NOMMED
-        ' by the same position, so both lists must stay aligned.
+        ' Entry 0 of cbo_MEDPAC stands for the office as a whole; other entries find their name in
+        ' vag_NOMMED through the doctor's code, as the combo may list only some doctors.
         If cbo_MEDPAC.SelectedIndex > 0 Then
-            NomMed = vag_NOMMED(cbo_MEDPAC.SelectedIndex)
+            NomMed = vag_NOMMED(ProcuraMedicoTodos(MedPac(cbo_MEDPAC.SelectedIndex)))
         Else
             NomMed = "Consultório"
         End If
