@@ -105,6 +105,25 @@ Public Class ProntuarioTests
         Directory.Delete(Impressora, True)
     End Sub
 
+    ''' <summary>
+    ''' A user tied to a professional who has no receipt yet is offered the number after the
+    ''' table's last one, though that receipt is another professional's.
+    ''' </summary>
+    <Fact>
+    Public Sub Recibos_NumeroSeguinteComRecibosDeOutroProfissional()
+        AbrirPrograma()
+        dbg_Sistema.Execute("insert into Recibos (NUMREC, DATREC, VL1PRO, VL2PRO, ANULAD, MEDICO, NUMPAC, AUTREC) values (1, '2026-12-02', 100, 0, 0, 2, 1, 0)")
+        vag_MEDUSU = 1
+        Forms.frmMDI_Sistema.mnu_ImpRboImp.PerformClick()
+        Dim R = Forms.frm_Recibos
+        R.cmd_Incluir.PerformClick()
+        vag_MEDUSU = 0
+        Assert.Equal("2", R.txt_NUMREC.Text)
+        Responder("Yes")
+        R.cmd_Cancelar.PerformClick()
+        R.Close()
+    End Sub
+
     <Fact>
     Public Sub Listagens_RecibosEMovimentoDoPeriodoComTotais()
         AbrirPrograma()
