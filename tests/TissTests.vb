@@ -10,8 +10,8 @@ Public Class TissTests
     ''' <summary>An insurer, an exam, a treatment and a patient of that insurer, as their forms leave them.</summary>
     Private Sub Tabelas()
         dbg_Sistema.Execute("insert into Convenios (NUMCON, SIGCON, PLACON, NOMCON, ANSCON, CPOCON, VCOCON, TABCON, STATUS) values (2, 'UNIMED', 'OURO', 'UNIMED RIO', '393321', '', 150, 5, 1)")
-        dbg_Sistema.Execute("insert into Exames (AMBEXA, NOMEXA, QCHEXA, TABEXA) values ('40304361', 'HEMOGRAMA COMPLETO', 0, 1)")
-        dbg_Sistema.Execute("insert into TratClinicos (AMBCLI, NOMCLI, QCHCLI, TABCLI) values ('20101015', 'CURATIVO SIMPLES', 0, 1)")
+        dbg_Sistema.Execute("insert into Exames (AMBEXA, NOMEXA, QCHEXA, TABEXA) values ('40304361', 'HEMOGRAMA COMPLETO', 0, 5)")
+        dbg_Sistema.Execute("insert into TratClinicos (AMBCLI, NOMCLI, QCHCLI, TABCLI) values ('20101015', 'CURATIVO SIMPLES', 0, 5)")
         dbg_Sistema.Execute("insert into Pacientes (NUMPAC, DTCPAC, MEDICO, NOMPAC, NUMCON, RGCPAC, DVCPAC, CNSPAC, TCTD) values (1, #12/01/2026#, 1, 'MARIA DA SILVA', 2, '0012345678901', #12/31/2027#, '', True)")
     End Sub
 
