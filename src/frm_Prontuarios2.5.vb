@@ -141,7 +141,7 @@ Partial Public Class frm_Prontuarios2
         On Error GoTo TrataErro
 
         FiltroTab = "(TABEXA = 0 or TABEXA = " & TABCON & ")"
-        SelectExa = "select * from Exames where " & FiltroEsp & " order by NOMEXA"
+        SelectExa = "select * from Exames where " & FiltroEsp & " and " & FiltroTab & " order by NOMEXA"
         tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, , DAO.RecordsetOptionEnum.dbReadOnly)
         If tbc_Exames.RecordCount > 0 Then tbc_Exames.MoveLast()
         ' QtdReg is a Short, so a RecordCount above 32767 raises an overflow, and control passes
@@ -203,7 +203,7 @@ TrataErro:
         On Error GoTo TrataErro
 
         FiltroTab = "(TABCLI = 0 or TABCLI = " & TABCON & ")"
-        SelectCli = "select * from TratClinicos where " & FiltroEsp & " order by NOMCLI"
+        SelectCli = "select * from TratClinicos where " & FiltroEsp & " and " & FiltroTab & " order by NOMCLI"
         tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, , DAO.RecordsetOptionEnum.dbReadOnly)
         If tbc_TratClinicos.RecordCount > 0 Then tbc_TratClinicos.MoveLast()
         Dim QtdReg As Short = tbc_TratClinicos.RecordCount
@@ -258,7 +258,7 @@ TrataErro:
         On Error GoTo TrataErro
 
         FiltroTab = "(TABCIR = 0 or TABCIR = " & TABCON & ")"
-        SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " order by NOMCIR"
+        SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " and " & FiltroTab & " order by NOMCIR"
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, , DAO.RecordsetOptionEnum.dbReadOnly)
         If tbc_TratCirurgicos.RecordCount > 0 Then tbc_TratCirurgicos.MoveLast()
         Dim QtdReg As Short = tbc_TratCirurgicos.RecordCount
