@@ -139,6 +139,7 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero da Conduta Localizada
 
         tbm_Condutas.Requery()
+        If tbm_Condutas.RecordCount > 0 Then tbm_Condutas.MoveLast()
 
         If Num >= 0 Then
 
@@ -216,6 +217,7 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero da Imagem Localizada
 
         tbm_Imagens.Requery()
+        If tbm_Imagens.RecordCount > 0 Then tbm_Imagens.MoveLast()
 
         If Num >= 0 Then
             If tbm_Imagens.RecordCount <> 0 Then
