@@ -324,7 +324,11 @@ Partial Public Class frm_Prontuarios2
             Else
                 vag_NUMPRO(1) = 0
             End If
-            vag_VALPRO(1) = VB.Format(CDec(txt_VALPRO1.Text), "###,###,##0.00")
+            If IsNumeric(txt_VALPRO1.Text) Then
+                vag_VALPRO(1) = VB.Format(CDec(txt_VALPRO1.Text), "###,###,##0.00")
+            Else
+                vag_VALPRO(1) = 0
+            End If
         Else
             vag_NUMPRO(1) = 0
             vag_VALPRO(1) = 0
@@ -337,7 +341,11 @@ Partial Public Class frm_Prontuarios2
             Else
                 vag_NUMPRO(2) = 0
             End If
-            vag_VALPRO(2) = VB.Format(CDec(txt_VALPRO2.Text), "###,###,##0.00")
+            If IsNumeric(txt_VALPRO2.Text) Then
+                vag_VALPRO(2) = VB.Format(CDec(txt_VALPRO2.Text), "###,###,##0.00")
+            Else
+                vag_VALPRO(2) = 0
+            End If
         Else
             vag_NUMPRO(2) = 0
             vag_VALPRO(2) = 0
