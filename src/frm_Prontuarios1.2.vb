@@ -282,7 +282,11 @@ Partial Public Class frm_Prontuarios1
             End If
             ' The value is formatted with two decimals and thousands grouping. For example, 1234.5
             ' becomes "1,234.50", with the culture's separators.
-            vag_VALPRO(0) = VB.Format(CDec(Me.txt_VALPRO0.Text), "###,###,##0.00")
+            If IsNumeric(Me.txt_VALPRO0.Text) Then
+                vag_VALPRO(0) = VB.Format(CDec(Me.txt_VALPRO0.Text), "###,###,##0.00")
+            Else
+                vag_VALPRO(0) = CDec(0)
+            End If
         Else
             vag_NUMPRO(0) = 0
             vag_VALPRO(0) = CDec(0)
@@ -294,7 +298,11 @@ Partial Public Class frm_Prontuarios1
             Else
                 vag_NUMPRO(1) = 0
             End If
-            vag_VALPRO(1) = VB.Format(CDec(Me.txt_VALPRO1.Text), "###,###,##0.00")
+            If IsNumeric(Me.txt_VALPRO1.Text) Then
+                vag_VALPRO(1) = VB.Format(CDec(Me.txt_VALPRO1.Text), "###,###,##0.00")
+            Else
+                vag_VALPRO(1) = CDec(0)
+            End If
         Else
             vag_NUMPRO(1) = 0
             vag_VALPRO(1) = CDec(0)
@@ -306,7 +314,11 @@ Partial Public Class frm_Prontuarios1
             Else
                 vag_NUMPRO(2) = 0
             End If
-            vag_VALPRO(2) = VB.Format(CDec(Me.txt_VALPRO2.Text), "###,###,##0.00")
+            If IsNumeric(Me.txt_VALPRO2.Text) Then
+                vag_VALPRO(2) = VB.Format(CDec(Me.txt_VALPRO2.Text), "###,###,##0.00")
+            Else
+                vag_VALPRO(2) = CDec(0)
+            End If
         Else
             vag_NUMPRO(2) = 0
             vag_VALPRO(2) = CDec(0)
