@@ -383,7 +383,7 @@ TrataErro:
         SelectPac = "select * from Pacientes where " & _
         FiltroMed & " and NUMPAC = " & Trim(Num)
 
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
 
         ' An empty result means the row is gone or is excluded by FiltroMed; the screen is reset
         ' either way.
