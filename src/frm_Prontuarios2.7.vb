@@ -8,7 +8,7 @@ Partial Public Class frm_Prontuarios2
         ' already hold a complete condition.
         FiltroPac = " and TRIM(NOMPAC) = '" & Replace(Trim(NOM), "'", "''") & "'"
         SelectPac = "select * from Pacientes where " & FiltroMed & FiltroPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectPac)
         If tbc_Pacientes.RecordCount > 0 Then
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             LocalizaPaciente(NumPac)
@@ -119,7 +119,7 @@ Partial Public Class frm_Prontuarios2
 
     Public Function LocalizaCondutas(ByRef Num As Integer) As Boolean
         SelectCdt = "select * from Condutas Where NUMPAC = " & Trim(Num) & " order by DATCON"
-        tbm_Condutas = dbg_Sistema.OpenRecordset(SelectCdt, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Condutas = dbg_Sistema.OpenRecordset(SelectCdt)
         If tbm_Condutas.RecordCount > 0 Then
             ' The last row is the newest conduct because the query orders by DATCON. MoveLast also
             ' makes the count used for the tab caption complete.
@@ -238,7 +238,7 @@ Partial Public Class frm_Prontuarios2
 
     Public Function LocalizaConvenioPaciente(ByVal Num As Integer) As String
         SelectCon = "select * from Convenios where NUMCON = " & Trim(Num)
-        tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
         If tbc_Convenios.RecordCount > 0 Then
             ' STATUS True marks an active plan. An inactive one shows its untrimmed SIGCON
             ' followed by " (Inativo)".
@@ -263,7 +263,7 @@ Partial Public Class frm_Prontuarios2
         ' Unlike LocalizaConvenioPaciente, this is restricted by FiltroMed. A plan outside that
         ' filter is treated as missing and zeroes the values.
         SelectCon = "select * from Convenios where " & FiltroMed & " and NUMCON = " & Trim(Num)
-        tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Convenios = dbg_Sistema.OpenRecordset(SelectCon)
         If tbc_Convenios.RecordCount > 0 Then
 
             LocalizaConvenioHistorico = True
@@ -287,7 +287,7 @@ Partial Public Class frm_Prontuarios2
 
     Public Function LocalizaIndicacaoPaciente(ByVal Num As Integer) As String
         SelectInd = "select * from Indicacoes where NUMIND = " & Trim(Num)
-        tbc_Indicacoes = dbg_Sistema.OpenRecordset(SelectInd, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Indicacoes = dbg_Sistema.OpenRecordset(SelectInd)
         If tbc_Indicacoes.RecordCount > 0 Then
             LocalizaIndicacaoPaciente = tbc_Indicacoes.Fields("NOMIND").Value
         Else
@@ -297,7 +297,7 @@ Partial Public Class frm_Prontuarios2
 
     Public Function LocalizaExame(ByRef Num As Integer) As Boolean
         SelectExa = "select * from Exames where " & FiltroEsp & " and NUMEXA = " & Trim(Num)
-        tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa)
         If tbc_Exames.RecordCount > 0 Then
             LocalizaExame = True
             ' QTDCHS and CODTAB are shared by the exam, clinical and surgical lookups, so
@@ -314,7 +314,7 @@ Partial Public Class frm_Prontuarios2
 
     Public Function LocalizaTratClinico(ByRef Num As Integer) As Boolean
         SelectCli = "select * from TratClinicos where " & FiltroEsp & " and NUMCLI = " & Trim(Num)
-        tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli)
         If tbc_TratClinicos.RecordCount > 0 Then
             LocalizaTratClinico = True
             QTDCHS = tbc_TratClinicos.Fields("QCHCLI").Value
@@ -329,7 +329,7 @@ Partial Public Class frm_Prontuarios2
 
     Public Function LocalizaTratCirurgico(ByRef Num As Integer) As Boolean
         SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " and NUMCIR = " & Trim(Num)
-        tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir)
         If tbc_TratCirurgicos.RecordCount > 0 Then
             LocalizaTratCirurgico = True
             QTDCHS = tbc_TratCirurgicos.Fields("QCHCIR").Value
@@ -370,7 +370,7 @@ Partial Public Class frm_Prontuarios2
     Sub LocalizaAnamnese(ByRef Num As Object)
         ' Num is concatenated unquoted, so it must hold a number.
         SelectAna = "select * from Anamneses where " & FiltroEsp & " and NUMANA =" & Num
-        tbc_Anamneses = dbg_Sistema.OpenRecordset(SelectAna, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Anamneses = dbg_Sistema.OpenRecordset(SelectAna)
         If tbc_Anamneses.RecordCount > 0 Then
             ' Focus comes first so SelectedText inserts at the caret, replacing any selection. The
             ' trailing CR LF makes the next insertion start on a new line.
@@ -388,10 +388,10 @@ Partial Public Class frm_Prontuarios2
     ''' </summary>
     Sub LocalizaGuias(ByRef Num As Integer)
         SelectGuiaConsulta = "select all * from GuiaConsultaTISS where NumeroHistorico=" & Num
-        tbc_GuiaConsulta = dbg_Sistema.OpenRecordset(SelectGuiaConsulta, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_GuiaConsulta = dbg_Sistema.OpenRecordset(SelectGuiaConsulta)
 
         SelectGuiaHonorarios = "select all * from GuiaHonorariosTISS where NumeroHistorico=" & Num
-        tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, Option:=DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios)
 
         ' The label is cleared first so a visit without guides does not keep the previous visit's
         ' numbers.
