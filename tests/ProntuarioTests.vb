@@ -57,6 +57,24 @@ Public Class ProntuarioTests
         P.Close()
     End Sub
 
+    ''' <summary>A history's exam list offers the exams of the insurer's table (UNIMED: 0) and none of another table.</summary>
+    <Fact>
+    Public Sub Prontuario_ExamesDaTabelaDoConvenio()
+        AbrirPrograma()
+        Tabelas()
+        dbg_Sistema.Execute("insert into Exames (AMBEXA, NOMEXA, QCHEXA, TABEXA) values ('40304361', 'HEMOGRAMA COMPLETO', 0, 0)")
+        dbg_Sistema.Execute("insert into Exames (AMBEXA, NOMEXA, QCHEXA, TABEXA) values ('40808041', 'RX DE TORAX', 0, 5)")
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Dim P = Forms.frm_Prontuarios1
+        P.cmd_Incluir.PerformClick()
+        P.cbo_CONHIS.SelectedIndex = Enumerable.Range(0, P.cbo_CONHIS.Items.Count).First(Function(I) P.cbo_CONHIS.Items(I).ToString() = "UNIMED")
+        P.cbo_TIPPRO0.SelectedIndex = 2     ' Exame
+        Assert.Equal({"<Nenhum>", "HEMOGRAMA COMPLETO"}, P.cbo_NUMPRO0.Items.Cast(Of Object).Select(Function(I) I.ToString()))
+        P.cmd_Cancelar.PerformClick()
+        P.Close()
+    End Sub
+
     Private Function Recibo(Valor As String) As String()
         Dim R = Forms.frm_Recibos
         Dim Antes = Directory.GetFiles(Impressora)
@@ -234,6 +252,29 @@ Public Class ProntuarioTests
         Assert.Equal({"1|JOSE SOUZA"}, Linhas("select Condutas.NUMPAC, NOMPAC from Condutas join Pacientes on Pacientes.NUMPAC = Condutas.NUMPAC"))
         Forms.frm_Prontuarios1.Close()
         Directory.Delete(Impressora, True)
+    End Sub
+
+    ''' <summary>
+    ''' Another patient's record asked for from Pacientes while a history is being added: the record
+    ''' says that patient is not loaded and keeps showing the open patient's conducts only.
+    ''' </summary>
+    <Fact>
+    Public Sub Prontuario_OutroPacientePedidoDuranteInclusaoNaoTrazSuasCondutas()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Dim P = Forms.frm_Prontuarios1
+        P.cmd_Incluir.PerformClick()
+        NovoPaciente("JOSE SOUZA")
+        dbg_Sistema.Execute("insert into Condutas (NUMPAC, DATCON, MEDICO, TIPCON, TEXCON) values (2, #12/01/2026#, 1, 'Receita', 'Dipirona 500 mg')")
+        Responder()
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        System.Windows.Forms.Application.DoEvents()
+        Assert.Contains(Mensagens, Function(M) M.Contains("JOSE SOUZA não recuperado"))
+        Assert.Equal("Condutas (0)", P.SSTab1.TabPages(2).Text)
+        P.cmd_Cancelar.PerformClick()
+        P.Close()
     End Sub
 
     ''' <summary>The value in words a receipt prints (mdg_ValorExtenso).</summary>
