@@ -145,21 +145,21 @@ TrataErro:
         On Error GoTo TrataErro
 
         SelectGuiaConsulta = "select all * from GuiaConsultaTISS" & " where NumeroHistorico=" & vag_HistoricoGuia
-        tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SelectGuiaConsulta, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SelectGuiaConsulta)
 
         SelectGuiaHonorarios = "select all * from GuiaHonorariosTISS" & " where NumeroHistorico=" & vag_HistoricoGuia
-        tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios)
         ' The same variable is reused for an unfiltered query over the whole table, so after this
         ' it no longer holds the per-record filter.
         SelectGuiaHonorarios = "select all * from GuiaHonorariosTISS"
         tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, , RecordsetOptionEnum.dbReadOnly)
 
         SelectGuiaDespesas = "select all * from GuiaDespesasTISS" & " where NumeroHistorico=" & vag_HistoricoGuia
-        tbm_GuiaDespesas = dbg_Sistema.OpenRecordset(SelectGuiaDespesas, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_GuiaDespesas = dbg_Sistema.OpenRecordset(SelectGuiaDespesas)
         ' As with honorarios, this second recordset covers every record in the table, not just the
         ' current one.
         SelectGuiaDespesas = "select all * from GuiaDespesasTISS"
-        tbc_GuiaDespesas = dbg_Sistema.OpenRecordset(SelectGuiaDespesas, , RecordsetOptionEnum.dbAppendOnly)
+        tbc_GuiaDespesas = dbg_Sistema.OpenRecordset(SelectGuiaDespesas, , RecordsetOptionEnum.dbReadOnly)
 
         SelectHis = "select all * from Historicos" & " where NUMHIS=" & vag_HistoricoGuia
         tbc_Historicos = dbg_Sistema.OpenRecordset(SelectHis, , RecordsetOptionEnum.dbReadOnly)
