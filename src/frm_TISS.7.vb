@@ -54,37 +54,37 @@ Partial Friend Class frm_TISS
                         ' within the combo's item count. Non-numeric or Null values select the
                         ' first item.
                         cbo_CRGPAR0.SelectedIndex = IIf(IsNumeric(tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value), tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value, 0)
-                        txt_CUFPAR0.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
-                        txt_CRMPAR0.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
+                        txt_CUFPAR0.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
+                        txt_CRMPAR0.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
                     Case 1
                         txt_NOMPAR1.Text = Trim(tbc_GuiaHonorarios.Fields("NomeParticipacao" & (Index + 1)).Value)
                         cbo_CRGPAR1.SelectedIndex = IIf(IsNumeric(tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value), tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value, 0)
-                        txt_CUFPAR1.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
-                        txt_CRMPAR1.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
+                        txt_CUFPAR1.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
+                        txt_CRMPAR1.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
 
                     Case 2
                         txt_NOMPAR2.Text = Trim(tbc_GuiaHonorarios.Fields("NomeParticipacao" & (Index + 1)).Value)
                         cbo_CRGPAR2.SelectedIndex = IIf(IsNumeric(tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value), tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value, 0)
-                        txt_CUFPAR2.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
-                        txt_CRMPAR2.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
+                        txt_CUFPAR2.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
+                        txt_CRMPAR2.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
 
                     Case 3
                         txt_NOMPAR3.Text = Trim(tbc_GuiaHonorarios.Fields("NomeParticipacao" & (Index + 1)).Value)
                         cbo_CRGPAR3.SelectedIndex = IIf(IsNumeric(tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value), tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value, 0)
-                        txt_CUFPAR3.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
-                        txt_CRMPAR3.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
+                        txt_CUFPAR3.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
+                        txt_CRMPAR3.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
 
                     Case 4
                         txt_NOMPAR4.Text = Trim(tbc_GuiaHonorarios.Fields("NomeParticipacao" & (Index + 1)).Value)
                         cbo_CRGPAR4.SelectedIndex = IIf(IsNumeric(tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value), tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value, 0)
-                        txt_CUFPAR4.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
-                        txt_CRMPAR4.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
+                        txt_CUFPAR4.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
+                        txt_CRMPAR4.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
 
                     Case 5
                         txt_NOMPAR5.Text = Trim(tbc_GuiaHonorarios.Fields("NomeParticipacao" & (Index + 1)).Value)
                         cbo_CRGPAR5.SelectedIndex = IIf(IsNumeric(tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value), tbc_GuiaHonorarios.Fields("ConselhoRegional" & (Index + 1)).Value, 0)
-                        txt_CUFPAR5.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
-                        txt_CRMPAR5.Text = IIf(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
+                        txt_CUFPAR5.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalUF" & (Index + 1)).Value))
+                        txt_CRMPAR5.Text = If(IsDBNull(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value), "", Trim(tbc_GuiaHonorarios.Fields("ConselhoRegionalNumero" & (Index + 1)).Value))
 
                 End Select
 
