@@ -42,6 +42,7 @@ Partial Friend Class frm_TISS
 
                 ' The picked NumeroHistorico is joined in unquoted, as a number.
                 SelectGuiaHonorarios = "select all * from GuiaHonorariosTISS where NumeroHistorico=" & vag_RETPES(0)
+                tbc_GuiaHonorarios.Close()
                 tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
                 ' The six slots are separate controls, so each needs its own branch. An Index
