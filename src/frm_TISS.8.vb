@@ -64,34 +64,34 @@ Partial Friend Class frm_TISS
             Case 0
                 ' Null columns become empty text. Description, quantity and percentage are
                 ' trimmed; the value is shown as stored.
-                txt_DESDES0.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
-                txt_QTDDES0.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
-                txt_PERDES0.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
+                txt_DESDES0.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
+                txt_QTDDES0.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
+                txt_PERDES0.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
                 txt_VLUDES0.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value) = True, "", tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value)
             Case 1
-                txt_DESDES1.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
-                txt_QTDDES1.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
-                txt_PERDES1.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
+                txt_DESDES1.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
+                txt_QTDDES1.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
+                txt_PERDES1.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
                 txt_VLUDES1.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value) = True, "", tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value)
             Case 2
-                txt_DESDES2.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
-                txt_QTDDES2.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
-                txt_PERDES2.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
+                txt_DESDES2.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
+                txt_QTDDES2.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
+                txt_PERDES2.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
                 txt_VLUDES2.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value) = True, "", tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value)
             Case 3
-                txt_DESDES3.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
-                txt_QTDDES3.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
-                txt_PERDES3.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
+                txt_DESDES3.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
+                txt_QTDDES3.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
+                txt_PERDES3.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
                 txt_VLUDES3.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value) = True, "", tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value)
             Case 4
-                txt_DESDES4.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
-                txt_QTDDES4.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
-                txt_PERDES4.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
+                txt_DESDES4.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
+                txt_QTDDES4.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
+                txt_PERDES4.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
                 txt_VLUDES4.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value) = True, "", tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value)
             Case 5
-                txt_DESDES5.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
-                txt_QTDDES5.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
-                txt_PERDES5.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
+                txt_DESDES5.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("DescricaoDespesa" & (Index + 1)).Value))
+                txt_QTDDES5.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Quantidade" & (Index + 1)).Value))
+                txt_PERDES5.Text = If(IsDBNull(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value) = True, "", Trim(tbc_GuiaDespesas.Fields("Percentual" & (Index + 1)).Value))
                 txt_VLUDES5.Text = IIf(IsDBNull(tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value) = True, "", tbc_GuiaDespesas.Fields("Valor" & (Index + 1)).Value)
         End Select
 
