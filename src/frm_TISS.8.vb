@@ -58,6 +58,7 @@ Partial Friend Class frm_TISS
         SelectGuiaDespesas = "select all * from GuiaDespesasTISS where NumeroHistorico=" & vag_RETPES(0)
         ' Replaces the form's recordset with the chosen record, so later reads of tbc_GuiaDespesas
         ' see only this record.
+        tbc_GuiaDespesas.Close()
         tbc_GuiaDespesas = dbg_Sistema.OpenRecordset(SelectGuiaDespesas)
 
         Select Case Index
