@@ -245,12 +245,14 @@ Partial Friend Class frm_TISS
             txt_CUFPAR0.Enabled = False
             txt_CRMPAR0.Enabled = False
             cmd_LocalizaParticipante0.Enabled = False
+            txt_VALPAR0.Enabled = False
             txt_PERPAR0.Enabled = False
             txt_NOMPAR0.Text = ""
             cbo_CRGPAR0.SelectedIndex = 0
             txt_CUFPAR0.Text = ""
             txt_CRMPAR0.Text = ""
             txt_PERPAR0.Text = ""
+            txt_VALPAR0.Text = ""
         Else
             txt_NOMPAR0.Enabled = True
             cmd_LocalizaParticipante0.Enabled = True
