@@ -403,6 +403,7 @@ Partial Friend Class frm_TISS
             ' after all six participants have passed.
             If cbo_TipoAcomodacao.SelectedIndex = 0 Then
                 MsgBox("Tipo de acomodação inválida !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                tab_Guias.SelectedIndex = 1
                 cbo_TipoAcomodacao.Focus()
                 Cursor.Current = Cursors.Default
                 Exit Function
