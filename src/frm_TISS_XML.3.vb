@@ -44,7 +44,7 @@ Partial Friend Class frm_TISS_XML
             ' number above the new one.
             Ind_IniFim = Ind_IniFim & " and (Isnull(NUMEROLOTE) or NUMEROLOTE = 0 or NUMEROLOTE > " & Lote & ")"
             SQL_Guias = "select * from GuiaConsultaTISS where " & Ind_IniFim & " order by DATAATENDIMENTO asc"
-            tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SQL_Guias, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SQL_Guias)
 
         Else
 
@@ -55,7 +55,7 @@ Partial Friend Class frm_TISS_XML
             Ind_Reprocessar = True
             Ind_IniFim = "NUMEROLOTE = " & Lote
             SQL_Guias = "select * from GuiaConsultaTISS where " & Ind_IniFim & " order by DATAATENDIMENTO asc"
-            tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SQL_Guias, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SQL_Guias)
 
         End If
         Tot_Registros = tbm_GuiaConsulta.RecordCount
