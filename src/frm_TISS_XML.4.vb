@@ -58,7 +58,7 @@ Partial Friend Class frm_TISS_XML
             Sql = Sql & " and (Isnull(NUMEROLOTE) or NUMEROLOTE = 0 or NUMEROLOTE > " & Lote & ")"
             Ordem = "select * " & "from GuiaHonorariosTISS where " & Sql & " order by DATAATENDIMENTO asc"
 
-            tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(Ordem, Options:=DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(Ordem)
         Else
             Lote = LoteReprocessar
             reprocessar = True
@@ -66,7 +66,7 @@ Partial Friend Class frm_TISS_XML
             ' contractor.
             Sql = "NUMEROLOTE = " & Lote
             Ordem = "select * from GuiaHonorariosTISS where " & Sql & " order by DATAATENDIMENTO asc"
-            tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(Ordem, Options:=DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_GuiaHonorarios = dbg_Sistema.OpenRecordset(Ordem)
 
         End If
         ' Only checked against zero. Before MoveLast a DAO RecordCount counts the rows visited so
