@@ -23,7 +23,7 @@ Partial Friend Class frm_TISS_XML
         ' 12 and empty text searches batch 0. Only the number is placed in the SQL, never the raw
         ' text.
         SelGuiaLotes = "select * from GuiaLotes where NUMEROLOTE = " & CLng(Val(Trim(txt_Lote.Text)))
-        tbc_GuiaLotes = dbg_Sistema.OpenRecordset(SelGuiaLotes, System.Reflection.Missing.Value, DAO.RecordsetOptionEnum.dbAppendOnly, System.Reflection.Missing.Value)
+        tbc_GuiaLotes = dbg_Sistema.OpenRecordset(SelGuiaLotes)
 
         ' Only the current record is read, so if a batch number appeared twice just that one would
         ' be shown.
