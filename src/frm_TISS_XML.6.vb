@@ -150,7 +150,7 @@ ErrorHandler:
         Dim ArqXML As String
         Dim barra As String
         Dim path As String
-        barra = IIf(Mid(vag_PATHDB, Len(vag_PATHDB) - 1, 1) = "\", "", "\")
+        barra = IIf(Microsoft.VisualBasic.Right(vag_PATHDB, 1) = "\", "", "\")
         path = vag_PATHDB + barra + "XML\"
         ' The batch number is padded to 12 digits before the wildcard, e.g. "57" becomes
         ' "000000000057*.xml".
