@@ -215,9 +215,14 @@ Public Class TissTests
         ' The executant's procedures at full value, the participant's at his 30%.
         Assert.Equal("80.50|80.50|45.75|45.75|80.50|24.15|45.75|13.73", String.Join("|", Honorarios.Descendants(Ans + "procedimentoRealizado").Take(4).SelectMany(Function(E) {E.Element(Ans + "valor").Value, E.Element(Ans + "valorTotal").Value})))
         Assert.Equal("126.25|37.88|126.25|37.88", Valores(Honorarios, "totalGeralHonorario"))
-        ' The epilogue's hash is the one read back from the file as the code reads it.
+        ' The epilogue's hash is the one read back from the file as the code reads it, and TISS's:
+        ' the MD5 of the elements' text before it, without the tags.
         For Each Arquivo In Arquivos
-            Assert.Equal(XDocument.Load(Path.Combine(Pasta, Arquivo)).Descendants(Ans + "hash").Single().Value, X.Le_XML(Arquivo))
+            Dim Documento = XDocument.Load(Path.Combine(Pasta, Arquivo))
+            Dim Hash = Documento.Descendants(Ans + "hash").Single()
+            Assert.Equal(Hash.Value, X.Le_XML(Arquivo))
+            Dim Texto = String.Concat(Documento.DescendantNodes().OfType(Of XText)().Where(Function(T) T.Parent IsNot Hash).Select(Function(T) T.Value))
+            Assert.Equal(String.Concat(Security.Cryptography.MD5.Create().ComputeHash(Text.Encoding.UTF8.GetBytes(Texto)).Select(Function(B) B.ToString("x2"))), Hash.Value)
         Next
         ' Manutenção: lot 2 found and its file shown.
         X.SSTab.SelectedIndex = 1
@@ -229,6 +234,28 @@ Public Class TissTests
         Assert.EndsWith(Arquivos(1), vag_ArquivoLoteCompleto)
         Forms.frm_XML_Visualiza.Close()
         X.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Guias_AnterioresAoConselhoDoParticipanteRecuperadas()
+        Abrir()
+        Dim P = Prontuario(#12/10/2026#)
+        Tiss(P, Sub(T)
+                    Preenche(T)
+                    T.cbo_TIPPAR0.SelectedIndex = 1          ' 1º Auxiliar, 30%
+                    T.txt_NOMPAR0.Text = "JOSE AUXILIAR"
+                    T.txt_CUFPAR0.Text = "RJ"
+                    T.txt_CRMPAR0.Text = "52123"
+                    T.cmd_Salvar.PerformClick()
+                End Sub)
+        ' A guide saved before the council columns came (the database conversion leaves them Null).
+        dbg_Sistema.Execute("update GuiaHonorariosTISS set ConselhoRegionalUF1 = Null, ConselhoRegionalNumero1 = Null")
+        Responder()
+        Dim Lido As String = ""
+        Tiss(P, Sub(T) Lido = T.txt_NOMPAR0.Text & "|" & T.txt_CUFPAR0.Text & "|" & T.txt_CRMPAR0.Text)
+        Assert.Empty(Mensagens)
+        Assert.Equal("JOSE AUXILIAR||", Lido)
+        P.Close()
     End Sub
 
     <Fact>
