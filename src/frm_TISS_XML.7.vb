@@ -29,7 +29,7 @@ Partial Friend Class frm_TISS_XML
         Cursor.Current = Cursors.WaitCursor
 
         'Determina o caminho onde são gravados os arquivos XML
-        vaPath = IIf(Mid(vag_PATHDB, Len(vag_PATHDB) - 1, 1) = "\", "", "\") & "XML\"
+        vaPath = IIf(Microsoft.VisualBasic.Right(vag_PATHDB, 1) = "\", "", "\") & "XML\"
         Directory.CreateDirectory(vag_PATHDB & vaPath)
         vaFileName = vag_PATHDB & vaPath & Nome
 
