@@ -87,9 +87,9 @@ Partial Friend Class frm_Convenios
         '-------------------------------------------------------------------------------------------------------------------------------------------------
 
         If cbo_MEDCON.SelectedIndex <> 0 Then
-            ' Index 0 prints under the office title; any other index must line up with the same
-            ' position in vag_NOMMED.
-            Titulo = vag_NOMMED(cbo_MEDCON.SelectedIndex)
+            ' Index 0 prints under the office title; any other is the professional whose number the
+            ' item holds.
+            Titulo = vag_NOMMED(IndiceMedico())
         Else
             Titulo = "Consultório"
         End If
