@@ -119,7 +119,7 @@ Partial Class frm_Exames
 		Me.cbo_TABEXA.TabIndex = 13
 		Me.cmd_Importar.BackColor = System.Drawing.SystemColors.Control
 		Me.cmd_Importar.Cursor = System.Windows.Forms.Cursors.Hand
-		Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.Cancel
+		Me.cmd_Importar.DialogResult = System.Windows.Forms.DialogResult.None
 		Me.cmd_Importar.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.cmd_Importar.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.cmd_Importar.Location = New System.Drawing.Point(443, 217)
@@ -446,7 +446,7 @@ Partial Class frm_Exames
 		Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.BackColor = System.Drawing.SystemColors.Control
-		Me.CancelButton = Me.cmd_Importar
+		Me.CancelButton = Me.cmd_Fechar
 		Me.ClientSize = New System.Drawing.Size(545, 290)
 		Me.Controls.Add(Me.txt_ORIEXA)
 		Me.Controls.Add(Me.cbo_TABEXA)
