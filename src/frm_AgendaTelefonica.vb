@@ -190,9 +190,9 @@ Friend Class frm_AgendaTelefonica
                 Texto = Texto & " " & vbNewLine & vbNewLine
                 Texto = Texto & "Atenciosamente, " & vbNewLine & vbNewLine
                 ' Index 0, the practice-wide entry, signs with vag_USULIC. Any other selection
-                ' signs with the doctor's name at that list position.
+                ' signs with the selected doctor's name.
                 If cbo_MEDAGT.SelectedIndex <> 0 Then
-                    Texto = Texto & vag_NOMMED(cbo_MEDAGT.SelectedIndex) & vbNewLine
+                    Texto = Texto & NomeMedicoSelecionado() & vbNewLine
                 Else
                     Texto = Texto & vag_USULIC & vbNewLine
                 End If
@@ -253,7 +253,7 @@ TrataErro:
         ' NUMAGT.
         FiltroMan = FiltroMed & " and NOMAGT = '" & Replace(txt_NOMAGT.Text, "'", "''") & "'"
         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         VariaveisRecupera()
         cmd_OrdCodigo.Enabled = True
         cmd_OrdNome.Enabled = False
@@ -265,7 +265,7 @@ TrataErro:
         ' number exactly.
         FiltroMan = FiltroMed & " and NUMAGT = " & Val(txt_NUMAGT.Text)
         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         VariaveisRecupera()
         cmd_OrdCodigo.Enabled = False
         cmd_OrdNome.Enabled = True
@@ -646,7 +646,7 @@ TrataErro:
         ' starts the form on the highest-numbered contact.
         SelectGer = "select top 1 * from AgendaTelefonica"
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         ' The whole table, unfiltered and read-only, is kept for index lookups. Index and Seek in
         ' ProximoNumero, VerificaNumero and VerificaNome run against this recordset, so those
         ' checks cover every doctor's contacts, not only the ones FiltroMed lets this user see.
@@ -779,10 +779,10 @@ TrataErro:
     End Sub
 
     Function ProximoNumero() As Integer
-        ' The check uses the filtered one-row recordset, but the highest number is taken from the
-        ' whole table's NUMAGT index. New numbers are therefore unique across all doctors. For
+        ' The check and the highest number both use the whole table's NUMAGT index. New numbers
+        ' are therefore unique across all doctors. For
         ' example, a highest NUMAGT of 41 gives 42.
-        If tbm_AgTelefonica.RecordCount > 0 Then
+        If tbc_AgTelefonica.RecordCount > 0 Then
             tbc_AgTelefonica.Index = "NUMAGT"
             tbc_AgTelefonica.MoveLast()
             ProximoNumero = tbc_AgTelefonica.Fields("NUMAGT").Value + 1
@@ -805,6 +805,19 @@ TrataErro:
         ProcuraMedico = IIf(achei, i, 0)
     End Function
 
+    Private Function NomeMedicoSelecionado() As String
+        Dim Itens As Short
+        Dim med As Short
+        med = GetItemDataCbox(cbo_MEDAGT, cbo_MEDAGT.SelectedIndex)
+        NomeMedicoSelecionado = ""
+        For Itens = 1 To vag_QTDMED
+            If vag_NUMMED(Itens) = med Then
+                NomeMedicoSelecionado = vag_NOMMED(Itens)
+                Exit For
+            End If
+        Next
+    End Function
+
     Sub EditarAnteriorCadastro()
 
         If tbm_AgTelefonica.RecordCount > 0 Then
@@ -818,7 +831,7 @@ TrataErro:
                     FiltroMan = FiltroMed & " and NOMAGT < '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             If tbm_AgTelefonica.RecordCount = 0 Then
                 MsgBox("Não existe Agenda Telefônica anterior a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
                 ' If nothing comes before, the form re-reads with ">=" in ascending order so it
@@ -832,7 +845,7 @@ TrataErro:
                         FiltroMan = FiltroMed & " and NOMAGT >= '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             End If
             If tbm_AgTelefonica.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -859,7 +872,7 @@ TrataErro:
                     FiltroMan = FiltroMed & " and NOMAGT > '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
             End Select
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             If tbm_AgTelefonica.RecordCount = 0 Then
                 MsgBox("Não existe Agenda Telefônica próxima a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
                 Select Case OrderBy
@@ -869,7 +882,7 @@ TrataErro:
                         FiltroMan = FiltroMed & " and NOMAGT <= '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
             End If
             If tbm_AgTelefonica.RecordCount > 0 Then
                 VariaveisRecupera()
@@ -886,7 +899,7 @@ TrataErro:
     Sub EditarPrimeiroCadastro()
 
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " asc"
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_AgTelefonica.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -898,7 +911,7 @@ TrataErro:
 
     Sub EditarUltimoCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_AgTelefonica.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -967,7 +980,7 @@ TrataErro:
                                 FiltroMan = FiltroMed & " and NOMAGT < '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                         End Select
                         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                        tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
                         If tbm_AgTelefonica.RecordCount = 0 Then
                             Select Case OrderBy
                                 Case "NUMAGT"
@@ -976,7 +989,7 @@ TrataErro:
                                     FiltroMan = FiltroMed & " and NOMAGT >= '" & Replace(Trim(txt_NOMAGT.Text), "'", "''") & "'"
                             End Select
                             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, , RecordsetOptionEnum.dbAppendOnly)
+                            tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan)
                         End If
                         If tbm_AgTelefonica.RecordCount > 0 Then
                             VariaveisRecupera()
@@ -1149,7 +1162,7 @@ TrataErro:
         Dim SQL As String
         Dim NOMMED As String
         If cbo_MEDAGT.SelectedIndex <> 0 Then
-            NOMMED = vag_NOMMED(cbo_MEDAGT.SelectedIndex)
+            NOMMED = NomeMedicoSelecionado()
         Else
             NOMMED = "Consultório"
         End If
@@ -1169,9 +1182,8 @@ TrataErro:
 
         FiltroMan = " and NUMAGT = " & Val(Num)
         SelectMan = SelectGer & " where " & FiltroMed & FiltroMan & " order by " & OrderBy
-        ' The navigation queries open with dbAppendOnly, which in DAO only allows AddNew. Modify
-        ' and delete must first reopen the row here as an optimistic dynaset so that Edit and
-        ' Delete are allowed on it. FiltroMan starts with " and " because it is appended straight
+        ' Modify and delete first reopen the row here as an optimistic dynaset so that Edit and
+        ' Delete run on it. FiltroMan starts with " and " because it is appended straight
         ' after FiltroMed.
         tbm_AgTelefonica = dbg_Sistema.OpenRecordset(SelectMan, RecordsetTypeEnum.dbOpenDynaset, RecordsetOptionEnum.dbSeeChanges, LockTypeEnum.dbOptimistic)
         If tbm_AgTelefonica.RecordCount > 0 Then

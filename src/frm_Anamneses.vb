@@ -115,6 +115,11 @@ Partial Friend Class frm_Anamneses
         End If
 
     End Sub
+    Private Sub frm_Anamneses_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Anamneses Is Nothing Then tbm_Anamneses.Close()
+        If Not tbc_Anamneses Is Nothing Then tbc_Anamneses.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
 
     Private Sub cmd_Anterior_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_Anterior.Click
 
@@ -372,7 +377,7 @@ TrataErro:
 
         ' tbm_Anamneses is used for browsing and changes, tbc_Anamneses only for duplicate title
         ' lookups. If any open fails, Load sets vag_SITFRM to False.
-        tbm_Anamneses = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Anamneses = dbg_Sistema.OpenRecordset(Tabela)
         tbc_Anamneses = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
 

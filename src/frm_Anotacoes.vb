@@ -92,6 +92,11 @@ Partial Friend Class frm_Anotacoes
             Call mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
+    Private Sub frm_Anotacoes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Anotacoes Is Nothing Then tbm_Anotacoes.Close()
+        If Not tbc_Anotacoes Is Nothing Then tbc_Anotacoes.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
     ''----------------------------------------------------------
     ''-----------COMANDOS----------- Define Comandos de botões da tela
     ''----------------------------------------------------------
@@ -265,7 +270,7 @@ Erro001:
         ' vag_SITFRM to False and skip all setup.
         On Error GoTo Erro001
 
-        tbm_Anotacoes = dbg_Sistema.OpenRecordset("Anotacoes", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Anotacoes = dbg_Sistema.OpenRecordset("Anotacoes")
         tbc_Anotacoes = dbg_Sistema.OpenRecordset("Anotacoes", , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
         Return True

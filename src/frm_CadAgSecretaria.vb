@@ -108,6 +108,7 @@ TrataErro:
 		Cmd = "select * from Usuarios where GRPUSU=2 order by NOMUSU"
 		' 2-secretaria
 		tbc_Usuarios = dbg_Sistema.OpenRecordset(Cmd, , DAO.RecordsetOptionEnum.dbReadOnly)
+		If Not tbc_Usuarios.EOF Then tbc_Usuarios.MoveLast()
 		QtdUSU = tbc_Usuarios.RecordCount
 		cbo_Para.Items.Clear()
 		If QtdUSU > 0 Then
@@ -262,6 +263,7 @@ TrataErro:
             Resume
         End If
         MsgBox("Mensagem não foi enviada !", vbExclamation, "ATENÇÃO")
+        If Not Msg Is Nothing Then Msg.Close()
     End Sub
     Function Verificadata(ByRef DAT As String) As Boolean
         If Not IsDate(DAT) And DAT <> "" Then
@@ -307,6 +309,8 @@ TrataErro:
             End If
         Else
             tbm_AgendaSecretaria.CancelUpdate(1)
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Exit Function
         End If
         ' operacao must be cleared before Close, or FormClosing asks to save again.
         operacao = ""
@@ -316,6 +320,13 @@ TrataErro:
 TrataErro:
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) Then
             Resume
+        End If
+        If Not EditarSalvarCadastro Then
+            If tbm_AgendaSecretaria.EditMode <> DAO.EditModeEnum.dbEditNone Then
+                tbm_AgendaSecretaria.CancelUpdate(1)
+            End If
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Exit Function
         End If
         Resume Next
     End Function

@@ -272,6 +272,7 @@ L0:
         ' Requery reloads the plans so changes made elsewhere appear on each activation.
         tbc_Convenios.Requery()
 
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         NumReg = tbc_Convenios.RecordCount
 
         '
@@ -365,7 +366,7 @@ L0:
     End Function
     Sub VariaveisLimpa()
 
-        NumMed = 0
+        NumMed = vag_MEDNUM
         NumPac = 0
 
         txt_Data.Value = Today
@@ -462,7 +463,7 @@ L0:
                 '
                 FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
                 SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-                tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
                 If tbc_Pacientes.RecordCount > 0 Then
                     'Paciente já cadastrado, mudou tipo consulta para consulta padrão
                     'Possivelmente já existe paciente excluído cadastrado com o mesmo nome
@@ -481,7 +482,7 @@ L0:
             '
             FiltroManPac = " and NOMPAC = '" & Replace(Trim(NOM), "'", "''") & "'"
             SelectManPac = SelectGerPac & " where " & FiltroMed & vag_FilPacExcObtCan & FiltroManPac
-            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
             If tbc_Pacientes.RecordCount > 0 Then
                 'Paciente Cadastrado
                 'Verificação terminada, ok
@@ -492,7 +493,7 @@ L0:
                     'Não existia paciente anterior ao cadastro da espera
                     NumPac = tbc_Pacientes.Fields("NUMPAC").Value
                     txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
-                    txt_Telefone.Text = tbc_Pacientes.Fields("TE1PAC").Value
+                    txt_Telefone.Text = IIf(IsDBNull(tbc_Pacientes.Fields("TE1PAC").Value), "", tbc_Pacientes.Fields("TE1PAC").Value)
                     cbo_Convenios.SelectedIndex = ProcuraConvenio(tbc_Pacientes.Fields("NUMCON").Value)
                 End If
             Else
@@ -547,12 +548,14 @@ L0:
         Exit Function
 
 L0:
-        ' Resume retries the failing line. Otherwise execution goes on with the next line.
+        ' Resume retries the failing line. Otherwise the entry stays pending and the form open,
+        ' so the user can save again or cancel.
         If mdg_TrataErro(Err.Number, Err.Description, Tabela) = True Then
             Resume 'Executa a linha onde ocorreu o erro
-        Else
-            Resume Next 'Executa a próxima linha de código
         End If
+
+        Cursor.Current = Cursors.Default
+        Return False
 
     End Function
     Sub EditarCancelarCadastro()
@@ -625,7 +628,7 @@ L0:
 
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
         '
         'Verifica se já estava na tabela associada e se foi apagado ou alycançado deslimite
         '
@@ -633,7 +636,7 @@ L0:
             'Paciente Cadastrado
             NumPac = tbc_Pacientes.Fields("NUMPAC").Value
             txt_Paciente.Text = tbc_Pacientes.Fields("NOMPAC").Value
-            txt_Telefone.Text = tbc_Pacientes.Fields("TE1PAC").Value
+            txt_Telefone.Text = IIf(IsDBNull(tbc_Pacientes.Fields("TE1PAC").Value), "", tbc_Pacientes.Fields("TE1PAC").Value)
             cbo_Convenios.SelectedIndex = ProcuraConvenio(tbc_Pacientes.Fields("NUMCON").Value)
 
         Else
@@ -654,7 +657,7 @@ L0:
         '
         FiltroManPac = " and NUMPAC = " & Trim(Num)
         SelectManPac = SelectGerPac & " where " & FiltroMed & FiltroManPac
-        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbc_Pacientes = dbg_Sistema.OpenRecordset(SelectManPac, , DAO.RecordsetOptionEnum.dbReadOnly)
 
         If tbc_Pacientes.RecordCount > 0 Then
             ProcuraPaciente = True

@@ -97,6 +97,10 @@ Partial Friend Class frm_Convenios
 		End If
 
 	End Sub
+	Private Sub frm_Convenios_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Convenios Is Nothing Then tbm_Convenios.Close()
+		If Not tbc_Convenios Is Nothing Then tbc_Convenios.Close()
+	End Sub
 
 	Private Sub cmd_Endereco_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Endereco.Click
 
@@ -208,10 +212,10 @@ Partial Friend Class frm_Convenios
 				Mensagem = Mensagem & " " & vbNewLine & vbNewLine
 				Mensagem = Mensagem & " " & vbNewLine & vbNewLine
 				Mensagem = Mensagem & "Atenciosamente, " & vbNewLine & vbNewLine
-				' Index 0 of the doctor list means no doctor, so the licensee signs. vag_NOMMED is
-				' read with the combo index, so both lists must keep the same order.
+				' Index 0 of the doctor list means no doctor, so the licensee signs. Otherwise the
+				' selected doctor's number gives the position in vag_NOMMED.
 				If cbo_MEDCON.SelectedIndex <> 0 Then
-					Mensagem = Mensagem & vag_NOMMED(cbo_MEDCON.SelectedIndex) & vbNewLine
+					Mensagem = Mensagem & vag_NOMMED(IndiceMedico()) & vbNewLine
 				Else
 					Mensagem = Mensagem & vag_USULIC & vbNewLine
 				End If
@@ -245,6 +249,17 @@ TrataErro:
 		End If
 
 	End Sub
+	''' <summary>
+	''' The position in vag_NOMMED of the doctor whose number is the selected item data, or 0
+	''' when none matches.
+	''' </summary>
+	Private Function IndiceMedico() As Short
+		Dim Med As Short
+		For Med = 1 To vag_QTDMED
+			If vag_NUMMED(Med) = GetItemDataCbox(cbo_MEDCON, cbo_MEDCON.SelectedIndex) Then Return Med
+		Next Med
+		Return 0
+	End Function
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
 		EditarAnteriorCadastro()
 	End Sub
@@ -267,7 +282,7 @@ TrataErro:
 		' Opens a new recordset holding only rows that match the current code, ordered by the
 		' chosen key; the other order button is then re-enabled.
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
 		VariaveisRecupera()
 
@@ -282,7 +297,7 @@ TrataErro:
 		' an empty box gives 0. Only a number reaches the SQL.
 		FiltroMan = FiltroMed & " and NUMCON = " & CStr(CLng(Val(txt_NUMCON.Text)))
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Convenios = dbg_Sistema.OpenRecordset(SelectMan, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
 		VariaveisRecupera()
 

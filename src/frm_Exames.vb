@@ -102,6 +102,11 @@ Friend Class frm_Exames
 		End Select
 		
 	End Sub
+	Private Sub frm_Exames_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Exames Is Nothing Then tbm_Exames.Close()
+		If Not tbc_Exames Is Nothing Then tbc_Exames.Close()
+		If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+	End Sub
 	
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
 		' EVENTO CLICK DO BOTAO ANTERIOR
@@ -203,7 +208,10 @@ Friend Class frm_Exames
         vag_TABELA = Tabela
         mdg_LerFormulario(My.Forms.frm_ImportaTabelas, 1, 9)
         ' After the import the cursor is moved to the last record.
-        tbm_Exames.MoveLast()
+        If tbm_Exames.RecordCount > 0 Then
+            tbm_Exames.MoveLast()
+            VariaveisRecupera()
+        End If
 
     End Sub
 	
@@ -260,13 +268,13 @@ Friend Class frm_Exames
 	End Sub
 	
 	''' <summary>
-	''' Val of a blank box gives 0, so leaving it empty shows "0". For example, 1234567 becomes
+	''' A blank box gives 0, so leaving it empty shows "0". For example, 1234567 becomes
 	''' "1,234,567" with the culture's group separator.
 	''' </summary>
 	Private Sub txt_QCHEXA_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_QCHEXA.Leave
 		' EVENTO LOST FOCUS DA CAIXA DE TEXTO QUANTIDADE DE CH'S
 		
-		txt_QCHEXA.Text = Format(Val(txt_QCHEXA.Text), "###,###,##0")
+		txt_QCHEXA.Text = Format(If(IsNumeric(txt_QCHEXA.Text), CDbl(txt_QCHEXA.Text), 0), "###,###,##0")
 		
 	End Sub
 	
@@ -479,7 +487,7 @@ Trata_Erro:
 		
 		' Duplicate checks seek on the separate read-only tbc_Exames, so the cursor of tbm_Exames
 		' stays on the record being added or edited.
-		tbm_Exames = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Exames = dbg_Sistema.OpenRecordset(Tabela)
 		tbc_Exames = dbg_Sistema.OpenRecordset(Tabela, , DAO.RecordsetOptionEnum.dbReadOnly)
 		tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
 		
@@ -667,8 +675,8 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
-		' Insert, modify and delete are refused when vag_ACECLI is below 2.
-		If vag_ACECLI < 2 Then
+		' Insert, modify and delete are refused when vag_ACEEXA is below 2.
+		If vag_ACEEXA < 2 Then
 			MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly + MsgBoxStyle.DefaultButton1, "ATENÇÃO")
 		Else
 			' Kept for the duplicate checks. With operacao set to "inclusão" they are always
@@ -703,7 +711,7 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
-		If vag_ACECLI < 2 Then
+		If vag_ACEEXA < 2 Then
 			MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly + MsgBoxStyle.DefaultButton1, "ATENÇÃO")
 		Else
 			If tbm_Exames.RecordCount > 0 Then
@@ -742,7 +750,7 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
-		If vag_ACECLI < 2 Then
+		If vag_ACEEXA < 2 Then
 			MsgBox("Operação não autorizada !", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly + MsgBoxStyle.DefaultButton1, "ATENÇÃO")
 		Else
 			If tbm_Exames.RecordCount > 0 Then

@@ -57,6 +57,19 @@ Friend Class frm_ImpListagemMovimento
 
         operacao = ""
 
+        If tbc_Exames IsNot Nothing Then
+            tbc_Exames.Close()
+            tbc_Exames = Nothing
+        End If
+        If tbc_TratClinicos IsNot Nothing Then
+            tbc_TratClinicos.Close()
+            tbc_TratClinicos = Nothing
+        End If
+        If tbc_TratCirurgicos IsNot Nothing Then
+            tbc_TratCirurgicos.Close()
+            tbc_TratCirurgicos = Nothing
+        End If
+
         mdg_ObjetosEdicaoDesabilita()
 
     End Sub
@@ -123,6 +136,10 @@ Friend Class frm_ImpListagemMovimento
 
         ' The Index is set to the name column, so the list comes out in alphabetical order by
         ' name.
+        If tbc_Exames IsNot Nothing Then
+            tbc_Exames.Close()
+            tbc_Exames = Nothing
+        End If
         tbc_Exames = dbg_Sistema.OpenRecordset("Exames")
         tbc_Exames.Index = "NOMEXA"
 
@@ -169,6 +186,10 @@ TrataErro:
 
         CON = 0
 
+        If tbc_TratClinicos IsNot Nothing Then
+            tbc_TratClinicos.Close()
+            tbc_TratClinicos = Nothing
+        End If
         tbc_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos")
         tbc_TratClinicos.Index = "NOMCLI"
 
@@ -212,6 +233,10 @@ TrataErro:
 
         CON = 0
 
+        If tbc_TratCirurgicos IsNot Nothing Then
+            tbc_TratCirurgicos.Close()
+            tbc_TratCirurgicos = Nothing
+        End If
         tbc_TratCirurgicos = dbg_Sistema.OpenRecordset("TratCirurgicos")
         tbc_TratCirurgicos.Index = "NOMCIR"
 
@@ -384,6 +409,7 @@ TrataErro:
 
         Dim qtdcon As Short
 
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
         qtdcon = tbc_Convenios.RecordCount
 
         cbo_Convenios.Items.Clear()
@@ -493,7 +519,7 @@ TrataErro:
             Case 1 ' Atendimentos
                 PROCEDIMENTO = 0
 
-            Case 2, 7 ' Exames, Afastamentos
+            Case 2, 3, 4, 7 ' Exames, Tratamentos Clínicos, Tratamentos Cirúrgicos, Afastamentos
                 PROCEDIMENTO = GetItemDataCbox(Me.cbo_NUMPRO, cbo_NUMPRO.SelectedIndex)
 
         End Select
@@ -533,7 +559,7 @@ TrataErro:
             Case 1 ' Atendimentos
                 PROCEDIMENTO = 0
 
-            Case 2, 7 ' Exames, Afastamentos
+            Case 2, 3, 4, 7 ' Exames, Tratamentos Clínicos, Tratamentos Cirúrgicos, Afastamentos
                 PROCEDIMENTO = GetItemDataCbox(Me.cbo_NUMPRO, cbo_NUMPRO.SelectedIndex)
 
         End Select

@@ -155,6 +155,7 @@ Friend Class frm_ImportaTabelas
                 tbc_Especialidades.MoveNext()
             Next
         End If
+        tbc_Especialidades.Close()
         Exit Sub
 TrataErro:
         Dim VarErrNum As Short = CShort(Err.Number)
@@ -332,10 +333,10 @@ TrataErro:
     Private Sub rbo_Alfa_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbo_Alfa.CheckedChanged
         If rbo_Alfa.Checked Then
             rbo_Codi.Checked = False
-            Call Ordem_Checked(0)
+            Call Ordem_Checked(1)
         Else
             rbo_Codi.Checked = True
-            Call Ordem_Checked(1)
+            Call Ordem_Checked(0)
         End If
     End Sub
     ''' <summary>
@@ -541,7 +542,7 @@ TrataErro:
         mdg_MostraMensagem(VarMsg)
         Dim regi As Short
         Dim cod As Integer
-        tbm_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+        tbm_Diagnosticos = dbg_Sistema.OpenRecordset("Diagnosticos")
         Dim vx As String
         Dim vy As String
         For regi = 0 To lbo_Destino.Items.Count - 1
@@ -582,7 +583,9 @@ TrataErro:
                     End If
                 End If
             End If
+            tbc_CID.Close()
         Next
+        tbm_Diagnosticos.Close()
         VarMsg = ""
         mdg_MostraMensagem(VarMsg)
         Cursor.Current = Cursors.Default
@@ -598,13 +601,13 @@ TrataErro:
         Select Case vag_TABELA
             Case "TratClinicos"
                 CAMPONOME = "CLI"
-                tbm_AMB = dbg_Sistema.OpenRecordset("TratClinicos", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+                tbm_AMB = dbg_Sistema.OpenRecordset("TratClinicos")
             Case "TratCirurgicos"
                 CAMPONOME = "CIR"
-                tbm_AMB = dbg_Sistema.OpenRecordset("TratCirurgicos", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+                tbm_AMB = dbg_Sistema.OpenRecordset("TratCirurgicos")
             Case "Exames"
                 CAMPONOME = "EXA"
-                tbm_AMB = dbg_Sistema.OpenRecordset("Exames", Type.Missing, DAO.RecordsetOptionEnum.dbAppendOnly, Type.Missing)
+                tbm_AMB = dbg_Sistema.OpenRecordset("Exames")
         End Select
         Dim regi As Short
         Dim cod As Integer
@@ -645,7 +648,9 @@ TrataErro:
                     End If
                 End If
             End If
+            tbc_PRO.Close()
         Next
+        tbm_AMB.Close()
         VarMsg = ""
         mdg_MostraMensagem(VarMsg)
         Cursor.Current = Cursors.Default
@@ -720,7 +725,9 @@ TrataErro:
                 tbm_Remedios.Fields("ESPECI").Value = GetItemDataCbox(cbo_ESPECI, cbo_ESPECI.SelectedIndex)
                 tbm_Remedios.Update(1, False)
             End If
+            tbc_Remedios.Close()
         Next
+        tbm_Remedios.Close()
         VarMsg = ""
         mdg_MostraMensagem(VarMsg)
         Cursor.Current = Cursors.Default

@@ -111,6 +111,10 @@ Partial Friend Class frm_Indicacoes
 				End Select
 		End Select
 	End Sub
+	Private Sub frm_Indicacoes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Not tbm_Indicacoes Is Nothing Then tbm_Indicacoes.Close()
+		If Not tbc_Indicacoes Is Nothing Then tbc_Indicacoes.Close()
+	End Sub
 	
     Private Sub cmd_Endereco_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmd_Endereco.Click
 		' The lookup form reads two sort options, each with three columns (index 1 to 3), and
@@ -205,7 +209,7 @@ Partial Friend Class frm_Indicacoes
 				Texto = Texto & "Atenciosamente, " & vbCrLf & vbCrLf
 				' Index 0 is the shared entry, so the licensee signs instead of a practitioner.
 				If cbo_MEDIND.SelectedIndex <> 0 Then
-					Texto = Texto & vag_NOMMED(cbo_MEDIND.SelectedIndex) & vbCrLf
+					Texto = Texto & vag_NOMMED(IndiceMedico()) & vbCrLf
 				Else
 					Texto = Texto & vag_USULIC & vbCrLf
 				End If
@@ -272,7 +276,7 @@ cmd_Email_Click_error:
 		' the SQL literal.
 		FiltroMan = FiltroMed & " and NOMIND = '" & Replace(txt_NOMIND.Text, "'", "''") & "'"
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 		Call VariaveisRecupera()
 		cmd_OrdCodigo.Enabled = True
 		cmd_OrdNome.Enabled = False
@@ -283,7 +287,7 @@ cmd_Email_Click_error:
 		' Switching to code order reopens on the current entry by its number.
 		FiltroMan = FiltroMed & " and NUMIND = " & Val(txt_NUMIND.Text)
 		SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+		tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 		Call VariaveisRecupera()
 		cmd_OrdCodigo.Enabled = False
 		cmd_OrdNome.Enabled = True
@@ -643,7 +647,7 @@ VariaveisSalva_error:
         SelectGer = "select top 1 * from Indicacoes"
         ' The form opens on the highest code, because of the "desc" ordering.
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
         ' This is an unfiltered, read-only recordset over the whole table. It serves Seek and the
         ' highest-number lookup, so duplicate checks span all practitioners, not just FiltroMed.
         tbc_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset("Indicacoes", , DAO.RecordsetOptionEnum.dbReadOnly)
@@ -779,7 +783,7 @@ AbrirTabelas_error:
 	Function ProximoNumero() As Integer
 		' The current row count is used only as a non-empty test. The highest code comes from the
 		' NUMIND index: for example, a last entry of 57 proposes 58.
-		If tbm_Indicacoes.RecordCount > 0 Then
+		If tbc_Indicacoes.RecordCount > 0 Then
 			tbc_Indicacoes.Index = "NUMIND"
 			tbc_Indicacoes.MoveLast()
 			ProximoNumero = tbc_Indicacoes.Fields("NUMIND").Value + 1
@@ -809,6 +813,23 @@ AbrirTabelas_error:
 		ProcuraMedico = IIf(Achou = True, Cont, 0)
 	End Function
 	
+	''' <summary>
+	''' This returns the practitioner array position whose number equals the selected item data,
+	''' or 0 when none matches.
+	''' </summary>
+	Private Function IndiceMedico() As Short
+		Dim Med As Short
+		Dim NUM As Short
+		
+		NUM = FuncoesDiversas.GetItemDataCbox(cbo_MEDIND, cbo_MEDIND.SelectedIndex)
+		For Med = 1 To DeclaraVariaveisGlobais.vag_QTDMED
+			If DeclaraVariaveisGlobais.vag_NUMMED(Med) = NUM Then
+				Return Med
+			End If
+		Next Med
+		Return 0
+	End Function
+	
     Sub EditarAnteriorCadastro()
         If tbm_Indicacoes.RecordCount > 0 Then
             Select Case OrderBy
@@ -822,7 +843,7 @@ AbrirTabelas_error:
             ' With "desc" and "top 1", this gives the nearest earlier row. For example, current
             ' code 10 gives "NUMIND < 10 order by NUMIND desc" and returns 9 if it exists.
             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 
             If tbm_Indicacoes.RecordCount = 0 Then
                 MsgBox("Não existe Indicação anterior a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -835,7 +856,7 @@ AbrirTabelas_error:
                         FiltroMan = FiltroMed & " and NOMIND >= '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
                 End Select
                 SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
             End If
 
             If tbm_Indicacoes.RecordCount > 0 Then
@@ -860,7 +881,7 @@ AbrirTabelas_error:
 					FiltroMan = FiltroMed & " and NOMIND > '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
 			End Select
 			SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-			tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+			tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 			
 			If tbm_Indicacoes.RecordCount = 0 Then 
 				MsgBox("Não existe Indicação próxima a atual !", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ATENÇÃO")
@@ -873,7 +894,7 @@ AbrirTabelas_error:
 						FiltroMan = FiltroMed & " and NOMIND <= '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
 				End Select
 				SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-				tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+				tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 			End If
 			
 			If tbm_Indicacoes.RecordCount > 0 Then 
@@ -890,7 +911,7 @@ AbrirTabelas_error:
 	
     Sub EditarPrimeiroCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " asc"
-        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_Indicacoes.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -901,7 +922,7 @@ AbrirTabelas_error:
 	
     Sub EditarUltimoCadastro()
         SelectMan = SelectGer & " where " & FiltroMed & " order by " & OrderBy & " desc"
-        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
         If tbm_Indicacoes.RecordCount > 0 Then
             VariaveisRecupera()
         Else
@@ -987,7 +1008,7 @@ EditarIncluirCadastro_error:
                                 FiltroMan = FiltroMed & " and NOMIND < '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
                         End Select
                         SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy & " desc"
-                        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                        tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
 
                         If tbm_Indicacoes.RecordCount = 0 Then
                             Select Case OrderBy
@@ -997,7 +1018,7 @@ EditarIncluirCadastro_error:
                                     FiltroMan = FiltroMed & " and NOMIND >= '" & Replace(Trim(txt_NOMIND.Text), "'", "''") & "'"
                             End Select
                             SelectMan = SelectGer & " where " & FiltroMan & " order by " & OrderBy
-                            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan, , DAO.RecordsetOptionEnum.dbAppendOnly)
+                            tbm_Indicacoes = DeclaraVariaveisGlobais.dbg_Sistema.OpenRecordset(SelectMan)
                         End If
 
                         If tbm_Indicacoes.RecordCount > 0 Then
@@ -1210,7 +1231,7 @@ EditarCancelarCadastro_error:
         Dim Nome As String
 
         If cbo_MEDIND.SelectedIndex <> 0 Then
-            Nome = DeclaraVariaveisGlobais.vag_NOMMED(cbo_MEDIND.SelectedIndex)
+            Nome = DeclaraVariaveisGlobais.vag_NOMMED(IndiceMedico())
         Else
             Nome = "Consultório"
         End If

@@ -74,9 +74,9 @@ Partial Friend Class frm_Medicos
         Else
             txt_CBIMED.Text = Trim(tbm_Medicos.Fields("CBIMED").Value)
         End If
-        txt_TITMED_1.Text = IIf(IsDBNull(tbm_Medicos.Fields("TI1MED").Value), "", Trim(tbm_Medicos.Fields("TI1MED").Value))
-        txt_TITMED_2.Text = IIf(IsDBNull(tbm_Medicos.Fields("TI2MED").Value), "", Trim(tbm_Medicos.Fields("TI2MED").Value))
-        txt_TITMED_3.Text = IIf(IsDBNull(tbm_Medicos.Fields("TI3MED").Value), "", Trim(tbm_Medicos.Fields("TI3MED").Value))
+        txt_TITMED_1.Text = If(IsDBNull(tbm_Medicos.Fields("TI1MED").Value), "", Trim(tbm_Medicos.Fields("TI1MED").Value))
+        txt_TITMED_2.Text = If(IsDBNull(tbm_Medicos.Fields("TI2MED").Value), "", Trim(tbm_Medicos.Fields("TI2MED").Value))
+        txt_TITMED_3.Text = If(IsDBNull(tbm_Medicos.Fields("TI3MED").Value), "", Trim(tbm_Medicos.Fields("TI3MED").Value))
         If IsDBNull(tbm_Medicos.Fields("EMAMED").Value) Then
             txt_EMAMED.Text = ""
         Else
@@ -102,8 +102,8 @@ Partial Friend Class frm_Medicos
         Next
         ' A null percentage shows as 100 with a comma decimal. A stored 12.5 is formatted as
         ' "12,50" or "12.50" depending on the culture.
-        txt_PPAMED.Text = IIf(IsDBNull(tbm_Medicos.Fields("PPAMED").Value), "100,00", Format(tbm_Medicos.Fields("PPAMED").Value, "##0.00"))
-        txt_PCOMED.Text = IIf(IsDBNull(tbm_Medicos.Fields("PCOMED").Value), "100,00", Format(tbm_Medicos.Fields("PCOMED").Value, "##0.00"))
+        txt_PPAMED.Text = If(IsDBNull(tbm_Medicos.Fields("PPAMED").Value), "100,00", Format(tbm_Medicos.Fields("PPAMED").Value, "##0.00"))
+        txt_PCOMED.Text = If(IsDBNull(tbm_Medicos.Fields("PCOMED").Value), "100,00", Format(tbm_Medicos.Fields("PCOMED").Value, "##0.00"))
         'variáveis do check boxes
         chk_CANMED.CheckState = IIf(tbm_Medicos.Fields("CANMED").Value, 1, 0)
         VariaveisRecupera = True

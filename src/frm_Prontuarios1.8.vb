@@ -84,8 +84,15 @@ Partial Public Class frm_Prontuarios1
 
         End If
 
-        QtdHis = tbm_Historicos.RecordCount
-        SSTab1.TabPages(1).Text = "Históricos (" & CStr(tbm_Historicos.RecordCount) & ")"
+        If tbm_Historicos.RecordCount > 0 Then
+            Dim Contagem As DAO.Recordset = tbm_Historicos.Clone()
+            Contagem.MoveLast()
+            QtdHis = Contagem.RecordCount
+            Contagem.Close()
+        Else
+            QtdHis = 0
+        End If
+        SSTab1.TabPages(1).Text = "Históricos (" & CStr(QtdHis) & ")"
 
     End Function
 
@@ -132,6 +139,7 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero da Conduta Localizada
 
         tbm_Condutas.Requery()
+        If tbm_Condutas.RecordCount > 0 Then tbm_Condutas.MoveLast()
 
         If Num >= 0 Then
 
@@ -209,6 +217,7 @@ Partial Public Class frm_Prontuarios1
         'Num = Numero da Imagem Localizada
 
         tbm_Imagens.Requery()
+        If tbm_Imagens.RecordCount > 0 Then tbm_Imagens.MoveLast()
 
         If Num >= 0 Then
             If tbm_Imagens.RecordCount <> 0 Then

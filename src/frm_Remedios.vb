@@ -148,6 +148,11 @@ Partial Friend Class frm_Remedios
         End If
 
     End Sub
+    Private Sub frm_Remedios_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_Remedios Is Nothing Then tbm_Remedios.Close()
+        If Not tbc_Remedios Is Nothing Then tbc_Remedios.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         Call EditarAnteriorCadastro()
     End Sub
@@ -205,7 +210,10 @@ Partial Friend Class frm_Remedios
         ' Tells the import window which table to fill.
         vag_TABELA = "Remedios"
         Call FuncoesDiversas.mdg_LerFormulario(frm_ImportaTabelas, 1, 9)
-        tbm_Remedios.MoveLast()
+        If tbm_Remedios.RecordCount > 0 Then
+            tbm_Remedios.MoveLast()
+            Call VariaveisRecupera()
+        End If
     End Sub
     Private Sub cmd_Fechar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Fechar.Click
         Call EditarFecharCadastro() ' FECHA A JANELA DE EDIÇÃO
@@ -470,7 +478,7 @@ L0:
         '=========================================================
         On Error GoTo L0
         '= ABRE TABELA "REMÉDIOS" PARA ADIÇÃO
-        tbm_Remedios = dbg_Sistema.OpenRecordset("Remedios", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_Remedios = dbg_Sistema.OpenRecordset("Remedios")
         '= ABRE TABELA "REMÉDIOS" PARA CONTROLE
         tbc_Remedios = dbg_Sistema.OpenRecordset("Remedios", , DAO.RecordsetOptionEnum.dbReadOnly)
         '= ABRE TABELA "ESPECIALIDADES" PARA CONTROLE
@@ -1144,6 +1152,9 @@ L0:
                             '********************************************
                             '** SE ENCONTROU O REGISTRO ATUAL; SETA TODAS AS VARIÁVEIS
                             '********************************************
+                            Do While tbm_Remedios.Fields.Item("NUMREM").Value <> Num
+                                tbm_Remedios.MoveNext()
+                            Loop
                             Call VariaveisRecupera()
 
                         Else

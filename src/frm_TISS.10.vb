@@ -403,6 +403,7 @@ Partial Friend Class frm_TISS
             ' after all six participants have passed.
             If cbo_TipoAcomodacao.SelectedIndex = 0 Then
                 MsgBox("Tipo de acomodação inválida !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                tab_Guias.SelectedIndex = 1
                 cbo_TipoAcomodacao.Focus()
                 Cursor.Current = Cursors.Default
                 Exit Function
@@ -447,6 +448,7 @@ Partial Friend Class frm_TISS
                 ' Val("0,5") is 0, so a fractional percentage typed with a comma fails here.
                 If Val(Trim(txt_PERDES0.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES0.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -486,6 +488,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES1.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES1.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -524,6 +527,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES2.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES2.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -562,6 +566,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES3.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES3.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -600,6 +605,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES4.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES4.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function
@@ -638,6 +644,7 @@ Partial Friend Class frm_TISS
 
                 If Val(Trim(txt_PERDES5.Text)) <= 0 Then
                     MsgBox("Percentual (%) de participação da despesa inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
+                    tab_Guias.SelectedIndex = 2
                     txt_PERDES5.Focus()
                     Cursor.Current = Cursors.Default
                     Exit Function

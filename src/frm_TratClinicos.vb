@@ -80,6 +80,11 @@ Partial Friend Class frm_TratClinicos
             mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
+    Private Sub frm_TratClinicos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If Not tbm_TratClinicos Is Nothing Then tbm_TratClinicos.Close()
+        If Not tbc_TratClinicos Is Nothing Then tbc_TratClinicos.Close()
+        If Not tbc_Especialidades Is Nothing Then tbc_Especialidades.Close()
+    End Sub
 
     Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
         EditarAnteriorCadastro()
@@ -148,7 +153,10 @@ Partial Friend Class frm_TratClinicos
         vag_TABELA = "TratClinicos"
         Call mdg_LerFormulario(frm_ImportaTabelas, 1, 9)
         ' After the import, the recordset is moved to the last record in the current order.
-        tbm_TratClinicos.MoveLast()
+        If tbm_TratClinicos.RecordCount > 0 Then
+            tbm_TratClinicos.MoveLast()
+            VariaveisRecupera()
+        End If
     End Sub
 
     Private Sub cmd_Fechar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Fechar.Click
@@ -192,10 +200,10 @@ Partial Friend Class frm_TratClinicos
     End Sub
 
     Private Sub txt_QCHCLI_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_QCHCLI.Leave
-        ' Val reads the leading digits and gives 0 for text that does not start with a number. The
+        ' Text that is not a number, such as an empty box, gives 0; the group separator is read back. The
         ' result is shown with group separators, so 1234567 is displayed as "1,234,567" under the
         ' current culture.
-        txt_QCHCLI.Text = Format(Val(txt_QCHCLI.Text), "###,###,##0")
+        txt_QCHCLI.Text = Format(If(IsNumeric(txt_QCHCLI.Text), CDbl(txt_QCHCLI.Text), 0), "###,###,##0")
     End Sub
 
     Private Sub txt_AUXCLI_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_AUXCLI.KeyPress
@@ -392,7 +400,7 @@ TrataErro:
         ' Two recordsets are opened on the same table. tbm_TratClinicos is used for browsing and
         ' editing, and tbc_TratClinicos is used for duplicate lookups without moving the record
         ' being edited.
-        tbm_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos", , DAO.RecordsetOptionEnum.dbAppendOnly)
+        tbm_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos")
         tbc_TratClinicos = dbg_Sistema.OpenRecordset("TratClinicos", , DAO.RecordsetOptionEnum.dbReadOnly)
         tbc_Especialidades = dbg_Sistema.OpenRecordset("Especialidades", , DAO.RecordsetOptionEnum.dbReadOnly)
         AbrirTabelas = True

@@ -224,6 +224,31 @@ Public Class ImpressoesTests
     End Sub
 
     ''' <summary>
+    ''' A record whose printing stops on an error (an image file that is not an image) leaves none of
+    ''' its pages in the next printout.
+    ''' </summary>
+    <Fact>
+    Public Sub Prontuario_InterrompidoNaoEntraNaImpressaoSeguinte()
+        Abrir()
+        Incluir("Imagens", "NUMPAC", 1, "TEXIMG", "Raio X do torax")
+        Dim Imagem = Replace(vag_PATHIM & "\I000001.ima", "\", "/")
+        Directory.CreateDirectory(Path.GetDirectoryName(Imagem))
+        File.WriteAllText(Imagem, "danificada")
+        Forms.frmMDI_Sistema.mnu_ImpPro.PerformClick()
+        With Forms.frm_ImpProntuario
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .chk_Imagens.Checked = True
+            Responder()
+            .cmd_Imprimir.PerformClick()
+            Assert.Contains("ATENÇÃO: Prontuário não impresso corretamente !", Mensagens)
+            .chk_Imagens.Checked = False
+            .chk_Historico.Checked = True
+            .cmd_Imprimir.PerformClick()
+        End With
+        Assert.DoesNotContain("Imagens", Assert.Single(Paginas()))
+    End Sub
+
+    ''' <summary>
     ''' A text typed with Enter holds LF breaks under Mono: each line prints on its own line, so
     ''' seventy lines go on to a second page.
     ''' </summary>
@@ -350,6 +375,66 @@ Public Class ImpressoesTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The movement of one clinical treatment, printed and previewed, lists only the visits with it
+    ''' (the histories keep the treatment's number).
+    ''' </summary>
+    <Fact>
+    Public Sub Movimento_DeUmTratamentoClinicoListaSoAsConsultasComEle()
+        Abrir()
+        Incluir("Pacientes", "NUMPAC", 2, "NOMPAC", "JOSE SOUZA", "RGCPAC", "")
+        Incluir("TratClinicos", "AMBCLI", "10101012", "NOMCLI", "CURATIVO")
+        Incluir("TratClinicos", "AMBCLI", "30101018", "NOMCLI", "SUTURA")
+        For Each Consulta In {({1, 1}), ({2, 2})}
+            Incluir("Historicos", "NUMPAC", Consulta(0), "DATHIS", Dia, "MEDICO", 1, "NUMCON", 0, "TI1PRO", 3, "NU1PRO", Consulta(1), "VL1PRO", 100, "NUMREC", 0)
+        Next
+        Forms.frmMDI_Sistema.mnu_ImpMov.PerformClick()
+        With Forms.frm_ImpListagemMovimento
+            .txt_DataInicio.Value = Dia
+            .txt_DataFim.Value = Dia
+            .cbo_TIPPRO.SelectedIndex = 3       ' Trat.Clínico
+            .cbo_NUMPRO.SelectedIndex = 1       ' CURATIVO
+            .cmd_Imprimir.PerformClick()
+            .cmd_Visualizar.PerformClick()
+        End With
+        Dim Texto = String.Join(" ", Paginas())
+        Assert.Contains("MARIA DA SILVA", Texto)
+        Assert.DoesNotContain("JOSE SOUZA", Texto)
+        With Forms.frm_VisListagemMovimentos
+            Assert.Equal({"MARIA DA SILVA"}, Enumerable.Range(0, .grd_Mostra.RowCount).Select(Function(L) CStr(.grd_Mostra.Item(3, L).Value)))
+            .Close()
+        End With
+        Forms.frm_ImpListagemMovimento.Close()
+    End Sub
+
+    ''' <summary>A patient whose plan is no longer in Convênios is printed with the plan "Inexistente".</summary>
+    <Fact>
+    Public Sub FichaPaciente_ConvenioQueNaoExisteMaisImprimeInexistente()
+        Abrir()
+        dbg_Sistema.Execute("update Pacientes set NUMCON = 5 where NUMPAC = 1")
+        Responder()
+        Assert.True(mdg_ListaPacientes("select * from Pacientes where NUMPAC = 1", "Consultório"))
+        Dim Pagina = Assert.Single(Paginas())
+        Assert.Contains("MARIA DA SILVA", Pagina)
+        Assert.Contains("Inexistente", Pagina)
+    End Sub
+
+    ''' <summary>
+    ''' The privacy term of a patient of the office (no doctor) that runs onto a second page prints
+    ''' the office's footer on each page.
+    ''' </summary>
+    <Fact>
+    Public Sub TermoLGPD_DoConsultorioComRodapeEmCadaPagina()
+        Abrir()
+        vag_TJLGPD = Nothing
+        Dim Texto = String.Join(vbCrLf, Enumerable.Range(1, 80).Select(Function(N) "Clausula " & N & " do termo."))
+        Assert.True(mdg_ImprimirTermoLGPD("TERMO DE CONSENTIMENTO", Texto, Dia, 0, "MARIA DA SILVA", "________________", 1))
+        Dim Folhas = Paginas()
+        Assert.Equal(2, Folhas.Length)
+        Assert.All(Folhas, Sub(Pagina) Assert.Contains("Rodape livre da Clinica", Pagina))
+        vag_TJLGPD = Nothing
+    End Sub
+
     <Fact>
     Public Sub Etiquetas_ImprimeOEnderecoDosPacientes()
         Abrir()
@@ -428,6 +513,27 @@ Public Class ImpressoesTests
             Assert.Contains("À Sra.: MARIA DA SILVA", Mensagem("body"))
             Assert.Contains("Dipirona 500 mg", Mensagem("body"))
         End Using
+    End Sub
+
+    ''' <summary>The Chat-API gateway is down (nothing listens at its address): the user is told.</summary>
+    <Fact>
+    Public Sub WhatsApp_GatewayForaDoArAvisaQueNaoEnviou()
+        Abrir()
+        Dim Livre As New TcpListener(IPAddress.Loopback, 0)
+        Livre.Start()
+        Dim Porta = CType(Livre.LocalEndpoint, IPEndPoint).Port
+        Livre.Stop()
+        vag_yourTipMessage = 4
+        vag_yourUrlChatAPI = "http://127.0.0.1:" & Porta & "/"
+        vag_yourTokenChatAPI = "token-de-teste"
+        Forms.frmMDI_Sistema.mnu_ImpRta.PerformClick()
+        With Forms.frm_ImpReceita
+            .txt_NOMPAC.Text = "MARIA DA SILVA"
+            .txt_TEXTOO.Text = "Dipirona 500 mg"
+            Responder("OK", "No")
+            .cmd_EnvioWhatsAppSMS.PerformClick()
+        End With
+        Assert.Contains(Mensagens, Function(M) M.StartsWith("ATENÇÃO: Mensagem não enviada"))
     End Sub
 
     ''' <summary>
