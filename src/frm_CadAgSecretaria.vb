@@ -70,7 +70,7 @@ Friend Class frm_CadAgSecretaria
             Call mdg_ObjetosEdicaoDesabilita()
         End If
     End Sub
-    Private Sub txt_Recado_KeyPressKeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_Recado.KeyPress
+    Private Sub txt_Recado_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_Recado.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         KeyAscii = mdg_Data(KeyAscii)
         ' Enter saves instead of adding a line, and Handled keeps the line break out of the text.

@@ -106,7 +106,7 @@ Friend Class frm_CadRecados
 		End If
 	End Sub
 
-	Private Sub txt_Recado_KeyPressKeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_Recado.KeyPress
+	Private Sub txt_Recado_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_Recado.KeyPress
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		KeyAscii = mdg_Data(KeyAscii)
 		' Enter saves the message instead of adding a line break.

@@ -43,7 +43,7 @@ Friend Class frm_Mensagem
         frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Mensagem")
     End Sub
 
-    Private Sub txt_TXTMSG_KeyPressKeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_TXTMSG.KeyPress
+    Private Sub txt_TXTMSG_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_TXTMSG.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         KeyAscii = mdg_Data(KeyAscii)
         ' Enter sends instead of adding a line break; Handled stops the newline that AcceptsReturn
