@@ -99,7 +99,7 @@ Friend Class frm_Exporta
         Dim qtd As Short = 0
         '
         If txt_PeriodoFim.Value < txt_PeriodoInicio.Value Then
-            MsgBox("Período inválido, data término do período menor que a de início !", 48, "ATENÇÃO")
+            MsgBox("Período inválido, data término do período menor que a de início !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             txt_PeriodoFim.Focus()
             Exit Sub
         End If
@@ -123,7 +123,7 @@ Friend Class frm_Exporta
         qtd += chk_ListagensRecados3.CheckState
         qtd += chk_ListagensCompromissos4.CheckState
         If qtd = 0 Then
-            MsgBox("Não há nenhum cadastro selecionado para exportação !", 48, "ATENÇÃO")
+            MsgBox("Não há nenhum cadastro selecionado para exportação !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             Exit Sub
         End If
         '
@@ -333,7 +333,7 @@ Friend Class frm_Exporta
             Loop
             FileClose(NumArq)
         Else
-            MsgBox("Não há nenhum Paciente cadastro nas condições impostas !", 48, "ATENÇÃO")
+            MsgBox("Não há nenhum Paciente cadastro nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
         '
         mensagem = ""
@@ -472,7 +472,7 @@ ExportaPacientes_Error:
             Loop
             FileClose(NumArq)
         Else
-            MsgBox("Não há nenhum Paciente cadastro nas condições impostas !", 48, "ATENÇÃO")
+            MsgBox("Não há nenhum Paciente cadastro nas condições impostas !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
         '
         mensagem = ""
@@ -569,7 +569,7 @@ ExportaProntuario_Error:
             Loop
             FileClose(NumArq)
         Else
-            MsgBox("Não há nenhuma consulta agendada para o período selecionado !", 48, "ATENÇÃO")
+            MsgBox("Não há nenhuma consulta agendada para o período selecionado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
         '
         mensagem = ""
@@ -641,7 +641,7 @@ ExportaAgendaConsultas_Error:
             Loop
             FileClose(NumArq)
         Else
-            MsgBox("Não há nenhum recado agendado para o período selecionado !", 48, "ATENÇÃO")
+            MsgBox("Não há nenhum recado agendado para o período selecionado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
         '
         mensagem = ""
@@ -725,7 +725,7 @@ ExportaAgendaRecados_Error:
             Loop
             FileClose(NumArq)
         Else
-            MsgBox("Não há nenhum compromisso agendado para o período selecionado !", 48, "ATENÇÃO")
+            MsgBox("Não há nenhum compromisso agendado para o período selecionado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
         '
         mensagem = ""

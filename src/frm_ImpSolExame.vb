@@ -259,12 +259,12 @@ TrataErro:
             Resume
         Else
             VariaveisSalvar = False
-            MsgBox("Dieta não foi salva.", 48, "ATENÇÃO")
+            MsgBox("Dieta não foi salva.", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
     End Function
     Function Verificadata(ByRef DAT As String) As Boolean
         If Not IsDate(DAT) And DAT <> "" Then
-            MsgBox("Data inválida, digite no formato dia/mês/ano !", 48, "ATENÇÃO")
+            MsgBox("Data inválida, digite no formato dia/mês/ano !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             Verificadata = False
         Else
             Verificadata = True
@@ -287,9 +287,9 @@ TrataErro:
                 ' A second lookup by name, without these filters, tells a name that does not exist
                 ' apart from one that exists but is filtered out.
                 If mdg_LocalizaBDNome("Pacientes", NOM).RecordCount = 0 Then
-                    MsgBox("Paciente inexistente !" & Chr(13) & "Digite parcialmente o nome paciente e clique" & Chr(13) & "na Lupa ao lado para localizá-lo", 48, "ATENÇÃO")
+                    MsgBox("Paciente inexistente !" & Chr(13) & "Digite parcialmente o nome paciente e clique" & Chr(13) & "na Lupa ao lado para localizá-lo", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 Else
-                    MsgBox("Paciente excluído, óbito ou cancelado !" & Chr(13) & "Solicitação de exames bloqueada para este paciente," & Chr(13) & "escolha outro paciente ou modifique o cadastro deste" & Chr(13) & "paciente.", 48, "ATENÇÃO")
+                    MsgBox("Paciente excluído, óbito ou cancelado !" & Chr(13) & "Solicitação de exames bloqueada para este paciente," & Chr(13) & "escolha outro paciente ou modifique o cadastro deste" & Chr(13) & "paciente.", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 End If
                 VerificaPaciente = False
                 ' On failure, tbc_Pacientes is reopened with only the doctor filter so it is not
@@ -299,13 +299,13 @@ TrataErro:
             End If
         Else
             ' An empty name shows this message and returns False, the function's default value.
-            MsgBox("Digite nome do Paciente !", 48, "ATENÇÃO")
+            MsgBox("Digite nome do Paciente !", MsgBoxStyle.Exclamation, "ATENÇÃO")
         End If
     End Function
     Function VerificaTexto(ByRef TEX As String) As Boolean
         ' Fewer than 5 non-blank characters is rejected.
         If Len(Trim(TEX)) < 5 Then
-            MsgBox("Texto inválido !", 48, "ATENÇÃO")
+            MsgBox("Texto inválido !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             VerificaTexto = False
         Else
             VerificaTexto = True
@@ -362,7 +362,7 @@ TrataErro:
         ' Saving is offered only after the report call succeeds. Declining still closes the form.
         If mdg_ImprimirRelatorio("SOLICITAÇÃO DE EXAMES", MontaTexto(), txt_DATCON.Value, GetItemDataCbox(cbo_MEDICO, cbo_MEDICO.SelectedIndex), QtdVia) Then
             ' 36 is YesNo plus Question, with Yes as the default button.
-            If MsgBox("Salva solicitação de exames no cadastro de condutas do Paciente ?", 36, "ATENÇÃO") = MsgBoxResult.Yes Then
+            If MsgBox("Salva solicitação de exames no cadastro de condutas do Paciente ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ATENÇÃO") = MsgBoxResult.Yes Then
                 Cursor.Current = Cursors.WaitCursor
                 ' AddNew starts the row and VariaveisSalvar fills it. Update(1, False), where 1 is
                 ' dbUpdateRegular, stores it only when filling succeeded.
@@ -415,7 +415,7 @@ TrataErro:
         Cursor.Current = Cursors.Default
 
         If mdg_EnvioEmail(vl_NOMPAC, vl_EMAPAC, "SOLICITAÇÃO DE EXAMES", vl_TEXTOO, "", False, True) Then
-            If MsgBox("Salva solicitação de exames no cadastro de condutas do Paciente ?", 36, "ATENÇÃO") = MsgBoxResult.Yes Then
+            If MsgBox("Salva solicitação de exames no cadastro de condutas do Paciente ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ATENÇÃO") = MsgBoxResult.Yes Then
                 Cursor.Current = Cursors.WaitCursor
                 tbm_Condutas.AddNew()
                 If VariaveisSalvar("e-mail") Then
@@ -481,7 +481,7 @@ TrataErro:
         ' nothing is sent and nothing is saved. vag_yourDDIPhone is put in front of the number.
         If Len(vl_NumWhatsApp) > 10 And Mid(vl_NumWhatsApp, 3, 1) = "9" Then  'Somente número de celular no 11 digito a contar do terceiro
             Call WhatsAppSMS.SendMessageWhatsAPPorSMS(vag_yourTipMessage, vag_yourDDIPhone & Trim(vl_NumWhatsApp), vl_TEXTOOWhatsApp)
-            If MsgBox("Salva solicitação de exames no cadastro de condutas do Paciente ?", 36, "ATENÇÃO") = MsgBoxResult.Yes Then
+            If MsgBox("Salva solicitação de exames no cadastro de condutas do Paciente ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ATENÇÃO") = MsgBoxResult.Yes Then
                 Cursor.Current = Cursors.WaitCursor
                 tbm_Condutas.AddNew()
                 If VariaveisSalvar("WhatsApp") Then
@@ -576,7 +576,7 @@ TrataErro:
 			txt_NOMPAC.Text = tbc_Pacientes.Fields("NOMPAC").Value
 			NumPac = tbc_Pacientes.Fields("NUMPAC").Value
 		Else
-			MsgBox("Paciente excluído por outro usuário !", 48, "ATENÇÃO")
+			MsgBox("Paciente excluído por outro usuário !", MsgBoxStyle.Exclamation, "ATENÇÃO")
 		End If
 	End Sub
 	Sub LocalizarExame()
@@ -609,7 +609,7 @@ TrataErro:
 				Next vl_Cont
 			End If
 		Else
-			MsgBox("Não há nenhum Exame cadastrado !", 48, "ATENÇÃO")
+			MsgBox("Não há nenhum Exame cadastrado !", MsgBoxStyle.Exclamation, "ATENÇÃO")
 		End If
 	End Sub
     Sub LocalizaExame(ByRef Num As Object)
@@ -627,7 +627,7 @@ TrataErro:
 				End If
 			End If
 		Else
-			MsgBox("Exame excluído por outro usuário !", 48, "ATENÇÃO")
+			MsgBox("Exame excluído por outro usuário !", MsgBoxStyle.Exclamation, "ATENÇÃO")
 		End If
 	End Sub
     Function MontaTexto() As String
