@@ -149,7 +149,7 @@ Partial Friend Class frm_Configuracoes
 TrataErro:
         ' mdg_TrataErro decides whether to continue with the next statement. Otherwise the saved
         ' error number and description are put back into Err.
-        Dim TE_rvb As Short = Err.Number : Dim TE_rvs As String = Err.Description : If mdg_TrataErro(TE_rvb, TE_rvs, "Logotipo") Then Resume Next Else Err.Description = TE_rvs : Err.Number = TE_rvb
+        Dim NumError As Short = Err.Number : Dim DesError As String = Err.Description : If mdg_TrataErro(NumError, DesError, "Logotipo") Then Resume Next Else Err.Description = DesError : Err.Number = NumError
     End Sub
 
     Private Sub cmd_AlteraFonteC1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_AlteraFonteC1.Click
