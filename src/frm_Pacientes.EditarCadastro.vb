@@ -169,7 +169,7 @@ Partial Friend Class frm_Pacientes
             frmMDI_Sistema.mnu_EdiExc.Enabled = IIf(operacao <> "", False, True)
         End If
     End Sub
-    Private Sub HabiliaConfigura_TCTD()
+    Private Sub HabilitaConfigura_TCTD()
         '
         ' configura TCTD se tem, ou ja foi assinado (=True)
         ' desabilita

@@ -156,7 +156,7 @@ Partial Friend Class frm_Pacientes
     End Sub
 
     Private Sub chk_TCTD_CheckedChanged(sender As Object, e As EventArgs) Handles chk_TCTD.CheckedChanged
-        Call HabiliaConfigura_TCTD()
+        Call HabilitaConfigura_TCTD()
     End Sub
 
     Private Sub cmd_ArquivaTermoTCTD_Click(sender As Object, e As EventArgs) Handles cmd_ArquivaTermoTCTD.Click
@@ -422,7 +422,7 @@ Partial Friend Class frm_Pacientes
 
         ' This is called explicitly because unchecking an already unchecked box raises no
         ' CheckedChanged event, so the handler would not run.
-        HabiliaConfigura_TCTD()
+        HabilitaConfigura_TCTD()
 
         vag_NUMPAC = 0
     End Sub

@@ -127,7 +127,7 @@ Partial Class frm_Pacientes
         Call PacienteCorrente()
         Call HabilitaExcluido()
         Call HabilitaCanceladoObito()
-        Call HabiliaConfigura_TCTD()
+        Call HabilitaConfigura_TCTD()
 
         VariaveisRecupera = True
 
