@@ -35,7 +35,7 @@ Partial Friend Class frm_Medicos
                     ' If the sigla seek fails, the index stays on SIGMED and nothing is loaded
                     ' into the form.
                     LocalizaRegistro = False
-                    MsgBox("Médico(a) ou Profissional excluído por outro usuário !", 48, "ATENÇÃO")
+                    MsgBox("Médico(a) ou Profissional excluído por outro usuário !", MsgBoxStyle.Exclamation, "ATENÇÃO")
                 End If
             End If
         Else
@@ -43,7 +43,7 @@ Partial Friend Class frm_Medicos
             ' by another user.
             tbm_Medicos.Index = INDANT
             LocalizaRegistro = False
-            MsgBox("Médico(a) ou Profissional excluído por outro usuário !", 48, "ATENÇÃO")
+            MsgBox("Médico(a) ou Profissional excluído por outro usuário !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             EditarUltimoCadastro()
         End If
 

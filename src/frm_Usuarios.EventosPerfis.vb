@@ -670,7 +670,7 @@ Trata_Erro:
             Resume
         End If
 
-        Call MsgBox("Usuário não foi recuperado.", 48, "ATENÇÃO")
+        Call MsgBox("Usuário não foi recuperado.", MsgBoxStyle.Exclamation, "ATENÇÃO")
 
         Return False
 
