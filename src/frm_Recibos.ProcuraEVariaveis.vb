@@ -503,7 +503,7 @@ trata_erro:
         Dim RESP As Boolean = mdg_TrataErro(Err.Number, Err.Description, Tabela)
         If RESP = True Then Resume
         VariaveisRecupera = False
-        MsgBox("Recibo não foi recuperado.", 48, "ATENÇÃO")
+        MsgBox("Recibo não foi recuperado.", MsgBoxStyle.Exclamation, "ATENÇÃO")
 
     End Function
 End Class
