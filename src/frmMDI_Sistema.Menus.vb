@@ -199,7 +199,7 @@ Partial Friend Class frmMDI_Sistema
         ' The agenda print window gets the sum of the four vag_ACIAG values, for example 1 + 0 + 1
         ' + 0 = 2. Each CShort narrows a partial sum, so a total above 32767 raises
         ' OverflowException.
-        mdg_LerFormulario(frm_ImpAgenda, 0, CShort(CShort(CShort(vag_ACIAGE + vag_ACIAGC) + vag_ACIAGR) + vag_ACIAGS))
+        mdg_LerFormulario(frm_ImpAgenda, 0, vag_ACIAGE + vag_ACIAGC + vag_ACIAGR + vag_ACIAGS)
     End Sub
     Public Sub mnu_ImpPro_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_ImpPro.Click
         mdg_LerFormulario(frm_ImpProntuario, 0, vag_ACIPRO)
