@@ -187,7 +187,7 @@ TrataErro:
     End Sub
     Private Sub cmd_XML_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_XML.Click
 
-        If Not VerficaDatasPeriodo() Then
+        If Not VerificaDatasPeriodo() Then
             Exit Sub
         End If
 
@@ -205,15 +205,15 @@ TrataErro:
         Call EditarCancelarCadastro()
 
     End Sub
-    Function VerficaDatasPeriodo() As Boolean
+    Function VerificaDatasPeriodo() As Boolean
 
-        VerficaDatasPeriodo = False
+        VerificaDatasPeriodo = False
         'Verificacao do Periodo
         If txt_DataFim.Value < txt_DataInicio.Value Then
             MsgBox("Período inválido, data de início maior que data de término !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             txt_DataInicio.Focus()
         Else
-            VerficaDatasPeriodo = True
+            VerificaDatasPeriodo = True
         End If
 
     End Function

@@ -80,11 +80,11 @@ Partial Friend Class frm_TISS_XML
 TratErro:
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Lotes"
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        TaTitulo = "Guia Lotes"
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
         MsgBox("Número do último lote não recuperado com sucesso.", MsgBoxStyle.Exclamation, "ATENÇÃO")
         Return -1
     End Function
@@ -112,13 +112,13 @@ TratErro:
 
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
 
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Consulta"
+        TaTitulo = "Guia Consulta"
 
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
 
 
         SalvaLoteGuiaConsulta = False
@@ -163,13 +163,13 @@ TraErro:
 
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
 
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Consulta"
+        TaTitulo = "Guia Consulta"
 
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
 
         ApagaLoteGuiaConsulta = False
         Cursor.Current = Cursors.Default
@@ -197,13 +197,13 @@ TratErro:
 
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
 
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Honorários"
+        TaTitulo = "Guia Honorários"
 
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
 
 
         SalvaLoteGuiaHonorarios = False
@@ -245,13 +245,13 @@ TraErro:
 
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
 
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Honorários"
+        TaTitulo = "Guia Honorários"
 
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
 
         ApagaLoteGuiaHonorarios = False
         Cursor.Current = Cursors.Default
@@ -311,13 +311,13 @@ TratErro:
 
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
 
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Lotes"
+        TaTitulo = "Guia Lotes"
 
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
 
 
         SalvaLote = False
@@ -367,13 +367,13 @@ TraErro:
 
         Dim TaError As Short
         Dim TaMessagem As String
-        Dim TaTile As String
+        Dim TaTitulo As String
 
         TaError = Err.Number
         TaMessagem = Err.Description
-        TaTile = "Guia Lotes"
+        TaTitulo = "Guia Lotes"
 
-        If mdg_TrataErro(TaError, TaMessagem, TaTile) = True Then Resume
+        If mdg_TrataErro(TaError, TaMessagem, TaTitulo) = True Then Resume
 
         ApagaLote = False
         Cursor.Current = Cursors.Default
@@ -384,7 +384,7 @@ TraErro:
     Public Function XML_Nome(ByVal Lote, ByVal Data, ByVal Convenio, ByVal TipoGuia, ByVal QtdGuias, ByVal DataInicioX, ByVal DataFimX) As String
 
         ' The round trip through the short date string drops any time part before formatting.
-        Dim DataInico As Date = DataInicioX.value.ToShortDateString
+        Dim DataInicio As Date = DataInicioX.value.ToShortDateString
         Dim DataFim As Date = DataFimX.value.ToShortDateString
 
         ' 1 names a consultation file and 2 a fee-guide file. Any other type returns "", which
@@ -393,10 +393,10 @@ TraErro:
             Case 1
                 ' "000" is a minimum width. For example, 7 guides gives "007", while 1200 guides
                 ' gives "1200".
-                Return Format(Lote, "000000000000") & "_" & Format(Data, "dd-MM-yy") & "_" & Trim(Convenio) & "_" & "Consultas_" & Format(QtdGuias, "000") & "_" & Format(DataInico, "dd-MM-yy") & "_a_" & Format(DataFim, "dd-MM-yy") & ".xml"
+                Return Format(Lote, "000000000000") & "_" & Format(Data, "dd-MM-yy") & "_" & Trim(Convenio) & "_" & "Consultas_" & Format(QtdGuias, "000") & "_" & Format(DataInicio, "dd-MM-yy") & "_a_" & Format(DataFim, "dd-MM-yy") & ".xml"
 
             Case 2
-                Return Format(Lote, "000000000000") & "_" & Format(Data, "dd-MM-yy") & "_" & Trim(Convenio) & "_" & "Honorarios_" & Format(QtdGuias, "000") & "_" & Format(DataInico, "dd-MM-yy") & "_a_" & Format(DataFim, "dd-MM-yy") & ".xml"
+                Return Format(Lote, "000000000000") & "_" & Format(Data, "dd-MM-yy") & "_" & Trim(Convenio) & "_" & "Honorarios_" & Format(QtdGuias, "000") & "_" & Format(DataInicio, "dd-MM-yy") & "_a_" & Format(DataFim, "dd-MM-yy") & ".xml"
             Case Else
                 Return ""
         End Select
