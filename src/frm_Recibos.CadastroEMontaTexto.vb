@@ -274,8 +274,8 @@ L0:
             End If
         End If
     End Function
-    Public Function VerificaValor(VAL_Renamed As Integer) As Boolean
-        If VAL_Renamed <= 0 Then
+    Public Function VerificaValor(Valor As Integer) As Boolean
+        If Valor <= 0 Then
             MsgBox("Valor inválido, selecione algum procedimento !", vbExclamation, "ATENÇÃO")
             VerificaValor = 0
             Return VerificaValor

@@ -155,13 +155,13 @@ Partial Friend Class frm_Recibos
         Call AtualizaDiagnosticos()
     End Sub
     Private Sub txt_NOMPAC_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txt_NOMPAC.KeyPress
-        Dim ascci As Short = Asc(eventArgs.KeyChar)
+        Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
         ' Only typed keys pass through here and are upper-cased; pasted text is not converted.
-        ascci = Asc(UCase(Chr(ascci)))
-        eventArgs.KeyChar = Chr(ascci)
+        KeyAscii = Asc(UCase(Chr(KeyAscii)))
+        eventArgs.KeyChar = Chr(KeyAscii)
         ' A key code of 0 is swallowed instead of inserted.
-        If ascci = 0 Then
+        If KeyAscii = 0 Then
             eventArgs.Handled = True
         End If
     End Sub
