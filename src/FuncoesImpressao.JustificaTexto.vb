@@ -446,7 +446,7 @@ PROC_ERR:
     ''' Prints character codes with their characters in columns ten widths of "0" apart, in Arial
     ''' 8.5.
     ''' </summary>
-    Public Sub mdg_ImprimirCodigoAscci()
+    Public Sub mdg_ImprimirCodigoAscii()
         On Error GoTo PROC_ERR
         Dim i As Short
         Dim intTamBra As Integer

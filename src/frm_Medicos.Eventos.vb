@@ -8,15 +8,15 @@ Partial Friend Class frm_Medicos
 #End Region
 
     Private Sub frm_Medicos_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        Dim EspecedeMedico As Short
+        Dim EspecialidadeMedico As Short
         frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Cadastro de Médicos e Profissionais")
         ' salva ultima espec.sele
-        EspecedeMedico = GetItemDataCbox(cbo_ESPECI, cbo_ESPECI.SelectedIndex)
+        EspecialidadeMedico = GetItemDataCbox(cbo_ESPECI, cbo_ESPECI.SelectedIndex)
         ' refresca a tabela de especialidades
         Call TabelaEspecialidades()
         ' The selection is restored by searching for the saved value, not by reusing the old
         ' index.
-        cbo_ESPECI.SelectedIndex = ProcuraEspecialidade(EspecedeMedico)
+        cbo_ESPECI.SelectedIndex = ProcuraEspecialidade(EspecialidadeMedico)
         Call mdg_ObjetosEdicaoHabilita(Tabela, vag_ACEMED, operacao)
         ' The administration frame appears only when the access level is 9 or more and the user is
         ' an administrator.
