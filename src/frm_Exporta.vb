@@ -107,7 +107,7 @@ Friend Class frm_Exporta
             If vag_MEDUSU = 0 Then
                 SelFilGeral = "MEDICO > -1" ' Filtro para médico de todos
             Else
-                SelFilGeral = "(MEDICO = 0 or MEDICO = " & vag_NUMMED(vag_MEDUSU) & ")" ' Filtro para médico ver dados do consultório mais do médico logado
+                SelFilGeral = "(MEDICO = 0 or MEDICO = " & vag_MEDUSU & ")" ' Filtro para médico ver dados do consultório mais do médico logado
             End If
         Else
             If cbo_Medicos.SelectedIndex = 1 Then
