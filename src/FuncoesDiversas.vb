@@ -467,6 +467,14 @@ Module FuncoesDiversas
 		SendKeys.Send("{F1}")
 
 	End Sub
+	''' <summary>The position in the vag_ doctor arrays of the doctor numbered NumMed, or 0 when none is.</summary>
+	Public Function mdg_IndiceMedico(ByVal NumMed As Integer) As Short
+		Dim Med As Short
+		For Med = 1 To vag_QTDMED
+			If vag_NUMMED(Med) = NumMed Then Return Med
+		Next Med
+		Return 0
+	End Function
 	Public Function GetItemDataCbox(ByVal Combo As ComboBox, ByVal Indice As Integer) As Integer
 		' The item is copied into a throwaway ComboBox so that the caller's selection and its
 		' events stay untouched. The item must be a MeuItemData, or the cast fails.

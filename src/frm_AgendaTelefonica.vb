@@ -806,16 +806,8 @@ TrataErro:
     End Function
 
     Private Function NomeMedicoSelecionado() As String
-        Dim Itens As Short
-        Dim med As Short
-        med = GetItemDataCbox(cbo_MEDAGT, cbo_MEDAGT.SelectedIndex)
-        NomeMedicoSelecionado = ""
-        For Itens = 1 To vag_QTDMED
-            If vag_NUMMED(Itens) = med Then
-                NomeMedicoSelecionado = vag_NOMMED(Itens)
-                Exit For
-            End If
-        Next
+        Dim Med As Short = mdg_IndiceMedico(GetItemDataCbox(cbo_MEDAGT, cbo_MEDAGT.SelectedIndex))
+        Return If(Med > 0, vag_NOMMED(Med), "")
     End Function
 
     Sub EditarAnteriorCadastro()

@@ -350,14 +350,7 @@ TrataErro:
 	End Function
 	
 	Private Function IndiceMedico() As Short
-		Dim I As Short
-		IndiceMedico = 0
-		For I = 1 To DeclaraVariaveisGlobais.vag_QTDMED
-			If DeclaraVariaveisGlobais.vag_NUMMED(I) = GetItemDataCbox(cbo_MEDICO, cbo_MEDICO.SelectedIndex) Then
-				IndiceMedico = I
-				Exit For
-			End If
-		Next
+		Return mdg_IndiceMedico(GetItemDataCbox(cbo_MEDICO, cbo_MEDICO.SelectedIndex))
 	End Function
 	
 	Sub ConfiguraToolTipText()

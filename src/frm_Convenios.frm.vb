@@ -254,11 +254,7 @@ TrataErro:
 	''' when none matches.
 	''' </summary>
 	Private Function IndiceMedico() As Short
-		Dim Med As Short
-		For Med = 1 To vag_QTDMED
-			If vag_NUMMED(Med) = GetItemDataCbox(cbo_MEDCON, cbo_MEDCON.SelectedIndex) Then Return Med
-		Next Med
-		Return 0
+		Return mdg_IndiceMedico(GetItemDataCbox(cbo_MEDCON, cbo_MEDCON.SelectedIndex))
 	End Function
 	Private Sub cmd_Anterior_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Anterior.Click
 		EditarAnteriorCadastro()

@@ -818,16 +818,7 @@ AbrirTabelas_error:
 	''' or 0 when none matches.
 	''' </summary>
 	Private Function IndiceMedico() As Short
-		Dim Med As Short
-		Dim NUM As Short
-		
-		NUM = FuncoesDiversas.GetItemDataCbox(cbo_MEDIND, cbo_MEDIND.SelectedIndex)
-		For Med = 1 To DeclaraVariaveisGlobais.vag_QTDMED
-			If DeclaraVariaveisGlobais.vag_NUMMED(Med) = NUM Then
-				Return Med
-			End If
-		Next Med
-		Return 0
+		Return mdg_IndiceMedico(GetItemDataCbox(cbo_MEDIND, cbo_MEDIND.SelectedIndex))
 	End Function
 	
     Sub EditarAnteriorCadastro()
