@@ -205,11 +205,4 @@ Trata_Erro:
 
     End Function
 
-    Private Sub FechaRecordset(ByRef rdoT As DAO.Recordset)
-        If Not rdoT Is Nothing Then
-            rdoT.Close()
-            rdoT = Nothing
-        End If
-    End Sub
-
 End Module

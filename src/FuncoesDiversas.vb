@@ -467,6 +467,13 @@ Module FuncoesDiversas
 		SendKeys.Send("{F1}")
 
 	End Sub
+	''' <summary>Closes a recordset that is open and leaves its variable empty.</summary>
+	Public Sub FechaRecordset(ByRef Tabela As DAO.Recordset)
+		If Not Tabela Is Nothing Then
+			Tabela.Close()
+			Tabela = Nothing
+		End If
+	End Sub
 	''' <summary>The position in the vag_ doctor arrays of the doctor numbered NumMed, or 0 when none is.</summary>
 	Public Function mdg_IndiceMedico(ByVal NumMed As Integer) As Short
 		Dim Med As Short

@@ -85,7 +85,7 @@ Partial Module FuncoesImpressao
             TabHis = dbg_Sistema.OpenRecordset(defin, , DAO.RecordsetOptionEnum.dbReadOnly)
             TabPac = dbg_Sistema.OpenRecordset("Pacientes", , DAO.RecordsetOptionEnum.dbReadOnly)
             TabCon = dbg_Sistema.OpenRecordset("Convenios", , DAO.RecordsetOptionEnum.dbReadOnly)
-            FechaTabelaMovimentos(TabExa)
+            FechaRecordset(TabExa)
             TabExa = dbg_Sistema.OpenRecordset("Exames", , DAO.RecordsetOptionEnum.dbReadOnly)
             TabTr1 = dbg_Sistema.OpenRecordset("TratClinicos", , DAO.RecordsetOptionEnum.dbReadOnly)
             TabTr2 = dbg_Sistema.OpenRecordset("TratCirurgicos", , DAO.RecordsetOptionEnum.dbReadOnly)
@@ -240,7 +240,7 @@ Partial Module FuncoesImpressao
                                         ValHis = ValHis + TabHis.Fields("VL" & QtdReg & "PRO").Value
                                         ContQtd += 1
                                     Case 2 And (TipPro = 0 Or TipPro = 2)
-                                        FechaTabelaMovimentos(TabExa)
+                                        FechaRecordset(TabExa)
                                         TabExa = mdg_LocalizaBDNumero("Exames", TabHis.Fields("NU" & QtdReg & "PRO").Value)
                                         If TabExa.RecordCount <> 0 Then
                                             printer.Write("Exame (" & mdg_CodigoCIDAMB(TabExa.Fields("AMBEXA").Value) & ")")
@@ -253,7 +253,7 @@ Partial Module FuncoesImpressao
                                         ValHis = ValHis + TabHis.Fields("VL" & QtdReg & "PRO").Value
                                         ContQtd += 1
                                     Case 3 And (TipPro = 0 Or TipPro = 3)
-                                        FechaTabelaMovimentos(TabExa)
+                                        FechaRecordset(TabExa)
                                         TabExa = mdg_LocalizaBDNumero("TratClinicos", TabHis.Fields("NU" & QtdReg & "PRO").Value)
                                         If TabExa.RecordCount <> 0 Then
                                             printer.Write("Trat.Clínico (" & mdg_CodigoCIDAMB(TabExa.Fields("AMBCLI").Value) & ")")
@@ -266,7 +266,7 @@ Partial Module FuncoesImpressao
                                         ValHis = ValHis + TabHis.Fields("VL" & QtdReg & "PRO").Value
                                         ContQtd += 1
                                     Case 4 And (TipPro = 0 Or TipPro = 4)
-                                        FechaTabelaMovimentos(TabExa)
+                                        FechaRecordset(TabExa)
                                         TabExa = mdg_LocalizaBDNumero("TratCirurgicos", TabHis.Fields("NU" & QtdReg & "PRO").Value)
                                         If TabExa.RecordCount <> 0 Then
                                             printer.Write("Trat.Cirúrgico (" & mdg_CodigoCIDAMB(TabExa.Fields("AMBCIR").Value) & ")")
@@ -386,12 +386,12 @@ Partial Module FuncoesImpressao
             Else
                 MsgBox("Não há nenhum movimento realizado no período !", MsgBoxStyle.Exclamation, "ATENÇÃO")
             End If
-            FechaTabelaMovimentos(TabHis)
-            FechaTabelaMovimentos(TabPac)
-            FechaTabelaMovimentos(TabCon)
-            FechaTabelaMovimentos(TabExa)
-            FechaTabelaMovimentos(TabTr1)
-            FechaTabelaMovimentos(TabTr2)
+            FechaRecordset(TabHis)
+            FechaRecordset(TabPac)
+            FechaRecordset(TabCon)
+            FechaRecordset(TabExa)
+            FechaRecordset(TabTr1)
+            FechaRecordset(TabTr2)
             mdg_MostraMensagem("")
             Cursor.Current = Cursors.Default
             mdg_ListaMovimentos = True
@@ -402,20 +402,13 @@ TrataErro:
             Continua = mdg_TrataErro(Err.Number, Err.Description, "Históricos")
             If Continua = True Then Resume
             mdg_ListaMovimentos = False
-            FechaTabelaMovimentos(TabHis)
-            FechaTabelaMovimentos(TabPac)
-            FechaTabelaMovimentos(TabCon)
-            FechaTabelaMovimentos(TabExa)
-            FechaTabelaMovimentos(TabTr1)
-            FechaTabelaMovimentos(TabTr2)
+            FechaRecordset(TabHis)
+            FechaRecordset(TabPac)
+            FechaRecordset(TabCon)
+            FechaRecordset(TabExa)
+            FechaRecordset(TabTr1)
+            FechaRecordset(TabTr2)
             mdg_MostraMensagem("")
             Cursor.Current = Cursors.Default
         End Function
-
-        Private Sub FechaTabelaMovimentos(ByRef Tabela As DAO.Recordset)
-            If Not Tabela Is Nothing Then
-                Tabela.Close()
-                Tabela = Nothing
-            End If
-        End Sub
     End Module
