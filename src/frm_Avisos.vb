@@ -55,7 +55,7 @@ Friend Class frm_Avisos
 		If MsgBox("Será iniciado o download da nova versão e o RaltaZa será fechado, você confirma ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "ATENÇÃO") = MsgBoxResult.Yes Then
 			Dim x As Integer
 
-			x = ShellExecute(0, "open", "http://www.atualizacoes.example/downloads/Atualizacao.exe", "http://www.atualizacoes.example/", 0, 1)
+			x = ShellExecute(0, "open", "https://www.atualizacoes.example/downloads/Atualizacao.exe", "https://www.atualizacoes.example/", 0, 1)
 
 			Call FuncoesUsuarios.mdg_RegistraAcessoUsuario(vag_NOMUSU, False, False, False)
 			Me.Close()
