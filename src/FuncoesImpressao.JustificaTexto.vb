@@ -105,7 +105,7 @@ Partial Module FuncoesImpressao
                     InXX = IniLin
                 End If
             End If
-            If POS = TAMTEX Then Exit Do
+            If POS >= TAMTEX Then Exit Do
         Loop
         mdg_JustificaTexto = TEX_LOC
     End Function

@@ -39,4 +39,18 @@ Public Class ImpressoraTests
         Next
     End Sub
 
+    ''' <summary>An empty text, or one of spaces only, comes back from mdg_JustificaTexto as it went in.</summary>
+    <Fact>
+    Public Sub JustificaTexto_TextoVazioVoltaComoVeio()
+        Iniciar()
+        mdg_ConfiguraFonteGeral()
+        Dim Vazio As String = Nothing, Espacos As String = Nothing
+        Assert.True(System.Threading.Tasks.Task.Run(Sub()
+                                                        Vazio = mdg_JustificaTexto("", 10000)
+                                                        Espacos = mdg_JustificaTexto("   ", 10000)
+                                                    End Sub).Wait(10000))
+        Assert.Equal("", Vazio)
+        Assert.Equal("   ", Espacos)
+    End Sub
+
 End Class
