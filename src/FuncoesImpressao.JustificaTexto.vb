@@ -215,10 +215,10 @@ Partial Module FuncoesImpressao
                     Exit Do
                 Else
                     ' Break at the last space in the piece; with no space the piece is cut at the
-                    ' measured width.
+                    ' measured width. Only a piece with a space between its words is padded.
                     If Pos2 > 0 Then
                         TexI = TexI + Pos2
-                        If Pos1 > 0 Then
+                        If InStr(Trim(Mid(TEX_LOC, IImp, Pos2)), " ") > 0 Then
                             TEXIMP = Trim(Mid(TEX_LOC, IImp, Pos2))
                             NumExt = 0
                             EspBran = printer.TextWidth(TEXIMP)

@@ -37,6 +37,10 @@ Public Class ImpressoraTests
         For I = 1 To UBound(Linhas)
             Assert.InRange(printer.TextWidth(Linhas(I)), 0, vag_LARPAG)
         Next
+        ' Two links that don't fit side by side: the first line holds the first link alone.
+        Dim Links As String = "https://www.exemplo.com.br/laudos/2024/paciente/resultado-do-exame.pdf https://www.exemplo.com.br/laudos/2024/paciente/imagem-do-exame.jpg"
+        Assert.True(System.Threading.Tasks.Task.Run(Sub() Linhas = mdg_JustificaTextoLinha(Links, vag_LARPAG)).Wait(10000))
+        Assert.Equal(Split(Links), {Trim(Linhas(1)), Linhas(2)})
     End Sub
 
     ''' <summary>An empty text, or one of spaces only, comes back from mdg_JustificaTexto as it went in.</summary>
