@@ -85,18 +85,17 @@ Module FuncoesDiversas
 
 	End Sub
 	''' <summary>
-	''' Pixels times 15 gives twips, and the result must fit in a Short. Any value above 2184 pixels
-	''' (32760 twips) overflows.
+	''' Pixels times 15 gives twips.
 	''' </summary>
-	Function mdg_PixelsToTwips(ByRef Valor As Short) As Short
+	Function mdg_PixelsToTwips(ByRef Valor As Integer) As Integer
 		mdg_PixelsToTwips = Valor * 15
 	End Function
 
 	''' <summary>
-	''' The division yields a Double that VB rounds when it is stored in Short. For example, 100
+	''' The division yields a Double that VB rounds when it is stored in Integer. For example, 100
 	''' twips is 6.67, which becomes 7 pixels.
 	''' </summary>
-	Function mdg_TwipsToPixels(ByRef Valor As Short) As Short
+	Function mdg_TwipsToPixels(ByRef Valor As Integer) As Integer
 		mdg_TwipsToPixels = Valor / 15
 	End Function
 

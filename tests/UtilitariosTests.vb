@@ -255,6 +255,15 @@ Public Class UtilitariosTests
         Assert.Equal("000000", vag_REGLIC)
     End Sub
 
+    ''' <summary>A window wider than 2184 pixels (32760 twips), as on a wide monitor, is centred on the screen.</summary>
+    <Fact>
+    Public Sub CentralizaFormulario_JanelaLargaFicaNoMeioDaTela()
+        Using Janela As New Form With {.Width = 2400, .Height = 300}
+            mdg_CentralizaFormulario(Janela, 1)
+            Assert.Equal({(Screen.PrimaryScreen.Bounds.Width - 2400) \ 2, (Screen.PrimaryScreen.Bounds.Height - 300) \ 2}, {Janela.Left, Janela.Top})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Calculadora_QuatroOperacoesEDivisaoPorZero()
         AbrirPrograma()
