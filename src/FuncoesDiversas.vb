@@ -261,7 +261,7 @@ Module FuncoesDiversas
 
 	End Function
 
-	Function mdg_PercentualReducaoImagem(ByRef Img As PictureBox, ByRef ALT As Short, ByRef Lar As Short) As Short
+	Function mdg_PercentualReducaoImagem(ByRef Img As PictureBox, ByRef ALT As Short, ByRef Lar As Short) As Double
 
 		Dim ImgAltPix As Object
 		Dim ImgLarPix As Integer

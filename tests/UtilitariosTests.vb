@@ -264,6 +264,14 @@ Public Class UtilitariosTests
         End Using
     End Sub
 
+    ''' <summary>An image twice the height of its box (3000 twips in 1500) is reduced to half.</summary>
+    <Fact>
+    Public Sub PercentualReducaoImagem_ImagemMaiorQueACaixa()
+        Using Imagem As New PictureBox With {.Width = 300, .Height = 200}
+            Assert.Equal(0.5, mdg_PercentualReducaoImagem(Imagem, 1500, 3000))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Calculadora_QuatroOperacoesEDivisaoPorZero()
         AbrirPrograma()
