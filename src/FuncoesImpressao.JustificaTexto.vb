@@ -271,7 +271,7 @@ Partial Module FuncoesImpressao
                 TexI = TexI
             End If
             If TexI >= TAMTEX Then Exit Do
-            If IImp >= TAMTEX Then Exit Do
+            If IImp > TAMTEX Then Exit Do
         Loop
         mdg_JustificaTextoLinha = Txtimp
         Exit Function

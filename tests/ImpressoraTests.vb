@@ -41,6 +41,8 @@ Public Class ImpressoraTests
         Dim Links As String = "https://www.exemplo.com.br/laudos/2024/paciente/resultado-do-exame.pdf https://www.exemplo.com.br/laudos/2024/paciente/imagem-do-exame.jpg"
         Assert.True(System.Threading.Tasks.Task.Run(Sub() Linhas = mdg_JustificaTextoLinha(Links, vag_LARPAG)).Wait(10000))
         Assert.Equal(Split(Links), {Trim(Linhas(1)), Linhas(2)})
+        ' A last line of one character after a line break is kept.
+        Assert.Equal({Nothing, "Fator Rh:", "+"}, mdg_JustificaTextoLinha("Fator Rh:" & vbCrLf & "+", vag_LARPAG))
     End Sub
 
     ''' <summary>An empty text, or one of spaces only, comes back from mdg_JustificaTexto as it went in.</summary>
