@@ -559,18 +559,19 @@ Partial Public Class frm_Prontuarios1
     Private Sub txt_VALPRO0_Leave(sender As Object, e As EventArgs) Handles txt_VALPRO0.Leave
         ' On leaving, an empty box becomes 0 and the value is shown with two decimals. For
         ' example, 1234.5 becomes 1,234.50, with separators depending on the current culture.
+        ' Non-numeric text, already warned of by the change handler, is left as typed.
         If txt_VALPRO0.Text = "" Then txt_VALPRO0.Text = 0
-        txt_VALPRO0.Text = Format(CSng(txt_VALPRO0.Text), "###,###,##0.00")
+        If IsNumeric(txt_VALPRO0.Text) Then txt_VALPRO0.Text = Format(CSng(txt_VALPRO0.Text), "###,###,##0.00")
     End Sub
     Private Sub txt_VALPRO1_Leave(sender As Object, e As EventArgs) Handles txt_VALPRO1.Leave
         ' Same as slot 0.
         If txt_VALPRO1.Text = "" Then txt_VALPRO1.Text = 0
-        txt_VALPRO1.Text = Format(CSng(txt_VALPRO1.Text), "###,###,##0.00")
+        If IsNumeric(txt_VALPRO1.Text) Then txt_VALPRO1.Text = Format(CSng(txt_VALPRO1.Text), "###,###,##0.00")
     End Sub
     Private Sub txt_VALPRO2_Leave(sender As Object, e As EventArgs) Handles txt_VALPRO2.Leave
         ' Same as slot 0.
         If txt_VALPRO2.Text = "" Then txt_VALPRO2.Text = 0
-        txt_VALPRO2.Text = Format(CSng(txt_VALPRO2.Text), "###,###,##0.00")
+        If IsNumeric(txt_VALPRO2.Text) Then txt_VALPRO2.Text = Format(CSng(txt_VALPRO2.Text), "###,###,##0.00")
     End Sub
 
 End Class

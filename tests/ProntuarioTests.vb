@@ -75,6 +75,31 @@ Public Class ProntuarioTests
         P.Close()
     End Sub
 
+    ''' <summary>What leaving a box does: its Leave handlers run.</summary>
+    Private Sub Sair(Caixa As Control)
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Caixa, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A value box left holding a lone comma keeps it, after the change handler's warning.</summary>
+    <Fact>
+    Public Sub Prontuario_ValorNaoNumericoAoSairDaCaixa()
+        AbrirPrograma()
+        Tabelas()
+        NovoPaciente("MARIA DA SILVA")
+        Forms.frm_Pacientes.cmd_Prontuario.PerformClick()
+        Dim P = Forms.frm_Prontuarios1
+        P.cmd_Incluir.PerformClick()
+        For Each Caixa In {P.txt_VALPRO0, P.txt_VALPRO1, P.txt_VALPRO2}
+            Responder("OK")
+            Caixa.Text = ","
+            Sair(Caixa)
+            Assert.Equal({"ATENÇÃO: Valor inválido, favor corrigir!"}, Mensagens)
+            Assert.Equal(",", Caixa.Text)
+        Next
+        P.cmd_Cancelar.PerformClick()
+        P.Close()
+    End Sub
+
     Private Function Recibo(Valor As String) As String()
         Dim R = Forms.frm_Recibos
         Dim Antes = Directory.GetFiles(Impressora)
