@@ -754,10 +754,11 @@ Partial Public Class frm_Prontuarios2
 
         ' Empty text is set to 0 first because CSng on an empty string throws. The value is then
         ' shown with two decimals and grouped thousands in the current culture, for example 1234.5
-        ' becomes 1,234.50.
+        ' becomes 1,234.50. Non-numeric text, already warned of by the change handler, is left as
+        ' typed.
         If txt_VALPRO0.Text = "" Then txt_VALPRO0.Text = 0
 
-        txt_VALPRO0.Text = Format(CSng(txt_VALPRO0.Text), "###,###,##0.00")
+        If IsNumeric(txt_VALPRO0.Text) Then txt_VALPRO0.Text = Format(CSng(txt_VALPRO0.Text), "###,###,##0.00")
 
     End Sub
 
@@ -765,7 +766,7 @@ Partial Public Class frm_Prontuarios2
 
         If txt_VALPRO1.Text = "" Then txt_VALPRO1.Text = 0
 
-        txt_VALPRO1.Text = Format(CSng(txt_VALPRO1.Text), "###,###,##0.00")
+        If IsNumeric(txt_VALPRO1.Text) Then txt_VALPRO1.Text = Format(CSng(txt_VALPRO1.Text), "###,###,##0.00")
 
     End Sub
 
@@ -773,7 +774,7 @@ Partial Public Class frm_Prontuarios2
 
         If txt_VALPRO2.Text = "" Then txt_VALPRO2.Text = 0
 
-        txt_VALPRO2.Text = Format(CSng(txt_VALPRO2.Text), "###,###,##0.00")
+        If IsNumeric(txt_VALPRO2.Text) Then txt_VALPRO2.Text = Format(CSng(txt_VALPRO2.Text), "###,###,##0.00")
 
     End Sub
 

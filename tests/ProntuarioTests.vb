@@ -351,6 +351,13 @@ Public Class ProntuarioTests
         Assert.Equal({"2026-12-01 00:00:00|1|2|3|1|150|Febre|1"},
                      Linhas("select strftime('%Y-%m-%d %H:%M:%S', DATHIS), NUMPAC, NUMCON, TI1PRO, NU1PRO, VL1PRO, TXTHIS, NU1DIA from Historicos"))
         Assert.Equal("Históricos (1)", P2.SSTab1.TabPages(1).Text)
+        ' A lone comma left in a value box stays there.
+        P2.cmd_Incluir.PerformClick()
+        Responder("OK")
+        P2.txt_VALPRO0.Text = ","
+        Sair(P2.txt_VALPRO0)
+        Assert.Equal(",", P2.txt_VALPRO0.Text)
+        P2.cmd_Cancelar.PerformClick()
         ' An unknown name typed over the loaded patient is refused too.
         P2.SSTab1.SelectedIndex = 0
         P2.txt_NOMPAC.Text = "FULANO INEXISTENTE"
