@@ -111,8 +111,8 @@ Partial Public Class frm_Prontuarios1
 
         SelectCdt = "select * from Condutas Where NUMPAC = " & Trim(CStr(Num)) & " order by DATCON"
 
-        ' This recordset is read-only, so conduct records are only looked up here, never edited.
-        tbm_Condutas = dbg_Sistema.OpenRecordset(SelectCdt, , DAO.RecordsetOptionEnum.dbReadOnly)
+        ' Conduct records are never edited here, but the Condutas tab deletes through this recordset.
+        tbm_Condutas = dbg_Sistema.OpenRecordset(SelectCdt)
 
         If tbm_Condutas.RecordCount > 0 Then
             ' As with histories, MoveLast makes RecordCount complete and selects the latest

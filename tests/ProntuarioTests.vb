@@ -242,6 +242,10 @@ Public Class ProntuarioTests
         Assert.False(P.cmd_Incluir.Enabled)
         Assert.False(Forms.frmMDI_Sistema.mnu_EdiMod.Enabled)
         Assert.True(P.cmd_Excluir.Enabled)
+        Responder("Yes")
+        P.cmd_Excluir.PerformClick()
+        Assert.Empty(Linhas("select * from Condutas"))
+        Assert.Equal("Condutas (0)", P.SSTab1.TabPages(2).Text)
         P.SSTab1.SelectedIndex = 1
         Assert.True(P.cmd_Incluir.Enabled)
         ' Without the right to add histories, the record says so.
