@@ -485,10 +485,10 @@ Partial Public Class frm_Prontuarios1
     Public Sub LocalizaGuias(ByRef Num As Integer)
 
         SelectGuiaConsulta = "select all * from GuiaConsultaTISS where NumeroHistorico=" & Num
-        tbc_GuiaConsulta = dbg_Sistema.OpenRecordset(SelectGuiaConsulta, , DAO.RecordsetOptionEnum.dbReadOnly)
+        tbc_GuiaConsulta = dbg_Sistema.OpenRecordset(SelectGuiaConsulta)
 
         SelectGuiaHonorarios = "select all * from GuiaHonorariosTISS where NumeroHistorico=" & Num
-        tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios, , DAO.RecordsetOptionEnum.dbReadOnly)
+        tbc_GuiaHonorarios = dbg_Sistema.OpenRecordset(SelectGuiaHonorarios)
         ' The label is cleared first, so a history with no guides shows nothing.
         lbl_Guias.Text = ""
         If tbc_GuiaConsulta.RecordCount > 0 Then

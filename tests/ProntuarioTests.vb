@@ -223,9 +223,12 @@ Public Class ProntuarioTests
         P.LocalizaAnamnese(1)
         P.cmd_Salvar.PerformClick()
         Assert.Equal({"Queixa principal: " & vbCrLf}, Linhas("select TXTHIS from Historicos"))
-        Responder("Yes")
+        ' Deleted with the TISS guide made for it.
+        dbg_Sistema.Execute("insert into GuiaConsultaTISS (NumeroHistorico, NumeroGuia) values (1, 100)")
+        Responder("Yes", "Yes")
         P.cmd_Excluir.PerformClick()
         Assert.Empty(Linhas("select * from Historicos"))
+        Assert.Empty(Linhas("select * from GuiaConsultaTISS"))
         Assert.Equal("Históricos (0)", P.SSTab1.TabPages(1).Text)
         ' A prescription from the remedies table, printed and kept as a conduct.
         P.cmd_Receita.PerformClick()
