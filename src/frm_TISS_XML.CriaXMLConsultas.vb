@@ -58,6 +58,8 @@ Partial Friend Class frm_TISS_XML
             tbm_GuiaConsulta = dbg_Sistema.OpenRecordset(SQL_Guias)
 
         End If
+        ' DAO counts only the rows visited so far, so MoveLast makes RecordCount the full count.
+        If Not tbm_GuiaConsulta.EOF Then tbm_GuiaConsulta.MoveLast()
         Tot_Registros = tbm_GuiaConsulta.RecordCount
         ' A file holds at most 100 guides, and this count sizes the first dimension of XML_Guia.
         Tot_Registros = IIf(Tot_Registros > 100, 100, Tot_Registros)
