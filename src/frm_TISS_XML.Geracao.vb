@@ -79,6 +79,8 @@ Partial Friend Class frm_TISS_XML
         SelConvenios = "select all NUMCON, SIGCON, PLACON, STATUS from Convenios where NUMCON > 1 order by SIGCON, PLACON"
 
         tbc_Convenios = dbg_Sistema.OpenRecordset(SelConvenios)
+        ' DAO counts only the rows visited so far, so MoveLast makes RecordCount the full count.
+        If Not tbc_Convenios.EOF Then tbc_Convenios.MoveLast()
 
         Dim vls_QtdConv As Short = tbc_Convenios.RecordCount
 
