@@ -226,7 +226,7 @@ Partial Friend Class frm_TISS_XML
                         XML_Guia(ContaRegistro, 20) = "             </ans:identificacao>"
                     Else
                         XML_Guia(ContaRegistro, 18) = "             <ans:identificacao>"
-                        XML_Guia(ContaRegistro, 19) = "               <ans:CNPJ>" & mdg_SoNumero(vag_CPFMED(GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex))) & "</ans:CNPJ>"
+                        XML_Guia(ContaRegistro, 19) = "               <ans:CPF>" & mdg_SoNumero(vag_CPFMED(GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex))) & "</ans:CPF>"
                         XML_Guia(ContaRegistro, 20) = "             </ans:identificacao>"
                     End If
 

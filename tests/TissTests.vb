@@ -237,6 +237,38 @@ Public Class TissTests
     End Sub
 
     <Fact>
+    Public Sub Lote_DeHonorariosDoMedicoComOCPFDoContratado()
+        Abrir()
+        For Each Velho In Directory.GetFiles(Path.Combine(Ambiente.Pasta, "XML"))
+            File.Delete(Velho)
+        Next
+        dbg_Registro.Execute("update Medicos set CPFMED = '123.456.789-09' where NUMMED = 1")
+        Assert.True(mdg_LerTabelaMedicos())
+        Dim P = Prontuario(#12/10/2026#)
+        Tiss(P, Sub(T)
+                    Preenche(T)
+                    T.cbo_NomeContratadoHonorario.SelectedIndex = 1     ' Médico
+                    T.cmd_Salvar.PerformClick()
+                End Sub)
+        P.Close()
+        ' A fees guide with no place of execution of its own takes the chosen contractor's data.
+        dbg_Sistema.Execute("update GuiaHonorariosTISS set ContratanteLocalCNPJ = '', ContratanteLocalNome = '', ContratanteLocalCNES = ''")
+        Forms.frmMDI_Sistema.mnu_UtiTIS.PerformClick()
+        Dim X = Forms.frm_TISS_XML
+        X.cbo_Medicos.SelectedIndex = 1
+        X.txt_DataInicio.Value = #12/01/2026#
+        X.txt_DataFim.Value = #12/31/2026#
+        X.chk_Honorarios.Checked = True
+        Responder()
+        X.cmd_XML.PerformClick()
+        X.Close()
+        Dim Ans As XNamespace = "http://www.ans.gov.br/padroes/tiss/schemas"
+        Dim Honorarios = XDocument.Load(Directory.GetFiles(Path.Combine(Ambiente.Pasta, "XML")).Single())
+        ' The doctor is identified by his CPF, as in the consultation guide and as executant.
+        Assert.Equal("CPF 12345678909", String.Join("|", Honorarios.Descendants(Ans + "contratado").Select(Function(C) C.Element(Ans + "identificacao").Elements().Single()).Select(Function(E) E.Name.LocalName & " " & E.Value)))
+    End Sub
+
+    <Fact>
     Public Sub Guias_AnterioresAoConselhoDoParticipanteRecuperadas()
         Abrir()
         Dim P = Prontuario(#12/10/2026#)
