@@ -374,6 +374,7 @@ TrataErro:
 		TEX = MontaTexto()
 		' The doctor's item data is passed as the doctor number, with QtdVia as the copy count.
 		Call mdg_ImprimirRelatorio(TRA, TEX, txt_DATATE.Value, GetItemDataCbox(cbo_MEDICO, cbo_MEDICO.SelectedIndex), QtdVia)
+		EditarImprimirCadastro = True
 		' Clearing operacao before Close makes FormClosing skip the "Imprime Atestado ?" prompt.
 		operacao = ""
 		Me.Close()

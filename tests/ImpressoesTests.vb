@@ -198,6 +198,21 @@ Public Class ImpressoesTests
     End Sub
 
     <Fact>
+    Public Sub AtestadoDispensa_ImprimeAoFecharEFecha()
+        Abrir()
+        Forms.frmMDI_Sistema.mnu_ImpAteDis.PerformClick()
+        Forms.frm_AtDispensa.txt_NOMPAC.Text = "MARIA DA SILVA"
+        vag_JanelasFechadas = True
+        Responder("Yes")
+        Forms.frm_AtDispensa.Close()
+        System.Windows.Forms.Application.DoEvents()
+        RelatorioImpresso("ATESTADO MÉDICO", "Atesto para os devidos fins que a Sra. MARIA DA SILVA")
+        Assert.DoesNotContain(System.Windows.Forms.Application.OpenForms.Cast(Of Form), Function(F) TypeOf F Is frm_AtDispensa)
+        ' FormClosing clears it only when the print is taken for a failure and the close refused.
+        Assert.True(vag_JanelasFechadas)
+    End Sub
+
+    <Fact>
     Public Sub Prontuario_ImprimeFichaHistoricoCondutasEImagens()
         Abrir()
         Incluir("Historicos", "NUMPAC", 1, "DATHIS", Dia, "MEDICO", 1, "TXTHIS", "Dor de cabeca ha dois dias.")
