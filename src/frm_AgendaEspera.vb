@@ -495,6 +495,7 @@ Error_Handler:
         Dim I As Short
         Dim FimAge, TotReg As Object
         '
+        If Not tbc_AgendaEspera.EOF Then tbc_AgendaEspera.MoveLast()
         TotReg = tbc_AgendaEspera.RecordCount
         ' Rows 1 to TotReg hold records and the next four rows are blank padding; row 0 and column
         ' 0 are never used. With 3 records Age is (7, 8): rows 1–3 hold data and rows 4–7 are
