@@ -228,6 +228,7 @@ Friend Class frm_AtDispensa
 		' data 0, so index 0 means no procedure.
 		SelectExa = "select * from Exames where " & FiltroEsp & " order by NOMEXA"
 		tbc_Exames = dbg_Sistema.OpenRecordset(SelectExa, DAO.RecordsetTypeEnum.dbOpenDynaset)
+		If Not tbc_Exames.EOF Then tbc_Exames.MoveLast()
 		NR = tbc_Exames.RecordCount
 		Call cbo_NUMPRO.Items.Clear()
 		cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Nenhum>"))
@@ -249,6 +250,7 @@ TrataErro:
 		Dim NR, Max, J As Short
 		SelectCli = "select * from TratClinicos where " & FiltroEsp & " order by NOMCLI"
 		tbc_TratClinicos = dbg_Sistema.OpenRecordset(SelectCli, DAO.RecordsetTypeEnum.dbOpenDynaset)
+		If Not tbc_TratClinicos.EOF Then tbc_TratClinicos.MoveLast()
 		NR = tbc_TratClinicos.RecordCount
 		Call cbo_NUMPRO.Items.Clear()
 		cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Nenhum>"))
@@ -269,6 +271,7 @@ TrataErro:
 		Dim NR, Max, J As Short
 		SelectCir = "select * from TratCirurgicos where " & FiltroEsp & " order by NOMCIR"
 		tbc_TratCirurgicos = dbg_Sistema.OpenRecordset(SelectCir, DAO.RecordsetTypeEnum.dbOpenDynaset)
+		If Not tbc_TratCirurgicos.EOF Then tbc_TratCirurgicos.MoveLast()
 		NR = tbc_TratCirurgicos.RecordCount
 		Call cbo_NUMPRO.Items.Clear()
 		cbo_NUMPRO.Items.Add(New MeuItemData(0, "<Nenhum>"))
@@ -484,6 +487,7 @@ TrataErro:
 		Dim J, NR, Max As Short
 		SelectDia = "select * from Diagnosticos where " & FiltroEsp & " order by NOMDIA"
 		tbc_Diagnosticos = dbg_Sistema.OpenRecordset(SelectDia, DAO.RecordsetTypeEnum.dbOpenDynaset)
+		If Not tbc_Diagnosticos.EOF Then tbc_Diagnosticos.MoveLast()
 		NR = tbc_Diagnosticos.RecordCount
 		Call cbo_NUMDIA.Items.Clear()
 		cbo_NUMDIA.Items.Add(New MeuItemData(0, "<Nenhum>"))
