@@ -26,7 +26,7 @@ Friend Class frm_Fotografia
     Dim DispositivosDeVideo As AForge.Video.DirectShow.FilterInfoCollection
     Dim VideoSource As AForge.Video.DirectShow.VideoCaptureDevice
     ''' <summary>
-    ''' Latest camera frame, written by CAPTURAR from the capture thread.
+    ''' Latest camera frame, set by CAPTURAR on the form's thread.
     ''' </summary>
     Private BMP As Bitmap
     ''' <summary>
@@ -655,16 +655,23 @@ Erro_IniciaCamera:
 
     Private Sub VideoSource_Newframe(sender As Object, eventArgs As NewFrameEventArgs)
 
-        BMP = eventArgs.Frame.Clone
-        PictureBox.Image = eventArgs.Frame.Clone
+        Dim Quadro As Bitmap = eventArgs.Frame.Clone, Imagem As Bitmap = eventArgs.Frame.Clone
+        Me.BeginInvoke(Sub()
+                           BMP = Quadro
+                           PictureBox.Image = Imagem
+                       End Sub)
 
     End Sub
 
     Private Sub CAPTURAR(sender As Object, eventArgs As NewFrameEventArgs)
 
         ' AForge reuses the frame after the handler returns, so each consumer keeps its own clone.
-        BMP = eventArgs.Frame.Clone
-        PictureBox.Image = eventArgs.Frame.Clone
+        ' The handler runs on the capture thread, so the clones are handed to the form's thread.
+        Dim Quadro As Bitmap = eventArgs.Frame.Clone, Imagem As Bitmap = eventArgs.Frame.Clone
+        Me.BeginInvoke(Sub()
+                           BMP = Quadro
+                           PictureBox.Image = Imagem
+                       End Sub)
 
     End Sub
 
