@@ -657,7 +657,9 @@ Erro_IniciaCamera:
 
         Dim Quadro As Bitmap = eventArgs.Frame.Clone, Imagem As Bitmap = eventArgs.Frame.Clone
         Me.BeginInvoke(Sub()
+                           If BMP IsNot Nothing Then BMP.Dispose()
                            BMP = Quadro
+                           If PictureBox.Image IsNot Nothing AndAlso PictureBox.Image IsNot img_Foto.Image Then PictureBox.Image.Dispose()
                            PictureBox.Image = Imagem
                        End Sub)
 
@@ -666,10 +668,13 @@ Erro_IniciaCamera:
     Private Sub CAPTURAR(sender As Object, eventArgs As NewFrameEventArgs)
 
         ' AForge reuses the frame after the handler returns, so each consumer keeps its own clone.
-        ' The handler runs on the capture thread, so the clones are handed to the form's thread.
+        ' The handler runs on the capture thread, so the clones are handed to the form's thread,
+        ' which disposes the frames they replace (not the one img_Foto keeps as the photo).
         Dim Quadro As Bitmap = eventArgs.Frame.Clone, Imagem As Bitmap = eventArgs.Frame.Clone
         Me.BeginInvoke(Sub()
+                           If BMP IsNot Nothing Then BMP.Dispose()
                            BMP = Quadro
+                           If PictureBox.Image IsNot Nothing AndAlso PictureBox.Image IsNot img_Foto.Image Then PictureBox.Image.Dispose()
                            PictureBox.Image = Imagem
                        End Sub)
 

@@ -249,7 +249,19 @@ Public Class CadastrosTests
         Dim Foto As String = (vag_PATHFO & "/F000001.fot").Replace("\", "/")
         Retrato("retrato.jpg", 64, 48)
         Clicar(P.cmd_Primeiro)
-        For Each Escolha In {Sub(J) Fotografar(J), Sub(J) Escolher(J, "retrato.jpg")}
+        ' A camera frame that a newer one replaced is released, but not the one taken as the photo.
+        Dim Camera = Sub(J As frm_Fotografia)
+                         Esperar(Function() J.PictureBox.Image IsNot Nothing)
+                         J.cmd_Fotografar.PerformClick()
+                         Dim Quadro As Image = J.PictureBox.Image
+                         Esperar(Function() J.PictureBox.Image IsNot Quadro)
+                         Dim Outro As Image = J.PictureBox.Image
+                         Esperar(Function() J.PictureBox.Image IsNot Outro)
+                         Assert.Throws(Of ArgumentException)(Function() Outro.Width)
+                         Assert.Equal(New Size(320, 240), J.img_Foto.Image.Size)
+                         J.cmd_Seleciona.PerformClick()
+                     End Sub
+        For Each Escolha In {Camera, Sub(J) Escolher(J, "retrato.jpg")}
             Clicar(P.cmd_Modificar)
             Dialogo("frm_Fotografia", Escolha, P.cmd_ImgFotografia)
             Clicar(P.cmd_Salvar)
