@@ -655,13 +655,7 @@ Erro_IniciaCamera:
 
     Private Sub VideoSource_Newframe(sender As Object, eventArgs As NewFrameEventArgs)
 
-        Dim Quadro As Bitmap = eventArgs.Frame.Clone, Imagem As Bitmap = eventArgs.Frame.Clone
-        Me.BeginInvoke(Sub()
-                           If BMP IsNot Nothing Then BMP.Dispose()
-                           BMP = Quadro
-                           If PictureBox.Image IsNot Nothing AndAlso PictureBox.Image IsNot img_Foto.Image Then PictureBox.Image.Dispose()
-                           PictureBox.Image = Imagem
-                       End Sub)
+        CAPTURAR(sender, eventArgs)
 
     End Sub
 
