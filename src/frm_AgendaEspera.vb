@@ -682,12 +682,15 @@ Error_Handler:
         '
         Dim Item As Object
         Dim P As Short
-        ' Padding rows hold "0" in column 7. The loop stops at the first row whose NUMESP matches.
+        ' Padding rows hold "0" in column 7. The loop stops at the first row whose NUMESP matches,
+        ' which becomes the row the buttons act on.
         For Item = 0 To grd_Consultas.RowCount - 1
             If IsNumeric(grd_Consultas.Item(7, Item).Value) = True Then
                 If CInt(grd_Consultas.Item(7, Item).Value) = Num Then
                     P = Item
                     grd_Consultas.Item(0, P).Selected = True
+                    Pos = P
+                    Call AtivaControles()
                     Exit For
                 End If
             End If

@@ -356,6 +356,15 @@ Public Class AgendasTests
             Assert.Equal({"BRUNO LIMA", "ANA COSTA", "CARLA DIAS"}, {.Item(2, 0).Value, .Item(2, 1).Value, .Item(2, 2).Value})
             Assert.Equal(Dia1, CDate(.Item(0, 0).Value))
         End With
+        ' The entry found by the search (the first by number: ANA COSTA) is the one Modificar opens.
+        Clicar(Lista.grd_Consultas, 2)
+        Escolher()
+        Lista.cmd_Localizar.PerformClick()
+        Lista.cmd_Modificar.PerformClick()
+        Assert.Equal("ANA COSTA", Forms.frm_CadEspera.txt_Paciente.Text)
+        Responder("Yes")
+        Forms.frm_CadEspera.cmd_Cancelar.PerformClick()
+        Ativar(Lista)
 
         ' ANA COSTA becomes a registered patient, then gets her appointment.
         Clicar(Lista.grd_Consultas, 1)
