@@ -129,9 +129,9 @@ Friend Class frm_Fotografia
 
     Private Sub frm_Fotografia_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
-        ' Runs on every activation, not only the first. When the calling control holds an image,
-        ' it replaces whatever is in the preview, including after returning from the full-size
-        ' viewer.
+        ' Runs on every activation, not only the first. The calling control's image fills the
+        ' preview only while it is empty, as Load leaves it, so a picture the user chose stays
+        ' after returning from the full-size viewer.
         Select Case DeclaraVariaveisGlobais.vag_FORCOR
 
             Case "PAC"
@@ -139,7 +139,7 @@ Friend Class frm_Fotografia
                 Me.TipImg = "foto"
                 frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Fotografia")
                 SSTab1.SelectTab(1)
-                If Not IsNothing(frm_Pacientes.img_FOTPAC.Image) Then
+                If Not IsNothing(frm_Pacientes.img_FOTPAC.Image) And IsNothing(img_Foto.Image) Then
                     img_Foto.Image = frm_Pacientes.img_FOTPAC.Image
                 End If
 
@@ -148,7 +148,7 @@ Friend Class frm_Fotografia
                 Me.TipImg = "imagem"
                 frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Imagem")
                 SSTab1.SelectTab(0)
-                If Not IsNothing(frm_Prontuarios1.img_IMAGEM.Image) Then
+                If Not IsNothing(frm_Prontuarios1.img_IMAGEM.Image) And IsNothing(img_Foto.Image) Then
                     img_Foto.Image = frm_Prontuarios1.img_IMAGEM.Image
                 End If
 
@@ -157,7 +157,7 @@ Friend Class frm_Fotografia
                 Me.TipImg = "imagem"
                 frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Imagem")
                 SSTab1.SelectTab(0)
-                If Not IsNothing(frm_Prontuarios2.img_IMAGEM.Image) Then
+                If Not IsNothing(frm_Prontuarios2.img_IMAGEM.Image) And IsNothing(img_Foto.Image) Then
                     img_Foto.Image = frm_Prontuarios2.img_IMAGEM.Image
                 End If
 
@@ -166,7 +166,7 @@ Friend Class frm_Fotografia
                 Me.TipImg = "imagem"
                 frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "Imagem Diversa")
                 SSTab1.SelectTab(0)
-                If Not IsNothing(frm_ImagensDiversas.img_IMAGEM.Image) Then
+                If Not IsNothing(frm_ImagensDiversas.img_IMAGEM.Image) And IsNothing(img_Foto.Image) Then
                     img_Foto.Image = frm_ImagensDiversas.img_IMAGEM.Image
                 End If
 
@@ -175,7 +175,7 @@ Friend Class frm_Fotografia
                 Me.TipImg = "TCTD"
                 frmMDI_Sistema.HelpProvider1.SetHelpKeyword(frmMDI_Sistema, "TCTD")
                 SSTab1.SelectTab(0)
-                If Not IsNothing(frm_Pacientes.img_TCTD.Image) Then
+                If Not IsNothing(frm_Pacientes.img_TCTD.Image) And IsNothing(img_Foto.Image) Then
                     img_Foto.Image = frm_Pacientes.img_TCTD.Image
                 End If
 

@@ -261,7 +261,14 @@ Public Class CadastrosTests
                          Assert.Equal(New Size(320, 240), J.img_Foto.Image.Size)
                          J.cmd_Seleciona.PerformClick()
                      End Sub
-        For Each Escolha In {Camera, Sub(J) Escolher(J, "retrato.jpg")}
+        ' A file chosen over the patient's photo is still the one taken when the window is activated again.
+        Dim Arquivo = Sub(J As frm_Fotografia)
+                          J.FileList.SelectedItem = "retrato.jpg"
+                          ' The window gets the focus back (its Activated event), as when the viewer above it closes.
+                          GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(J, {EventArgs.Empty})
+                          J.cmd_Seleciona.PerformClick()
+                      End Sub
+        For Each Escolha In {Camera, Arquivo}
             Clicar(P.cmd_Modificar)
             Dialogo("frm_Fotografia", Escolha, P.cmd_ImgFotografia)
             Clicar(P.cmd_Salvar)
