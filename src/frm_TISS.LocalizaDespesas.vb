@@ -176,7 +176,7 @@ Partial Friend Class frm_TISS
         ' with the current culture's separators.
         If cbo_TIPPAR0.SelectedIndex < 6 Then
             If IsNumeric(txt_PERPAR0.Text) = True Then
-                txt_VALPAR0.Text = Format((ValorHonorariosParticipantes * Val(txt_PERPAR0.Text)) / 100, "#,###,##0.00")
+                txt_VALPAR0.Text = Format((ValorHonorariosParticipantes * CDbl(txt_PERPAR0.Text)) / 100, "#,###,##0.00")
             Else
                 ' An empty or non-numeric percentage, as set for role 0, clears the share instead
                 ' of showing zero.
@@ -186,7 +186,7 @@ Partial Friend Class frm_TISS
 
         If cbo_TIPPAR1.SelectedIndex < 6 Then
             If IsNumeric(txt_PERPAR1.Text) = True Then
-                txt_VALPAR1.Text = Format((ValorHonorariosParticipantes * Val(txt_PERPAR1.Text)) / 100, "#,###,##0.00")
+                txt_VALPAR1.Text = Format((ValorHonorariosParticipantes * CDbl(txt_PERPAR1.Text)) / 100, "#,###,##0.00")
             Else
                 txt_VALPAR1.Text = ""
             End If
@@ -194,7 +194,7 @@ Partial Friend Class frm_TISS
 
         If cbo_TIPPAR2.SelectedIndex < 6 Then
             If IsNumeric(txt_PERPAR2.Text) = True Then
-                txt_VALPAR2.Text = Format((ValorHonorariosParticipantes * Val(txt_PERPAR2.Text)) / 100, "#,###,##0.00")
+                txt_VALPAR2.Text = Format((ValorHonorariosParticipantes * CDbl(txt_PERPAR2.Text)) / 100, "#,###,##0.00")
             Else
                 txt_VALPAR2.Text = ""
             End If
@@ -202,7 +202,7 @@ Partial Friend Class frm_TISS
 
         If cbo_TIPPAR3.SelectedIndex < 6 Then
             If IsNumeric(txt_PERPAR3.Text) = True Then
-                txt_VALPAR3.Text = Format((ValorHonorariosParticipantes * Val(txt_PERPAR3.Text)) / 100, "#,###,##0.00")
+                txt_VALPAR3.Text = Format((ValorHonorariosParticipantes * CDbl(txt_PERPAR3.Text)) / 100, "#,###,##0.00")
             Else
                 txt_VALPAR3.Text = ""
             End If
@@ -210,7 +210,7 @@ Partial Friend Class frm_TISS
 
         If cbo_TIPPAR4.SelectedIndex < 6 Then
             If IsNumeric(txt_PERPAR4.Text) = True Then
-                txt_VALPAR4.Text = Format((ValorHonorariosParticipantes * Val(txt_PERPAR4.Text)) / 100, "#,###,##0.00")
+                txt_VALPAR4.Text = Format((ValorHonorariosParticipantes * CDbl(txt_PERPAR4.Text)) / 100, "#,###,##0.00")
             Else
                 txt_VALPAR4.Text = ""
             End If
@@ -218,7 +218,7 @@ Partial Friend Class frm_TISS
 
         If cbo_TIPPAR5.SelectedIndex < 6 Then
             If IsNumeric(txt_PERPAR5.Text) = True Then
-                txt_VALPAR5.Text = Format((ValorHonorariosParticipantes * Val(txt_PERPAR5.Text)) / 100, "#,###,##0.00")
+                txt_VALPAR5.Text = Format((ValorHonorariosParticipantes * CDbl(txt_PERPAR5.Text)) / 100, "#,###,##0.00")
             Else
                 txt_VALPAR5.Text = ""
             End If

@@ -111,11 +111,15 @@ Public Class TissTests
                     ' The treatment taken out of the participants' base, then put back.
                     T.chk_Participantes2.Checked = False
                     Totais &= "|" & T.txt_ValParticipantes.Text & "|" & T.txt_VALPAR0.Text
+                    ' A share of 12,5% of 126,25 when the treatment is put back.
+                    T.txt_PERPAR0.Text = "12,5"
                     T.chk_Participantes2.Checked = True
+                    Totais &= "|" & T.txt_VALPAR0.Text
+                    T.txt_PERPAR0.Text = "30"
                     T.cmd_Salvar.PerformClick()
                 End Sub)
         ' The fee totals keep their cents (80,50 + 45,75).
-        Assert.Equal("31,00|15,00|126,25|126,25|37,88|80,50|24,15", Totais)
+        Assert.Equal("31,00|15,00|126,25|126,25|37,88|80,50|24,15|15,78", Totais)
         Dim NumHis = CInt(Linhas("select NUMHIS from Historicos")(0))
         Assert.Equal({NumHis * 100 & "|1|2|A|3|D|150"},
                      Linhas("select NumeroGuia, Paciente, Convenio, TipoDoenca, TempoDoenca, EscalaTempo, Valor from GuiaConsultaTISS"))
