@@ -332,11 +332,13 @@ PROC_ERR:
     ''' </summary>
     Public Function mdg_ValorExtenso(ByVal number As Decimal) As String
         Try
+            ' Rounded to cents first, half to even: 12.345 gives 34 centavos, 12.355 gives 36, and
+            ' 12.995 carries into Treze Reais.
+            number = Decimal.Round(number, 2, MidpointRounding.ToEven)
             If number = 0 Then
                 mdg_ValorExtenso = "Zero Reais"
                 Exit Function
             End If
-            ' Cents are rounded half to even: 12.345 gives 34 centavos, 12.355 gives 36.
             Dim intDecimal As Integer = Decimal.Round((number - Int(number)) * 100, MidpointRounding.ToEven)
             number = Int(number)
             If intDecimal > 0 Then

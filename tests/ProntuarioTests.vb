@@ -320,6 +320,8 @@ Public Class ProntuarioTests
         Assert.Equal("Um Real e Dez centavos", mdg_ValorExtenso(1.1D))
         Assert.Equal("Cinquenta centavos", mdg_ValorExtenso(0.5D))
         Assert.Equal("Zero Reais", mdg_ValorExtenso(0D))
+        ' Cents that round up to a whole real carry into the reais.
+        Assert.Equal("Treze Reais", mdg_ValorExtenso(12.995D))
     End Sub
 
     ''' <summary>
