@@ -475,9 +475,9 @@ PROC_ERR:
             printer.Write(i + 4)
             printer.Write(">")
             printer.Write(Chr(i + 4))
-            ' Only the row starting at 251 writes ten entries and ends with Print, which moves to
-            ' the next line.
-            If i > 250 Then
+            ' Every row but the last writes ten entries and ends with Print, which moves to the
+            ' next line. The last row, from 251, stops at 255.
+            If i < 251 Then
                 printer.CurrentX = intTamBra * 50
                 printer.Write(i + 5)
                 printer.Write(">")

@@ -59,4 +59,17 @@ Public Class ImpressoraTests
         Assert.Equal("   ", Espacos)
     End Sub
 
+    ''' <summary>The character table (mdg_ImprimirCodigoAscii): ten codes a row, each row on its own line.</summary>
+    <Fact>
+    Public Sub CodigoAscii_DezCodigosPorLinha()
+        Iniciar()
+        Responder()
+        Dim Inicio As Single = printer.CurrentY
+        Assert.True(System.Threading.Tasks.Task.Run(Sub() mdg_ImprimirCodigoAscii()).Wait(10000))
+        Assert.Equal(25 * printer.TextHeight("X"), printer.CurrentY - Inicio, 2)
+        printer.EndDoc()
+        Assert.Contains("6>" & Chr(6) & "7>" & Chr(7), printer.Textos(0))
+        Assert.EndsWith("255>" & Chr(255), printer.Textos(0))
+    End Sub
+
 End Class
