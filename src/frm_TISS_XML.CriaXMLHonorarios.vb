@@ -517,12 +517,12 @@ Partial Friend Class frm_TISS_XML
                 tbm_GuiaHonorarios.MoveNext()
                 ' N is worked out for the next guide before the size check. It counts that guide's
                 ' participants whose TipoParticipacao is above 0, and only when at least one of
-                ' its procedures is present and marked for participation. Exit For makes sure the
-                ' participants are counted only once.
+                ' Participacao1 to Participacao3 is set, as the participant rows above are added.
+                ' Exit For makes sure the participants are counted only once.
                 N = 0
                 If tbm_GuiaHonorarios.EOF = False Then
                     For I = 1 To 3
-                        If tbm_GuiaHonorarios.Fields("TipoProcedimento" & CStr(I)).Value > 1 And tbm_GuiaHonorarios.Fields("Participacao" & CStr(I)).Value = True Then
+                        If tbm_GuiaHonorarios.Fields("Participacao" & CStr(I)).Value = True Then
                             For Coringa = 1 To 6  'Conta N de Participantes
                                 If IsDBNull(tbm_GuiaHonorarios.Fields("TipoParticipacao" & Coringa).Value) = False Then
                                     If tbm_GuiaHonorarios.Fields("TipoParticipacao" & Coringa).Value > 0 Then

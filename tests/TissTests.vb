@@ -270,6 +270,23 @@ Public Class TissTests
         Dim Honorarios = XDocument.Load(Directory.GetFiles(Path.Combine(Ambiente.Pasta, "XML")).Single())
         ' The doctor is identified by his CPF, as in the consultation guide and as executant.
         Assert.Equal("CPF 12345678909", String.Join("|", Honorarios.Descendants(Ans + "contratado").Select(Function(C) C.Element(Ans + "identificacao").Elements().Single()).Select(Function(E) E.Name.LocalName & " " & E.Value)))
+        ' A hundred guides, the last with a participant on a procedure it doesn't have: that guide and
+        ' its participant's row don't fit in the first file's 100 rows and go to a second lot.
+        dbg_Sistema.Execute("update GuiaHonorariosTISS set NumeroLote = 0")
+        For I = 1 To 99
+            dbg_Sistema.Execute("insert into GuiaHonorariosTISS select * from GuiaHonorariosTISS limit 1")
+        Next
+        dbg_Sistema.Execute("update GuiaHonorariosTISS set DataAtendimento = #12/11/2026#, TipoParticipacao1 = 1, NomeParticipacao1 = 'JOSE AUXILIAR', Participacao1 = 1, Participacao2 = 0, Participacao3 = 0 where rowid = (select max(rowid) from GuiaHonorariosTISS)")
+        Forms.frmMDI_Sistema.mnu_UtiTIS.PerformClick()
+        X = Forms.frm_TISS_XML
+        X.cbo_Medicos.SelectedIndex = 1
+        X.txt_DataInicio.Value = #12/01/2026#
+        X.txt_DataFim.Value = #12/31/2026#
+        X.chk_Honorarios.Checked = True
+        Responder()
+        X.cmd_XML.PerformClick()
+        X.Close()
+        Assert.Equal({"1|1", "2|99", "3|2"}, Linhas("select NumeroLote, QtdGuias from GuiaLotes order by NumeroLote"))
     End Sub
 
     <Fact>
