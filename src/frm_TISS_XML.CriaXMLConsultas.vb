@@ -143,9 +143,9 @@ Partial Friend Class frm_TISS_XML
                 XML_Guia(XML_LinhaIni, 7) = "           </ans:identificacaoGuia>"
                 XML_Guia(XML_LinhaIni, 8) = "           <ans:beneficiario>"
                 XML_Guia(XML_LinhaIni, 9) = "             <ans:numeroCarteira>" & Trim(tbm_GuiaConsulta.Fields("NumeroCarteira").Value) & "</ans:numeroCarteira>"
-                XML_Guia(XML_LinhaIni, 10) = "             <ans:nomeBeneficiario>" & Trim(tbc_Pacientes.Fields("NOMPAC").Value) & "</ans:nomeBeneficiario>"
+                XML_Guia(XML_LinhaIni, 10) = "             <ans:nomeBeneficiario>" & TextoXML(Trim(tbc_Pacientes.Fields("NOMPAC").Value)) & "</ans:nomeBeneficiario>"
                 If Not IsDBNull(tbm_GuiaConsulta.Fields("Plano").Value) Then
-                    XML_Guia(XML_LinhaIni, 11) = "             <ans:nomePlano>" & Trim(tbm_GuiaConsulta.Fields("Plano").Value) & "</ans:nomePlano>"
+                    XML_Guia(XML_LinhaIni, 11) = "             <ans:nomePlano>" & TextoXML(Trim(tbm_GuiaConsulta.Fields("Plano").Value)) & "</ans:nomePlano>"
                 Else
                     XML_Guia(XML_LinhaIni, 11) = "             <ans:nomePlano></ans:nomePlano>"
                 End If
@@ -181,21 +181,21 @@ Partial Friend Class frm_TISS_XML
                 End If
                 XML_Guia(XML_LinhaIni, 19) = "             </ans:identificacao>"
                 If FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex) = 0 Then
-                    XML_Guia(XML_LinhaIni, 20) = "             <ans:nomeContratado>" & Trim(vag_USULIC) & "</ans:nomeContratado>"
+                    XML_Guia(XML_LinhaIni, 20) = "             <ans:nomeContratado>" & TextoXML(Trim(vag_USULIC)) & "</ans:nomeContratado>"
                 Else
-                    XML_Guia(XML_LinhaIni, 20) = "             <ans:nomeContratado>" & Trim(vag_NOMMED(FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex))) & "</ans:nomeContratado>"
+                    XML_Guia(XML_LinhaIni, 20) = "             <ans:nomeContratado>" & TextoXML(Trim(vag_NOMMED(FuncoesDiversas.GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex)))) & "</ans:nomeContratado>"
                 End If
                 XML_Guia(XML_LinhaIni, 21) = "             <ans:enderecoContratado>"
                 XML_Guia(XML_LinhaIni, 22) = "               <ans:tipoLogradouro>" & Format(Val(vag_ENDTIP), "000") & "</ans:tipoLogradouro>"
-                XML_Guia(XML_LinhaIni, 23) = "               <ans:logradouro>" & Trim(vag_ENDLIC) & "</ans:logradouro>"
+                XML_Guia(XML_LinhaIni, 23) = "               <ans:logradouro>" & TextoXML(Trim(vag_ENDLIC)) & "</ans:logradouro>"
                 XML_Guia(XML_LinhaIni, 24) = "               <ans:numero>" & Trim(vag_ENDNUM) & "</ans:numero>"
                 If Trim(vag_ENDCOM) <> "" Then
-                    XML_Guia(XML_LinhaIni, 25) = "               <ans:complemento>" & Trim(vag_ENDCOM) & "</ans:complemento>"
+                    XML_Guia(XML_LinhaIni, 25) = "               <ans:complemento>" & TextoXML(Trim(vag_ENDCOM)) & "</ans:complemento>"
                 Else
                     XML_Guia(XML_LinhaIni, 25) = ""
                 End If
                 XML_Guia(XML_LinhaIni, 26) = "               <ans:codigoIBGEMunicipio>" & Format(Val(vag_ENDIBG), "0000000") & "</ans:codigoIBGEMunicipio>"
-                XML_Guia(XML_LinhaIni, 27) = "               <ans:municipio>" & Trim(vag_CIDLIC) & "</ans:municipio>"
+                XML_Guia(XML_LinhaIni, 27) = "               <ans:municipio>" & TextoXML(Trim(vag_CIDLIC)) & "</ans:municipio>"
                 XML_Guia(XML_LinhaIni, 28) = "               <ans:codigoUF>" & Trim(vag_ESTLIC) & "</ans:codigoUF>"
                 XML_Guia(XML_LinhaIni, 29) = "               <ans:cep>" & FuncoesControle.mdg_SoNumero(vag_CEPLIC) & "</ans:cep>"
                 XML_Guia(XML_LinhaIni, 30) = "             </ans:enderecoContratado>"
@@ -208,7 +208,7 @@ Partial Friend Class frm_TISS_XML
                 XML_Guia(XML_LinhaIni, 33) = "           <ans:profissionalExecutante>"
                 ' The executing professional comes from the guide's own Medico field, not from the
                 ' contractor combo, so it can differ from the contractor.
-                XML_Guia(XML_LinhaIni, 34) = "             <ans:nomeProfissional>" & Trim(vag_NOMMED(tbm_GuiaConsulta.Fields("Medico").Value)) & "</ans:nomeProfissional>"
+                XML_Guia(XML_LinhaIni, 34) = "             <ans:nomeProfissional>" & TextoXML(Trim(vag_NOMMED(tbm_GuiaConsulta.Fields("Medico").Value))) & "</ans:nomeProfissional>"
                 XML_Guia(XML_LinhaIni, 35) = "             <ans:conselhoProfissional>"
                 XML_Guia(XML_LinhaIni, 36) = "               <ans:siglaConselho>" & Trim(vag_CONREG(vag_CRGMED(tbm_GuiaConsulta.Fields("Medico").Value))) & "</ans:siglaConselho>"
                 XML_Guia(XML_LinhaIni, 37) = "               <ans:numeroConselho>" & FuncoesControle.mdg_SoNumero(vag_CRMMED(tbm_GuiaConsulta.Fields("Medico").Value)) & "</ans:numeroConselho>"
@@ -227,7 +227,7 @@ Partial Friend Class frm_TISS_XML
                     XML_Guia(XML_LinhaIni, 43) = "               <ans:CID>"
                     XML_Guia(XML_LinhaIni, 44) = "                 <ans:nomeTabela>CID-10</ans:nomeTabela>"
                     XML_Guia(XML_LinhaIni, 45) = "                 <ans:codigoDiagnostico>" & FuncoesImpressao.mdg_CorrigeCodigoCIDAMB(Req.Fields("CIDDIA").Value) & "</ans:codigoDiagnostico>"
-                    XML_Guia(XML_LinhaIni, 46) = "                 <ans:descricaoDiagnostico>" & Trim(Req.Fields("NOMDIA").Value) & "</ans:descricaoDiagnostico>"
+                    XML_Guia(XML_LinhaIni, 46) = "                 <ans:descricaoDiagnostico>" & TextoXML(Trim(Req.Fields("NOMDIA").Value)) & "</ans:descricaoDiagnostico>"
                     XML_Guia(XML_LinhaIni, 47) = "               </ans:CID>"
                 Else
                     XML_Guia(XML_LinhaIni, 43) = ""
@@ -258,7 +258,7 @@ Partial Friend Class frm_TISS_XML
                         XML_Guia(XML_LinhaIni, 55) = "               <ans:CID>"
                         XML_Guia(XML_LinhaIni, 56) = "                 <ans:nomeTabela>CID-10</ans:nomeTabela>"
                         XML_Guia(XML_LinhaIni, 57) = "                 <ans:codigoDiagnostico>" & FuncoesImpressao.mdg_CorrigeCodigoCIDAMB(Req.Fields("CIDDIA").Value) & "</ans:codigoDiagnostico>"
-                        XML_Guia(XML_LinhaIni, 58) = "                 <ans:descricaoDiagnostico>" & Trim(Req.Fields("NOMDIA").Value) & "</ans:descricaoDiagnostico>"
+                        XML_Guia(XML_LinhaIni, 58) = "                 <ans:descricaoDiagnostico>" & TextoXML(Trim(Req.Fields("NOMDIA").Value)) & "</ans:descricaoDiagnostico>"
                         XML_Guia(XML_LinhaIni, 59) = "               </ans:CID>"
                     Else
                         XML_Guia(XML_LinhaIni, 55) = ""
@@ -272,7 +272,7 @@ Partial Friend Class frm_TISS_XML
                         XML_Guia(XML_LinhaIni, 60) = "               <ans:CID>"
                         XML_Guia(XML_LinhaIni, 61) = "                 <ans:nomeTabela>CID-10</ans:nomeTabela>"
                         XML_Guia(XML_LinhaIni, 62) = "                 <ans:codigoDiagnostico>" & FuncoesImpressao.mdg_CorrigeCodigoCIDAMB(Req.Fields("CIDDIA").Value) & "</ans:codigoDiagnostico>"
-                        XML_Guia(XML_LinhaIni, 63) = "                 <ans:descricaoDiagnostico>" & Trim(Req.Fields("NOMDIA").Value) & "</ans:descricaoDiagnostico>"
+                        XML_Guia(XML_LinhaIni, 63) = "                 <ans:descricaoDiagnostico>" & TextoXML(Trim(Req.Fields("NOMDIA").Value)) & "</ans:descricaoDiagnostico>"
                         XML_Guia(XML_LinhaIni, 64) = "               </ans:CID>"
                     Else
                         XML_Guia(XML_LinhaIni, 60) = ""
@@ -286,7 +286,7 @@ Partial Friend Class frm_TISS_XML
                         XML_Guia(XML_LinhaIni, 65) = "               <ans:CID>"
                         XML_Guia(XML_LinhaIni, 66) = "                 <ans:nomeTabela>CID-10</ans:nomeTabela>"
                         XML_Guia(XML_LinhaIni, 67) = "                 <ans:codigoDiagnostico>" & FuncoesImpressao.mdg_CorrigeCodigoCIDAMB(Req.Fields("CIDDIA").Value) & "</ans:codigoDiagnostico>"
-                        XML_Guia(XML_LinhaIni, 68) = "                 <ans:descricaoDiagnostico>" & Trim(Req.Fields("NOMDIA").Value) & "</ans:descricaoDiagnostico>"
+                        XML_Guia(XML_LinhaIni, 68) = "                 <ans:descricaoDiagnostico>" & TextoXML(Trim(Req.Fields("NOMDIA").Value)) & "</ans:descricaoDiagnostico>"
                         XML_Guia(XML_LinhaIni, 69) = "               </ans:CID>"
                     Else
                         XML_Guia(XML_LinhaIni, 65) = ""
@@ -315,7 +315,7 @@ Partial Friend Class frm_TISS_XML
                 XML_Guia(XML_LinhaIni, 79) = "               <ans:tipoSaida>" & tbm_GuiaConsulta.Fields("TipoSaida").Value & "</ans:tipoSaida>"
                 XML_Guia(XML_LinhaIni, 80) = "           </ans:dadosAtendimento>"
                 If Trim(tbm_GuiaConsulta.Fields("Observacao").Value) <> "" Then
-                    XML_Guia(XML_LinhaIni, 81) = "           <ans:observacao>" & Trim(tbm_GuiaConsulta.Fields("Observacao").Value) & "</ans:observacao>"
+                    XML_Guia(XML_LinhaIni, 81) = "           <ans:observacao>" & TextoXML(Trim(tbm_GuiaConsulta.Fields("Observacao").Value)) & "</ans:observacao>"
                 Else
                     XML_Guia(XML_LinhaIni, 81) = ""
                 End If

@@ -162,10 +162,10 @@ Partial Friend Class frm_TISS_XML
                 End If
                 XML_Guia(ContaRegistro, 9) = "           <ans:dadosBeneficiario>"
                 XML_Guia(ContaRegistro, 10) = "             <ans:numeroCarteira>" & Trim(tbm_GuiaHonorarios.Fields("NumeroCarteira").Value) & "</ans:numeroCarteira>"
-                XML_Guia(ContaRegistro, 11) = "             <ans:nomeBeneficiario>" & Trim(tbc_Pacientes.Fields("NOMPAC").Value) & "</ans:nomeBeneficiario>"
+                XML_Guia(ContaRegistro, 11) = "             <ans:nomeBeneficiario>" & TextoXML(Trim(tbc_Pacientes.Fields("NOMPAC").Value)) & "</ans:nomeBeneficiario>"
 
                 If IsDBNull(tbm_GuiaHonorarios.Fields("Plano").Value) = False Then
-                    XML_Guia(ContaRegistro, 12) = "             <ans:nomePlano>" & Trim(tbm_GuiaHonorarios.Fields("Plano").Value) & "</ans:nomePlano>"
+                    XML_Guia(ContaRegistro, 12) = "             <ans:nomePlano>" & TextoXML(Trim(tbm_GuiaHonorarios.Fields("Plano").Value)) & "</ans:nomePlano>"
                     If IsDate(tbm_GuiaHonorarios.Fields("Validade").Value) Then
                         XML_Guia(ContaRegistro, 13) = "             <ans:validadeCarteira>" & Format(tbm_GuiaHonorarios.Fields("Validade").Value, "dd/MM/yyyy") & "</ans:validadeCarteira>"
                     Else
@@ -204,7 +204,7 @@ Partial Friend Class frm_TISS_XML
                     End If
 
                     If Trim(tbm_GuiaHonorarios.Fields("ContratanteLocalNome").Value) <> "" Then
-                        XML_Guia(ContaRegistro, 21) = "             <ans:nomeContratado>" & Trim(tbm_GuiaHonorarios.Fields("ContratanteLocalNome").Value) & "</ans:nomeContratado>"
+                        XML_Guia(ContaRegistro, 21) = "             <ans:nomeContratado>" & TextoXML(Trim(tbm_GuiaHonorarios.Fields("ContratanteLocalNome").Value)) & "</ans:nomeContratado>"
                     Else
                         XML_Guia(ContaRegistro, 21) = ""
                     End If
@@ -231,9 +231,9 @@ Partial Friend Class frm_TISS_XML
                     End If
 
                     If GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex) = 0 Then
-                        XML_Guia(ContaRegistro, 21) = "             <ans:nomeContratado>" & Trim(vag_USULIC) & "</ans:nomeContratado>"
+                        XML_Guia(ContaRegistro, 21) = "             <ans:nomeContratado>" & TextoXML(Trim(vag_USULIC)) & "</ans:nomeContratado>"
                     Else
-                        XML_Guia(ContaRegistro, 21) = "             <ans:nomeContratado>" & Trim(vag_NOMMED(GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex))) & "</ans:nomeContratado>"
+                        XML_Guia(ContaRegistro, 21) = "             <ans:nomeContratado>" & TextoXML(Trim(vag_NOMMED(GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex)))) & "</ans:nomeContratado>"
                     End If
 
                     For I = 22 To 31
@@ -269,24 +269,24 @@ Partial Friend Class frm_TISS_XML
                 End If
                 XML_Guia(ContaRegistro, 37) = "             </ans:identificacao>"
                 If GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex) = 0 Then
-                    XML_Guia(ContaRegistro, 38) = "             <ans:nomeContratado>" & Trim(vag_USULIC) & "</ans:nomeContratado>"
+                    XML_Guia(ContaRegistro, 38) = "             <ans:nomeContratado>" & TextoXML(Trim(vag_USULIC)) & "</ans:nomeContratado>"
                 Else
-                    XML_Guia(ContaRegistro, 38) = "             <ans:nomeContratado>" & Trim(vag_NOMMED(GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex))) & "</ans:nomeContratado>"
+                    XML_Guia(ContaRegistro, 38) = "             <ans:nomeContratado>" & TextoXML(Trim(vag_NOMMED(GetItemDataCbox(cbo_Medicos, cbo_Medicos.SelectedIndex)))) & "</ans:nomeContratado>"
                 End If
 
                 XML_Guia(ContaRegistro, 39) = "             <ans:enderecoContratado>"
                 XML_Guia(ContaRegistro, 40) = "               <ans:tipoLogradouro>" & Format(Val(vag_ENDTIP), "000") & "</ans:tipoLogradouro>"
-                XML_Guia(ContaRegistro, 41) = "               <ans:logradouro>" & Trim(vag_ENDLIC) & "</ans:logradouro>"
+                XML_Guia(ContaRegistro, 41) = "               <ans:logradouro>" & TextoXML(Trim(vag_ENDLIC)) & "</ans:logradouro>"
                 XML_Guia(ContaRegistro, 42) = "               <ans:numero>" & Trim(vag_ENDNUM) & "</ans:numero>"
 
                 If Trim(vag_ENDCOM) <> "" Then
-                    XML_Guia(ContaRegistro, 43) = "               <ans:complemento>" & Trim(vag_ENDCOM) & "</ans:complemento>"
+                    XML_Guia(ContaRegistro, 43) = "               <ans:complemento>" & TextoXML(Trim(vag_ENDCOM)) & "</ans:complemento>"
                 Else
                     XML_Guia(ContaRegistro, 43) = ""
                 End If
 
                 XML_Guia(ContaRegistro, 44) = "               <ans:codigoIBGEMunicipio>" & Format(Val(vag_ENDIBG), "0000000") & "</ans:codigoIBGEMunicipio>"
-                XML_Guia(ContaRegistro, 45) = "               <ans:municipio>" & Trim(vag_CIDLIC) & "</ans:municipio>"
+                XML_Guia(ContaRegistro, 45) = "               <ans:municipio>" & TextoXML(Trim(vag_CIDLIC)) & "</ans:municipio>"
                 XML_Guia(ContaRegistro, 46) = "               <ans:codigoUF>" & Trim(vag_ESTLIC) & "</ans:codigoUF>"
                 XML_Guia(ContaRegistro, 47) = "               <ans:cep>" & mdg_SoNumero(vag_CEPLIC) & "</ans:cep>"
                 XML_Guia(ContaRegistro, 48) = "             </ans:enderecoContratado>"
@@ -298,7 +298,7 @@ Partial Friend Class frm_TISS_XML
                 End If
 
                 XML_Guia(ContaRegistro, 50) = "             <ans:identificacaoProfissional>"
-                XML_Guia(ContaRegistro, 51) = "               <ans:nomeExecutante>" & Trim(vag_NOMMED(tbm_GuiaHonorarios.Fields("Medico").Value)) & "</ans:nomeExecutante>"
+                XML_Guia(ContaRegistro, 51) = "               <ans:nomeExecutante>" & TextoXML(Trim(vag_NOMMED(tbm_GuiaHonorarios.Fields("Medico").Value))) & "</ans:nomeExecutante>"
                 XML_Guia(ContaRegistro, 52) = "               <ans:conselhoProfissional>"
                 XML_Guia(ContaRegistro, 53) = "                 <ans:siglaConselho>" & Trim(vag_CONREG(vag_CRGMED(tbm_GuiaHonorarios.Fields("Medico").Value))) & "</ans:siglaConselho>"
                 XML_Guia(ContaRegistro, 54) = "                 <ans:numeroConselho>" & mdg_SoNumero(vag_CRMMED(tbm_GuiaHonorarios.Fields("Medico").Value)) & "</ans:numeroConselho>"
@@ -360,7 +360,7 @@ Partial Friend Class frm_TISS_XML
                         If Tabela_Procedimento.RecordCount > 0 Then
                             XML_Guia(ContaRegistro, 68 + (16 * (I - 1))) = "                 <ans:codigo>" & Format(Val(mdg_SoNumero(mdg_CorrigeCodigoCIDAMB(CodigoAMB))), "##00000000") & "</ans:codigo>"
                             XML_Guia(ContaRegistro, 69 + (16 * (I - 1))) = "                 <ans:tipoTabela>" & Format(Val(CodigoTabela), "00") & "</ans:tipoTabela>"
-                            XML_Guia(ContaRegistro, 70 + (16 * (I - 1))) = "                 <ans:descricao>" & Trim(Nome_Tabela) & "</ans:descricao>"
+                            XML_Guia(ContaRegistro, 70 + (16 * (I - 1))) = "                 <ans:descricao>" & TextoXML(Trim(Nome_Tabela)) & "</ans:descricao>"
 
                         End If
                         XML_Guia(ContaRegistro, 71 + (16 * (I - 1))) = "               </ans:procedimento>"
@@ -387,7 +387,7 @@ Partial Friend Class frm_TISS_XML
                 XML_Guia(ContaRegistro, 111) = "             <ans:totalGeralHonorario>" & TrocaVirgulaPonto(ContaTotalGeralHonorarios) & "</ans:totalGeralHonorario>"
                 XML_Guia(ContaRegistro, 112) = "           </ans:procedimentosExamesRealizados>"
                 If Trim(tbm_GuiaHonorarios.Fields("Observacao").Value) <> "" Then
-                    XML_Guia(ContaRegistro, 113) = "           <ans:observacao>" & Trim(tbm_GuiaHonorarios.Fields("Observacao").Value) & "</ans:observacao>"
+                    XML_Guia(ContaRegistro, 113) = "           <ans:observacao>" & TextoXML(Trim(tbm_GuiaHonorarios.Fields("Observacao").Value)) & "</ans:observacao>"
                 Else
                     XML_Guia(ContaRegistro, 113) = ""
                 End If
@@ -431,7 +431,7 @@ Partial Friend Class frm_TISS_XML
                                 XML_Guia(ContaRegistro, x) = XML_Guia(ContaRegistro - 1, x)
                             Next
 
-                            XML_Guia(ContaRegistro, 51) = "               <ans:nomeExecutante>" & Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & Participante).Value) & "</ans:nomeExecutante>"
+                            XML_Guia(ContaRegistro, 51) = "               <ans:nomeExecutante>" & TextoXML(Trim(tbm_GuiaHonorarios.Fields("NomeParticipacao" & Participante).Value)) & "</ans:nomeExecutante>"
                             XML_Guia(ContaRegistro, 52) = XML_Guia(ContaRegistro - 1, 52)
 
 
@@ -502,7 +502,7 @@ Partial Friend Class frm_TISS_XML
                             XML_Guia(ContaRegistro, 111) = "             <ans:totalGeralHonorario>" & TrocaVirgulaPonto(ContaTotalGeralHonorarios) & "</ans:totalGeralHonorario>"
                             XML_Guia(ContaRegistro, 112) = "           </ans:procedimentosExamesRealizados>"
                             If Trim(tbm_GuiaHonorarios.Fields("Observacao").Value) <> "" Then
-                                XML_Guia(ContaRegistro, 113) = "           <ans:observacao>" & Trim(tbm_GuiaHonorarios.Fields("Observacao").Value) & "</ans:observacao>"
+                                XML_Guia(ContaRegistro, 113) = "           <ans:observacao>" & TextoXML(Trim(tbm_GuiaHonorarios.Fields("Observacao").Value)) & "</ans:observacao>"
                             Else
                                 XML_Guia(ContaRegistro, 113) = ""
                             End If

@@ -480,7 +480,16 @@ TratXML:
             If Mid(Texto, vaPos, 1) = ">" And Mid(Texto, vaPos + 1, 1) <> "<" Then vaChar = True
         Next vaPos
 
-        Return vaTexto
+        ' The entities TextoXML writes count as the characters they stand for, as in the
+        ' elements' text that the file is read as.
+        Return Replace(Replace(Replace(vaTexto, "&lt;", "<"), "&gt;", ">"), "&amp;", "&")
+
+    End Function
+
+    Public Function TextoXML(ByVal Texto As String) As String
+
+        ' A typed text as an element's content: "A & B <C>" is written "A &amp; B &lt;C&gt;".
+        Return Replace(Replace(Replace(Texto, "&", "&amp;"), "<", "&lt;"), ">", "&gt;")
 
     End Function
 

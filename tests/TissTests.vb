@@ -182,6 +182,8 @@ Public Class TissTests
                         T.cbo_CRGPAR0.SelectedIndex = 1          ' CRM
                         T.txt_CUFPAR0.Text = "33"
                         T.txt_CRMPAR0.Text = "52123"
+                        T.txt_ObservacaoConsulta.Text = "RETORNO & JEJUM <12H>"
+                        T.txt_ObservacaoHonorario.Text = "RETORNO & JEJUM <12H>"
                         T.cmd_Salvar.PerformClick()
                     End Sub)
         Next
@@ -209,6 +211,9 @@ Public Class TissTests
         Assert.Equal("100|200", Valores(Consultas, "numeroGuiaPrestador"))
         Assert.Equal("10/12/2026|11/12/2026", Valores(Consultas, "dataAtendimento"))
         Assert.Equal("MARIA DA SILVA|MARIA DA SILVA", Valores(Consultas, "nomeBeneficiario"))
+        ' A typed observation with markup characters comes back as typed.
+        Assert.Equal("RETORNO & JEJUM <12H>|RETORNO & JEJUM <12H>", Valores(Consultas, "observacao"))
+        Assert.Equal({"RETORNO & JEJUM <12H>"}, Honorarios.Descendants(Ans + "observacao").Select(Function(E) E.Value).Distinct())
         Assert.Equal("3|D|101010012", Valores(Consultas, "valor").Split("|"c)(0) & "|" & Valores(Consultas, "unidadeTempo").Split("|"c)(0) & "|" & Valores(Consultas, "codigoProcedimento").Split("|"c)(0))
         Assert.Equal("CRO|521234|33", Valores(Consultas, "siglaConselho").Split("|"c)(0) & "|" & Valores(Consultas, "numeroConselho").Split("|"c)(0) & "|" & Valores(Consultas, "ufConselho").Split("|"c)(0))
         Assert.Equal("110|111|210|211", Valores(Honorarios, "numeroGuiaPrestador"))
