@@ -262,15 +262,19 @@ Public Class TissTests
         P.Close()
         ' A fees guide with no place of execution of its own takes the chosen contractor's data.
         dbg_Sistema.Execute("update GuiaHonorariosTISS set ContratanteLocalCNPJ = '', ContratanteLocalNome = '', ContratanteLocalCNES = ''")
-        Forms.frmMDI_Sistema.mnu_UtiTIS.PerformClick()
-        Dim X = Forms.frm_TISS_XML
-        X.cbo_Medicos.SelectedIndex = 1
-        X.txt_DataInicio.Value = #12/01/2026#
-        X.txt_DataFim.Value = #12/31/2026#
-        X.chk_Honorarios.Checked = True
-        Responder()
-        X.cmd_XML.PerformClick()
-        X.Close()
+        ' Utilitários/Guia TISS (XML): this month's fees of the doctor as contractor.
+        Dim Gerar = Sub()
+                        Forms.frmMDI_Sistema.mnu_UtiTIS.PerformClick()
+                        Dim X = Forms.frm_TISS_XML
+                        X.cbo_Medicos.SelectedIndex = 1
+                        X.txt_DataInicio.Value = #12/01/2026#
+                        X.txt_DataFim.Value = #12/31/2026#
+                        X.chk_Honorarios.Checked = True
+                        Responder()
+                        X.cmd_XML.PerformClick()
+                        X.Close()
+                    End Sub
+        Gerar()
         Dim Ans As XNamespace = "http://www.ans.gov.br/padroes/tiss/schemas"
         Dim Honorarios = XDocument.Load(Directory.GetFiles(Path.Combine(Ambiente.Pasta, "XML")).Single())
         ' The doctor is identified by his CPF, as in the consultation guide and as executant.
@@ -282,15 +286,7 @@ Public Class TissTests
             dbg_Sistema.Execute("insert into GuiaHonorariosTISS select * from GuiaHonorariosTISS limit 1")
         Next
         dbg_Sistema.Execute("update GuiaHonorariosTISS set DataAtendimento = #12/11/2026#, TipoParticipacao1 = 1, NomeParticipacao1 = 'JOSE AUXILIAR', Participacao1 = 1, Participacao2 = 0, Participacao3 = 0 where rowid = (select max(rowid) from GuiaHonorariosTISS)")
-        Forms.frmMDI_Sistema.mnu_UtiTIS.PerformClick()
-        X = Forms.frm_TISS_XML
-        X.cbo_Medicos.SelectedIndex = 1
-        X.txt_DataInicio.Value = #12/01/2026#
-        X.txt_DataFim.Value = #12/31/2026#
-        X.chk_Honorarios.Checked = True
-        Responder()
-        X.cmd_XML.PerformClick()
-        X.Close()
+        Gerar()
         Assert.Equal({"1|1", "2|99", "3|2"}, Linhas("select NumeroLote, QtdGuias from GuiaLotes order by NumeroLote"))
     End Sub
 
